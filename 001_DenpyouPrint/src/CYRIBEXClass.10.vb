@@ -1,9 +1,9 @@
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' 行ヘッダーセル(背景色で塗りつぶす)
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEXDataGridViewRowHeaderCell
+    Public Class NSDDataGridViewRowHeaderCell
         Inherits DataGridViewRowHeaderCell
 
         Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates, ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle, ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)

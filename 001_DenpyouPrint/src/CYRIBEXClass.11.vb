@@ -3,13 +3,13 @@ Option Strict On
 Imports System.IO
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' 出力パターン情報
     ''' </summary>
     ''' <remarks></remarks>
     <XmlRoot("N_OutPI")>
-    Public Class CYRIBEX_OutPatternInfo
+    Public Class NSD_OutPatternInfo
         Implements IDisposable
 
         ''' <summary>
@@ -22,14 +22,14 @@ Partial Public Class CYRIBEXClass
         ''' 出力パターン
         ''' </summary>
         ''' <remarks></remarks>
-        Private Cls_List As CYRIBEX_OutPattern_ListItem() = Nothing
+        Private Cls_List As NSD_OutPattern_ListItem() = Nothing
 
         ''' <summary>
         ''' 出力パターン項目
         ''' </summary>
         ''' <remarks></remarks>
         <XmlRoot("N_OutPLI")>
-        Public Class CYRIBEX_OutPattern_ListItem
+        Public Class NSD_OutPattern_ListItem
             ''' <summary>
             ''' パターン名
             ''' </summary>
@@ -115,13 +115,13 @@ Partial Public Class CYRIBEXClass
         ''' <returns></returns>
         ''' <remarks></remarks>
         <XmlElement("List")>
-        Public Property List() As CYRIBEX_OutPattern_ListItem()
+        Public Property List() As NSD_OutPattern_ListItem()
             Get
                 ' Each item is written as its own "List" element, with no wrapper element. A file
                 ' with no such elements reads back as Nothing, not as an empty array.
                 Return (Cls_List)
             End Get
-            Set(value As CYRIBEX_OutPattern_ListItem())
+            Set(value As NSD_OutPattern_ListItem())
                 Cls_List = value
             End Set
         End Property
@@ -147,7 +147,7 @@ Partial Public Class CYRIBEXClass
                 ' ReDim Preserve makes a new array, so anyone still holding the array returned by
                 ' List does not see later additions.
                 ReDim Preserve Cls_List(AddIndex)
-                Cls_List(AddIndex) = New CYRIBEX_OutPattern_ListItem
+                Cls_List(AddIndex) = New NSD_OutPattern_ListItem
                 Cls_List(AddIndex).PattenName = StrVal_Name
                 Cls_List(AddIndex).PattenFileName = StrVal_FileName
                 Cls_List(AddIndex).ItemCount = IntVal_ItemCount
@@ -164,7 +164,7 @@ Partial Public Class CYRIBEXClass
         ''' <param name="StrVal_InfoFileName">情報ファイル名</param>
         ''' <param name="ClsRef_Info">読み込み先(未指定の場合は自身に読み込む)</param>
         ''' <remarks></remarks>
-        Public Sub Read_PatternList(ByVal StrVal_InfoFileName As String, Optional ByRef ClsRef_Info As CYRIBEX_OutPatternInfo = Nothing)
+        Public Sub Read_PatternList(ByVal StrVal_InfoFileName As String, Optional ByRef ClsRef_Info As NSD_OutPatternInfo = Nothing)
             ' Nothing happens when the name is empty or the file is missing. A zero-length file is
             ' skipped without retry. With ClsRef_Info left as Nothing, the list and selection load
             ' into this instance; otherwise the caller's variable is replaced by a new
@@ -177,21 +177,21 @@ Partial Public Class CYRIBEXClass
                     Dim RetryCount As Integer = 0
                     Do
                         BlnRestert = False
-                        Dim serializer As New XmlSerializer(GetType(CYRIBEX_OutPatternInfo))
+                        Dim serializer As New XmlSerializer(GetType(NSD_OutPatternInfo))
                         Try
                             Using fs As New FileStream(StrVal_InfoFileName, FileMode.Open, FileAccess.Read)
                                 If fs.Length <> 0 Then
                                     If ClsRef_Info Is Nothing Then
-                                        Dim StdInfo As New CYRIBEX_OutPatternInfo
+                                        Dim StdInfo As New NSD_OutPatternInfo
                                         Try
-                                            StdInfo = CType(serializer.Deserialize(fs), CYRIBEX_OutPatternInfo)
+                                            StdInfo = CType(serializer.Deserialize(fs), NSD_OutPatternInfo)
                                             ' The copy matters here. The Dispose in Finally sets
                                             ' every slot of StdInfo's array to Nothing, and
                                             ' without Clone this list would share that array and
                                             ' be emptied. A file with no List elements makes Clone
                                             ' throw, so the read is retried and this instance
                                             ' stays unchanged.
-                                            Cls_List = CType(StdInfo.Cls_List.Clone, CYRIBEX_OutPattern_ListItem())
+                                            Cls_List = CType(StdInfo.Cls_List.Clone, NSD_OutPattern_ListItem())
                                             IntCls_SelectPatternNo = StdInfo.IntCls_SelectPatternNo
                                         Catch ex As Exception
                                             ' Failures here and in the outer handler share one
@@ -208,7 +208,7 @@ Partial Public Class CYRIBEXClass
                                     Else
                                         ' A failure here is counted by the outer handler and
                                         ' retried in the same way.
-                                        ClsRef_Info = CType(serializer.Deserialize(fs), CYRIBEX_OutPatternInfo)
+                                        ClsRef_Info = CType(serializer.Deserialize(fs), NSD_OutPatternInfo)
                                     End If
                                 End If
                                 fs.Close()
@@ -234,7 +234,7 @@ Partial Public Class CYRIBEXClass
         ''' <param name="StrVal_InfoFileName">情報ファイル名</param>
         ''' <param name="ClsVal_Info">書き込む情報</param>
         ''' <remarks></remarks>
-        Public Sub Write_PatternList(ByVal StrVal_InfoFileName As String, ByVal ClsVal_Info As CYRIBEX_OutPatternInfo)
+        Public Sub Write_PatternList(ByVal StrVal_InfoFileName As String, ByVal ClsVal_Info As NSD_OutPatternInfo)
             ' The folder is taken as everything before the last separator, and it is created if
             ' missing.
             Try
@@ -257,7 +257,7 @@ Partial Public Class CYRIBEXClass
                 RetryCount = 0
                 Do
                     BlnRestert = False
-                    Dim serializer As New XmlSerializer(GetType(CYRIBEX_OutPatternInfo))
+                    Dim serializer As New XmlSerializer(GetType(NSD_OutPatternInfo))
                     Try
                         ' FileMode.Create truncates an existing file, so a failed write can leave
                         ' it partly written until a later attempt succeeds.

@@ -1,9 +1,9 @@
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' コントロール拡張クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_ControlInfo
+    Public Class NSD_ControlInfo
         Public Sub New()
 
         End Sub

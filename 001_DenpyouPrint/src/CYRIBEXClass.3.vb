@@ -1,12 +1,12 @@
 Imports System.IO
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' イメージリスト
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_ImageList
+    Public Class NSD_ImageList
         Implements IDisposable
 
         ''' <summary>
@@ -19,7 +19,7 @@ Partial Public Class CYRIBEXClass
         ''' イメージインデックスの定数
         ''' </summary>
         ''' <remarks></remarks>
-        Public Enum CYRIBEX_ImageNo
+        Public Enum NSD_ImageNo
             ''' <summary>
             ''' Indexes follow the FNAME order in IConFile.xml, so 0 is the image from the first
             ''' FNAME entry.
@@ -32,7 +32,7 @@ Partial Public Class CYRIBEXClass
         ''' </summary>
         ''' <remarks></remarks>
         <XmlRoot("CYRIBEX_ICON_FILE")>
-        Public Class CYRIBEX_IConFileListInfo
+        Public Class NSD_IConFileListInfo
             ''' <summary>
             ''' IConファイル名リスト
             ''' </summary>
@@ -123,7 +123,7 @@ Partial Public Class CYRIBEXClass
             Try
                 Dim ExecInfo As New FileInfo(Application.ExecutablePath)
                 Dim FileListPath As String = ExecInfo.Directory.FullName & IO.Path.DirectorySeparatorChar & "IConFile.xml"
-                Dim IconInfo As CYRIBEX_IConFileListInfo = Nothing
+                Dim IconInfo As NSD_IConFileListInfo = Nothing
 
                 If File.Exists(FileListPath) Then
                     '読み込み処理
@@ -135,14 +135,14 @@ Partial Public Class CYRIBEXClass
                     ' at most three times.
                     Do
                         BlnRestert = False
-                        serializer = New XmlSerializer(GetType(CYRIBEX_IConFileListInfo))
+                        serializer = New XmlSerializer(GetType(NSD_IConFileListInfo))
                         Try
                             Using fs As New System.IO.FileStream(FileListPath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
                                 If IconInfo Is Nothing Then
-                                    IconInfo = New CYRIBEX_IConFileListInfo
+                                    IconInfo = New NSD_IConFileListInfo
                                 End If
-                                IconInfo = CType(serializer.Deserialize(fs), CYRIBEX_IConFileListInfo)
+                                IconInfo = CType(serializer.Deserialize(fs), NSD_IConFileListInfo)
 
                                 ' A file with no FNAME elements leaves Str_FileName Nothing. Clone
                                 ' then throws, and this is handled like any other read failure.

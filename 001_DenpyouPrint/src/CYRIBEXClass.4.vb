@@ -1,9 +1,9 @@
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' Mdl_PrinterInfo 拡張クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Partial Public Class CYRIBEX_PrinterInfo
+    Partial Public Class NSD_PrinterInfo
 
         ''' <summary>
         ''' プリンタ情報ファイルのパス
@@ -39,7 +39,7 @@ Partial Public Class CYRIBEXClass
             ' throws, and the path field may already be set by then.
             Dim RtnBln As Boolean = False
             Try
-                Using StdClass As New CYRIBEXClass.CYRIBEX_DataFolderInfo
+                Using StdClass As New NSDClass.NSD_DataFolderInfo
 
                     StrCls_InformationFolderPath = StdClass.GetDataFolder(BlnVal_CommonApplicationData) _
                         & IO.Path.DirectorySeparatorChar & "PrinterInfo" _
@@ -61,7 +61,7 @@ Partial Public Class CYRIBEXClass
         ''' 印刷設定標準を書くクラス
         ''' </summary>
         ''' <remarks></remarks>
-        Public Class CYRIBEX_PrinterLayoutStdInfo
+        Public Class NSD_PrinterLayoutStdInfo
             Implements IDisposable
 
             ''' <summary>

@@ -1,14 +1,14 @@
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' Mdl_PrinterInfo 拡張クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Partial Public Class CYRIBEX_PrinterInfo
+    Partial Public Class NSD_PrinterInfo
         ''' <summary>
         ''' プレビュー表示キック(イベントTempClass)
         ''' </summary>
         ''' <remarks></remarks>
-        Public Class CYRIBEXPrintPreviewEventArgs
+        Public Class NSDPrintPreviewEventArgs
             Inherits EventArgs
 
             '   此方で利用する変数
@@ -17,13 +17,13 @@ Partial Public Class CYRIBEXClass
             ''' プレビュー表示種別
             ''' </summary>
             ''' <remarks></remarks>
-            Private IntCls_PreviewShowDataStyle As CYRIBEX_PrintPreview_ShowDataStyle = CYRIBEX_PrintPreview_ShowDataStyle.Data_Sample
+            Private IntCls_PreviewShowDataStyle As NSD_PrintPreview_ShowDataStyle = NSD_PrintPreview_ShowDataStyle.Data_Sample
             ''' <summary>
             ''' These hold the layout information and settings handed to the preview handler. The
             ''' handler may replace them through the writable properties.
             ''' </summary>
-            Private Cls_PrinterPrintInfo As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo = Nothing
-            Private Cls_PrinterSetting As CYRIBEXPrinterInfo.SettingInfo = Nothing
+            Private Cls_PrinterPrintInfo As NSDPrinterPrintInfo.NSD_P_LayoutInfo = Nothing
+            Private Cls_PrinterSetting As NSDPrinterInfo.SettingInfo = Nothing
 
             ''' <summary>
             ''' 現在表示中のプレビュー画像番号
@@ -51,7 +51,7 @@ Partial Public Class CYRIBEXClass
             ''' <param name="ClsRef_PrinterPrintInfo">プリンタ情報など</param>
             ''' <param name="ClsRef_PrinterSetting">業務設定を含むデータセット</param>
             ''' <remarks></remarks>
-            Public Sub New(ByVal IntVal_PSDS As CYRIBEX_PrintPreview_ShowDataStyle, ByVal IntVal_PPNo As Integer, ByRef ClsRef_PrinterPrintInfo As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo, ByRef ClsRef_PrinterSetting As CYRIBEXPrinterInfo.SettingInfo)
+            Public Sub New(ByVal IntVal_PSDS As NSD_PrintPreview_ShowDataStyle, ByVal IntVal_PPNo As Integer, ByRef ClsRef_PrinterPrintInfo As NSDPrinterPrintInfo.NSD_P_LayoutInfo, ByRef ClsRef_PrinterSetting As NSDPrinterInfo.SettingInfo)
                 ' The ByRef parameters are read only once, here. Replacing PrinterPrintInfo or
                 ' PrinterSetting on the arguments later does not change the caller's variables.
                 Try
@@ -73,7 +73,7 @@ Partial Public Class CYRIBEXClass
             ''' <value></value>
             ''' <returns></returns>
             ''' <remarks></remarks>
-            Public ReadOnly Property PreviewShowDataStyle() As CYRIBEX_PrintPreview_ShowDataStyle
+            Public ReadOnly Property PreviewShowDataStyle() As NSD_PrintPreview_ShowDataStyle
                 Get
                     ' This is fixed at construction. The constructor always sets it, so the
                     ' Data_Sample default is never observed.
@@ -99,11 +99,11 @@ Partial Public Class CYRIBEXClass
             ''' <value></value>
             ''' <returns></returns>
             ''' <remarks></remarks>
-            Public Property PrinterPrintInfo() As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo
+            Public Property PrinterPrintInfo() As NSDPrinterPrintInfo.NSD_P_LayoutInfo
                 Get
                     Return (Cls_PrinterPrintInfo)
                 End Get
-                Set(value As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+                Set(value As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
                     Cls_PrinterPrintInfo = value
                 End Set
             End Property
@@ -114,11 +114,11 @@ Partial Public Class CYRIBEXClass
             ''' <value></value>
             ''' <returns></returns>
             ''' <remarks></remarks>
-            Public Property PrinterSetting() As CYRIBEXPrinterInfo.SettingInfo
+            Public Property PrinterSetting() As NSDPrinterInfo.SettingInfo
                 Get
                     Return (Cls_PrinterSetting)
                 End Get
-                Set(value As CYRIBEXPrinterInfo.SettingInfo)
+                Set(value As NSDPrinterInfo.SettingInfo)
                     Cls_PrinterSetting = value
                 End Set
             End Property
@@ -164,7 +164,7 @@ Partial Public Class CYRIBEXClass
         ''' <param name="sender"></param>
         ''' <param name="e"></param>
         ''' <remarks></remarks>
-        Public Delegate Sub CYRIBEXPrintPreviewShow(ByVal sender As Object, ByRef e As CYRIBEXPrintPreviewEventArgs)
+        Public Delegate Sub NSDPrintPreviewShow(ByVal sender As Object, ByRef e As NSDPrintPreviewEventArgs)
 
     End Class
 End Class

@@ -3,13 +3,13 @@ Option Explicit On
 Imports System.IO
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
 
     ''' <summary>
     ''' クラス構造体の伝票等読込情報
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_DenpyoReadStructureInfo
+    Public Class NSD_DenpyoReadStructureInfo
         ''' <summary>
         ''' 伝票等読込構造情報マスタ情報ファイルのパス
         ''' </summary>
@@ -43,7 +43,7 @@ Partial Public Class CYRIBEXClass
             ' the folder is created, so it stays set even when this returns False.
             Dim RtnBln As Boolean = False
             Try
-                Using StdClass As New CYRIBEXClass.CYRIBEX_DataFolderInfo
+                Using StdClass As New NSDClass.NSD_DataFolderInfo
 
                     StrCls_Std_InformationFolderPath = StdClass.GetDataFolder(BlnVal_CommonApplicationData) _
                         & IO.Path.DirectorySeparatorChar & "ReadStructureInfo" _

@@ -4,11 +4,11 @@ Imports System
 Imports System.IO
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' Holds no state, so a new instance can be made wherever one is needed.
     ''' </summary>
-    Public Class CYRIBEX_CalcInfo
+    Public Class NSD_CalcInfo
 
         Public Sub New()
 
@@ -74,9 +74,9 @@ Partial Public Class CYRIBEXClass
     End Class
 
     ''' <summary>
-    ''' Only CYRIBEXSplit does any work. The constructor and Dispose hold and release nothing.
+    ''' Only NSDSplit does any work. The constructor and Dispose hold and release nothing.
     ''' </summary>
-    Public Class CYRIBEX_StringInfo
+    Public Class NSD_StringInfo
         Implements IDisposable
 
         Public Sub New()
@@ -102,7 +102,7 @@ Partial Public Class CYRIBEXClass
         ''' <param name="StrVal_Division">分割する文字</param>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public Function CYRIBEXSplit(ByVal StrVal_Source As String, ByVal StrVal_Division As String) As String()
+        Public Function NSDSplit(ByVal StrVal_Source As String, ByVal StrVal_Division As String) As String()
             ' Returns Nothing, not an empty array, when either argument is Nothing or empty. The
             ' separator may be several characters long. With ",": "a,,b" gives {"a", "", "b"},
             ' "a," gives {"a", ""} and "abc" gives {"abc"}.
@@ -144,7 +144,7 @@ Partial Public Class CYRIBEXClass
     ''' データフォルダ情報
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_DataFolderInfo
+    Public Class NSD_DataFolderInfo
         Implements IDisposable
 
         Public Sub New()
@@ -181,7 +181,7 @@ Partial Public Class CYRIBEXClass
             Dim StrUserName As String
 
             Try
-                StrSystemName = Mdl_CYRIBEXSystemCommonInformation.StrPub_SystemName
+                StrSystemName = Mdl_NSDSystemCommonInformation.StrPub_SystemName
                 If String.IsNullOrEmpty(StrSystemName) Then
                     StrSystemName = Mdl_FileFolder.GetAppName()
                 End If
@@ -227,7 +227,7 @@ Partial Public Class CYRIBEXClass
 
             Try
                 Dim StrCompanyName As String
-                Dim StrSystemName As String = Mdl_CYRIBEXSystemCommonInformation.StrPub_SystemName
+                Dim StrSystemName As String = Mdl_NSDSystemCommonInformation.StrPub_SystemName
                 If String.IsNullOrEmpty(StrSystemName) Then
                     StrSystemName = Mdl_FileFolder.GetAppName()
                 End If
@@ -252,7 +252,7 @@ Partial Public Class CYRIBEXClass
     ''' コンボボックス情報
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_Combobox_Info
+    Public Class NSD_Combobox_Info
         Implements IDisposable
 
         ''' <summary>
@@ -298,7 +298,7 @@ Partial Public Class CYRIBEXClass
     ''' System.Drawing.GraphicsUnit, which also has World = 0 with no counterpart here.
     ''' </summary>
     <XmlType("E_CYRIBEX_G_U")>
-    Public Enum CYRIBEX_GRAPHICS_UNIT As Integer
+    Public Enum NSD_GRAPHICS_UNIT As Integer
         <XmlEnum("1")> Display = 1
         <XmlEnum("2")> Pixel = 2
         <XmlEnum("3")> Point = 3
@@ -308,7 +308,7 @@ Partial Public Class CYRIBEXClass
     End Enum
 
     <XmlType("E_CYRIBEX_HA")>
-    Public Enum CYRIBEX_HorizontalAlignment As Integer
+    Public Enum NSD_HorizontalAlignment As Integer
         ''' <summary>
         ''' The values equal System.Windows.Forms.HorizontalAlignment (Left 0, Right 1, Center 2),
         ''' so a direct cast between the two keeps the meaning.
@@ -319,7 +319,7 @@ Partial Public Class CYRIBEXClass
     End Enum
 
     <XmlType("E_CYRIBEX_PG_SDNS")>
-    Public Enum CYRIBEX_PG_SearchDataNoStyle As Integer
+    Public Enum NSD_PG_SearchDataNoStyle As Integer
         <XmlEnum("0")> Data_First = 0
         <XmlEnum("1")> Data_Before = 1
         <XmlEnum("2")> Data_Next = 2
@@ -328,7 +328,7 @@ Partial Public Class CYRIBEXClass
     End Enum
 
     <XmlType("E_CYRIBEX_PG_SCBS")>
-    Public Enum CYRIBEX_PG_SetCtrlBuffStyle As Integer
+    Public Enum NSD_PG_SetCtrlBuffStyle As Integer
         <XmlEnum("0")> BufferToCtrl = 0
         <XmlEnum("1")> CtrlToBuffer = 1
         <XmlEnum("2")> ClearBuffer = 2
@@ -337,7 +337,7 @@ Partial Public Class CYRIBEXClass
     End Enum
 
     <XmlType("E_CYRIBEX_PO_S")>
-    Public Enum CYRIBEX_PrintOutItem_Style As Integer
+    Public Enum NSD_PrintOutItem_Style As Integer
         <XmlEnum("0")> Style_Name = 0
         <XmlEnum("1")> Style_Data = 1
         <XmlEnum("2")> Style_PrintCircle = 2
@@ -346,7 +346,7 @@ Partial Public Class CYRIBEXClass
     End Enum
 
     <XmlType("E_CYRIBEX_PO_XM_S")>
-    Public Enum CYRIBEX_PrintOutItem_XMark_Style As Integer
+    Public Enum NSD_PrintOutItem_XMark_Style As Integer
         <XmlEnum("0")> Style_X = 0
         <XmlEnum("1")> Style_UpRight = 1
         <XmlEnum("2")> Style_DownRight = 2
@@ -357,20 +357,20 @@ Partial Public Class CYRIBEXClass
     End Enum
 
     <XmlType("E_CYRIBEX_PP_SDS")>
-    Public Enum CYRIBEX_PrintPreview_ShowDataStyle As Integer
+    Public Enum NSD_PrintPreview_ShowDataStyle As Integer
         <XmlEnum("0")> Data_Sample = 0
         <XmlEnum("1")> Data_Input = 1
         <XmlEnum("2")> Data_SampleCheck = 2
     End Enum
 
     <XmlType("E_CYRIBEX_PHSS")>
-    Public Enum CYRIBEX_Print_Horizontal_Setting_Style As Integer
+    Public Enum NSD_Print_Horizontal_Setting_Style As Integer
         <XmlEnum("0")> Style_Width = 0
         <XmlEnum("1")> Style_FixInputCount = 1
     End Enum
 
     <XmlType("E_CYRIBEX_VA")>
-    Public Enum CYRIBEX_VerticalAlignment As Integer
+    Public Enum NSD_VerticalAlignment As Integer
         <XmlEnum("0")> Top = 0
         <XmlEnum("1")> Bottom = 1
         <XmlEnum("2")> Center = 2

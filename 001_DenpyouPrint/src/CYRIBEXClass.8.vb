@@ -1,15 +1,15 @@
 Option Explicit On
 Option Strict On
 
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' スタート時のウィンドウ位置修正クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_WindowsStartPosition
+    Public Class NSD_WindowsStartPosition
         Implements IDisposable
 
-        Public Enum CYRIBEX_FORM_START_POSITION
+        Public Enum NSD_FORM_START_POSITION
             ''' <summary>
             ''' 中央位置調整
             ''' </summary>
@@ -40,7 +40,7 @@ Partial Public Class CYRIBEXClass
         ''' <returns></returns>
         ''' <remarks></remarks>
         Public Function SetPosition(ByRef Ref_Form As Form _
-                                    , Optional ByVal IntVal_Position As CYRIBEX_FORM_START_POSITION = CYRIBEX_FORM_START_POSITION.POSITION_CENTER _
+                                    , Optional ByVal IntVal_Position As NSD_FORM_START_POSITION = NSD_FORM_START_POSITION.POSITION_CENTER _
                                     ) As Boolean
             ' Returns True whenever no exception occurs. That includes a Nothing form and any
             ' position value other than POSITION_CENTER, in which cases nothing is moved.
@@ -48,7 +48,7 @@ Partial Public Class CYRIBEXClass
 
             Try
                 Select Case IntVal_Position
-                    Case CYRIBEX_FORM_START_POSITION.POSITION_CENTER
+                    Case NSD_FORM_START_POSITION.POSITION_CENTER
                         '   フォームの位置設定
                         If Ref_Form IsNot Nothing Then
                             ' With no owner, a form hosted in another form (ParentForm set) is

@@ -1,11 +1,11 @@
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' コントロール状況サイズ変更管理クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_ControlStateInfo
+    Public Class NSD_ControlStateInfo
         Implements IDisposable
 
         ''' <summary>
@@ -36,7 +36,7 @@ Partial Public Class CYRIBEXClass
         ''' 現在の表示サイズ種別
         ''' </summary>
         ''' <remarks></remarks>
-        Private IntCls_StateStyle As CYRIBEX_CONTROL_STATE_STYLE = CYRIBEX_CONTROL_STATE_STYLE.STATE_NORMAL
+        Private IntCls_StateStyle As NSD_CONTROL_STATE_STYLE = NSD_CONTROL_STATE_STYLE.STATE_NORMAL
 
         ''' <summary>
         ''' フォーム初期サイズ
@@ -65,7 +65,7 @@ Partial Public Class CYRIBEXClass
         ''' </summary>
         ''' <remarks></remarks>
         <XmlType("E_CYRIBEX_C_S_S")>
-        Public Enum CYRIBEX_CONTROL_STATE_STYLE As Integer
+        Public Enum NSD_CONTROL_STATE_STYLE As Integer
             <XmlEnum("0")> STATE_NORMAL = 0
             <XmlEnum("1")> STATE_MIDDLE = 1
             <XmlEnum("2")> STATE_LARGE = 2
@@ -136,7 +136,7 @@ Partial Public Class CYRIBEXClass
         ''' <value></value>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public ReadOnly Property StateStyle() As CYRIBEX_CONTROL_STATE_STYLE
+        Public ReadOnly Property StateStyle() As NSD_CONTROL_STATE_STYLE
             Get
                 Return (IntCls_StateStyle)
             End Get
@@ -239,20 +239,20 @@ Partial Public Class CYRIBEXClass
         ''' <param name="IntVal_StateStyle">表示サイズ種別</param>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public Function GetStateRate(ByVal IntVal_StateStyle As CYRIBEX_CONTROL_STATE_STYLE) As Single
+        Public Function GetStateRate(ByVal IntVal_StateStyle As NSD_CONTROL_STATE_STYLE) As Single
             ' The scale factors are NORMAL 1.0, MIDDLE 1.15, LARGE 1.29 and SP_LARGE 1.42, the
             ' same as SetStateStyle uses. Any other value gives 1.0.
             Dim RtnSng As Single = 1.0F
 
             Try
                 Select Case IntCls_StateStyle
-                    Case CYRIBEX_CONTROL_STATE_STYLE.STATE_NORMAL
+                    Case NSD_CONTROL_STATE_STYLE.STATE_NORMAL
                         RtnSng = 1.0F
-                    Case CYRIBEX_CONTROL_STATE_STYLE.STATE_MIDDLE
+                    Case NSD_CONTROL_STATE_STYLE.STATE_MIDDLE
                         RtnSng = 1.15F
-                    Case CYRIBEX_CONTROL_STATE_STYLE.STATE_LARGE
+                    Case NSD_CONTROL_STATE_STYLE.STATE_LARGE
                         RtnSng = 1.29F
-                    Case CYRIBEX_CONTROL_STATE_STYLE.STATE_SP_LARGE
+                    Case NSD_CONTROL_STATE_STYLE.STATE_SP_LARGE
                         RtnSng = 1.42F
                 End Select
             Catch ex As Exception
@@ -267,7 +267,7 @@ Partial Public Class CYRIBEXClass
         ''' <param name="IntVal_StateStyle">表示サイズ種別</param>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public Function SetStateStyle(ByVal IntVal_StateStyle As CYRIBEX_CONTROL_STATE_STYLE) As Boolean
+        Public Function SetStateStyle(ByVal IntVal_StateStyle As NSD_CONTROL_STATE_STYLE) As Boolean
             Dim RtnBln As Boolean = False
             Dim SngFontSize As Single
             Dim SngRate As Single
@@ -288,16 +288,16 @@ Partial Public Class CYRIBEXClass
                 ' Each style pairs a scale factor with a base font size: 1.0 with 9 pt, 1.15 with
                 ' 11 pt, 1.29 with 13 pt and 1.42 with 14 pt.
                 Select Case IntCls_StateStyle
-                    Case CYRIBEX_CONTROL_STATE_STYLE.STATE_NORMAL
+                    Case NSD_CONTROL_STATE_STYLE.STATE_NORMAL
                         SngRate = 1.0F
                         SngFontSize = 9.0F
-                    Case CYRIBEX_CONTROL_STATE_STYLE.STATE_MIDDLE
+                    Case NSD_CONTROL_STATE_STYLE.STATE_MIDDLE
                         SngRate = 1.15F
                         SngFontSize = 11.0F
-                    Case CYRIBEX_CONTROL_STATE_STYLE.STATE_LARGE
+                    Case NSD_CONTROL_STATE_STYLE.STATE_LARGE
                         SngRate = 1.29F
                         SngFontSize = 13.0F
-                    Case CYRIBEX_CONTROL_STATE_STYLE.STATE_SP_LARGE
+                    Case NSD_CONTROL_STATE_STYLE.STATE_SP_LARGE
                         SngRate = 1.42F
                         SngFontSize = 14.0F
                 End Select
@@ -344,20 +344,20 @@ Partial Public Class CYRIBEXClass
                         ' not 10.35 pt.
                         If StdState2.StdFont.Size <> 9.0F Then
                             Select Case IntCls_StateStyle
-                                Case CYRIBEX_CONTROL_STATE_STYLE.STATE_NORMAL
+                                Case NSD_CONTROL_STATE_STYLE.STATE_NORMAL
                                     SngFontSize = StdState2.StdFont.Size
                                 Case Else
                                     SngFontSize = StdState2.StdFont.Size * SngRate
                             End Select
                         Else
                             Select Case IntCls_StateStyle
-                                Case CYRIBEX_CONTROL_STATE_STYLE.STATE_NORMAL
+                                Case NSD_CONTROL_STATE_STYLE.STATE_NORMAL
                                     SngFontSize = 9.0F
-                                Case CYRIBEX_CONTROL_STATE_STYLE.STATE_MIDDLE
+                                Case NSD_CONTROL_STATE_STYLE.STATE_MIDDLE
                                     SngFontSize = 11.0F
-                                Case CYRIBEX_CONTROL_STATE_STYLE.STATE_LARGE
+                                Case NSD_CONTROL_STATE_STYLE.STATE_LARGE
                                     SngFontSize = 13.0F
-                                Case CYRIBEX_CONTROL_STATE_STYLE.STATE_SP_LARGE
+                                Case NSD_CONTROL_STATE_STYLE.STATE_SP_LARGE
                                     SngFontSize = 14.0F
                             End Select
                         End If

@@ -1,9 +1,9 @@
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' エンコード情報
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_EncodeInfo
+    Public Class NSD_EncodeInfo
 
         ''' <summary>
         ''' このクラスの名前

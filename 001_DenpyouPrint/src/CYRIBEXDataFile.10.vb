@@ -1,7 +1,7 @@
 Option Explicit On
 
 
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
 	Implements IDisposable
 
 #Region "クラス・構造体メンバー"
@@ -14,8 +14,8 @@ Partial Public Class CYRIBEXDataFile
 	'-----------------------------------------------------------------------------------------*
 	' 概要：バッファの読み書き
 	'-----------------------------------------------------------------------------------------*
-	Public Function ReadWrite_Buffer(ByVal IntVal_ReadWrite As CYRIBEX_FILE_READ_WRITE,
-									 ByVal IntVal_FileNo As CYRIBEX_FILE_NO,
+	Public Function ReadWrite_Buffer(ByVal IntVal_ReadWrite As NSD_FILE_READ_WRITE,
+									 ByVal IntVal_FileNo As NSD_FILE_NO,
 									 ByVal Int64Val_RecodeNo As Long,
 									 ByRef ByteRef_Data() As Byte,
 									 ByVal Int64Val_BufferSize As Long,
@@ -23,9 +23,9 @@ Partial Public Class CYRIBEXDataFile
 
 		Dim BlnLoc_Return As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
-		Dim IntLoc_FileNo As CYRIBEX_FILE_NO = IntVal_FileNo
+		Dim IntLoc_FileNo As NSD_FILE_NO = IntVal_FileNo
 
 		Try
 
@@ -37,7 +37,7 @@ Partial Public Class CYRIBEXDataFile
 			End If
 
 			Select Case IntVal_FileNo
-				Case CYRIBEX_FILE_NO.File_Management, CYRIBEX_FILE_NO.File_ClientManagement
+				Case NSD_FILE_NO.File_Management, NSD_FILE_NO.File_ClientManagement
 					Exit Try
 			End Select
 
@@ -54,13 +54,13 @@ Partial Public Class CYRIBEXDataFile
 			ClsPrv_FileStream(IntLoc_FileNo).Seek(Int64Loc_SeekPosition, System.IO.SeekOrigin.Begin)
 
 			Select Case IntVal_ReadWrite
-				Case CYRIBEX_FILE_READ_WRITE.FILE_READ
+				Case NSD_FILE_READ_WRITE.FILE_READ
 					' The read replaces the caller's array with a new one of exactly
 					' Int64Val_BufferSize bytes. A size above Integer.MaxValue makes CInt throw,
 					' and the call returns False.
 					ByteRef_Data = New Byte(CInt(Int64Val_BufferSize - 1)) {}
 					ClsPrv_FileStream(IntLoc_FileNo).Read(ByteRef_Data, 0, ByteRef_Data.Length)
-				Case CYRIBEX_FILE_READ_WRITE.FILE_WRITE
+				Case NSD_FILE_READ_WRITE.FILE_WRITE
 					' A write sends the whole array, so Int64Val_BufferSize only affects reads.
 					ClsPrv_FileStream(IntLoc_FileNo).Write(ByteRef_Data, 0, ByteRef_Data.Length)
 			End Select
@@ -78,9 +78,9 @@ Partial Public Class CYRIBEXDataFile
 			Dim BlnLoc_Close As Boolean = False
 
 			Select Case IntPrv_EachTimeFileOpenClose
-				Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
+				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
 					BlnLoc_Close = True
-				Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
+				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
 					BlnLoc_Close = BlnVal_ServerFile
 			End Select
 
@@ -98,14 +98,14 @@ Partial Public Class CYRIBEXDataFile
 	'-----------------------------------------------------------------------------------------*
 	' 概要：データの連結
 	'-----------------------------------------------------------------------------------------*
-	Public Function ConnectionData(ByVal ClsVa_FileInfo As CYRIBEX_DataFileInfo,
-								   ByVal ClsVal_ClsData() As CYRIBEX_DATA_DataInfo,
+	Public Function ConnectionData(ByVal ClsVa_FileInfo As NSD_DataFileInfo,
+								   ByVal ClsVal_ClsData() As NSD_DATA_DataInfo,
 								   ByRef ObjRef_Class As Object,
 								   Optional ByRef IntRef_DataTypeNo As Integer = 0) As Boolean
 
 		Dim BlnLoc_Return As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
 		Try
 
@@ -130,7 +130,7 @@ Partial Public Class CYRIBEXDataFile
 			BlnLoc_Return = True
 
 		Catch ex As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONNECTION_DATA)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONNECTION_DATA)
 			Exit Try
 		Finally
 
@@ -145,11 +145,11 @@ Partial Public Class CYRIBEXDataFile
 	'メモリサーチ
 	'-----------------------------------------------------------------------------------------*
 	Public Function GetMemorySearchDataInfo(ByVal StrVal_SearchKeyName As String,
-												ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo) As CYRIBEX_SEARCH_DATA_INFO
+												ByVal ClsVal_FileInfo As NSD_DataFileInfo) As NSD_SEARCH_DATA_INFO
 
-		Dim ClsLoc_SearchDataInfo As New CYRIBEX_SEARCH_DATA_INFO()
+		Dim ClsLoc_SearchDataInfo As New NSD_SEARCH_DATA_INFO()
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
 		Try
 
@@ -192,7 +192,7 @@ Partial Public Class CYRIBEXDataFile
 			End With
 
 		Catch ex As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_MEMORY_SEARCH_DATA_INFO)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_MEMORY_SEARCH_DATA_INFO)
 			Exit Try
 		Finally
 
@@ -206,19 +206,19 @@ Partial Public Class CYRIBEXDataFile
 	' 概要：メモリサーチ
 	'-----------------------------------------------------------------------------------------*
 	Public Function GetMemorySearch(ByVal StrVal_SearchKeyName As String,
-									ByVal ClsVal_SearchKey As CYRIBEX_SEARCH_DATA_INFO,
-									ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo,
-									ByVal Int32Val_GetStyle As CYRIBEX_SEARCH_GET_STYLE,
+									ByVal ClsVal_SearchKey As NSD_SEARCH_DATA_INFO,
+									ByVal ClsVal_FileInfo As NSD_DataFileInfo,
+									ByVal Int32Val_GetStyle As NSD_SEARCH_GET_STYLE,
 									ByRef Int64Ref_RecodeNo() As Long,
-									ByRef ClsRef_SearchArgument As CYRIBEX_SEARCH_DATA_ARGUMENT, Optional ByVal BlnVal_LastItemChcek As Boolean = True) As Boolean
+									ByRef ClsRef_SearchArgument As NSD_SEARCH_DATA_ARGUMENT, Optional ByVal BlnVal_LastItemChcek As Boolean = True) As Boolean
 
 		Dim BlnLoc_Return As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
 		Try
 
-			Dim ClsLoc_SearchArgument As New CYRIBEX_SEARCH_DATA_ARGUMENT
+			Dim ClsLoc_SearchArgument As New NSD_SEARCH_DATA_ARGUMENT
 			Dim BlnLoc_NoData As Boolean
 
 			If CheckSearchArgument(StrVal_SearchKeyName, ClsVal_FileInfo, ClsLoc_SearchArgument, BlnLoc_NoData) = False Then
@@ -262,15 +262,15 @@ Partial Public Class CYRIBEXDataFile
 					' first key. Their matches are not contiguous in sort order, so binary search
 					' cannot find them.
 					Select Case Int32Val_GetStyle
-						Case CYRIBEX_SEARCH_GET_STYLE.GET_NOT_EQUAL
+						Case NSD_SEARCH_GET_STYLE.GET_NOT_EQUAL
 							'GetNotEqual は個別で書く
-						Case CYRIBEX_SEARCH_GET_STYLE.GET_CONTAIN
+						Case NSD_SEARCH_GET_STYLE.GET_CONTAIN
 							'GetContainは個別で書く
-						Case CYRIBEX_SEARCH_GET_STYLE.GET_NOTCONTAIN
+						Case NSD_SEARCH_GET_STYLE.GET_NOTCONTAIN
 							'GetNotContainは個別で書く
-						Case CYRIBEX_SEARCH_GET_STYLE.GET_FIRST_EQUAL
+						Case NSD_SEARCH_GET_STYLE.GET_FIRST_EQUAL
 							'GetFirstEqualは個別で書く
-						Case CYRIBEX_SEARCH_GET_STYLE.GET_LAST_EQUAL
+						Case NSD_SEARCH_GET_STYLE.GET_LAST_EQUAL
 							'GetLastEqualは個別で書く
 						Case Else
 							Int64Loc_SearchFirstNo = SearchData(ClsVal_FileInfo, ClsLoc_SearchArgument, ClsVal_SearchKey)
@@ -291,7 +291,7 @@ Partial Public Class CYRIBEXDataFile
 			BlnLoc_Return = True
 
 		Catch ex As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_MEMORY_SEARCH)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_MEMORY_SEARCH)
 			Exit Try
 		Finally
 
@@ -305,12 +305,12 @@ Partial Public Class CYRIBEXDataFile
 	'-----------------------------------------------------------------------------------------*
 	' 概要：データのサーチ
 	'-----------------------------------------------------------------------------------------*
-	Private Function SearchData(ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo,
-									ByRef ClsRef_SearchArgument As CYRIBEX_SEARCH_DATA_ARGUMENT,
-									ByVal ClsVal_SearchKey As CYRIBEX_SEARCH_DATA_INFO) As Integer
+	Private Function SearchData(ByVal ClsVal_FileInfo As NSD_DataFileInfo,
+									ByRef ClsRef_SearchArgument As NSD_SEARCH_DATA_ARGUMENT,
+									ByVal ClsVal_SearchKey As NSD_SEARCH_DATA_INFO) As Integer
 
 		Dim Int32Loc_Return As Integer = -1
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
 		Dim ObjCurOld As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
 
@@ -403,11 +403,11 @@ Partial Public Class CYRIBEXDataFile
 								' match. For example, with A,B,B,B,C and a search for B, a hit at
 								' 2 scans 1 and 0 and stops at 1.
 								Select Case ClsRef_SearchArgument.Int32_SortType(Int32Loc_SearchKeyItemNo)
-									Case CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.ASC
+									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.ASC
 										IntLoc_LoopMin = IntLoc_SearchKeyNo - 1
 										IntLoc_LoopMax = 0
 										IntLoc_LoopCount = -1
-									Case CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC
+									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC
 										IntLoc_LoopMin = IntLoc_SearchKeyNo - 1
 										IntLoc_LoopMax = Int32Loc_SearhcRemoveMax
 										IntLoc_LoopCount = 1
@@ -436,10 +436,10 @@ Partial Public Class CYRIBEXDataFile
 								' therefore ends through the check above. With Min 4 and Max 5 the
 								' probe is 4, which equals Min.
 								Select Case ClsRef_SearchArgument.Int32_SortType(Int32Loc_SearchKeyItemNo)
-									Case CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.ASC
+									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.ASC
 										'検索データのほうが大きい
 										BoolLoc_SearchItemFlg = (IntLoc_CompareRtn < 0)
-									Case CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC
+									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC
 										'検索データのほうが小さい
 										BoolLoc_SearchItemFlg = (IntLoc_CompareRtn > 0)
 								End Select
@@ -471,11 +471,11 @@ Partial Public Class CYRIBEXDataFile
 								Dim IntLoc_LoopCount As Integer = 0
 
 								Select Case ClsRef_SearchArgument.Int32_SortType(Int32Loc_SearchKeyItemNo)
-									Case CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.ASC
+									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.ASC
 										IntLoc_LoopMin = IntLoc_SearchKeyNo - 1
 										IntLoc_LoopMax = 0
 										IntLoc_LoopCount = -1
-									Case CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC
+									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC
 										IntLoc_LoopMin = IntLoc_SearchKeyNo - 1
 										IntLoc_LoopMax = Int32Loc_SearhcRemoveMax
 										IntLoc_LoopCount = 1
@@ -501,12 +501,12 @@ Partial Public Class CYRIBEXDataFile
 							Else
 
 								Select Case ClsRef_SearchArgument.Int32_SortType(Int32Loc_SearchKeyItemNo)
-									Case CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.ASC
+									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.ASC
 										' Non-string fields use late-bound comparison, so both
 										' values must be of comparable types.
 										BoolLoc_SearchItemFlg = (ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo) > ObjLoc_SearchData)
 
-									Case CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC
+									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC
 										BoolLoc_SearchItemFlg = (ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo) < ObjLoc_SearchData)
 								End Select
 
@@ -547,7 +547,7 @@ Partial Public Class CYRIBEXDataFile
 
 				Select Case ClsRef_SearchArgument.Int32_GetStyle
 
-					Case CYRIBEX_SEARCH_GET_STYLE.GET_LT, CYRIBEX_SEARCH_GET_STYLE.GET_LT_EQUAL
+					Case NSD_SEARCH_GET_STYLE.GET_LT, NSD_SEARCH_GET_STYLE.GET_LT_EQUAL
 
 						Int32Loc_SearchNo = 0
 
@@ -560,7 +560,7 @@ Partial Public Class CYRIBEXDataFile
 			Int32Loc_Return = Int32Loc_SearchNo
 
 		Catch ex As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SEARCH_DATA)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SEARCH_DATA)
 			Exit Try
 		Finally
 			System.Threading.Thread.CurrentThread.CurrentCulture = ObjCurOld
@@ -576,11 +576,11 @@ Partial Public Class CYRIBEXDataFile
 	'-----------------------------------------------------------------------------------------*
 	Private Function SearchData_StringCompare(ByVal StrVal_SearchData As String,
 											  ByVal StrVal_SourceData As String,
-											  ByVal ClsVal_SearchArgument As CYRIBEX_SEARCH_DATA_ARGUMENT) As Boolean
+											  ByVal ClsVal_SearchArgument As NSD_SEARCH_DATA_ARGUMENT) As Boolean
 
 		Dim BlnLoc_Return As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Dim ObjCurOld As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
 
 		Try
@@ -591,25 +591,25 @@ Partial Public Class CYRIBEXDataFile
 			Dim Int32Loc_CompareRtn As Integer = String.Compare(StrVal_SearchData, StrVal_SourceData, ClsVal_SearchArgument.Int32_StringComparison)
 
 			Select Case ClsVal_SearchArgument.Int32_GetStyle
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_EQUAL
 
 					BlnLoc_Return = (Int32Loc_CompareRtn = 0)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_LT
+				Case NSD_SEARCH_GET_STYLE.GET_LT
 
 					BlnLoc_Return = (Int32Loc_CompareRtn < 0)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_GT
+				Case NSD_SEARCH_GET_STYLE.GET_GT
 
 					BlnLoc_Return = (Int32Loc_CompareRtn > 0)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_LT_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_LT_EQUAL
 
 					BlnLoc_Return = (Int32Loc_CompareRtn <= 0)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_GT_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_GT_EQUAL
 
 					BlnLoc_Return = (Int32Loc_CompareRtn >= 0)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_NOT_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_NOT_EQUAL
 
 					BlnLoc_Return = Int32Loc_CompareRtn <> 0
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_CONTAIN
+				Case NSD_SEARCH_GET_STYLE.GET_CONTAIN
 
 					' An exact match counts as contained even before IndexOf is tried.
 					If Int32Loc_CompareRtn = 0 Then
@@ -621,7 +621,7 @@ Partial Public Class CYRIBEXDataFile
 						End If
 					End If
 
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_NOTCONTAIN
+				Case NSD_SEARCH_GET_STYLE.GET_NOTCONTAIN
 
 					' An exact match is never "not contained".
 					If Int32Loc_CompareRtn = 0 Then
@@ -632,7 +632,7 @@ Partial Public Class CYRIBEXDataFile
 						End If
 					End If
 
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_FIRST_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_FIRST_EQUAL
 
 					' An exact match counts as a prefix match.
 					If Int32Loc_CompareRtn = 0 Then
@@ -644,7 +644,7 @@ Partial Public Class CYRIBEXDataFile
 						End If
 					End If
 
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_LAST_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_LAST_EQUAL
 
 					If Int32Loc_CompareRtn = 0 Then
 						BlnLoc_Return = True
@@ -657,7 +657,7 @@ Partial Public Class CYRIBEXDataFile
 			End Select
 
 		Catch ex As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SEARCH_DATA_STRING_COMPARE)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SEARCH_DATA_STRING_COMPARE)
 			Exit Try
 		Finally
 			System.Threading.Thread.CurrentThread.CurrentCulture = ObjCurOld
@@ -672,55 +672,55 @@ Partial Public Class CYRIBEXDataFile
 	'-----------------------------------------------------------------------------------------*
 	Private Function SearchData_Compare(ByVal ObjVal_SearchData As Object,
 										ByVal ObjVal_SourceData As Object,
-										ByVal ClsVal_SearchArgument As CYRIBEX_SEARCH_DATA_ARGUMENT) As Boolean
+										ByVal ClsVal_SearchArgument As NSD_SEARCH_DATA_ARGUMENT) As Boolean
 
 		Dim BlnLoc_Return As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
 		Try
 
 			Select Case ClsVal_SearchArgument.Int32_GetStyle
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_EQUAL
 
 					BlnLoc_Return = (ObjVal_SearchData = ObjVal_SourceData)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_LT
+				Case NSD_SEARCH_GET_STYLE.GET_LT
 
 					' GET_LT is True when the stored value is below the search value. With search
 					' 5 and stored 3 the result is True.
 					BlnLoc_Return = (ObjVal_SearchData > ObjVal_SourceData)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_GT
+				Case NSD_SEARCH_GET_STYLE.GET_GT
 
 					BlnLoc_Return = (ObjVal_SearchData < ObjVal_SourceData)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_LT_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_LT_EQUAL
 
 					BlnLoc_Return = (ObjVal_SearchData >= ObjVal_SourceData)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_GT_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_GT_EQUAL
 
 					BlnLoc_Return = (ObjVal_SearchData <= ObjVal_SourceData)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_NOT_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_NOT_EQUAL
 
 					BlnLoc_Return = (ObjVal_SearchData <> ObjVal_SourceData)
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_CONTAIN
+				Case NSD_SEARCH_GET_STYLE.GET_CONTAIN
 
 					BlnLoc_Return = (ObjVal_SearchData = ObjVal_SourceData)
 
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_NOTCONTAIN
+				Case NSD_SEARCH_GET_STYLE.GET_NOTCONTAIN
 
 					BlnLoc_Return = (ObjVal_SearchData <> ObjVal_SourceData)
 
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_FIRST_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_FIRST_EQUAL
 
 					BlnLoc_Return = ObjVal_SearchData.ToString.StartsWith(ObjVal_SourceData.ToString)
 
-				Case CYRIBEX_SEARCH_GET_STYLE.GET_LAST_EQUAL
+				Case NSD_SEARCH_GET_STYLE.GET_LAST_EQUAL
 
 					BlnLoc_Return = ObjVal_SearchData.ToString.EndsWith(ObjVal_SourceData.ToString)
 
 			End Select
 
 		Catch ex As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SEARCH_DATA_COMPARE)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SEARCH_DATA_COMPARE)
 			Exit Try
 		Finally
 

@@ -2,38 +2,19 @@ Imports System.Runtime.InteropServices
 Imports System.IO
 Imports System.Xml
 Imports System.Xml.Serialization
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
     Implements IDisposable
 
-    ''' <summary>プログラム別機能別データファイルストリーム[1～]</summary>
-    ''' <remarks></remarks>
-    Private ClsPrv_FileStream() As FileStream
-
-    ''' <summary>検索キー1項目のデータブロックサイズ(byte)</summary>
-    ''' <remarks></remarks>
-    Private IntPrv_SearchDataBlockInfo_Size As Integer
-
-    ''' <summary>クラスの構造体変換時のリトライ回数</summary>
-    ''' <remarks></remarks>
-    Private IntPrv_StructureToPtrRetryCount As Integer
 
 
-    ''' <summary>ファイルの開閉を毎回行うか？</summary>
-    ''' <remarks></remarks>
-    Private IntPrv_EachTimeFileOpenClose As CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE
-
-    ''' <summary>テキストエンコードのタイプ</summary>
-    ''' <remarks></remarks>
-    Private ClsPrv_TextEncode As System.Text.Encoding
-
-    ''' <summary> 64bit(8Byte)の変数のサイズ</summary>
-    Private IntPrv_Int64Size As Integer
-
-    ''' <summary> 32bit(4Byte)の変数のサイズ</summary>
-    Private IntPrv_Int32Size As Integer
 
 
-    ''' <summary>"CYRIBEX_DATA_SearchKeyInfo"クラスが持つ"Str_Data"とStr_DispData"に
+
+
+
+
+
+    ''' <summary>"NSD_DATA_SearchKeyInfo"クラスが持つ"Str_Data"とStr_DispData"に
     ''' "Byte_Data"から取り出したデータを移動します。
     ''' </summary>
     ''' <param name="ByteVal_Data">
@@ -46,10 +27,10 @@ Partial Public Class CYRIBEXDataFile
     ''' true=成功、false=失敗
     ''' </returns>
     ''' <remarks></remarks>
-    Private Function GetRead_SearchKeyClassData(ByVal ByteVal_Data() As Byte, ByRef Ref_Class As CYRIBEX_DATA_SearchKeyInfo) As Boolean
+    Private Function GetRead_SearchKeyClassData(ByVal ByteVal_Data() As Byte, ByRef Ref_Class As NSD_DATA_SearchKeyInfo) As Boolean
 
         GetRead_SearchKeyClassData = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
 
             Dim RetryFlg As Boolean
@@ -65,7 +46,7 @@ Partial Public Class CYRIBEXDataFile
 
                 ' A new serializer and stream are made on each attempt, so nothing from a failed
                 ' parse carries over.
-                Dim ClsXmlSri As New XmlSerializer(GetType(CYRIBEX_DATA_SearchKeyInfo))
+                Dim ClsXmlSri As New XmlSerializer(GetType(NSD_DATA_SearchKeyInfo))
 
                 Using ClsMemoryStream As New MemoryStream
                     Try
@@ -86,7 +67,7 @@ Partial Public Class CYRIBEXDataFile
                                 Try
 
                                     ClsXR = XmlReader.Create(ClsSR, ClsXmlReadSettings)
-                                    Ref_Class = DirectCast(ClsXmlSri.Deserialize(ClsXR), CYRIBEX_DATA_SearchKeyInfo)
+                                    Ref_Class = DirectCast(ClsXmlSri.Deserialize(ClsXR), NSD_DATA_SearchKeyInfo)
                                     ' Return inside Try still runs the Finally blocks, so the
                                     ' reader and memory stream are closed before True reaches the
                                     ' caller.
@@ -111,7 +92,7 @@ Partial Public Class CYRIBEXDataFile
                     Catch ex As Exception
                         RetryCount += 1
                         If RetryCount < IntPrv_StructureToPtrRetryCount Then RetryFlg = True
-                        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_READ_SEARCH_KEY_CLASS_DATA1)
+                        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_READ_SEARCH_KEY_CLASS_DATA1)
                     Finally
                         ClsMemoryStream.Close()
                     End Try
@@ -119,7 +100,7 @@ Partial Public Class CYRIBEXDataFile
                 ClsXmlSri = Nothing
             Loop While RetryFlg
         Catch ex As Exception
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_READ_SEARCH_KEY_CLASS_DATA)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_READ_SEARCH_KEY_CLASS_DATA)
         Finally
         End Try
     End Function
@@ -130,9 +111,9 @@ Partial Public Class CYRIBEXDataFile
     ''' ClsVal_SearchInfo.ItemType(n). More items than types raises an exception, and the method
     ''' then returns False.
     ''' </summary>
-    Private Function Set_SearchKeyObject(ByRef ClsRef_SearchKeyInfo As CYRIBEX_DATA_SearchKeyInfo, ClsVal_SearchInfo As CYRIBEX_SEARCH_DATA_INFO) As Boolean
+    Private Function Set_SearchKeyObject(ByRef ClsRef_SearchKeyInfo As NSD_DATA_SearchKeyInfo, ClsVal_SearchInfo As NSD_SEARCH_DATA_INFO) As Boolean
         Set_SearchKeyObject = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             Dim StrTmpData As String
             Dim StrSplitData() As String
@@ -167,7 +148,7 @@ Partial Public Class CYRIBEXDataFile
                     ' than the array from the previous pass.
                     TmpObjData = Nothing
 
-                    StrSplitData = CYRIBEXSplitAndDivisionData(StrTmpData, "</0>")
+                    StrSplitData = NSDSplitAndDivisionData(StrTmpData, "</0>")
 
                     If StrSplitData IsNot Nothing Then
                         IntCnt_StrData = 0
@@ -234,7 +215,7 @@ Partial Public Class CYRIBEXDataFile
                 Set_SearchKeyObject = True
 
             Catch ex As Exception
-                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SET_SEARCH_KEY_OBJECT)
+                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SET_SEARCH_KEY_OBJECT)
             End Try
         Finally
         End Try
@@ -249,13 +230,13 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="StrVal_Division">分解キャラクタ</param>
     ''' <returns>分解した文字列の配列(分解できない場合はNothing)</returns>
     ''' <remarks></remarks>
-    Private Function CYRIBEXSplitAndDivisionData(ByVal StrVal_Source As String, ByVal StrVal_Division As String) As String()
+    Private Function NSDSplitAndDivisionData(ByVal StrVal_Source As String, ByVal StrVal_Division As String) As String()
         ' Cuts after each delimiter and keeps the delimiter at the end of each piece; any text
         ' after the last delimiter is dropped. For example, "<0>a</0><0>b</0>x" split on "</0>"
         ' gives {"<0>a</0>", "<0>b</0>"}. Returns Nothing for an empty source, an empty delimiter,
         ' or a source with no delimiter.
-        CYRIBEXSplitAndDivisionData = Nothing
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        NSDSplitAndDivisionData = Nothing
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             If Not String.IsNullOrEmpty(StrVal_Source) = True AndAlso Not String.IsNullOrEmpty(StrVal_Division) = True Then
                 Dim ItemCount As Integer = 0
@@ -264,14 +245,14 @@ Partial Public Class CYRIBEXDataFile
                 Do
                     Index = wrk.IndexOf(StrVal_Division)
                     If Index = -1 Then Exit Do
-                    ReDim Preserve CYRIBEXSplitAndDivisionData(ItemCount)
-                    CYRIBEXSplitAndDivisionData(ItemCount) = wrk.Substring(0, Index + StrVal_Division.Length)
+                    ReDim Preserve NSDSplitAndDivisionData(ItemCount)
+                    NSDSplitAndDivisionData(ItemCount) = wrk.Substring(0, Index + StrVal_Division.Length)
                     wrk = wrk.Substring(Index + StrVal_Division.Length)
                     ItemCount = ItemCount + 1
                 Loop
             End If
         Catch ex As Exception
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CYRIBEX_SPLIT)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_NSD_SPLIT)
         Finally
         End Try
     End Function
@@ -283,17 +264,17 @@ Partial Public Class CYRIBEXDataFile
     ''' read, a block refused by IntVal_ReadStyle, or a broken link stops the walk and returns False
     ''' with ClsRef_ReadData left Nothing. A head record of 0 returns True with Nothing.
     ''' </summary>
-    Private Function Read_SearchKeyOneDataFile(ByRef ClsRef_ReadData() As CYRIBEX_DATA_SearchDataInfo, ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo, ByVal IntVal_SearchInfoNo As Integer, ByRef Int64Ref_ReadRecodeNo As Long, Optional ByVal IntVal_ReadStyle As CYRIBEX_MASTER_READ_STYLE = CYRIBEX_MASTER_READ_STYLE.ALL, Optional ByVal Int32Val_DeleteStyle As CYRIBEX_MASTERDATA_DELETE_STYLE = CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA) As Boolean
+    Private Function Read_SearchKeyOneDataFile(ByRef ClsRef_ReadData() As NSD_DATA_SearchDataInfo, ByVal ClsVal_FileInfo As NSD_DataFileInfo, ByVal IntVal_SearchInfoNo As Integer, ByRef Int64Ref_ReadRecodeNo As Long, Optional ByVal IntVal_ReadStyle As NSD_MASTER_READ_STYLE = NSD_MASTER_READ_STYLE.ALL, Optional ByVal Int32Val_DeleteStyle As NSD_MASTERDATA_DELETE_STYLE = NSD_MASTERDATA_DELETE_STYLE.OK_DATA) As Boolean
         Read_SearchKeyOneDataFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             Dim IntCnt_ReadData As Integer
-            Dim TmpReadData() As CYRIBEX_DATA_SearchDataInfo
+            Dim TmpReadData() As NSD_DATA_SearchDataInfo
             Dim DataLoop As Boolean
             Dim FirstRead As Boolean
             Dim Int64TmpID As Long
             Dim Int64_NextRecodeNo As Long
-            Dim FN_Status As CYRIBEX_FILE_NO
+            Dim FN_Status As NSD_FILE_NO
             Dim ReadBlockDataSize As Integer
             Dim Byte_BlockData() As Byte
 
@@ -328,25 +309,25 @@ Partial Public Class CYRIBEXDataFile
                         Else
                             FN_Status = ClsVal_FileInfo.SearchSubFileNo
                         End If
-                        If ReadWrite_SearchKeyData(CYRIBEX_FILE_READ_WRITE.FILE_READ, FN_Status, ClsVal_FileInfo.SearchInfo(IntVal_SearchInfoNo).SearchKeyOneDataBlockSize, Int64_NextRecodeNo, Byte_BlockData) = False Then Exit Do
+                        If ReadWrite_SearchKeyData(NSD_FILE_READ_WRITE.FILE_READ, FN_Status, ClsVal_FileInfo.SearchInfo(IntVal_SearchInfoNo).SearchKeyOneDataBlockSize, Int64_NextRecodeNo, Byte_BlockData) = False Then Exit Do
 
                         ReDim Preserve TmpReadData(IntCnt_ReadData)
-                        TmpReadData(IntCnt_ReadData) = New CYRIBEX_DATA_SearchDataInfo(0)
+                        TmpReadData(IntCnt_ReadData) = New NSD_DATA_SearchDataInfo(0)
                         ConvertReadSearchDataInfoFile(Byte_BlockData, TmpReadData(IntCnt_ReadData), False, ReadBlockDataSize)
 
                         ' The read style does not skip blocks: one block with the wrong use flag
                         ' ends the whole read as a failure.
                         Select Case IntVal_ReadStyle
-                            Case CYRIBEX_MASTER_READ_STYLE.ALL
+                            Case NSD_MASTER_READ_STYLE.ALL
                                 '処理なし
-                            Case CYRIBEX_MASTER_READ_STYLE.OK_ONLY
-                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData <> CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA Then Exit Do
-                            Case CYRIBEX_MASTER_READ_STYLE.DELETE_ONLY
-                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData <> CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATA Then Exit Do
-                            Case CYRIBEX_MASTER_READ_STYLE.NOT_OK
-                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData = CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA Then Exit Do
-                            Case CYRIBEX_MASTER_READ_STYLE.NOT_DELETE
-                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData = CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATA Then Exit Do
+                            Case NSD_MASTER_READ_STYLE.OK_ONLY
+                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData <> NSD_MASTERDATA_DELETE_STYLE.OK_DATA Then Exit Do
+                            Case NSD_MASTER_READ_STYLE.DELETE_ONLY
+                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData <> NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA Then Exit Do
+                            Case NSD_MASTER_READ_STYLE.NOT_OK
+                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData = NSD_MASTERDATA_DELETE_STYLE.OK_DATA Then Exit Do
+                            Case NSD_MASTER_READ_STYLE.NOT_DELETE
+                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData = NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA Then Exit Do
                             Case Else
                                 '処理なし
                         End Select
@@ -361,7 +342,7 @@ Partial Public Class CYRIBEXDataFile
                                 ' A head block must have no previous record; a nonzero value means
                                 ' the chain was entered part way along.
                                 If .Int64_BeforeRecodeNo <> 0 Then
-                                    SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SEARCH_ILLEGAL_DATA)
+                                    SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SEARCH_ILLEGAL_DATA)
                                     Exit Do
                                 Else
                                     Int64TmpID = .Int64_ID
@@ -371,7 +352,7 @@ Partial Public Class CYRIBEXDataFile
                             ' Every later block must carry the head block's ID, so a link pointing
                             ' into another key's chain is caught here.
                             If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int64_ID <> Int64TmpID Then
-                                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SEARCH_ILLEGAL_DATA_ID)
+                                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SEARCH_ILLEGAL_DATA_ID)
                                 Exit Do
                             End If
                         End If
@@ -388,7 +369,7 @@ Partial Public Class CYRIBEXDataFile
                     Read_SearchKeyOneDataFile = True
                 End If
             Catch ex As Exception
-                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_SEARCH_KEY_ONE_DATA_FILE)
+                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_SEARCH_KEY_ONE_DATA_FILE)
             Finally
             End Try
         Finally
@@ -400,12 +381,12 @@ Partial Public Class CYRIBEXDataFile
     ''' ByteVal_Data at IntVal_Offset instead of being read. ByteVal_Data must hold a full block
     ''' from that offset. Only the later blocks are read, all from SearchSubFileNo.
     ''' </summary>
-    Private Function Get_SearchKeyOneDataFile(ByRef ClsRef_ReadData() As CYRIBEX_DATA_SearchDataInfo, ClsVal_SearchArg As CYRIBEX_SEARCH_ARGUMENT_INFO, ByVal ByteVal_Data() As Byte, IntVal_Offset As Integer, Optional ByVal IntVal_ReadStyle As CYRIBEX_MASTER_READ_STYLE = CYRIBEX_MASTER_READ_STYLE.ALL, Optional ByVal Int32Val_DeleteStyle As CYRIBEX_MASTERDATA_DELETE_STYLE = CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA) As Boolean
+    Private Function Get_SearchKeyOneDataFile(ByRef ClsRef_ReadData() As NSD_DATA_SearchDataInfo, ClsVal_SearchArg As NSD_SEARCH_ARGUMENT_INFO, ByVal ByteVal_Data() As Byte, IntVal_Offset As Integer, Optional ByVal IntVal_ReadStyle As NSD_MASTER_READ_STYLE = NSD_MASTER_READ_STYLE.ALL, Optional ByVal Int32Val_DeleteStyle As NSD_MASTERDATA_DELETE_STYLE = NSD_MASTERDATA_DELETE_STYLE.OK_DATA) As Boolean
         Get_SearchKeyOneDataFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             Dim IntCnt_ReadData As Integer
-            Dim TmpReadData() As CYRIBEX_DATA_SearchDataInfo
+            Dim TmpReadData() As NSD_DATA_SearchDataInfo
             Dim DataLoop As Boolean
             Dim FirstRead As Boolean
             Dim Int64TmpID As Long
@@ -441,30 +422,30 @@ Partial Public Class CYRIBEXDataFile
                         If FirstRead Then
                             Array.Copy(ByteVal_Data, IntVal_Offset, Byte_BlockData, 0, Byte_BlockData.Length)
                         Else
-                            If ReadWrite_SearchKeyData(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsVal_SearchArg.FileInfo.SearchSubFileNo, ClsVal_SearchArg.FileInfo.SearchInfo(ClsVal_SearchArg.SearchInfoNo).SearchKeyOneDataBlockSize, Int64_NextRecodeNo, Byte_BlockData) = False Then Exit Do
+                            If ReadWrite_SearchKeyData(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_SearchArg.FileInfo.SearchSubFileNo, ClsVal_SearchArg.FileInfo.SearchInfo(ClsVal_SearchArg.SearchInfoNo).SearchKeyOneDataBlockSize, Int64_NextRecodeNo, Byte_BlockData) = False Then Exit Do
                         End If
 
                         ReDim Preserve TmpReadData(IntCnt_ReadData)
-                        TmpReadData(IntCnt_ReadData) = New CYRIBEX_DATA_SearchDataInfo(0)
+                        TmpReadData(IntCnt_ReadData) = New NSD_DATA_SearchDataInfo(0)
                         ConvertReadSearchDataInfoFile(Byte_BlockData, TmpReadData(IntCnt_ReadData), False, ReadBlockDataSize)
 
                         Select Case IntVal_ReadStyle
-                            Case CYRIBEX_MASTER_READ_STYLE.ALL
+                            Case NSD_MASTER_READ_STYLE.ALL
                                 '処理なし
-                            Case CYRIBEX_MASTER_READ_STYLE.OK_ONLY
-                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData <> CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA Then
+                            Case NSD_MASTER_READ_STYLE.OK_ONLY
+                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData <> NSD_MASTERDATA_DELETE_STYLE.OK_DATA Then
                                     Exit Do
                                 End If
-                            Case CYRIBEX_MASTER_READ_STYLE.DELETE_ONLY
-                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData <> CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATA Then
+                            Case NSD_MASTER_READ_STYLE.DELETE_ONLY
+                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData <> NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA Then
                                     Exit Do
                                 End If
-                            Case CYRIBEX_MASTER_READ_STYLE.NOT_OK
-                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData = CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA Then
+                            Case NSD_MASTER_READ_STYLE.NOT_OK
+                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData = NSD_MASTERDATA_DELETE_STYLE.OK_DATA Then
                                     Exit Do
                                 End If
-                            Case CYRIBEX_MASTER_READ_STYLE.NOT_DELETE
-                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData = CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATA Then
+                            Case NSD_MASTER_READ_STYLE.NOT_DELETE
+                                If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int32_UseData = NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA Then
                                     Exit Do
                                 End If
                             Case Else
@@ -478,7 +459,7 @@ Partial Public Class CYRIBEXDataFile
                         If FirstRead Then
                             With TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo
                                 If .Int64_BeforeRecodeNo <> 0 Then
-                                    SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SEARCH_ILLEGAL_DATA)
+                                    SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SEARCH_ILLEGAL_DATA)
                                     Exit Do
                                 Else
                                     Int64TmpID = .Int64_ID
@@ -486,7 +467,7 @@ Partial Public Class CYRIBEXDataFile
                             End With
                         Else
                             If TmpReadData(IntCnt_ReadData).Cls_DataRecodeInfo.Int64_ID <> Int64TmpID Then
-                                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SEARCH_ILLEGAL_DATA_ID)
+                                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SEARCH_ILLEGAL_DATA_ID)
                                 Exit Do
                             End If
                         End If
@@ -503,7 +484,7 @@ Partial Public Class CYRIBEXDataFile
                     Get_SearchKeyOneDataFile = True
                 End If
             Catch ex As Exception
-                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_SEARCH_KEY_ONE_DATA_FILE)
+                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_SEARCH_KEY_ONE_DATA_FILE)
             Finally
             End Try
         Finally
@@ -512,14 +493,14 @@ Partial Public Class CYRIBEXDataFile
 
 
     ''' <summary>
-    '''     データサイズを格納された"ByteVal_Data"から"CYRIBEX_DATA_SearchDataInfo"クラスに
+    '''     データサイズを格納された"ByteVal_Data"から"NSD_DATA_SearchDataInfo"クラスに
     ''' 変換します。
     ''' </summary>
     ''' <param name="ByteVal_Data">
-    '''     "CYRIBEX_DATA_SearchDataInfo構造体"から変換された配列データ
+    '''     "NSD_DATA_SearchDataInfo構造体"から変換された配列データ
     ''' </param>
     ''' <param name="ClsRef_SearchDataInfo">
-    '''     "CYRIBEX_DATA_SearchDataInfo構造体"に変換する構造体
+    '''     "NSD_DATA_SearchDataInfo構造体"に変換する構造体
     ''' </param>
     ''' <param name="BlnVal_AllData">
     '''     データ部も取得する場合は「True」
@@ -533,9 +514,9 @@ Partial Public Class CYRIBEXDataFile
     ''' <remarks>
     '''     Byte_Dataのサイズは「IntVal_ReadOneBlockDataSize」
     ''' </remarks>
-    Private Function ConvertReadSearchDataInfoFile(ByVal ByteVal_Data() As Byte, ByRef ClsRef_SearchDataInfo As CYRIBEX_DATA_SearchDataInfo, ByVal BlnVal_AllData As Boolean, ByVal IntVal_ReadOneBlockDataSize As Integer) As Boolean
+    Private Function ConvertReadSearchDataInfoFile(ByVal ByteVal_Data() As Byte, ByRef ClsRef_SearchDataInfo As NSD_DATA_SearchDataInfo, ByVal BlnVal_AllData As Boolean, ByVal IntVal_ReadOneBlockDataSize As Integer) As Boolean
         ConvertReadSearchDataInfoFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             Dim ClsPtr As IntPtr
             Dim IntVal_Cnt As Integer
@@ -614,7 +595,7 @@ Partial Public Class CYRIBEXDataFile
 
 
             Catch ex As Exception
-                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_READ_SEARCH_DATA_INFO_FILE)
+                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_READ_SEARCH_DATA_INFO_FILE)
             Finally
             End Try
         Finally
@@ -651,17 +632,17 @@ Partial Public Class CYRIBEXDataFile
     ''' <remarks>
     '''     読込データサイズに値を入れる場合は"ByteRef_Data"のサイズは適当でOK
     ''' </remarks>
-    Public Function ReadWrite_SearchKeyData(ByVal IntVal_ReadWrite As CYRIBEX_FILE_READ_WRITE, ByVal IntVal_FileNo As CYRIBEX_FILE_NO, ByVal IntVal_OneDataBlockSize As Integer, ByVal Int64Val_RecodeNo As Long, ByRef ByteRef_Data() As Byte, Optional ByVal BlnVal_ServerFile As Boolean = True, Optional ByVal Int32_ReadDataSize As Integer = 0) As Boolean
+    Public Function ReadWrite_SearchKeyData(ByVal IntVal_ReadWrite As NSD_FILE_READ_WRITE, ByVal IntVal_FileNo As NSD_FILE_NO, ByVal IntVal_OneDataBlockSize As Integer, ByVal Int64Val_RecodeNo As Long, ByRef ByteRef_Data() As Byte, Optional ByVal BlnVal_ServerFile As Boolean = True, Optional ByVal Int32_ReadDataSize As Integer = 0) As Boolean
         ' Reads or writes one block at record Int64Val_RecodeNo. File numbers of 0 or below and
         ' the two management files are skipped, and the call returns False. The stream is opened
         ' on first use and kept in ClsPrv_FileStream under its file number.
         ReadWrite_SearchKeyData = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
-        Dim FN_Status As CYRIBEX_FILE_NO
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        Dim FN_Status As NSD_FILE_NO
         FN_Status = IntVal_FileNo
         Try
             Select Case IntVal_FileNo
-                Case Is <= 0, CYRIBEX_FILE_NO.File_Management, CYRIBEX_FILE_NO.File_ClientManagement
+                Case Is <= 0, NSD_FILE_NO.File_Management, NSD_FILE_NO.File_ClientManagement
                     '処理なし
                 Case Else
 
@@ -679,7 +660,7 @@ Partial Public Class CYRIBEXDataFile
                     ClsPrv_FileStream(FN_Status).Seek(Int64_Seek, SeekOrigin.Begin)
 
                     Select Case IntVal_ReadWrite
-                        Case CYRIBEX_FILE_READ_WRITE.FILE_READ
+                        Case NSD_FILE_READ_WRITE.FILE_READ
                             '読込
                             If Int32_ReadDataSize = 0 Then
                                 ' A nonzero Int32_ReadDataSize overrides the block size, so the
@@ -692,7 +673,7 @@ Partial Public Class CYRIBEXDataFile
                             ' tail stays zero.
                             ClsPrv_FileStream(FN_Status).Read(ByteRef_Data, 0, ByteRef_Data.Length)
 
-                        Case CYRIBEX_FILE_READ_WRITE.FILE_WRITE
+                        Case NSD_FILE_READ_WRITE.FILE_WRITE
                             '書込
                             ClsPrv_FileStream(FN_Status).Write(ByteRef_Data, 0, ByteRef_Data.Length)
                             ' Flushing after every write puts the block in the file before the
@@ -706,7 +687,7 @@ Partial Public Class CYRIBEXDataFile
 
 
         Catch ex As Exception
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_SEARCH_KEY_DATA)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_SEARCH_KEY_DATA)
 
         Finally
             '1回毎ファイルクローズ
@@ -715,9 +696,9 @@ Partial Public Class CYRIBEXDataFile
             ' BlnVal_ServerFile is True, which is the default, and otherwise keeps it open for
             ' reuse. Any other value keeps the stream open. This runs even when the open failed.
             Select Case IntPrv_EachTimeFileOpenClose
-                Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
+                Case NSD_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
                     Flg_EachClose = True
-                Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
+                Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
                     Flg_EachClose = BlnVal_ServerFile
             End Select
 
@@ -757,16 +738,16 @@ Partial Public Class CYRIBEXDataFile
     '''     True=成功、False=失敗
     ''' </returns>
     ''' <remarks></remarks>
-    Public Function ReadWrite_SearchKeyBlockData(ByVal IntVal_ReadWrite As CYRIBEX_FILE_READ_WRITE, ByVal IntVal_FileNo As CYRIBEX_FILE_NO, ByVal IntVal_OneDataBlockSize As Integer, ByVal Int64Val_RecodeNo As Long, ByVal Int64Val_ReadBlock As Long, ByRef ByteRef_Data() As Byte, Optional ByVal BlnVal_ServerFile As Boolean = True) As Boolean
+    Public Function ReadWrite_SearchKeyBlockData(ByVal IntVal_ReadWrite As NSD_FILE_READ_WRITE, ByVal IntVal_FileNo As NSD_FILE_NO, ByVal IntVal_OneDataBlockSize As Integer, ByVal Int64Val_RecodeNo As Long, ByVal Int64Val_ReadBlock As Long, ByRef ByteRef_Data() As Byte, Optional ByVal BlnVal_ServerFile As Boolean = True) As Boolean
         ' Works like ReadWrite_SearchKeyData, but a read fetches Int64Val_ReadBlock consecutive
         ' blocks in one call. A write stores the whole array whatever the block count.
         ReadWrite_SearchKeyBlockData = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
-        Dim FN_Status As CYRIBEX_FILE_NO
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        Dim FN_Status As NSD_FILE_NO
         FN_Status = IntVal_FileNo
         Try
             Select Case IntVal_FileNo
-                Case Is <= 0, CYRIBEX_FILE_NO.File_Management, CYRIBEX_FILE_NO.File_ClientManagement
+                Case Is <= 0, NSD_FILE_NO.File_Management, NSD_FILE_NO.File_ClientManagement
                     '処理なし
                 Case Else
 
@@ -783,7 +764,7 @@ Partial Public Class CYRIBEXDataFile
                     ClsPrv_FileStream(FN_Status).Seek(Int64_Seek, SeekOrigin.Begin)
 
                     Select Case IntVal_ReadWrite
-                        Case CYRIBEX_FILE_READ_WRITE.FILE_READ
+                        Case NSD_FILE_READ_WRITE.FILE_READ
                             '読込
                             Dim Int64_ReadSize As Long = Int64Val_ReadBlock * IntVal_OneDataBlockSize
                             ' For example, 10 blocks of 256 bytes read 2560 bytes. A total above
@@ -791,7 +772,7 @@ Partial Public Class CYRIBEXDataFile
                             ReDim ByteRef_Data(CInt(Int64_ReadSize - 1))
                             ClsPrv_FileStream(FN_Status).Read(ByteRef_Data, 0, ByteRef_Data.Length)
 
-                        Case CYRIBEX_FILE_READ_WRITE.FILE_WRITE
+                        Case NSD_FILE_READ_WRITE.FILE_WRITE
                             '書込
                             ClsPrv_FileStream(FN_Status).Write(ByteRef_Data, 0, ByteRef_Data.Length)
                             ClsPrv_FileStream(FN_Status).Flush()
@@ -802,13 +783,13 @@ Partial Public Class CYRIBEXDataFile
             End Select
 
         Catch ex As Exception
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_SEARCH_KEY_BLOCK_DATA)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_SEARCH_KEY_BLOCK_DATA)
         Finally
             Dim Flg_EachClose As Boolean = False
             Select Case IntPrv_EachTimeFileOpenClose
-                Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
+                Case NSD_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
                     Flg_EachClose = True
-                Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
+                Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
                     Flg_EachClose = BlnVal_ServerFile
             End Select
 

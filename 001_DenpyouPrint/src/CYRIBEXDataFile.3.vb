@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Text.RegularExpressions
 Imports System.Threading
 
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
     Implements IDisposable
 
     ''' <summary>
@@ -21,13 +21,13 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="BlnVal_SetObject"> 検索オブジェクトのフィールドにセットする</param>
     ''' <returns>成功ならTrue</returns>
     ''' <remarks></remarks>
-    Public Function ReadSearchKeyRecodeManagement(ByRef ClsRef_FileInfo As CYRIBEX_DataFileInfo, _
-                                                  ByVal ClsVal_SearchInfo As CYRIBEXDataFile.CYRIBEX_SEARCH_DATA_INFO, _
+    Public Function ReadSearchKeyRecodeManagement(ByRef ClsRef_FileInfo As NSD_DataFileInfo, _
+                                                  ByVal ClsVal_SearchInfo As NSDDataFile.NSD_SEARCH_DATA_INFO, _
                                                   ByVal IntVal_SearchInfoNo As Integer, _
                                                   ByVal IntVal_RecodeNo As Long, _
-                                                  ByRef ClsRef_SearchRecodeInfo As CYRIBEX_DATA_SearchRecodeInfo, _
-                                                  ByRef ClsRef_Start_SearchKey As CYRIBEX_DATA_SearchKeyInfo, _
-                                                  ByRef ClsRef_End_SearchKey As CYRIBEX_DATA_SearchKeyInfo, _
+                                                  ByRef ClsRef_SearchRecodeInfo As NSD_DATA_SearchRecodeInfo, _
+                                                  ByRef ClsRef_Start_SearchKey As NSD_DATA_SearchKeyInfo, _
+                                                  ByRef ClsRef_End_SearchKey As NSD_DATA_SearchKeyInfo, _
                                                   Optional ByVal BlnVal_SetObject As Boolean = True) As Boolean
 
         ' The search record is read first because its Int64_StartRecodeNo and Int64_EndRecodeNo
@@ -37,14 +37,14 @@ Partial Public Class CYRIBEXDataFile
         blnRet = False
 
         'エラーコードセット
-        Call Me.SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        Call Me.SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         ' The error number is reset above so a code left from an earlier call is not reported. A
         ' False from a callee returns False without setting a code here; only an exception sets
         ' ERR_READ_SEARCH_KEY_RECODE_MANAGEMENT01.
         Try
             '検索レコードの読込み
-            If Me.ReadWrite_SearchRecodeData(CYRIBEX_FILE_READ_WRITE.FILE_READ, _
+            If Me.ReadWrite_SearchRecodeData(NSD_FILE_READ_WRITE.FILE_READ, _
                                              ClsRef_FileInfo.SearchFileNoS, _
                                              IntVal_RecodeNo, _
                                              ClsRef_SearchRecodeInfo, _
@@ -73,7 +73,7 @@ Partial Public Class CYRIBEXDataFile
 
         Catch ex As Exception
             'エラーコードセット
-            Call Me.SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_SEARCH_KEY_RECODE_MANAGEMENT01)
+            Call Me.SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_SEARCH_KEY_RECODE_MANAGEMENT01)
         Finally
 
         End Try
@@ -93,11 +93,11 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="BlnVal_SetObject"> 検索オブジェクトのフィールドにセットする</param>
     ''' <returns>成功ならTrue</returns>
     ''' <remarks></remarks>
-    Public Function ReadSearchKeyRecodeManagement(ByRef ClsRef_SearchArg As CYRIBEX_SEARCH_ARGUMENT_INFO, _
+    Public Function ReadSearchKeyRecodeManagement(ByRef ClsRef_SearchArg As NSD_SEARCH_ARGUMENT_INFO, _
                                                   ByVal IntVal_RecodeNo As Long, _
-                                                  ByRef ClsRef_SearchRecodeInfo As CYRIBEX_DATA_SearchRecodeInfo, _
-                                                  ByRef ClsRef_Start_SearchKey As CYRIBEX_DATA_SearchKeyInfo, _
-                                                  ByRef ClsRef_End_SearchKey As CYRIBEX_DATA_SearchKeyInfo, _
+                                                  ByRef ClsRef_SearchRecodeInfo As NSD_DATA_SearchRecodeInfo, _
+                                                  ByRef ClsRef_Start_SearchKey As NSD_DATA_SearchKeyInfo, _
+                                                  ByRef ClsRef_End_SearchKey As NSD_DATA_SearchKeyInfo, _
                                                   Optional ByVal BlnVal_SetObject As Boolean = True) As Boolean
 
         ' Same sequence as the overload above, taking file info and index selection from
@@ -107,11 +107,11 @@ Partial Public Class CYRIBEXDataFile
         blnRet = False
 
         'エラーコードセット
-        Call Me.SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        Call Me.SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             '検索レコードの読込み
-            If Me.ReadWrite_SearchRecodeData(CYRIBEX_FILE_READ_WRITE.FILE_READ, _
+            If Me.ReadWrite_SearchRecodeData(NSD_FILE_READ_WRITE.FILE_READ, _
                                              ClsRef_SearchArg.FileInfo.SearchFileNoS, _
                                              IntVal_RecodeNo, _
                                              ClsRef_SearchRecodeInfo, _
@@ -136,7 +136,7 @@ Partial Public Class CYRIBEXDataFile
 
         Catch ex As Exception
             'エラーコードセット
-            Call Me.SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_SEARCH_KEY_RECODE_MANAGEMENT)
+            Call Me.SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_SEARCH_KEY_RECODE_MANAGEMENT)
         Finally
 
         End Try
@@ -152,7 +152,7 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="Int64Val_RecodeNo"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function DeleteOneSearchInfoData(ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo, ByVal Int64Val_RecodeNo As Long) As Boolean
+    Private Function DeleteOneSearchInfoData(ByVal ClsVal_FileInfo As NSD_DataFileInfo, ByVal Int64Val_RecodeNo As Long) As Boolean
         ' Removes the entry for one record number from every search index list, one entry per
         ' index. Returns True only when every index held it. An empty SearchInfo array returns
         ' False.
@@ -163,7 +163,7 @@ Partial Public Class CYRIBEXDataFile
         blnRet = False
 
         'エラーコードセット
-        Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             If ClsVal_FileInfo.SearchInfo Is Nothing Then
                 Exit Try
@@ -189,7 +189,7 @@ Partial Public Class CYRIBEXDataFile
             End With
         Catch ex As Exception
             'エラーコードセット
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_DELETE_ONE_SEARCH_INFO_DATA)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_DELETE_ONE_SEARCH_INFO_DATA)
         Finally
 
         End Try
@@ -216,7 +216,7 @@ Partial Public Class CYRIBEXDataFile
         '＋を見つけたら＋区切りで再分割し、個々に取得して文字結合する
         objRet = Nothing
         'エラーコードセット
-        Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         '浮動小数点型の掛け算で不具合
         '10/10/19
         cultOld = CultureInfo.CurrentCulture
@@ -242,7 +242,7 @@ Partial Public Class CYRIBEXDataFile
             End If
         Catch ex As Exception
             'エラーコードセット
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_FIELD_OBJECT_VALUE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_FIELD_OBJECT_VALUE)
         Finally
             Thread.CurrentThread.CurrentCulture = cultOld
         End Try
@@ -261,7 +261,7 @@ Partial Public Class CYRIBEXDataFile
     ''' </remarks>
     Public Function GetOneFieldValue(ByRef ObjRef_Object As Object, _
                                      ByVal StrVal_FieldName As String, _
-                                     Optional ByVal IntVal_DateFieldGetValue As CYRIBEXDataFile.CYRIBEX_DATAFILE_DATEFIELD_GET_VALUE_STYLE = CYRIBEX_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_AUTO) As Object
+                                     Optional ByVal IntVal_DateFieldGetValue As NSDDataFile.NSD_DATAFILE_DATEFIELD_GET_VALUE_STYLE = NSD_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_AUTO) As Object
 
         ' Reads a public field by name through reflection. A property or a non-public field is not
         ' found and gives Nothing. Every exception is swallowed and no error number is set.
@@ -269,7 +269,7 @@ Partial Public Class CYRIBEXDataFile
 
         Dim wfieldInfo As Reflection.FieldInfo
         Dim objValue As Object
-        Dim clsDate As CYRIBEXDate
+        Dim clsDate As NSDDate
         Dim blnTime As Boolean
 
         Dim ex As Exception
@@ -287,9 +287,9 @@ Partial Public Class CYRIBEXDataFile
                         '値を求める
                         clsDate = Nothing
                         Try
-                            clsDate = New CYRIBEXDate
+                            clsDate = New NSDDate
                             Select Case IntVal_DateFieldGetValue
-                                Case CYRIBEX_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_AUTO
+                                Case NSD_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_AUTO
                                     blnTime = False
                                     ' STYLE_AUTO drops the time only at midnight. FormatDateTime
                                     ' uses the thread culture's long time pattern, and the two
@@ -309,13 +309,13 @@ Partial Public Class CYRIBEXDataFile
                                         '時間表示あり
                                         objRet = clsDate.DateFormat(objValue, "yyyy/MM/dd HH:mm:ss")
                                     End If
-                                Case CYRIBEX_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_DATE
+                                Case NSD_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_DATE
                                     '時間表示なし
                                     objRet = clsDate.DateFormat(objValue, "yyyy/MM/dd")
-                                Case CYRIBEX_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_DATETIME
+                                Case NSD_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_DATETIME
                                     '時間表示あり
                                     objRet = clsDate.DateFormat(objValue, "yyyy/MM/dd HH:mm:ss")
-                                Case CYRIBEX_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_TIME
+                                Case NSD_DATAFILE_DATEFIELD_GET_VALUE_STYLE.STYLE_TIME
                                     '時間表示のみ
                                     objRet = clsDate.DateFormat(objValue, "HH:mm:ss")
                             End Select
@@ -554,7 +554,7 @@ Partial Public Class CYRIBEXDataFile
     '''<param name="ObjRef_Value">変換前の値</param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Friend Function GetDateValueAndUsekind(ByRef ObjRef_Value As Object, ByRef IntRef_UseKind As CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND) As Object
+    Friend Function GetDateValueAndUsekind(ByRef ObjRef_Value As Object, ByRef IntRef_UseKind As NSDDataFile.NSD_DATA_USE_KIND) As Object
         ' Same conversion as GetDateValue, and it also reports the two-character status prefix
         ' through IntRef_UseKind.
         Dim objRet As Object
@@ -582,7 +582,7 @@ Partial Public Class CYRIBEXDataFile
                 Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
 
                 ' Set before the null check, so Nothing in still reports USE_OK.
-                IntRef_UseKind = CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND.USE_OK
+                IntRef_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK
 
                 If Not (ObjRef_Value Is Nothing) Then
                     strValue = ObjRef_Value.ToString.Clone
@@ -604,14 +604,14 @@ Partial Public Class CYRIBEXDataFile
                     ' USE_STOP and 90 is USE_DELETE.
                     Select Case Mdl_LowLevelFunction.ConvertInt32(strUseKind)
                         Case 10
-                            IntRef_UseKind = CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND.USE_OK
+                            IntRef_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK
                         Case 30
-                            IntRef_UseKind = CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND.USE_STOP
+                            IntRef_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_STOP
                         Case 90
-                            IntRef_UseKind = CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND.USE_DELETE
+                            IntRef_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_DELETE
                         Case Else
                             '不明は仕方ないので有効として
-                            IntRef_UseKind = CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND.USE_OK
+                            IntRef_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK
                     End Select
 
                     ' From here the parse is the same as in GetDateValue. A change to one has to

@@ -2,7 +2,7 @@ Option Explicit On
 Option Strict On
 
 
-Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
+Partial Public Class NSDDataFile : Implements System.IDisposable
 
     '''******************************************************************************
     ''' <summary>
@@ -20,15 +20,15 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
     ''' <returns>TRUE=データ取得,FALSE=非データ取得</returns>
     '''******************************************************************************
     Public Function GetInputSearchKeyBeforeData _
-            (ByVal ClsVal_SearchArgument As CYRIBEX_SEARCH_ARGUMENT_INFO, _
-             ByVal IntVal_GetStyle() As CYRIBEX_SEARCH_GET_STYLE, _
-             ByVal ClsVal_SearchInfo As CYRIBEX_SEARCH_DATA_NAME_INFO, _
+            (ByVal ClsVal_SearchArgument As NSD_SEARCH_ARGUMENT_INFO, _
+             ByVal IntVal_GetStyle() As NSD_SEARCH_GET_STYLE, _
+             ByVal ClsVal_SearchInfo As NSD_SEARCH_DATA_NAME_INFO, _
              ByVal IntVal_SearchInfoNo As Integer, _
-             ByVal ObjVal_StdSearchKeyInfo As CYRIBEX_DATA_SearchKeyInfo, _
-             ByRef ObjRef_SearchKeyInfo() As CYRIBEX_DATA_SearchKeyInfo, _
+             ByVal ObjVal_StdSearchKeyInfo As NSD_DATA_SearchKeyInfo, _
+             ByRef ObjRef_SearchKeyInfo() As NSD_DATA_SearchKeyInfo, _
              Optional ByVal IntVal_MaxCount As Integer = 0, _
-             Optional ByVal IntVal_GetBeforeAfterStyle As CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE = CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES, _
-             Optional ByVal IntVal_GetStyleLargeSmall As CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL = CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL) As Boolean
+             Optional ByVal IntVal_GetBeforeAfterStyle As NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE = NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES, _
+             Optional ByVal IntVal_GetStyleLargeSmall As NSD_SEARCH_GET_STYLE_LARGE_SAMLL = NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL) As Boolean
 
         Dim BoolRet As Boolean = False
         Dim BoolStdSameFlag As Boolean
@@ -36,11 +36,11 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
         Dim BoolRetFlag As Boolean
         Dim BoolCheckFlag As Boolean
 
-        Dim ClsFuncMngData As CYRIBEX_DATA_SearchManagementInfo
-        Dim ClsFuncMngDataNext As CYRIBEX_DATA_SearchManagementInfo
-        Dim ClsFuncRecodeData As CYRIBEX_DATA_SearchRecodeInfo
+        Dim ClsFuncMngData As NSD_DATA_SearchManagementInfo
+        Dim ClsFuncMngDataNext As NSD_DATA_SearchManagementInfo
+        Dim ClsFuncRecodeData As NSD_DATA_SearchRecodeInfo
 
-        Dim ClsFuncStdKey As CYRIBEX_DATA_SearchKeyInfo
+        Dim ClsFuncStdKey As NSD_DATA_SearchKeyInfo
         Dim LngSSrcRecodeNo As Long
         Dim LngLoopCount As Long
         Dim LngFirstRecodeNo As Long
@@ -48,8 +48,8 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
         Dim IntLoop As Integer
         Dim IntIncrement As Integer
 
-        Dim ClsFuncSKeyArray() As CYRIBEX_DATA_SearchKeyInfo
-        Dim ClsFuncSearchKey As CYRIBEX_DATA_SearchKeyInfo
+        Dim ClsFuncSKeyArray() As NSD_DATA_SearchKeyInfo
+        Dim ClsFuncSearchKey As NSD_DATA_SearchKeyInfo
 
         Dim BoolBreakFlag As Boolean
         Dim ExLngSRecodeNo As Long
@@ -57,13 +57,13 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
         Dim LngLoopCount2 As Long
 
         Dim BoolSpecialKey As Boolean
-        Dim ClsFuncSearchKeyCheck As CYRIBEX_DATA_SearchKeyInfo
+        Dim ClsFuncSearchKeyCheck As NSD_DATA_SearchKeyInfo
 
         Dim IntForthLoop As Integer
 
         ' Cleared first so a stale error number from an earlier call is not reported when this
         ' call succeeds.
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
 
@@ -81,18 +81,18 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
 
                     Try
 
-                        ClsFuncMngDataNext = New CYRIBEX_DATA_SearchManagementInfo
+                        ClsFuncMngDataNext = New NSD_DATA_SearchManagementInfo
                         ' Management record IntVal_SearchInfoNo + 1 is read next, so search info 0
                         ' uses record 1. Its record count bounds the walk for down styles.
-                        ClsFuncMngData = New CYRIBEX_DATA_SearchManagementInfo
+                        ClsFuncMngData = New NSD_DATA_SearchManagementInfo
 
                         '管理情報を読み込む
-                        ReadWrite_SearchManagement(CYRIBEX_FILE_READ_WRITE.FILE_READ, _
+                        ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, _
                             .FileInfo.SearchManagementFileNo, _
-                            CType(IntVal_SearchInfoNo + 1, CYRIBEX_FILE_MANAGEMENT_RECODE_INFO), ClsFuncMngData)
+                            CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsFuncMngData)
                         IntCount = 0
                         LngSSrcRecodeNo = 0
-                        ClsFuncRecodeData = New CYRIBEX_DATA_SearchRecodeInfo
+                        ClsFuncRecodeData = New NSD_DATA_SearchRecodeInfo
                         BoolStdSameFlag = False
                         BoolFlag = False
                         BoolRetFlag = False
@@ -111,9 +111,9 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                         ' SearchKeyCompea. An empty or Nothing array throws here and ends in the
                         ' inner Catch.
                         Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                            Case CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL, CYRIBEX_SEARCH_GET_STYLE.STYLE_DOWN, CYRIBEX_SEARCH_GET_STYLE.STYLE_UP, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_UP
+                            Case NSD_SEARCH_GET_STYLE.STYLE_EQUAL, NSD_SEARCH_GET_STYLE.STYLE_DOWN, NSD_SEARCH_GET_STYLE.STYLE_UP, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_UP
                                 Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                                    Case CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL, CYRIBEX_SEARCH_GET_STYLE.STYLE_UP, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_UP
+                                    Case NSD_SEARCH_GET_STYLE.STYLE_EQUAL, NSD_SEARCH_GET_STYLE.STYLE_UP, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_UP
                                         '一致・以上
                                         '取得処理を降順にする
                                         IntIncrement = -1
@@ -121,7 +121,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
 
                                 Do
                                     '検索レコードを読む
-                                    If ReadWrite_SearchRecodeData(CYRIBEX_FILE_READ_WRITE.FILE_READ, _
+                                    If ReadWrite_SearchRecodeData(NSD_FILE_READ_WRITE.FILE_READ, _
                                         ClsVal_SearchArgument.FileInfo.SearchFileNoS, _
                                         LngSSrcRecodeNo, ClsFuncRecodeData, True) = False Then
                                         ' A failed read sets BoolRetFlag, so the exit label skips
@@ -139,24 +139,24 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                     ' to 20.
                                     If BoolStdSameFlag = False Then
                                         Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                                            Case CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL, CYRIBEX_SEARCH_GET_STYLE.STYLE_UP, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_UP
+                                            Case NSD_SEARCH_GET_STYLE.STYLE_EQUAL, NSD_SEARCH_GET_STYLE.STYLE_UP, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_UP
                                                 '一致・以上
                                                 Select Case IntVal_GetBeforeAfterStyle
-                                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                                         ClsFuncRecodeData.Int64_EndRecodeNo = _
                                                             ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo
 
-                                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                                         ClsFuncRecodeData.Int64_EndRecodeNo = _
                                                             ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo - 1
                                                 End Select
-                                            Case CYRIBEX_SEARCH_GET_STYLE.STYLE_DOWN, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN
+                                            Case NSD_SEARCH_GET_STYLE.STYLE_DOWN, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN
                                                 '以下
                                                 Select Case IntVal_GetBeforeAfterStyle
-                                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                                         ClsFuncRecodeData.Int64_StartRecodeNo = _
                                                             ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo
-                                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                                         ClsFuncRecodeData.Int64_StartRecodeNo = _
                                                             ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo + 1
                                                 End Select
@@ -169,7 +169,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                     ' so every search record's range is swapped to start at its
                                     ' end number. For range 10 to 20 the walk is 20, 19, ... 10.
                                     Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                                        Case CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL, CYRIBEX_SEARCH_GET_STYLE.STYLE_UP, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_UP
+                                        Case NSD_SEARCH_GET_STYLE.STYLE_EQUAL, NSD_SEARCH_GET_STYLE.STYLE_UP, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_UP
                                             '一致・以上
                                             '開始№と終了№を入れ替える
                                             ExLngSRecodeNo = ClsFuncRecodeData.Int64_EndRecodeNo
@@ -184,7 +184,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                     For LngLoopCount = ClsFuncRecodeData.Int64_StartRecodeNo _
                                         To ClsFuncRecodeData.Int64_EndRecodeNo Step IntIncrement
 
-                                        ClsFuncSearchKey = New CYRIBEX_DATA_SearchKeyInfo
+                                        ClsFuncSearchKey = New NSD_DATA_SearchKeyInfo
 
                                         '検索キーデータを読み込む
                                         If ReadSearchKeyTable(ClsVal_SearchArgument, _
@@ -207,7 +207,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                             Case -1
                                                 '小さい
                                                 Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                                                    Case CYRIBEX_SEARCH_GET_STYLE.STYLE_DOWN, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN
+                                                    Case NSD_SEARCH_GET_STYLE.STYLE_DOWN, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN
                                                         '以下
                                                     Case Else
                                                         'ループを抜ける
@@ -217,7 +217,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                             Case 0
                                                 '一致
                                                 Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                                                    Case CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_UP
+                                                    Case NSD_SEARCH_GET_STYLE.STYLE_EQUAL, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_UP
                                                         '一致を含む
                                                     Case Else
                                                         '一致を含まない
@@ -226,7 +226,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                             Case Else
                                                 '大きい
                                                 Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                                                    Case CYRIBEX_SEARCH_GET_STYLE.STYLE_UP, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_UP
+                                                    Case NSD_SEARCH_GET_STYLE.STYLE_UP, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_UP
                                                         '以上
                                                     Case Else
                                                         'ループを抜ける
@@ -243,17 +243,17 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                         End With
 
                                         Select Case IntVal_GetBeforeAfterStyle
-                                            Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                            Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                                 BoolCheckFlag = False
 
-                                            Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                            Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                                 ' With CALL_DATA_NOT_DATA_INCLUDES the first
                                                 ' matching key is held back in ClsFuncStdKey instead
                                                 ' of being added. It is returned only if no other
                                                 ' key is collected.
                                                 If ClsFuncStdKey Is Nothing Then
                                                     'ヌルだったら（初回）
-                                                    ClsFuncStdKey = New CYRIBEX_DATA_SearchKeyInfo
+                                                    ClsFuncStdKey = New NSD_DATA_SearchKeyInfo
                                                     ClsFuncStdKey = ClsFuncSearchKey
                                                     BoolCheckFlag = True
                                                 Else
@@ -273,7 +273,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                     Next LngLoopCount
 
                                     Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                                        Case CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL, CYRIBEX_SEARCH_GET_STYLE.STYLE_UP, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_UP
+                                        Case NSD_SEARCH_GET_STYLE.STYLE_EQUAL, NSD_SEARCH_GET_STYLE.STYLE_UP, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_UP
                                             '一致・以上
                                             LngSSrcRecodeNo = LngSSrcRecodeNo - 1
                                             ' Search records are numbered from 1, so moving below
@@ -281,7 +281,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                             If LngSSrcRecodeNo <= 0 Then
                                                 GoTo GetInputSearchKeyNextDataExitFor
                                             End If
-                                        Case CYRIBEX_SEARCH_GET_STYLE.STYLE_DOWN, CYRIBEX_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN
+                                        Case NSD_SEARCH_GET_STYLE.STYLE_DOWN, NSD_SEARCH_GET_STYLE.STYLE_EQUAL_DOWN
                                             '以下
                                             If ClsFuncMngData.Int64_SearchManagementRecodeCount <= LngSSrcRecodeNo Then
                                                 '現在の管理情報の項目よりも検索レコード番号が大きい場合
@@ -299,8 +299,8 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                         ' so this point is reached only when the first style is none of the five
                         ' basic styles, and only the revision styles go on to the revision walk.
                         Select Case CInt(IntVal_GetStyle(IntLoop)) And &HFFFF
-                            Case CYRIBEX_SEARCH_GET_STYLE.REVISION_DATA_DOWN, CYRIBEX_SEARCH_GET_STYLE.REVISION_DATA_EQUAL, CYRIBEX_SEARCH_GET_STYLE.REVISION_DATA_UP, _
-                                CYRIBEX_SEARCH_GET_STYLE.REVISION_ALL_DOWN, CYRIBEX_SEARCH_GET_STYLE.REVISION_ALL_UP
+                            Case NSD_SEARCH_GET_STYLE.REVISION_DATA_DOWN, NSD_SEARCH_GET_STYLE.REVISION_DATA_EQUAL, NSD_SEARCH_GET_STYLE.REVISION_DATA_UP, _
+                                NSD_SEARCH_GET_STYLE.REVISION_ALL_DOWN, NSD_SEARCH_GET_STYLE.REVISION_ALL_UP
                             Case Else
                                 GoTo GetInputSearchKeyNextDataExitFor
                         End Select
@@ -322,7 +322,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                         For LngLoopCount2 = LngFirstRecodeNo To LngLoopCount Step IntIncrement
 
                             '検索レコードを読む
-                            If ReadWrite_SearchRecodeData(CYRIBEX_FILE_READ_WRITE.FILE_READ, _
+                            If ReadWrite_SearchRecodeData(NSD_FILE_READ_WRITE.FILE_READ, _
                                 ClsVal_SearchArgument.FileInfo.SearchFileNoS, _
                                 LngLoopCount2, ClsFuncRecodeData, True) = False Then
                                 '次データの取得でExit Functionしていたが修正
@@ -339,17 +339,17 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                 ' CALL_DATA_NOT_INCLUDES), and STYLE_LARGE keeps the record's full
                                 ' range.
                                 Select Case IntVal_GetStyleLargeSmall
-                                    Case CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL
+                                    Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL
                                         ClsFuncRecodeData.Int64_EndRecodeNo = _
                                             ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo
                                         Select Case IntVal_GetBeforeAfterStyle
-                                            Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                            Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
 
-                                            Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                            Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                                 ClsFuncRecodeData.Int64_EndRecodeNo = _
                                                     ClsFuncRecodeData.Int64_EndRecodeNo - 1
                                         End Select
-                                    Case CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
+                                    Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
 
                                 End Select
 
@@ -361,7 +361,7 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                             ' down to its start number.
                             For LngSKeyRecodeNo = ClsFuncRecodeData.Int64_EndRecodeNo To ClsFuncRecodeData.Int64_StartRecodeNo Step IntIncrement
 
-                                ClsFuncSearchKeyCheck = New CYRIBEX_DATA_SearchKeyInfo
+                                ClsFuncSearchKeyCheck = New NSD_DATA_SearchKeyInfo
 
                                 '検索キーデータを読み込む
                                 If ReadSearchKeyTable(ClsVal_SearchArgument, _
@@ -397,12 +397,12 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
                                     End With
 
                                     Select Case IntVal_GetBeforeAfterStyle
-                                        Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                        Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                             BoolCheckFlag = False
-                                        Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                        Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                             If ClsFuncStdKey Is Nothing Then
                                                 'ヌルだったら（初回）
-                                                ClsFuncStdKey = New CYRIBEX_DATA_SearchKeyInfo
+                                                ClsFuncStdKey = New NSD_DATA_SearchKeyInfo
                                                 ClsFuncStdKey = ClsFuncSearchKeyCheck
                                                 BoolCheckFlag = True
                                             Else
@@ -433,9 +433,9 @@ Partial Public Class CYRIBEXDataFile : Implements System.IDisposable
 GetInputSearchKeyNextDataExitFor:
                         If BoolRetFlag = False Then
                             Select Case IntVal_GetBeforeAfterStyle
-                                Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
 
-                                Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                     '初回のみ
                                     If ClsFuncSKeyArray Is Nothing Then
                                         ReDim Preserve ClsFuncSKeyArray(0)
@@ -452,7 +452,7 @@ GetInputSearchKeyNextDataExitFor:
                             ' Entries are copied in reverse order of collection, so keys collected
                             ' as 14, 13, 12 are returned as 12, 13, 14.
                             For IntForthLoop = 0 To ClsFuncSKeyArray.Length - 1
-                                ObjRef_SearchKeyInfo(IntForthLoop) = New CYRIBEX_DATA_SearchKeyInfo
+                                ObjRef_SearchKeyInfo(IntForthLoop) = New NSD_DATA_SearchKeyInfo
                                 ObjRef_SearchKeyInfo(IntForthLoop) = ClsFuncSKeyArray(ClsFuncSKeyArray.Length - 1 - IntForthLoop)
                             Next IntForthLoop
                             ' True is returned only here, after a walk with no read failure.
@@ -464,7 +464,7 @@ GetInputSearchKeyBeforeDataExitFunction:
                         ' Any exception after the files are opened, including index errors from
                         ' the style array, sets this number. BoolRet stays False because it is set
                         ' only at the end.
-                        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_INPUT_SEARCH_KEY_BEFORE_DATA1)
+                        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_INPUT_SEARCH_KEY_BEFORE_DATA1)
 
                     Finally
                     End Try
@@ -474,7 +474,7 @@ GetInputSearchKeyBeforeDataExit:
             Catch ex As Exception
                 ' Catches failures while opening the management and search files, which happen
                 ' before the inner Try.
-                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_INPUT_SEARCH_KEY_BEFORE_DATA)
+                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_INPUT_SEARCH_KEY_BEFORE_DATA)
 
             End Try
 

@@ -1,6 +1,6 @@
 Option Explicit On
 
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
     Implements System.IDisposable
 
     ''' <summary>
@@ -20,16 +20,16 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="IntVal_GetStyleLargeSmall">開始検索キー値と終了検索キー内容をどのように判断して取り出した検索キーテーブル情報を返すかのスタイルを指定します</param>
     ''' <returns>取得デ→取得成功</returns>
     ''' <remarks>開始検索キー内容と終了検索キー内容は、検索キーテーブルにセットされているファイルレコードNoの値で判断されます</remarks>
-    Public Function GetInputSearchKeyNextData(ByVal ClsVal_SearchArgument As CYRIBEX_SEARCH_ARGUMENT_INFO, ByVal IntVal_GetStyle As CYRIBEX_SEARCH_GET_STYLE(), ByVal ClsVal_SearchInfo As CYRIBEX_SEARCH_DATA_NAME_INFO, ByVal IntVal_SearchInfoNo As Integer, ByVal ObjVal_StdSearchKeyInfo As CYRIBEX_DATA_SearchKeyInfo, ByRef ObjRef_SearchKeyInfo() As CYRIBEX_DATA_SearchKeyInfo, Optional ByVal IntVal_MaxCount As Integer = 0, Optional ByVal IntVal_GetBeforeAfterStyle As CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE = CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES, Optional ByVal IntVal_GetStyleLargeSmall As CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL = CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL) As Boolean
+    Public Function GetInputSearchKeyNextData(ByVal ClsVal_SearchArgument As NSD_SEARCH_ARGUMENT_INFO, ByVal IntVal_GetStyle As NSD_SEARCH_GET_STYLE(), ByVal ClsVal_SearchInfo As NSD_SEARCH_DATA_NAME_INFO, ByVal IntVal_SearchInfoNo As Integer, ByVal ObjVal_StdSearchKeyInfo As NSD_DATA_SearchKeyInfo, ByRef ObjRef_SearchKeyInfo() As NSD_DATA_SearchKeyInfo, Optional ByVal IntVal_MaxCount As Integer = 0, Optional ByVal IntVal_GetBeforeAfterStyle As NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE = NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES, Optional ByVal IntVal_GetStyleLargeSmall As NSD_SEARCH_GET_STYLE_LARGE_SAMLL = NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL) As Boolean
         GetInputSearchKeyNextData = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             'ファイルプロテクト
             If OpenFile_Management() = False Then Exit Function
 
             '検索Argumentの作成
-            Dim ClsLoc_SearchArgument As CYRIBEX_SEARCH_ARGUMENT_INFO
+            Dim ClsLoc_SearchArgument As NSD_SEARCH_ARGUMENT_INFO
             ClsLoc_SearchArgument = ClsVal_SearchArgument
 
             OpenSearchFileAll(ClsLoc_SearchArgument.FileInfo, ClsVal_SearchInfo)
@@ -37,23 +37,23 @@ Partial Public Class CYRIBEXDataFile
             Try
                 ' The management record read for this search is IntVal_SearchInfoNo + 1, so search
                 ' info 0 uses record 1.
-                Dim ClsLoc_SearchManagementInfo As New CYRIBEX_DATA_SearchManagementInfo
-                Dim ClsLoc_SearchManagementInfo_Org As New CYRIBEX_DATA_SearchManagementInfo
+                Dim ClsLoc_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
+                Dim ClsLoc_SearchManagementInfo_Org As New NSD_DATA_SearchManagementInfo
                 '検索管理情報を取得します
-                ReadWrite_SearchManagement(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsLoc_SearchArgument.FileInfo.SearchManagementFileNo, CType(IntVal_SearchInfoNo + 1, CYRIBEX_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)
+                ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, ClsLoc_SearchArgument.FileInfo.SearchManagementFileNo, CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)
 
                 Dim IntLoc_DirectionKind As Integer
                 Dim IntLoc_SearchCount As Integer
                 Dim IntLoc_StyleIndex As Integer
                 Dim Int64_SearchManagementRecodeNo_Now As Int64
-                Dim ClsLoc_SearchRecodeInfo As CYRIBEX_DATA_SearchRecodeInfo
+                Dim ClsLoc_SearchRecodeInfo As NSD_DATA_SearchRecodeInfo
                 Dim FlgLoc_DataGetStart As Boolean
                 Dim FlgLoc_DataGetEnd As Boolean
                 Dim FlgLoc_GetEnd As Boolean
                 Dim Int64_ChangeTemp As Int64
                 Dim Int64_SearchRecodeNo_Now As Int64
-                Dim ClsLoc_SearchKeyInfo As CYRIBEX_DATA_SearchKeyInfo
-                Dim ClsLoc_SearchKeyInfo_Nothing As CYRIBEX_DATA_SearchKeyInfo
+                Dim ClsLoc_SearchKeyInfo As NSD_DATA_SearchKeyInfo
+                Dim ClsLoc_SearchKeyInfo_Nothing As NSD_DATA_SearchKeyInfo
                 Dim Int64_SearchRecodeNo_Start As Int64
                 Dim FLgLoc_CmpDataFind As Boolean
                 Dim Int64_SearchKeyTableNo_Start As Int64
@@ -62,7 +62,7 @@ Partial Public Class CYRIBEXDataFile
 
                 IntLoc_SearchCount = 0
                 Int64_SearchManagementRecodeNo_Now = 0
-                ClsLoc_SearchRecodeInfo = New CYRIBEX_DATA_SearchRecodeInfo
+                ClsLoc_SearchRecodeInfo = New NSD_DATA_SearchRecodeInfo
                 FlgLoc_DataGetStart = False
                 FlgLoc_DataGetEnd = False
                 FlgLoc_SearchEnd = False
@@ -81,15 +81,15 @@ Partial Public Class CYRIBEXDataFile
                 ' Only the first entry of IntVal_GetStyle, masked to its low 16 bits, picks the
                 ' walk below; the compare calls receive the whole array unmasked.
                 Select Case CInt(IntVal_GetStyle(IntLoc_StyleIndex)) And &HFFFF
-                    Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_SAME_DATA, CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, _
-                         CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_AFTER, CYRIBEX_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS, _
-                         CYRIBEX_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
+                    Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_SAME_DATA, NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, _
+                         NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_AFTER, NSD_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS, _
+                         NSD_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
 
                         Select Case CInt(IntVal_GetStyle(IntLoc_StyleIndex)) And &HFFFF
                             ' IDENTIFY_DATA_BEFORE and CONTAINS_DATA_NO_CONTAINS walk downward,
                             ' both through each record's key range and through the management
                             ' records.
-                            Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, CYRIBEX_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
+                            Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, NSD_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
                                 '一致データより前のデータを取り出すならデクリメントします
                                 IntLoc_DirectionKind = -1
                         End Select
@@ -97,7 +97,7 @@ Partial Public Class CYRIBEXDataFile
                         '検索管理での読み込み位置をセットします
                         Do
                             ' A failed read ends the search and makes the function return False.
-                            If ReadWrite_SearchRecodeData(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsVal_SearchArgument.FileInfo.SearchFileNoS, Int64_SearchManagementRecodeNo_Now, ClsLoc_SearchRecodeInfo, True) = False Then
+                            If ReadWrite_SearchRecodeData(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_SearchArgument.FileInfo.SearchFileNoS, Int64_SearchManagementRecodeNo_Now, ClsLoc_SearchRecodeInfo, True) = False Then
                                 FlgLoc_DataGetEnd = True
                                 GoTo endPoint
                             End If
@@ -110,13 +110,13 @@ Partial Public Class CYRIBEXDataFile
                                     ' The key becomes the start, or the next number with
                                     ' CALL_DATA_NOT_INCLUDES, so key 25 in a record of 21..30
                                     ' walks 25..30 or 26..30.
-                                    Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_SAME_DATA, CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_AFTER, CYRIBEX_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
+                                    Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_SAME_DATA, NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_AFTER, NSD_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
                                         Select Case IntVal_GetBeforeAfterStyle
-                                            Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                            Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                                 '指定一致データをセットするなら
                                                 ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo = ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo
 
-                                            Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                            Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                                 '指定一致データ以降のデータをセットするなら
                                                 ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo = ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo + 1
                                         End Select
@@ -124,13 +124,13 @@ Partial Public Class CYRIBEXDataFile
                                     ' For downward styles the given key becomes the end instead,
                                     ' or the number before it with CALL_DATA_NOT_INCLUDES. The
                                     ' swap below then makes it the first number read.
-                                    Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, CYRIBEX_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
+                                    Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, NSD_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
                                         Select Case IntVal_GetBeforeAfterStyle
-                                            Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                            Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                                 '指定一致データをセットするなら
                                                 ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo = ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo
 
-                                            Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                            Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                                 '指定一致データ以前のデータをセットするなら
                                                 ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo = ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo - 1
                                         End Select
@@ -144,7 +144,7 @@ Partial Public Class CYRIBEXDataFile
                             ' step -1. Example: a first record trimmed to 21..25 is read 25 down
                             ' to 21, and the next one, 11..20, is read 20 down to 11.
                             Select Case CInt(IntVal_GetStyle(IntLoc_StyleIndex)) And &HFFFF
-                                Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, CYRIBEX_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
+                                Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, NSD_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
                                     '大きい方の検索キーテーブルNOは終了インデックスにセットされるので入れ替えます
                                     Int64_ChangeTemp = ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo
                                     ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo = ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo
@@ -153,7 +153,7 @@ Partial Public Class CYRIBEXDataFile
 
                             For Int64_SearchRecodeNo_Now = ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo To ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo Step IntLoc_DirectionKind
                                 '検索キーテーブルの情報を取得します
-                                ClsLoc_SearchKeyInfo = New CYRIBEX_DATA_SearchKeyInfo
+                                ClsLoc_SearchKeyInfo = New NSD_DATA_SearchKeyInfo
                                 If ReadSearchKeyTable(ClsVal_SearchArgument, Int64_SearchRecodeNo_Now, ClsLoc_SearchKeyInfo, True) = False Then
                                     FlgLoc_DataGetEnd = True
                                     GoTo endPoint
@@ -168,7 +168,7 @@ Partial Public Class CYRIBEXDataFile
                                 Select Case SearchKeyCompea(ClsLoc_SearchKeyInfo, ClsVal_SearchArgument.SearchStartKey, ClsVal_SearchArgument.SearchInfo, IntVal_GetStyle, -1)
                                     Case -1
                                         Select Case CInt(IntVal_GetStyle(IntLoc_StyleIndex)) And &HFFFF
-                                            Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, CYRIBEX_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
+                                            Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, NSD_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
 
                                             Case Else
                                                 FlgLoc_SearchEnd = True
@@ -176,8 +176,8 @@ Partial Public Class CYRIBEXDataFile
 
                                     Case 0
                                         Select Case CInt(IntVal_GetStyle(IntLoc_StyleIndex)) And &HFFFF
-                                            Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_SAME_DATA, CYRIBEX_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS, _
-                                                 CYRIBEX_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
+                                            Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_SAME_DATA, NSD_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS, _
+                                                 NSD_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
 
                                             Case Else
                                                 FlgLoc_SearchEnd = True
@@ -185,7 +185,7 @@ Partial Public Class CYRIBEXDataFile
 
                                     Case Else
                                         Select Case CInt(IntVal_GetStyle(IntLoc_StyleIndex)) And &HFFFF
-                                            Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_AFTER, CYRIBEX_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
+                                            Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_AFTER, NSD_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
                                             Case Else
                                                 FlgLoc_SearchEnd = True
                                         End Select
@@ -212,11 +212,11 @@ Partial Public Class CYRIBEXDataFile
                                 ' back rather than added, and every later one is added. Example:
                                 ' hits 25, 26 and 27 return 26 and 27.
                                 Select Case IntVal_GetBeforeAfterStyle
-                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                         FlgLoc_BeforeAfterDataSet = False
-                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                         If ClsLoc_SearchKeyInfo_Nothing Is Nothing = True Then
-                                            ClsLoc_SearchKeyInfo_Nothing = New CYRIBEX_DATA_SearchKeyInfo
+                                            ClsLoc_SearchKeyInfo_Nothing = New NSD_DATA_SearchKeyInfo
                                             ClsLoc_SearchKeyInfo_Nothing = ClsLoc_SearchKeyInfo
                                             FlgLoc_BeforeAfterDataSet = True
                                         Else
@@ -239,7 +239,7 @@ Partial Public Class CYRIBEXDataFile
                             ' Int64_SearchManagementRecodeCount, so with a count of 5 the last
                             ' record read is 5.
                             Select Case CInt(IntVal_GetStyle(IntLoc_StyleIndex)) And &HFFFF
-                                Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_SAME_DATA, CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_AFTER, CYRIBEX_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
+                                Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_SAME_DATA, NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_AFTER, NSD_SEARCH_GET_STYLE.STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER
                                     '次の管理レコードデータを検査します
                                     If ClsLoc_SearchManagementInfo.Int64_SearchManagementRecodeCount > Int64_SearchManagementRecodeNo_Now = True Then
                                         '次の検索管理レコードをセットします
@@ -248,7 +248,7 @@ Partial Public Class CYRIBEXDataFile
                                         GoTo endPoint
                                     End If
 
-                                Case CYRIBEX_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, CYRIBEX_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
+                                Case NSD_SEARCH_GET_STYLE.STYLE_IDENTIFY_DATA_BEFORE, NSD_SEARCH_GET_STYLE.STYLE_CONTAINS_DATA_NO_CONTAINS
                                     ' Management record numbers start at 1, so the downward walk
                                     ' stops after record 1 has been read.
                                     Int64_SearchManagementRecodeNo_Now = Int64_SearchManagementRecodeNo_Now - 1
@@ -260,9 +260,9 @@ Partial Public Class CYRIBEXDataFile
                         Loop
                     ' These styles skip the walk above and use SearchKeySpecialCompea over the
                     ' range chosen by IntVal_GetStyleLargeSmall.
-                    Case CYRIBEX_SEARCH_GET_STYLE.STYLE_AUTO, CYRIBEX_SEARCH_GET_STYLE.STYLE_SPECIAL_CONTAINS_DATA_NO_CONTAINS, _
-                         CYRIBEX_SEARCH_GET_STYLE.STYLE_SPECIAL_BEFORE_NO_CONTAINS_DATA_CONTAINS_AFTER, CYRIBEX_SEARCH_GET_STYLE.STYLE_SPECIAL_FIRST_END, _
-                         CYRIBEX_SEARCH_GET_STYLE.STYLE_SPECIAL_IDENTIFY_SAME_DATA
+                    Case NSD_SEARCH_GET_STYLE.STYLE_AUTO, NSD_SEARCH_GET_STYLE.STYLE_SPECIAL_CONTAINS_DATA_NO_CONTAINS, _
+                         NSD_SEARCH_GET_STYLE.STYLE_SPECIAL_BEFORE_NO_CONTAINS_DATA_CONTAINS_AFTER, NSD_SEARCH_GET_STYLE.STYLE_SPECIAL_FIRST_END, _
+                         NSD_SEARCH_GET_STYLE.STYLE_SPECIAL_IDENTIFY_SAME_DATA
                         'キーの比較関数を使用して比較を行います
                         GoTo specialCompeaMake
                     ' Any other style collects nothing but still returns True.
@@ -284,13 +284,13 @@ specialCompeaMake:
                 ' one, and STYLE_LARGE walks from it down to record 1. Example: record 3 of 5
                 ' reads 3, 4, 5 or 3, 2, 1.
                 Select Case IntVal_GetStyleLargeSmall
-                    Case CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL
+                    Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL
                         '検索範囲のデータレコードを決定します
 
                         Int64_SearchKeyTableNo_Start = Int64_SearchManagementRecodeNo_Now
                         Int64_SearchRecodeNo_Start = ClsLoc_SearchManagementInfo.Int64_SearchManagementRecodeCount
 
-                    Case CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
+                    Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
                         '検索範囲のデータ数が大きくなるように決定します
 
                         Int64_SearchKeyTableNo_Start = Int64_SearchManagementRecodeNo_Now
@@ -304,7 +304,7 @@ specialCompeaMake:
 
                 '検索管理での読み込み位置をセットします
                 For Int64_SearchManagementRecodeNo_Now = Int64_SearchKeyTableNo_Start To Int64_SearchRecodeNo_Start Step IntLoc_DirectionKind
-                    If ReadWrite_SearchRecodeData(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsVal_SearchArgument.FileInfo.SearchFileNoS, Int64_SearchManagementRecodeNo_Now, ClsLoc_SearchRecodeInfo, True) = False Then
+                    If ReadWrite_SearchRecodeData(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_SearchArgument.FileInfo.SearchFileNoS, Int64_SearchManagementRecodeNo_Now, ClsLoc_SearchRecodeInfo, True) = False Then
                         FlgLoc_DataGetEnd = True
                         GoTo endPoint
                     End If
@@ -314,23 +314,23 @@ specialCompeaMake:
                             ' On the first record the given key bounds the range: STYLE_SMALL
                             ' starts at it and STYLE_LARGE ends at it, one number further in with
                             ' CALL_DATA_NOT_INCLUDES.
-                            Case CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL
+                            Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL
                                 '指定一致データをセットするなら
                                 ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo = ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo
                                 Select Case IntVal_GetBeforeAfterStyle
-                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
 
-                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                         '指定一致データ以降のデータをセットするなら
                                         ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo = ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo + 1
                                 End Select
-                            Case CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
+                            Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
                                 '指定一致データをセットするなら
                                 ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo = ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo
                                 Select Case IntVal_GetBeforeAfterStyle
-                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
 
-                                    Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                    Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                         '指定一致データ以前のデータをセットするなら
                                         ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo = ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo - 1
                                 End Select
@@ -341,7 +341,7 @@ specialCompeaMake:
                         Select Case IntVal_GetStyleLargeSmall
                             ' From the second record on, STYLE_LARGE exchanges start and end so
                             ' step -1 runs from the larger number to the smaller one.
-                            Case CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
+                            Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
                                 '大きい方の検索キーテーブルNOは終了インデックスにセットされるので入れ替えます
                                 Int64_ChangeTemp = ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo
                                 ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo = ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo
@@ -351,7 +351,7 @@ specialCompeaMake:
 
                     For Int64_SearchRecodeNo_Now = ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo To ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo Step IntLoc_DirectionKind
                         '検索キーテーブルの情報を取得します
-                        ClsLoc_SearchKeyInfo = New CYRIBEX_DATA_SearchKeyInfo
+                        ClsLoc_SearchKeyInfo = New NSD_DATA_SearchKeyInfo
                         If ReadSearchKeyTable(ClsVal_SearchArgument, Int64_SearchRecodeNo_Now, ClsLoc_SearchKeyInfo, True) = False Then
                             FlgLoc_DataGetEnd = True
                             GoTo endPoint
@@ -377,11 +377,11 @@ specialCompeaMake:
                             End With
 
                             Select Case IntVal_GetBeforeAfterStyle
-                                Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                                Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
                                     FlgLoc_BeforeAfterDataSet = False
-                                Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                                Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
                                     If ClsLoc_SearchKeyInfo_Nothing Is Nothing = True Then
-                                        ClsLoc_SearchKeyInfo_Nothing = New CYRIBEX_DATA_SearchKeyInfo
+                                        ClsLoc_SearchKeyInfo_Nothing = New NSD_DATA_SearchKeyInfo
                                         ClsLoc_SearchKeyInfo_Nothing = ClsLoc_SearchKeyInfo
                                         FlgLoc_BeforeAfterDataSet = True
                                     Else
@@ -416,9 +416,9 @@ endPoint:
                 If FlgLoc_DataGetEnd = False Then
                     'データの取り込みが正常終了
                     Select Case IntVal_GetBeforeAfterStyle
-                        Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
+                        Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_INCLUDES, NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_INCLUDES
 
-                        Case CYRIBEX_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
+                        Case NSD_SEARCH_DATA_BEFORE_AFTER_GET_STYLE.CALL_DATA_NOT_DATA_INCLUDES
 
                             ' The held-back key is returned only when nothing else was added and
                             ' the array came in as Nothing. If no key matched at all, the array
@@ -436,14 +436,14 @@ endPoint:
             Catch ex As Exception
                 ' An exception leaves False as the result and records this error number. The
                 ' Finally blocks still close the search files first, then the management file.
-                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_INPUT_SEARCH_KEY_NEXT_DATA1)
+                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_INPUT_SEARCH_KEY_NEXT_DATA1)
             Finally
                 'ファイルプロテクト解除
                 CloseSearchFileAll(ClsLoc_SearchArgument.FileInfo)
             End Try
 
         Catch ex As Exception
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_INPUT_SEARCH_KEY_NEXT_DATA)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_INPUT_SEARCH_KEY_NEXT_DATA)
         Finally
             'ファイルプロテクト解除
             CloseFile_Management()
@@ -460,14 +460,14 @@ endPoint:
     ''' <param name="ObjRef_SearchKeyInfo">データの検索完了後に検索キーテーブルの情報を返します</param>
     ''' <param name="IntRef_ResultValue">検索の結果値を返します</param>
     ''' <returns>取得デ→取得成功</returns>
-    Public Function GetBeforeSearchKeyData(ByVal ClsVal_SearchInfo As CYRIBEX_SEARCH_DATA_NAME_INFO, ByVal IntVal_SearchInfoNo As Integer, _
-                                           ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo, ByRef ObjRef_SearchKeyInfo As CYRIBEX_DATA_SearchKeyInfo, _
-                                           ByRef IntRef_ResultValue As CYRIBEX_SEARCH_GET_DATA_RESULT) As Boolean
+    Public Function GetBeforeSearchKeyData(ByVal ClsVal_SearchInfo As NSD_SEARCH_DATA_NAME_INFO, ByVal IntVal_SearchInfoNo As Integer, _
+                                           ByVal ClsVal_FileInfo As NSD_DataFileInfo, ByRef ObjRef_SearchKeyInfo As NSD_DATA_SearchKeyInfo, _
+                                           ByRef IntRef_ResultValue As NSD_SEARCH_GET_DATA_RESULT) As Boolean
         GetBeforeSearchKeyData = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
-            IntRef_ResultValue = CYRIBEX_SEARCH_GET_DATA_RESULT.RESULT_UNKNOWN
+            IntRef_ResultValue = NSD_SEARCH_GET_DATA_RESULT.RESULT_UNKNOWN
 
             If ObjRef_SearchKeyInfo Is Nothing = False Then
                 ' A nonzero Int64 converts to True here. A key with management record number 0, or
@@ -482,11 +482,11 @@ endPoint:
                     OpenSearchFileAll(ClsVal_FileInfo, ClsVal_FileInfo.SearchInfo(IntVal_SearchInfoNo))
 
                     Try
-                        Dim ClsLoc_SearchManagementInfo As New CYRIBEX_DATA_SearchManagementInfo
-                        Dim ClsLoc_SearchManagementInfo_Org As New CYRIBEX_DATA_SearchManagementInfo
+                        Dim ClsLoc_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
+                        Dim ClsLoc_SearchManagementInfo_Org As New NSD_DATA_SearchManagementInfo
                         '検索管理情報を取得します
-                        ReadWrite_SearchManagement(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.SearchManagementFileNo, _
-                                                   CType(IntVal_SearchInfoNo + 1, CYRIBEX_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)
+                        ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.SearchManagementFileNo, _
+                                                   CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)
 
                         ' An empty index returns True with ObjRef_SearchKeyInfo set to Nothing,
                         ' which is how the empty case differs from a found key.
@@ -504,8 +504,8 @@ endPoint:
                             Exit Function
                         End If
 
-                        Dim ClsLoc_SearchRecodeInfo As New CYRIBEX_DATA_SearchRecodeInfo
-                        Dim ClsLoc_SearchKeyInfo As CYRIBEX_DATA_SearchKeyInfo
+                        Dim ClsLoc_SearchRecodeInfo As New NSD_DATA_SearchRecodeInfo
+                        Dim ClsLoc_SearchKeyInfo As NSD_DATA_SearchKeyInfo
                         Dim Int64_SearchManagementRecodeNo_Now As Int64
                         Dim Int64_SearchKeyNo_Now As Int64
                         Dim IntLoc_SearchCount As Integer
@@ -526,7 +526,7 @@ endPoint:
                                 Int64_SearchManagementRecodeNo_Now = Int64_SearchManagementRecodeNo_Now - 1
                                 ' Stepping below record 1 means no earlier key exists.
                                 If Int64_SearchManagementRecodeNo_Now = 0 Then
-                                    IntRef_ResultValue = CYRIBEX_SEARCH_GET_DATA_RESULT.NOT_BEFORE_DATA
+                                    IntRef_ResultValue = NSD_SEARCH_GET_DATA_RESULT.NOT_BEFORE_DATA
                                     Exit Function
                                 End If
                                 Continue For
@@ -547,13 +547,13 @@ endPoint:
                                     Int64_SearchKeyNo_Now = ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo
 
                                 Else
-                                    IntRef_ResultValue = CYRIBEX_SEARCH_GET_DATA_RESULT.NOT_SEARCH_DATA
+                                    IntRef_ResultValue = NSD_SEARCH_GET_DATA_RESULT.NOT_SEARCH_DATA
                                     Exit Function
                                 End If
                             End If
                         Next
                         '検索キーレコードを取得します
-                        ClsLoc_SearchKeyInfo = New CYRIBEX_DATA_SearchKeyInfo
+                        ClsLoc_SearchKeyInfo = New NSD_DATA_SearchKeyInfo
                         Dim IntLoc_SearchNoIndex As Integer = GetSearchNameIndexNo(ClsVal_SearchInfo, ClsVal_FileInfo)
                         If GetSearchKeyData(ClsVal_FileInfo, ClsVal_SearchInfo, IntLoc_SearchNoIndex, Int64_SearchKeyNo_Now, ClsLoc_SearchKeyInfo) = False Then Exit Function
 
@@ -567,7 +567,7 @@ endPoint:
                         GetBeforeSearchKeyData = True
 
                     Catch ex As Exception
-                        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_BEFORE_SEARCH_KEY_DATA1)
+                        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_BEFORE_SEARCH_KEY_DATA1)
                     Finally
                         '検索対象ファイルをクローズします
                         CloseSearchFileAll(ClsVal_FileInfo)
@@ -575,7 +575,7 @@ endPoint:
                 End If
             End If
         Catch ex As Exception
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_BEFORE_SEARCH_KEY_DATA)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_BEFORE_SEARCH_KEY_DATA)
         Finally
         End Try
     End Function
@@ -590,14 +590,14 @@ endPoint:
     ''' <param name="ObjRef_SearchKeyInfo">データの検索完了後に検索キーテーブルの情報を返します</param>
     ''' <param name="IntRef_ResultValue">検索の結果値を返します</param>
     ''' <returns>取得デ→取得成功</returns>
-    Public Function GetAfterSearchKeyData(ByVal ClsVal_SearchInfo As CYRIBEX_SEARCH_DATA_NAME_INFO, ByVal IntVal_SearchInfoNo As Integer, _
-                                          ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo, ByRef ObjRef_SearchKeyInfo As CYRIBEX_DATA_SearchKeyInfo, _
-                                          ByRef IntRef_ResultValue As CYRIBEX_SEARCH_GET_DATA_RESULT) As Boolean
+    Public Function GetAfterSearchKeyData(ByVal ClsVal_SearchInfo As NSD_SEARCH_DATA_NAME_INFO, ByVal IntVal_SearchInfoNo As Integer, _
+                                          ByVal ClsVal_FileInfo As NSD_DataFileInfo, ByRef ObjRef_SearchKeyInfo As NSD_DATA_SearchKeyInfo, _
+                                          ByRef IntRef_ResultValue As NSD_SEARCH_GET_DATA_RESULT) As Boolean
         GetAfterSearchKeyData = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
-            IntRef_ResultValue = CYRIBEX_SEARCH_GET_DATA_RESULT.RESULT_UNKNOWN
+            IntRef_ResultValue = NSD_SEARCH_GET_DATA_RESULT.RESULT_UNKNOWN
 
             If ObjRef_SearchKeyInfo Is Nothing = False Then
                 ' As in the backward step, a zero management record number or key-table number
@@ -611,11 +611,11 @@ endPoint:
                     OpenSearchFileAll(ClsVal_FileInfo, ClsVal_FileInfo.SearchInfo(IntVal_SearchInfoNo))
 
                     Try
-                        Dim ClsLoc_SearchManagementInfo As New CYRIBEX_DATA_SearchManagementInfo
-                        Dim ClsLoc_SearchManagementInfo_Org As New CYRIBEX_DATA_SearchManagementInfo
+                        Dim ClsLoc_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
+                        Dim ClsLoc_SearchManagementInfo_Org As New NSD_DATA_SearchManagementInfo
                         '検索管理情報を取得します
-                        ReadWrite_SearchManagement(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.SearchManagementFileNo, _
-                                                   CType(IntVal_SearchInfoNo + 1, CYRIBEX_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)
+                        ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.SearchManagementFileNo, _
+                                                   CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)
 
                         ' An empty index returns True with Nothing rather than a key.
                         If ClsLoc_SearchManagementInfo.Int64_SearchManagementRecodeCount = 0 Then
@@ -633,8 +633,8 @@ endPoint:
                             Exit Function
                         End If
 
-                        Dim ClsLoc_SearchRecodeInfo As New CYRIBEX_DATA_SearchRecodeInfo
-                        Dim ClsLoc_SearchKeyInfo As CYRIBEX_DATA_SearchKeyInfo
+                        Dim ClsLoc_SearchRecodeInfo As New NSD_DATA_SearchRecodeInfo
+                        Dim ClsLoc_SearchKeyInfo As NSD_DATA_SearchKeyInfo
                         Dim Int64_SearchManagementRecodeNo_Now As Int64
                         Dim Int64_SearchKeyNo_Now As Int64
                         Dim IntLoc_SearchCount As Integer
@@ -657,7 +657,7 @@ endPoint:
                                 ' last in the index. With a count of 4 this happens when record 4
                                 ' ends at the key.
                                 If Int64_SearchManagementRecodeNo_Now = ClsLoc_SearchManagementInfo.Int64_SearchManagementRecodeCount + 1 Then
-                                    IntRef_ResultValue = CYRIBEX_SEARCH_GET_DATA_RESULT.NOT_AFTER_DATA
+                                    IntRef_ResultValue = NSD_SEARCH_GET_DATA_RESULT.NOT_AFTER_DATA
                                     Exit Function
                                 End If
                                 Continue For
@@ -678,13 +678,13 @@ endPoint:
                                     Int64_SearchKeyNo_Now = ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo
 
                                 Else
-                                    IntRef_ResultValue = CYRIBEX_SEARCH_GET_DATA_RESULT.NOT_SEARCH_DATA
+                                    IntRef_ResultValue = NSD_SEARCH_GET_DATA_RESULT.NOT_SEARCH_DATA
                                     Exit Function
                                 End If
                             End If
                         Next
                         '検索キーレコードを取得します
-                        ClsLoc_SearchKeyInfo = New CYRIBEX_DATA_SearchKeyInfo
+                        ClsLoc_SearchKeyInfo = New NSD_DATA_SearchKeyInfo
                         Dim IntLoc_SearchNoIndex As Integer = GetSearchNameIndexNo(ClsVal_SearchInfo, ClsVal_FileInfo)
                         If GetSearchKeyData(ClsVal_FileInfo, ClsVal_SearchInfo, IntLoc_SearchNoIndex, Int64_SearchKeyNo_Now, ClsLoc_SearchKeyInfo) = False Then Exit Function
 
@@ -695,7 +695,7 @@ endPoint:
                         GetAfterSearchKeyData = True
 
                     Catch ex As Exception
-                        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_AFTER_SEARCH_KEY_DATA1)
+                        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_AFTER_SEARCH_KEY_DATA1)
                     Finally
                         '検索対象ファイルをクローズします
                         CloseSearchFileAll(ClsVal_FileInfo)
@@ -703,7 +703,7 @@ endPoint:
                 End If
             End If
         Catch ex As Exception
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_GET_AFTER_SEARCH_KEY_DATA)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_GET_AFTER_SEARCH_KEY_DATA)
         Finally
         End Try
     End Function

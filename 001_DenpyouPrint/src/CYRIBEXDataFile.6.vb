@@ -1,31 +1,23 @@
 Imports System.Threading
 Imports System.IO
 
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
 
 	'ファイルアクセス
 	'ファイル_ストリーム(ウインドウズ提供)
 	'ファイル情報(メンバ参照用）
-	Private ClsPrv_FileInfo() As CYRIBEX_DataFileInfo
 
 	'1度のアクセス施行回数(何もしないで施行すると失敗してしまう）
-	Private IntPrv_LockRetryCount As Integer
 	'何回か失敗した場合に次の施行までにかなり殆ど遅延(ミリ秒)を設定する
-	Private IntPrv_LockRetryTime As Integer
 
 	'ファイルオープンクローズ方式の指定
 
 
 	'マネージメント情報の必要なバイト数
-	Private IntPrv_ManagementInfo_RecodeSize As Integer
 	'マネージメント情報の書き込みフィールド数
-	Private IntPrv_ManagementInfo_FieldCount As Integer
 	'マネージメントレコード情報の書き込みフィールド数
-	Private IntPrv_ManagementRecodeInfo_FieldCount As Integer
 	'検索時用データ管理用の必要なバイト数
-	Private IntPrv_SearchManagementInfo_RecodeSize As Integer
 	'検索時用データ管理情報の書き込みフィールド数
-	Private IntPrv_SearchManagementInfo_FieldCount As Integer
 
 
 	''' <summary>
@@ -43,21 +35,21 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ClsRef_ClientManagement"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function ReadWrite_Management(ByVal IntVal_ReadWrite As CYRIBEX_FILE_READ_WRITE,
-										 ByVal IntVal_RecodeKind As CYRIBEX_FILE_MANAGEMENT_RECODE_INFO,
-										 ByVal IntVal_State As CYRIBEX_FILE_STATE,
-										 ByRef ClsRef_Management As CYRIBEX_DATA_ManagementInfo,
-										 ByRef ClsRef_ClientManagement As CYRIBEX_DATA_ManagementInfo) As Boolean
+	Public Function ReadWrite_Management(ByVal IntVal_ReadWrite As NSD_FILE_READ_WRITE,
+										 ByVal IntVal_RecodeKind As NSD_FILE_MANAGEMENT_RECODE_INFO,
+										 ByVal IntVal_State As NSD_FILE_STATE,
+										 ByRef ClsRef_Management As NSD_DATA_ManagementInfo,
+										 ByRef ClsRef_ClientManagement As NSD_DATA_ManagementInfo) As Boolean
 
 		Dim Boolval_Ret As Boolean = False
 
-		Dim EnumLocalVal_FileNo As CYRIBEX_FILE_NO
+		Dim EnumLocalVal_FileNo As NSD_FILE_NO
 		'ファイル_番号()
-		Dim EnumLocalVal_FileNoCloseStartFrom As CYRIBEX_FILE_NO
+		Dim EnumLocalVal_FileNoCloseStartFrom As NSD_FILE_NO
 		'ファイル_番号()
 
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			Dim BoolLocalVal_Err As Boolean = False
 
@@ -66,13 +58,13 @@ Partial Public Class CYRIBEXDataFile
 			Dim IntLocalVal_ReadPosition As Integer
 
 			Dim BoolLocalArray_RWStateType() As Boolean
-			Dim EnumLocalVal_FileState As CYRIBEX_FILE_STATE
+			Dim EnumLocalVal_FileState As NSD_FILE_STATE
 			'一時的に保存しておくところ
 
 			If CInt(IntVal_RecodeKind) <= 0 Then
 				' The record kind must be 1 or more. 0 or a negative value returns False without
 				' touching the file, though the Finally still runs.
-				SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_NOT_READ_WRITE_RECODE_NO)
+				SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_NOT_READ_WRITE_RECODE_NO)
 				Exit Try
 			End If
 
@@ -90,30 +82,30 @@ Partial Public Class CYRIBEXDataFile
 			' convert to 0 and 1. Any other value would throw, and the outer Catch would return
 			' False.
 			Select Case IntVal_State
-				Case CYRIBEX_FILE_STATE.STATE_SERVER
+				Case NSD_FILE_STATE.STATE_SERVER
 					'ファイル_マネージメント
-					BoolLocalArray_RWStateType(CInt(CYRIBEX_FILE_STATE.STATE_SERVER)) = True
-					BoolLocalArray_RWStateType(CInt(CYRIBEX_FILE_STATE.STATE_CLIENT)) = False
-				Case CYRIBEX_FILE_STATE.STATE_CLIENT
+					BoolLocalArray_RWStateType(CInt(NSD_FILE_STATE.STATE_SERVER)) = True
+					BoolLocalArray_RWStateType(CInt(NSD_FILE_STATE.STATE_CLIENT)) = False
+				Case NSD_FILE_STATE.STATE_CLIENT
 					'ファイル_クライアント
-					BoolLocalArray_RWStateType(CInt(CYRIBEX_FILE_STATE.STATE_SERVER)) = False
-					BoolLocalArray_RWStateType(CInt(CYRIBEX_FILE_STATE.STATE_CLIENT)) = True
+					BoolLocalArray_RWStateType(CInt(NSD_FILE_STATE.STATE_SERVER)) = False
+					BoolLocalArray_RWStateType(CInt(NSD_FILE_STATE.STATE_CLIENT)) = True
 				Case Else
 					'ファイル_マネージメント
 					'ファイル_クライアント
-					BoolLocalArray_RWStateType(CInt(CYRIBEX_FILE_STATE.STATE_SERVER)) = True
-					BoolLocalArray_RWStateType(CInt(CYRIBEX_FILE_STATE.STATE_CLIENT)) = True
+					BoolLocalArray_RWStateType(CInt(NSD_FILE_STATE.STATE_SERVER)) = True
+					BoolLocalArray_RWStateType(CInt(NSD_FILE_STATE.STATE_CLIENT)) = True
 			End Select
 
 			' The loop always visits the server file first and then the client file. Files not
 			' flagged above are skipped, but the Finally below still closes both slots in
 			' OPEN_CLOSE mode.
-			For EnumLocalVal_FileState = CYRIBEX_FILE_STATE.STATE_SERVER To CYRIBEX_FILE_STATE.STATE_CLIENT
+			For EnumLocalVal_FileState = NSD_FILE_STATE.STATE_SERVER To NSD_FILE_STATE.STATE_CLIENT
 				Select Case EnumLocalVal_FileState
-					Case CYRIBEX_FILE_STATE.STATE_SERVER
-						EnumLocalVal_FileNo = CYRIBEX_FILE_NO.File_Management
-					Case CYRIBEX_FILE_STATE.STATE_CLIENT
-						EnumLocalVal_FileNo = CYRIBEX_FILE_NO.File_ClientManagement
+					Case NSD_FILE_STATE.STATE_SERVER
+						EnumLocalVal_FileNo = NSD_FILE_NO.File_Management
+					Case NSD_FILE_STATE.STATE_CLIENT
+						EnumLocalVal_FileNo = NSD_FILE_NO.File_ClientManagement
 				End Select
 				If BoolLocalArray_RWStateType(CInt(EnumLocalVal_FileState)) = True Then
 					' A stream is opened only when its slot is empty. If opening fails, the method
@@ -127,7 +119,7 @@ Partial Public Class CYRIBEXDataFile
 					ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)).Seek(IntLocalVal_ReadPosition, SeekOrigin.Begin)
 
 					Select Case IntVal_ReadWrite
-						Case CYRIBEX_FILE_READ_WRITE.FILE_READ
+						Case NSD_FILE_READ_WRITE.FILE_READ
 							'------------------
 							'読み込み
 
@@ -152,7 +144,7 @@ Partial Public Class CYRIBEXDataFile
 									' error number.
 									IntLocalVal_LockRetryCount -= 1
 								Catch EX As Exception
-									SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_READ_NOT_LOCK_ERR)
+									SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_READ_NOT_LOCK_ERR)
 									BoolLocalVal_Err = True
 									Exit Do
 								End Try
@@ -161,7 +153,7 @@ Partial Public Class CYRIBEXDataFile
 								' happen.
 								If IntLocalVal_LockRetryCount <= 0 Then
 									'失敗
-									SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_READ_LOCK_ERR)
+									SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_READ_LOCK_ERR)
 									BoolLocalVal_Err = True
 									Exit Do
 								Else
@@ -182,26 +174,26 @@ Partial Public Class CYRIBEXDataFile
 							'------------------
 							'データ展開
 							Select Case EnumLocalVal_FileState
-								Case CYRIBEX_FILE_STATE.STATE_SERVER
+								Case NSD_FILE_STATE.STATE_SERVER
 									ConvertReadManagementData(Int64LocalArray_ConvertData, ClsRef_Management)
-								Case CYRIBEX_FILE_STATE.STATE_CLIENT
+								Case NSD_FILE_STATE.STATE_CLIENT
 									ConvertReadManagementData(Int64LocalArray_ConvertData, ClsRef_ClientManagement)
 							End Select
 
 							'------------------
-						Case CYRIBEX_FILE_READ_WRITE.FILE_WRITE
+						Case NSD_FILE_READ_WRITE.FILE_WRITE
 							'------------------
 							'書き込み
 							Dim ByteLocalArray_ReadWriteData() As Byte = Nothing
 							'------------------
 							'データ変換とパック
 							Select Case EnumLocalVal_FileState
-								Case CYRIBEX_FILE_STATE.STATE_SERVER
+								Case NSD_FILE_STATE.STATE_SERVER
 									' The byte array starts as Nothing and is filled through the
 									' ByRef argument. Its length, set by the conversion, decides
 									' how many bytes are written.
 									ConvertWriteManagementData(ClsRef_Management, ByteLocalArray_ReadWriteData)
-								Case CYRIBEX_FILE_STATE.STATE_CLIENT
+								Case NSD_FILE_STATE.STATE_CLIENT
 									ConvertWriteManagementData(ClsRef_ClientManagement, ByteLocalArray_ReadWriteData)
 							End Select
 							'------------------
@@ -214,13 +206,13 @@ Partial Public Class CYRIBEXDataFile
 								Catch EX As IOException
 									IntLocalVal_LockRetryCount -= 1
 								Catch EX As Exception
-									SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_WRITE_NOT_LOCK_ERR)
+									SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_WRITE_NOT_LOCK_ERR)
 									BoolLocalVal_Err = True
 									Exit Do
 								End Try
 								If IntLocalVal_LockRetryCount <= 0 Then
 									'失敗
-									SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_WRITE_LOCK_ERR)
+									SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_WRITE_LOCK_ERR)
 									BoolLocalVal_Err = True
 									Exit Do
 								Else
@@ -242,21 +234,21 @@ Partial Public Class CYRIBEXDataFile
 		Catch EX As Exception
 			' Unexpected failures such as a failed seek end up here. The call then returns False
 			' with the general management error number.
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT)
 
 		Finally
 			' This runs on success, on failure and after an early exit alike. In OPEN_CLOSE mode
 			' both management streams are closed and cleared after every call, even if only one
 			' file was requested.
 			Select Case IntPrv_EachTimeFileOpenClose
-				Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
+				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
 					'ファイル_状態()
-					For EnumLocalVal_FileState = CYRIBEX_FILE_STATE.STATE_SERVER To CYRIBEX_FILE_STATE.STATE_CLIENT
+					For EnumLocalVal_FileState = NSD_FILE_STATE.STATE_SERVER To NSD_FILE_STATE.STATE_CLIENT
 						Select Case EnumLocalVal_FileState
-							Case CYRIBEX_FILE_STATE.STATE_SERVER
-								EnumLocalVal_FileNoCloseStartFrom = CYRIBEX_FILE_NO.File_Management
-							Case CYRIBEX_FILE_STATE.STATE_CLIENT
-								EnumLocalVal_FileNoCloseStartFrom = CYRIBEX_FILE_NO.File_ClientManagement
+							Case NSD_FILE_STATE.STATE_SERVER
+								EnumLocalVal_FileNoCloseStartFrom = NSD_FILE_NO.File_Management
+							Case NSD_FILE_STATE.STATE_CLIENT
+								EnumLocalVal_FileNoCloseStartFrom = NSD_FILE_NO.File_ClientManagement
 						End Select
 
 						ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom).Close()
@@ -266,7 +258,7 @@ Partial Public Class CYRIBEXDataFile
 
 				' In this mode only the stream in slot 0 is closed and cleared. Every other slot
 				' stays open for the next call.
-				Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
+				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
 
 					ClsPrv_FileStream(0).Close()
 					ClsPrv_FileStream(0).Dispose()
@@ -287,11 +279,11 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ClsRef_Data"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Private Function ConvertReadManagementData(ByVal IntVal_Data() As Long, ByRef ClsRef_Data As CYRIBEX_DATA_ManagementInfo) As Boolean
+	Private Function ConvertReadManagementData(ByVal IntVal_Data() As Long, ByRef ClsRef_Data As NSD_DATA_ManagementInfo) As Boolean
 
 		Dim boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			With ClsRef_Data
 				' The input must have at least 9 elements. Index 0 to 8 map to the same fields, in
@@ -311,7 +303,7 @@ Partial Public Class CYRIBEXDataFile
 			boolval_Ret = True
 
 		Catch exclass_Err As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_READ_MANAGEMENT_DATA)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_READ_MANAGEMENT_DATA)
 
 		End Try
 		Return boolval_Ret
@@ -325,11 +317,11 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ByteRef_Data"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Private Function ConvertWriteManagementData(ByVal ClsVal_Data As CYRIBEX_DATA_ManagementInfo, ByRef ByteRef_Data() As Byte) As Boolean
+	Private Function ConvertWriteManagementData(ByVal ClsVal_Data As NSD_DATA_ManagementInfo, ByRef ByteRef_Data() As Byte) As Boolean
 
 		Dim boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			Dim Int64LocalArray_Data() As Long
 			' The array must have at least 9 elements, because indices 0 to 8 are filled. A
@@ -355,7 +347,7 @@ Partial Public Class CYRIBEXDataFile
 			boolval_Ret = True
 
 		Catch exclass_Err As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_MANAGEMENT_DATA)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_MANAGEMENT_DATA)
 
 		End Try
 		Return boolval_Ret
@@ -370,14 +362,14 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ClsRef_ManagementRecode"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function ReadWrite_ManagementRecode(ByVal IntVal_ReadWrite As CYRIBEX_FILE_READ_WRITE, ByRef ClsRef_ManagementRecode As CYRIBEX_DATA_ManagementRecodeInfo) As Boolean
+	Public Function ReadWrite_ManagementRecode(ByVal IntVal_ReadWrite As NSD_FILE_READ_WRITE, ByRef ClsRef_ManagementRecode As NSD_DATA_ManagementRecodeInfo) As Boolean
 
 		Dim Boolval_Ret As Boolean = False
 
-		Dim EnumLocalVal_FileNo As CYRIBEX_FILE_NO
+		Dim EnumLocalVal_FileNo As NSD_FILE_NO
 		'ファイル_番号()
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			Dim BoolLocalVal_Err As Boolean = False
 
@@ -394,7 +386,7 @@ Partial Public Class CYRIBEXDataFile
 
 			' The management record always lives in the server management file at offset 0. The
 			' client file is never read or written here.
-			EnumLocalVal_FileNo = CYRIBEX_FILE_NO.File_Management
+			EnumLocalVal_FileNo = NSD_FILE_NO.File_Management
 
 			If ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)) Is Nothing Then
 				'ファイル開く
@@ -405,7 +397,7 @@ Partial Public Class CYRIBEXDataFile
 			ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)).Seek(IntLocalVal_ReadPosition, SeekOrigin.Begin)
 
 			Select Case IntVal_ReadWrite
-				Case CYRIBEX_FILE_READ_WRITE.FILE_READ
+				Case NSD_FILE_READ_WRITE.FILE_READ
 					'------------------
 					'読み込み
 
@@ -422,13 +414,13 @@ Partial Public Class CYRIBEXDataFile
 						Catch EX As IOException
 							IntLocalVal_LockRetryCount -= 1
 						Catch EX As Exception
-							SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_READ_NOT_LOCK_ERR)
+							SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_READ_NOT_LOCK_ERR)
 							BoolLocalVal_Err = True
 							Exit Do
 						End Try
 						If IntLocalVal_LockRetryCount <= 0 Then
 							'失敗
-							SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_READ_LOCK_ERR)
+							SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_READ_LOCK_ERR)
 							BoolLocalVal_Err = True
 							Exit Do
 						Else
@@ -446,7 +438,7 @@ Partial Public Class CYRIBEXDataFile
 					ConvertReadManagementRecodeData(Int64LocalArray_ConvertData, ClsRef_ManagementRecode)
 					'------------------
 
-				Case CYRIBEX_FILE_READ_WRITE.FILE_WRITE
+				Case NSD_FILE_READ_WRITE.FILE_WRITE
 					'------------------
 					'書き込み
 					Dim ByteLocalArray_ReadWriteData() As Byte = Nothing
@@ -463,13 +455,13 @@ Partial Public Class CYRIBEXDataFile
 						Catch EX As IOException
 							IntLocalVal_LockRetryCount -= 1
 						Catch EX As Exception
-							SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_WRITE_NOT_LOCK_ERR)
+							SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_WRITE_NOT_LOCK_ERR)
 							BoolLocalVal_Err = True
 							Exit Do
 						End Try
 						If IntLocalVal_LockRetryCount <= 0 Then
 							'失敗
-							SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_WRITE_LOCK_ERR)
+							SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT_WRITE_LOCK_ERR)
 							BoolLocalVal_Err = True
 							Exit Do
 						Else
@@ -486,20 +478,20 @@ Partial Public Class CYRIBEXDataFile
 			Boolval_Ret = True
 
 		Catch EX As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_MANAGEMENT)
 
 		Finally
 			Select Case IntPrv_EachTimeFileOpenClose
 				' Only the server management slot is closed here, because it is the only file this
 				' method uses.
-				Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
-					EnumLocalVal_FileNo = CYRIBEX_FILE_NO.File_Management
+				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
+					EnumLocalVal_FileNo = NSD_FILE_NO.File_Management
 
 					ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)).Close()
 					ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)).Dispose()
 					ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)) = Nothing
 
-				Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
+				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
 					ClsPrv_FileStream(0).Close()
 					ClsPrv_FileStream(0).Dispose()
 					ClsPrv_FileStream(0) = Nothing
@@ -519,13 +511,13 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ByteRef_Data"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function Convert_ManagementInfo(ByVal BlnVal_ManagementToByte As Boolean, ByRef ClsRef_Management As CYRIBEX_DATA_ManagementInfo, ByRef ByteRef_Data() As Byte) As Boolean
+	Public Function Convert_ManagementInfo(ByVal BlnVal_ManagementToByte As Boolean, ByRef ClsRef_Management As NSD_DATA_ManagementInfo, ByRef ByteRef_Data() As Byte) As Boolean
 
 		Dim BlnLocalVal_ToAns As Boolean = True
 
 		Dim Boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			Dim BoolLocalVal_Err As Boolean = False
 
@@ -564,7 +556,7 @@ Partial Public Class CYRIBEXDataFile
 			Boolval_Ret = True
 
 		Catch EX As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_MANAGEMENTINFO)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_MANAGEMENTINFO)
 
 		Finally
 		End Try
@@ -579,11 +571,11 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ClsRef_Data"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Private Function ConvertReadManagementRecodeData(ByVal IntVal_Int64() As Long, ByRef ClsRef_Data As CYRIBEX_DATA_ManagementRecodeInfo) As Boolean
+	Private Function ConvertReadManagementRecodeData(ByVal IntVal_Int64() As Long, ByRef ClsRef_Data As NSD_DATA_ManagementRecodeInfo) As Boolean
 
 		Dim boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			With ClsRef_Data
 				' The input must have at least 7 elements, read in the same order that
@@ -601,7 +593,7 @@ Partial Public Class CYRIBEXDataFile
 			boolval_Ret = True
 
 		Catch exclass_Err As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_READ_MANAGEMENT_DATA)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_READ_MANAGEMENT_DATA)
 
 		End Try
 		Return boolval_Ret
@@ -615,11 +607,11 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ByteRef_Data"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Private Function ConvertWriteManagementRecodeData(ByVal ClsVal_Data As CYRIBEX_DATA_ManagementRecodeInfo, ByRef ByteRef_Data() As Byte) As Boolean
+	Private Function ConvertWriteManagementRecodeData(ByVal ClsVal_Data As NSD_DATA_ManagementRecodeInfo, ByRef ByteRef_Data() As Byte) As Boolean
 
 		Dim boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			Dim Int64LocalArray_Data() As Long
 			' The array needs at least 7 elements, for indices 0 to 6. The order matches
@@ -642,7 +634,7 @@ Partial Public Class CYRIBEXDataFile
 			boolval_Ret = True
 
 		Catch exclass_Err As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_MANAGEMENT_DATA)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_MANAGEMENT_DATA)
 
 		End Try
 		Return boolval_Ret
@@ -659,12 +651,12 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ClsRef_SearchManagement"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function ReadWrite_SearchManagement(ByVal IntVal_ReadWrite As CYRIBEX_FILE_READ_WRITE, ByVal IntVal_FileNo As CYRIBEX_FILE_NO, ByVal IntVal_RecodeKind As CYRIBEX_FILE_MANAGEMENT_RECODE_INFO, ByRef ClsRef_SearchManagement As CYRIBEX_DATA_SearchManagementInfo) As Boolean
+	Public Function ReadWrite_SearchManagement(ByVal IntVal_ReadWrite As NSD_FILE_READ_WRITE, ByVal IntVal_FileNo As NSD_FILE_NO, ByVal IntVal_RecodeKind As NSD_FILE_MANAGEMENT_RECODE_INFO, ByRef ClsRef_SearchManagement As NSD_DATA_SearchManagementInfo) As Boolean
 
 		Dim Boolval_Ret As Boolean = False
 
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			Dim IntLocalVal_RecodeSize As Integer
 			'ここでは1レコードの大きさ(必要なバイト数ではない)
@@ -673,7 +665,7 @@ Partial Public Class CYRIBEXDataFile
 			Dim BoolLocalArray_RWStateType() As Boolean
 
 			If CInt(IntVal_RecodeKind) <= 0 Then
-				SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_NOT_READ_WRITE_RECODE_NO)
+				SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_NOT_READ_WRITE_RECODE_NO)
 				Exit Try
 			End If
 
@@ -696,7 +688,7 @@ Partial Public Class CYRIBEXDataFile
 			ClsPrv_FileStream(CInt(IntVal_FileNo)).Seek(IntLocalVal_ReadPosition, SeekOrigin.Begin)
 
 			Select Case IntVal_ReadWrite
-				Case CYRIBEX_FILE_READ_WRITE.FILE_READ
+				Case NSD_FILE_READ_WRITE.FILE_READ
 					'------------------
 					'読み込み
 
@@ -714,7 +706,7 @@ Partial Public Class CYRIBEXDataFile
 					'データ展開
 					ConvertReadSearchManagementData(Int64LocalArray_ConvertData, ClsRef_SearchManagement)
 
-				Case CYRIBEX_FILE_READ_WRITE.FILE_WRITE
+				Case NSD_FILE_READ_WRITE.FILE_WRITE
 					'------------------
 					'書き込み
 					Dim ByteLocalArray_ReadWriteData() As Byte = Nothing
@@ -731,21 +723,21 @@ Partial Public Class CYRIBEXDataFile
 			Boolval_Ret = True
 
 		Catch EX As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_WRITE_SEARCH_MANAGEMENT)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_WRITE_SEARCH_MANAGEMENT)
 
 		Finally
 			' Both management slots are closed in OPEN_CLOSE mode, whichever file number the
 			' caller passed.
 			Select Case IntPrv_EachTimeFileOpenClose
-				Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
+				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
 
-					For EnumLocalVal_FileState As CYRIBEX_FILE_STATE = CYRIBEX_FILE_STATE.STATE_SERVER To CYRIBEX_FILE_STATE.STATE_CLIENT
-						Dim EnumLocalVal_FileNoCloseStartFrom As CYRIBEX_FILE_NO
+					For EnumLocalVal_FileState As NSD_FILE_STATE = NSD_FILE_STATE.STATE_SERVER To NSD_FILE_STATE.STATE_CLIENT
+						Dim EnumLocalVal_FileNoCloseStartFrom As NSD_FILE_NO
 						Select Case EnumLocalVal_FileState
-							Case CYRIBEX_FILE_STATE.STATE_SERVER
-								EnumLocalVal_FileNoCloseStartFrom = CYRIBEX_FILE_NO.File_Management
-							Case CYRIBEX_FILE_STATE.STATE_CLIENT
-								EnumLocalVal_FileNoCloseStartFrom = CYRIBEX_FILE_NO.File_ClientManagement
+							Case NSD_FILE_STATE.STATE_SERVER
+								EnumLocalVal_FileNoCloseStartFrom = NSD_FILE_NO.File_Management
+							Case NSD_FILE_STATE.STATE_CLIENT
+								EnumLocalVal_FileNoCloseStartFrom = NSD_FILE_NO.File_ClientManagement
 						End Select
 
 						ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom).Close()
@@ -753,7 +745,7 @@ Partial Public Class CYRIBEXDataFile
 						ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom) = Nothing
 					Next
 
-				Case CYRIBEX_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
+				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
 
 
 					ClsPrv_FileStream(0).Close()
@@ -774,11 +766,11 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ClsRef_Data"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Private Function ConvertReadSearchManagementData(ByVal IntVal_Data() As Long, ByRef ClsRef_Data As CYRIBEX_DATA_SearchManagementInfo) As Boolean
+	Private Function ConvertReadSearchManagementData(ByVal IntVal_Data() As Long, ByRef ClsRef_Data As NSD_DATA_SearchManagementInfo) As Boolean
 
 		Dim boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			With ClsRef_Data
 				' The input must have at least 11 elements, in the order written by
@@ -800,7 +792,7 @@ Partial Public Class CYRIBEXDataFile
 			boolval_Ret = True
 
 		Catch exclass_Err As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_READ_SEARCH_MANAGEMENT_DATA)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_READ_SEARCH_MANAGEMENT_DATA)
 
 		End Try
 		Return boolval_Ret
@@ -814,11 +806,11 @@ Partial Public Class CYRIBEXDataFile
 	''' <param name="ByteRef_Data"></param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Private Function ConvertWriteSearchManagementData(ByVal ClsVal_Data As CYRIBEX_DATA_SearchManagementInfo, ByRef ByteRef_Data() As Byte) As Boolean
+	Private Function ConvertWriteSearchManagementData(ByVal ClsVal_Data As NSD_DATA_SearchManagementInfo, ByRef ByteRef_Data() As Byte) As Boolean
 
 		Dim boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
 			Dim Int64LocalArray_Data() As Long
 			' The array must have at least 11 elements, for indices 0 to 10. The order here
@@ -843,7 +835,7 @@ Partial Public Class CYRIBEXDataFile
 			boolval_Ret = True
 
 		Catch exclass_Err As Exception
-			SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_SEARCH_MANAGEMENT_DATA)
+			SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_SEARCH_MANAGEMENT_DATA)
 
 		End Try
 		Return boolval_Ret
@@ -864,11 +856,11 @@ Partial Public Class CYRIBEXDataFile
 	''' </param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function OpenFile_DataFile(ByVal IntVal_FileNo As CYRIBEX_FILE_NO) As Boolean
+	Public Function OpenFile_DataFile(ByVal IntVal_FileNo As NSD_FILE_NO) As Boolean
 
 		Dim Boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
 		Try
 
@@ -899,7 +891,7 @@ Partial Public Class CYRIBEXDataFile
 				'成功
 				Boolval_Ret = True
 			Catch ClsLocalVal_ErrClass
-				SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_OPEN_FILE_DATA_FILE)
+				SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_OPEN_FILE_DATA_FILE)
 			End Try
 
 		Finally
@@ -922,11 +914,11 @@ Partial Public Class CYRIBEXDataFile
 	''' </param>
 	''' <returns></returns>
 	''' <remarks></remarks>
-	Public Function CloseFile_DataFile(ByVal IntVal_FileNo As CYRIBEX_FILE_NO) As Boolean
+	Public Function CloseFile_DataFile(ByVal IntVal_FileNo As NSD_FILE_NO) As Boolean
 
 		Dim Boolval_Ret As Boolean = False
 
-		SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
 		Try
 
@@ -956,7 +948,7 @@ Partial Public Class CYRIBEXDataFile
 				'成功
 				Boolval_Ret = True
 			Catch ClsLocalVal_ErrClass
-				SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CLOSE_FILE_DATA_FILE)
+				SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CLOSE_FILE_DATA_FILE)
 			End Try
 
 		Finally

@@ -1,6 +1,6 @@
 Option Explicit On
 
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
     Implements IDisposable
 
 
@@ -9,10 +9,10 @@ Partial Public Class CYRIBEXDataFile
 
 
     'データファイルを閉じる
-    Public Function CloseFile_DataAndSearchFile(ByVal IntVal_FileNo As DenpyouPrint.CYRIBEXDataFile.CYRIBEX_FILE_NO) As Boolean
+    Public Function CloseFile_DataAndSearchFile(ByVal IntVal_FileNo As DenpyouPrint.NSDDataFile.NSD_FILE_NO) As Boolean
         'データファイルを閉じる
         CloseFile_DataAndSearchFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             If ClsPrv_FileStream(IntVal_FileNo) IsNot Nothing Then
                 With ClsPrv_FileInfo(IntVal_FileNo)
@@ -38,7 +38,7 @@ Partial Public Class CYRIBEXDataFile
             Exit Function
         Catch ex As Exception
             ' A failure returns False with ERR_CLOSE_FILE_DATA_FILE.
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CLOSE_FILE_DATA_FILE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CLOSE_FILE_DATA_FILE)
         Finally
         End Try
     End Function
@@ -50,25 +50,25 @@ Partial Public Class CYRIBEXDataFile
 
         Dim IntLoop_Ptr As Integer  '汎用ポインタ
         Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
-        Dim IntTmp_FileNo As CYRIBEX_FILE_NO
+        Dim IntTmp_FileNo As NSD_FILE_NO
 
         Const ConstPrv_MyMethodName As String = "Private Function IsWrite_DataFile(ByRef,String,ByRef) As Boolean"
 
         IsWrite_DataFile = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             IntTmp_FileNo = DataFileNameToFileNo(StrVal_Name)
 
             ' An unknown name returns False without setting an error number.
-            If IntTmp_FileNo <> CYRIBEX_FILE_NO.File_UnKnown Then
+            If IntTmp_FileNo <> NSD_FILE_NO.File_UnKnown Then
                 IsWrite_DataFile = IsWrite_DataFile(ClsRef_Class, IntTmp_FileNo, Int64Ref_WriteRecodeNo)
             End If
             Exit Function
         Catch ex As Exception
             'ステップNo.010   20070111追加
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_IS_WRITE_DATA_FILE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_IS_WRITE_DATA_FILE)
         Finally
 
         End Try
@@ -76,15 +76,15 @@ Partial Public Class CYRIBEXDataFile
 
     '指定データファイルが書き込みを受けている状態かを調べる
     Public Function IsWrite_DataFile(ByRef ClsRef_Class As Object, _
-                                     ByVal IntVal_FileNo As CYRIBEX_FILE_NO, _
+                                     ByVal IntVal_FileNo As NSD_FILE_NO, _
                                      ByRef Int64Ref_WriteRecodeNo As Long) As Boolean
 
         Dim ArrClsTmp_DataStruct() As Object  'データ構造体個別情報
-        Dim ArrEnumTmp_File() As CYRIBEX_FILE_NO '削除を行うファイル
+        Dim ArrEnumTmp_File() As NSD_FILE_NO '削除を行うファイル
 
         IsWrite_DataFile = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             ReDim ArrClsTmp_DataStruct(0)
@@ -99,7 +99,7 @@ Partial Public Class CYRIBEXDataFile
             Exit Function
         Catch ex As Exception
             'ステップNo.011   20070111追加
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_IS_WRITE_DATA_FILE01)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_IS_WRITE_DATA_FILE01)
         Finally
 
         End Try
@@ -107,7 +107,7 @@ Partial Public Class CYRIBEXDataFile
 
     '指定データファイルが書き込みを受けている状態かを調べる
     Public Function IsWrite_DataFile(ByRef ClsRef_Class() As Object, _
-                                     ByVal IntVal_FileNo() As CYRIBEX_FILE_NO, _
+                                     ByVal IntVal_FileNo() As NSD_FILE_NO, _
                                      ByRef Int64Ref_WriteRecodeNo As Long) As Boolean
 
         Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
@@ -120,7 +120,7 @@ Partial Public Class CYRIBEXDataFile
 
         Dim ClsTmp_ClsClass() As Object     'データ構造体作業用
         Dim ClsTmp_NowReadClass As Object   'データクラス作業用
-        Dim ClsTmp_NowSearchClass As CYRIBEX_SEARCH_DATA_INFO 'サーチデータ作業用
+        Dim ClsTmp_NowSearchClass As NSD_SEARCH_DATA_INFO 'サーチデータ作業用
 
         Dim Int64Tmp_NowReadRecodeNo() As Long  '読み込んだID
         Dim Int32Tmp_SearchDataNameNo As Integer  'サーチデータ名称No
@@ -130,10 +130,10 @@ Partial Public Class CYRIBEXDataFile
         Dim ClsReflection_FieldInfo As System.Reflection.FieldInfo        '作業リフレクションフィールドインフォ
 
 
-        Dim ClsTmp_SearchDataArgument As CYRIBEX_SEARCH_DATA_ARGUMENT 'リードデータ数(一個分)
+        Dim ClsTmp_SearchDataArgument As NSD_SEARCH_DATA_ARGUMENT 'リードデータ数(一個分)
         Dim Int64Tmp_ReadDataID() As Long   '読み込まれたサーチデータにID
 
-        Dim ClsTmp_NowSearchInfo As CYRIBEX_DataFileInfo    '現在のデータファイルサーチ情報
+        Dim ClsTmp_NowSearchInfo As NSD_DataFileInfo    '現在のデータファイルサーチ情報
 
         Dim Int32Tmp_FileNoCount As Integer    '書き込みが入っているかを調べるファイルナンバー数
 
@@ -141,7 +141,7 @@ Partial Public Class CYRIBEXDataFile
 
         IsWrite_DataFile = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
 
@@ -184,7 +184,7 @@ Partial Public Class CYRIBEXDataFile
                     End If
 
                     For IntLoop_Ptr02 = 0 To .UniqueDataFieldInfo.UniqueInfoCount - 1 Step 1
-                        ClsTmp_NowSearchClass = New CYRIBEX_SEARCH_DATA_INFO
+                        ClsTmp_NowSearchClass = New NSD_SEARCH_DATA_INFO
                         Int32Tmp_SearchDataNameNo = .UniqueDataFieldInfo(IntLoop_Ptr02).SearchDataNameNo
 
                         ClsTmp_NowSearchClass = GetMemorySearchDataInfo(.SearchInfo(Int32Tmp_SearchDataNameNo).Name, _
@@ -215,13 +215,13 @@ Partial Public Class CYRIBEXDataFile
                         Int64Tmp_ReadDataID = Nothing
 
                         '読み込みを行う
-                        ClsTmp_SearchDataArgument = New CYRIBEX_SEARCH_DATA_ARGUMENT()
+                        ClsTmp_SearchDataArgument = New NSD_SEARCH_DATA_ARGUMENT()
                         ' One match is enough to decide.
                         ClsTmp_SearchDataArgument.Int32_GetCount = 1
                         Call GetMemorySearch(.SearchInfo(Int32Tmp_SearchDataNameNo).Name, _
                                              ClsTmp_NowSearchClass, _
                                              ClsPrv_FileInfo(IntVal_FileNo(IntLoop_Ptr01)), _
-                                             CYRIBEX_SEARCH_GET_STYLE.GET_EQUAL, _
+                                             NSD_SEARCH_GET_STYLE.GET_EQUAL, _
                                              Int64Tmp_ReadDataID, _
                                              ClsTmp_SearchDataArgument, _
                                              True)
@@ -248,7 +248,7 @@ Partial Public Class CYRIBEXDataFile
             Exit Function
         Catch ex As Exception
             'ステップNo.012   20070111追加
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_IS_WRITE_DATA_FILE02)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_IS_WRITE_DATA_FILE02)
         Finally
 
         End Try
@@ -262,26 +262,26 @@ Partial Public Class CYRIBEXDataFile
 
         Dim IntLoop_Ptr As Integer  '汎用ポインタ
         Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
-        Dim IntTmp_FileNo As CYRIBEX_FILE_NO
+        Dim IntTmp_FileNo As NSD_FILE_NO
         Dim ArrClsTmp_DataStruct() As Object  'データ構造体個別情報
 
         Const ConstPrv_MyMethodName As String = "Private Function Write_DataFile(ByRef,ByRef,String,ByRef) As Boolean"
 
         Write_DataFile = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             IntTmp_FileNo = DataFileNameToFileNo(StrVal_Name)
 
             ' An unknown name returns False without setting an error number.
-            If IntTmp_FileNo <> CYRIBEX_FILE_NO.File_UnKnown Then
+            If IntTmp_FileNo <> NSD_FILE_NO.File_UnKnown Then
                 Write_DataFile = Write_DataFile(ClsRef_Class, Int32Ref_ChangeCount, IntTmp_FileNo, Int64Ref_WriteRecodeNo)
             End If
             Exit Function
         Catch ex As Exception
             'ステップNo.013   20070111追加
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_WRITE_DATA_FILE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_WRITE_DATA_FILE)
         Finally
 
         End Try
@@ -291,20 +291,20 @@ Partial Public Class CYRIBEXDataFile
     '   単一のデータファイルへの書き込み
     Public Function Write_DataFile(ByRef ClsRef_Class As Object, _
                                     ByRef Int32Ref_ChangeCount As Integer, _
-                                   ByVal IntVal_FileNo As CYRIBEX_FILE_NO, _
+                                   ByVal IntVal_FileNo As NSD_FILE_NO, _
                                    ByRef Int64Ref_WriteRecodeNo As Long) As Boolean
 
         Dim IntLoop_Ptr As Integer  '汎用ポインタ
         Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
-        Dim IntTmp_FileNo As CYRIBEX_FILE_NO
+        Dim IntTmp_FileNo As NSD_FILE_NO
         Dim ArrClsTmp_DataStruct() As Object  'データ構造体個別情報
-        Dim ArrEnumTmp_File() As CYRIBEX_FILE_NO '書き込みを行うファイル
+        Dim ArrEnumTmp_File() As NSD_FILE_NO '書き込みを行うファイル
 
         Const ConstPrv_MyMethodName As String = "Private Function Write_DataFile(ByRef,ByRef,CYRIBEX_FILE_NO,ByRef) As Boolean"
 
         Write_DataFile = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             ReDim ArrClsTmp_DataStruct(0)
@@ -320,7 +320,7 @@ Partial Public Class CYRIBEXDataFile
             Exit Function
         Catch ex As Exception
             'ステップNo.014   20070111追加
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_WRITE_DATA)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_WRITE_DATA)
         Finally
 
         End Try
@@ -330,7 +330,7 @@ Partial Public Class CYRIBEXDataFile
     '   関連した複数のデータファイルへの書き込み
     Public Function Write_DataFile(ByRef ClsRef_Class() As Object, _
                                     ByRef Int32Ref_ChangeCount As Integer, _
-                                    ByVal IntVal_FileNo() As CYRIBEX_FILE_NO, _
+                                    ByVal IntVal_FileNo() As NSD_FILE_NO, _
                                     ByRef Int64Ref_WriteRecodeNo As Long) As Boolean
         Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
         '   個別編集では、複数データファイル間のチェックが行えないため、フラグを見て判断する
@@ -344,7 +344,7 @@ Partial Public Class CYRIBEXDataFile
 
         Write_DataFile = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             ' All files are written as one block through Write_OneBlockDataFile.
@@ -353,39 +353,39 @@ Partial Public Class CYRIBEXDataFile
             Exit Function
         Catch ex As Exception
             'ステップNo.015   20070111追加
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_WRITE_DATA1)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_WRITE_DATA1)
         Finally
         End Try
     End Function
 
 
     '伝票データを書き込む
-    Public Function Write_DenpyouFile(ByRef ClsRef_DenpyouDataInfo As CYRIBEX_DENPYOU_DATA_STYLE_INFO, ByVal IntVal_DataTypeNo As Integer) As Boolean
+    Public Function Write_DenpyouFile(ByRef ClsRef_DenpyouDataInfo As NSD_DENPYOU_DATA_STYLE_INFO, ByVal IntVal_DataTypeNo As Integer) As Boolean
         '指定された伝票スタイルから書き込む
         '（手動で動作）
         Const ConstPrv_MyMethodName As String = "Private Function Write_DenpyouFile(ByRef,Integer) As Boolean"
 
         Write_DenpyouFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             Select Case ClsRef_DenpyouDataInfo.Int_DataStyle
-                Case CYRIBEX_DENPYOU_DATA_STYLE.STYLE_ONE_DATA, CYRIBEX_DENPYOU_DATA_STYLE.STYLE_ONE_ANY_STYLE_DATA, CYRIBEX_DENPYOU_DATA_STYLE.STYLE_HEAD_MEISAI_ANY_STYLE
+                Case NSD_DENPYOU_DATA_STYLE.STYLE_ONE_DATA, NSD_DENPYOU_DATA_STYLE.STYLE_ONE_ANY_STYLE_DATA, NSD_DENPYOU_DATA_STYLE.STYLE_HEAD_MEISAI_ANY_STYLE
                     '一塊のデータ
                     Write_DenpyouFile = Write_DenpyouFile_OneData(ClsRef_DenpyouDataInfo, IntVal_DataTypeNo)
-                Case CYRIBEX_DENPYOU_DATA_STYLE.STYLE_HEAD_MEISAI
+                Case NSD_DENPYOU_DATA_STYLE.STYLE_HEAD_MEISAI
                     '頭データと細目データ
             End Select
             Exit Function
         Catch ex As Exception
             'ステップNo.016   20070111追加
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_WRITE_DENPYOU_FILE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_WRITE_DENPYOU_FILE)
         Finally
 
         End Try
     End Function
 
-    Private Function Write_DenpyouFile_OneData(ByRef ClsRef_DenpyouDataInfo As CYRIBEX_DENPYOU_DATA_STYLE_INFO, ByVal IntVal_DataTypeNo As Integer) As Boolean
+    Private Function Write_DenpyouFile_OneData(ByRef ClsRef_DenpyouDataInfo As NSD_DENPYOU_DATA_STYLE_INFO, ByVal IntVal_DataTypeNo As Integer) As Boolean
         '1つのデータテーブルの伝票を書き込む
         Dim BoolTmp_ManagementLock As Boolean   '管理ファイルをロックしていればTrue
         Dim BoolTmp_Result As Boolean           '処理結果
@@ -397,17 +397,17 @@ Partial Public Class CYRIBEXDataFile
         Dim ArrLongTmp_HeaderID() As Long   'ヘッダーテーブルID
         Dim ArrLongTmp_HeaderUpdateCount() As Integer
         Dim IntTmp_HeaderLoopCount As Integer   'ヘッダーデータきり返しループ用
-        Dim ArrCyribexDataType() As CYRIBEX_DATA_USE_KIND        '登録データタイプ
+        Dim ArrCyribexDataType() As NSD_DATA_USE_KIND        '登録データタイプ
         Dim CountLoop As Integer
-        Dim ArrClsTmp_Write() As CYRIBEX_DATA_DataInfo  '実書き込みデータ
+        Dim ArrClsTmp_Write() As NSD_DATA_DataInfo  '実書き込みデータ
         Dim IntTmp_ErrorFileNo As Integer       'エラーのあったファイル
-        Dim ManagementClass As CYRIBEX_DATA_ManagementInfo
-        Dim ManagementClass01 As CYRIBEX_DATA_ManagementInfo
+        Dim ManagementClass As NSD_DATA_ManagementInfo
+        Dim ManagementClass01 As NSD_DATA_ManagementInfo
 
         Dim Int_ManagementFile As Integer
         Dim Cls_ClassTypeNowRec As System.Reflection.FieldInfo        '作業リフレクションフィールドインフォ
         Dim NowDenpyouNo As Long
-        Dim Upd_Util As CYRIBEXDate
+        Dim Upd_Util As NSDDate
         Dim StrVal_YM As String
         Dim IntTmp_YMSize As Integer
         Dim IntTmp_YearSize As Integer
@@ -417,13 +417,13 @@ Partial Public Class CYRIBEXDataFile
         Dim ExceptError As Exception
         Dim IntLoop_Search As Integer
         Dim BoolTmp_NewDataExist As Boolean
-        Dim ClsTmp_SearchKey As CYRIBEX_SEARCH_KEY_FIELDS_INFO
-        Dim ClsTmp_SearchArgument As CYRIBEX_SEARCH_ARGUMENT_INFO
-        Dim ClsTmp_SearchDataArgument As CYRIBEX_SEARCH_DATA_NAME_INFO
-        Dim ClsTmp_NowSearchData() As CYRIBEX_DATA_SearchKeyInfo
+        Dim ClsTmp_SearchKey As NSD_SEARCH_KEY_FIELDS_INFO
+        Dim ClsTmp_SearchArgument As NSD_SEARCH_ARGUMENT_INFO
+        Dim ClsTmp_SearchDataArgument As NSD_SEARCH_DATA_NAME_INFO
+        Dim ClsTmp_NowSearchData() As NSD_DATA_SearchKeyInfo
         Dim Int32Tmp_SearchDataCount As Integer
         Dim Int32Tmp_GetCount As Integer
-        Dim ArrEnumNowGetStyle() As CYRIBEX_SEARCH_GET_STYLE
+        Dim ArrEnumNowGetStyle() As NSD_SEARCH_GET_STYLE
         Dim B01 As Object
         Dim B02 As Object '一時退避バックアップ
         Dim ClsReflection_FieldInfo As System.Reflection.FieldInfo        '作業リフレクションフィールドインフォ
@@ -436,7 +436,7 @@ Partial Public Class CYRIBEXDataFile
 
         BoolTmp_Result = False
 
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         BoolTmp_ManagementLock = False
 
@@ -510,7 +510,7 @@ Partial Public Class CYRIBEXDataFile
                     If ClsRef_DenpyouDataInfo.Int32_HeaderChangeCount(IntLoop_Ptr) <> ArrLongTmp_HeaderUpdateCount(IntLoop_Ptr) Then
                         '比較できない
                         '競合
-                        Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CHANGE_DATA)
+                        Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CHANGE_DATA)
                         Exit Try
                     End If
                 Next
@@ -519,12 +519,12 @@ Partial Public Class CYRIBEXDataFile
             '新規データだったときは、伝票No管理から読み込む
             If ClsRef_DenpyouDataInfo.Int64_HeaderRecodeNo(0) = 0 Then
                 'ステップNo.017   20070111追加
-                ManagementClass = New CYRIBEX_DATA_ManagementInfo
+                ManagementClass = New NSD_DATA_ManagementInfo
                 'ステップNo.018   20070123追加
-                ManagementClass01 = New CYRIBEX_DATA_ManagementInfo
-                ReadWrite_Management(CYRIBEX_FILE_READ_WRITE.FILE_READ, _
+                ManagementClass01 = New NSD_DATA_ManagementInfo
+                ReadWrite_Management(NSD_FILE_READ_WRITE.FILE_READ, _
                                      ClsPrv_FileInfo(Int_ManagementFile).FileNo, _
-                                     CYRIBEX_FILE_STATE.STATE_SERVER, _
+                                     NSD_FILE_STATE.STATE_SERVER, _
                                      ManagementClass, _
                                      ManagementClass01)
                 '伝票No管理ファイルを読み込む
@@ -534,12 +534,12 @@ Partial Public Class CYRIBEXDataFile
 
                 NowDenpyouNo = 0
                 Select Case ClsRef_DenpyouDataInfo.Int_DenpyouNoStyle
-                    Case CYRIBEX_DENPYOU_NO_STYLE.STYLE_NO
+                    Case NSD_DENPYOU_NO_STYLE.STYLE_NO
                         NowDenpyouNo = ManagementClass.Int64_NoCount
-                    Case CYRIBEX_DENPYOU_NO_STYLE.STYLE_YM4, CYRIBEX_DENPYOU_NO_STYLE.STYLE_YM5, _
-                         CYRIBEX_DENPYOU_NO_STYLE.STYLE_Year6, CYRIBEX_DENPYOU_NO_STYLE.STYLE_Year7
+                    Case NSD_DENPYOU_NO_STYLE.STYLE_YM4, NSD_DENPYOU_NO_STYLE.STYLE_YM5, _
+                         NSD_DENPYOU_NO_STYLE.STYLE_Year6, NSD_DENPYOU_NO_STYLE.STYLE_Year7
                         'サーチファイルから最大の値を変換
-                        Upd_Util = New CYRIBEXDate
+                        Upd_Util = New NSDDate
                         StrVal_YM = Nothing
                         If String.IsNullOrEmpty(ClsRef_DenpyouDataInfo.Str_DenpyouNoStyleYMField) = False Then
                             ClsReflection_FieldInfo = ClsRef_DenpyouDataInfo.Cls_HeaerData(0).GetType().GetField(ClsRef_DenpyouDataInfo.Str_DenpyouNoStyleYMField)
@@ -553,14 +553,14 @@ Partial Public Class CYRIBEXDataFile
                         IntTmp_YMSize = 4
                         IntTmp_YearSize = 4
                         Select Case ClsRef_DenpyouDataInfo.Int_DenpyouNoStyle
-                            Case CYRIBEX_DENPYOU_NO_STYLE.STYLE_YM4
+                            Case NSD_DENPYOU_NO_STYLE.STYLE_YM4
                                 IntTmp_YMSize = 4
-                            Case CYRIBEX_DENPYOU_NO_STYLE.STYLE_YM5
+                            Case NSD_DENPYOU_NO_STYLE.STYLE_YM5
                                 IntTmp_YMSize = 5
-                            Case CYRIBEX_DENPYOU_NO_STYLE.STYLE_Year6
+                            Case NSD_DENPYOU_NO_STYLE.STYLE_Year6
                                 IntTmp_YMSize = 6
                                 IntTmp_YearSize = 2
-                            Case CYRIBEX_DENPYOU_NO_STYLE.STYLE_Year7
+                            Case NSD_DENPYOU_NO_STYLE.STYLE_Year7
                                 IntTmp_YMSize = 7
                                 IntTmp_YearSize = 2
                         End Select
@@ -607,10 +607,10 @@ Partial Public Class CYRIBEXDataFile
                                 'サーチキークラスの作成
                                 '   管理ファイルのサーチデータに必要
                                 Int32Tmp_SearchDataCount = .SearchInfo(IntLoop_Ptr01).FieldNames.Length
-                                ClsTmp_SearchKey = New CYRIBEX_SEARCH_KEY_FIELDS_INFO
+                                ClsTmp_SearchKey = New NSD_SEARCH_KEY_FIELDS_INFO
                                 ReDim ClsTmp_SearchKey.Item(Int32Tmp_SearchDataCount - 1)
                                 For IntLoop_Search = 0 To Int32Tmp_SearchDataCount - 1 Step 1
-                                    ClsTmp_SearchKey.Item(IntLoop_Search) = New CYRIBEX_SEARCH_KEY_FIELD_INFO
+                                    ClsTmp_SearchKey.Item(IntLoop_Search) = New NSD_SEARCH_KEY_FIELD_INFO
                                     With ClsTmp_SearchKey.Item(IntLoop_Search)
                                         .FieldName = CStr(ClsPrv_FileInfo(Int_ManagementFile).SearchInfo(IntLoop_Ptr01).FieldNames(IntLoop_Search).Clone())
                                         ReDim .SearchData(0)
@@ -623,7 +623,7 @@ Partial Public Class CYRIBEXDataFile
                                                                               ClsTmp_SearchKey)
 
                                 '引数情報の作成
-                                ClsTmp_SearchArgument = New CYRIBEX_SEARCH_ARGUMENT_INFO
+                                ClsTmp_SearchArgument = New NSD_SEARCH_ARGUMENT_INFO
                                 ClsTmp_SearchArgument = GetArgumentInfo(ClsPrv_FileInfo(Int_ManagementFile), _
                                                                        IntLoop_Ptr01, _
                                                                        0, _
@@ -638,7 +638,7 @@ Partial Public Class CYRIBEXDataFile
                                 'ゲットタイプをすべて相当にする
                                 ReDim ArrEnumNowGetStyle(Int32Tmp_SearchDataCount - 1)
                                 For IntLoop_Search = 0 To ArrEnumNowGetStyle.Length - 1
-                                    ArrEnumNowGetStyle(IntLoop_Search) = CYRIBEX_SEARCH_GET_STYLE.GET_LT_EQUAL
+                                    ArrEnumNowGetStyle(IntLoop_Search) = NSD_SEARCH_GET_STYLE.GET_LT_EQUAL
                                 Next
 
                                 'サーチデータから挿入
@@ -648,7 +648,7 @@ Partial Public Class CYRIBEXDataFile
                                                                            IntLoop_Ptr01, _
                                                                            ClsTmp_NowSearchData, _
                                                                            Int32Tmp_GetCount, _
-                                                                           CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL, _
+                                                                           NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL, _
                                                                            False)
                                 If BoolTmp_SearchData = True Then
                                     If ClsTmp_NowSearchData IsNot Nothing Then
@@ -683,9 +683,9 @@ Partial Public Class CYRIBEXDataFile
                 End Select
 
                 'ステップNo.021   20070111追加
-                Call ReadWrite_Management(CYRIBEX_FILE_READ_WRITE.FILE_WRITE, _
+                Call ReadWrite_Management(NSD_FILE_READ_WRITE.FILE_WRITE, _
                                         ClsPrv_FileInfo(Int_ManagementFile).FileNo, _
-                                        CYRIBEX_FILE_STATE.STATE_SERVER, _
+                                        NSD_FILE_STATE.STATE_SERVER, _
                                         ManagementClass, _
                                         ManagementClass01)
 
@@ -693,7 +693,7 @@ Partial Public Class CYRIBEXDataFile
                 StrVal_ChangeNo = NowDenpyouNo.ToString()
 
                 Select Case ClsRef_DenpyouDataInfo.Int_DenpyouNoStyle
-                    Case CYRIBEX_DENPYOU_NO_STYLE.STYLE_NO
+                    Case NSD_DENPYOU_NO_STYLE.STYLE_NO
                         ' STYLE_NO numbers are padded to eight digits, e.g. 123 becomes
                         ' "00000123"; PadLeft never shortens a longer number.
                         StrVal_ChangeNo = NowDenpyouNo.ToString().PadLeft(8, "0"c)
@@ -720,8 +720,8 @@ Partial Public Class CYRIBEXDataFile
             '新規データだったときは、伝票No管理から読み込む
             '   伝票Noが設定された状態で行う
             ReDim ArrCyribexDataType(1)
-            ArrCyribexDataType(0) = CYRIBEX_DATA_USE_KIND.USE_UNKNOWN
-            ArrCyribexDataType(1) = CYRIBEX_DATA_USE_KIND.USE_UNKNOWN
+            ArrCyribexDataType(0) = NSD_DATA_USE_KIND.USE_UNKNOWN
+            ArrCyribexDataType(1) = NSD_DATA_USE_KIND.USE_UNKNOWN
 
             For CountLoop = 0 To ClsRef_DenpyouDataInfo.Cls_HeaerData.Length - 1
                 ArrClsTmp_Write = Write_CleateWriteData(ClsRef_DenpyouDataInfo.Cls_HeaerData(CountLoop), _
@@ -783,7 +783,7 @@ Partial Public Class CYRIBEXDataFile
             Exit Try
         Catch ex As Exception
             'ステップNo.022   20070111追加
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_WRITE_DENPYOUFILE_ONEDATA)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_WRITE_DENPYOUFILE_ONEDATA)
         Finally
             ' Finally runs on success, on every Exit Try and after an exception. The lock is
             ' released first, then each data file and the management file are closed, so each call

@@ -1,17 +1,8 @@
 Imports System.IO
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
 
     Implements IDisposable
 
-    ''' <summary>
-    ''' Each public method resets this to ERR_SUCCESS on entry.
-    ''' </summary>
-    Private IntPrv_ErrNo As CYRIBEX_DATAFILE_ERROR_NO
-    ''' <summary>
-    ''' Set to the name of the search key that caused a duplication error.
-    ''' </summary>
-    Private StrPrv_ERR_ITEM As String
-    Private StrPrv_DirectorySeparatorChar As String
 
 #Region "イベント"
 
@@ -33,14 +24,14 @@ Partial Public Class CYRIBEXDataFile
     ''' <remarks>データのIDは0から始まります。</remarks>
     Public Function Write_OneBlockDataFile(ByRef ClsRef_Class() As Object,
                                            ByRef Int32Ref_ChangeCount As Integer,
-                                           ByVal IntVal_FileNo() As CYRIBEX_FILE_NO,
+                                           ByVal IntVal_FileNo() As NSD_FILE_NO,
                                            ByRef Int64Ref_WriteRecodeNo As Int64,
                                            Optional ByVal BlnVal_CheckChangeCount As Boolean = True) As Boolean
         ' Element i of ClsRef_Class is written to file IntVal_FileNo(i), so both arrays must line
         ' up index for index. A nonzero record number rewrites that record; zero appends a new
         ' one. One lock, taken on the first file's management record, covers the whole block.
         Dim BlnRtn As Boolean = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Dim BlnLock As Boolean = False  '記録中排他中
         Dim IntChangeCount As Integer = 0  '書き込みをチェックする
         Try
@@ -68,9 +59,9 @@ Partial Public Class CYRIBEXDataFile
             ClsWriteClass = CType(ClsRef_Class.Clone(), Object())
             ClsID = Nothing
 
-            Dim UseKind(1) As CYRIBEX_DATA_USE_KIND   '使用区分、第１引数：追加前の値、第２：追加後の値
+            Dim UseKind(1) As NSD_DATA_USE_KIND   '使用区分、第１引数：追加前の値、第２：追加後の値
             For IntCount As Integer = 0 To UseKind.Length - 1
-                UseKind(IntCount) = CYRIBEX_DATA_USE_KIND.USE_UNKNOWN
+                UseKind(IntCount) = NSD_DATA_USE_KIND.USE_UNKNOWN
             Next
 
             ' Any nonzero Int64 converts to True here, which selects the edit path.
@@ -87,7 +78,7 @@ Partial Public Class CYRIBEXDataFile
                 ' record must still match the stored count; if another writer has saved the record
                 ' since then, the counts differ and nothing is written.
                 If BlnVal_CheckChangeCount AndAlso IntChangeCount <> Int32Ref_ChangeCount Then  'レコード数管理の変更
-                    SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CHANGE_DATA)
+                    SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CHANGE_DATA)
                     Exit Try
                 End If
 
@@ -98,7 +89,7 @@ Partial Public Class CYRIBEXDataFile
                     ' first file.
                     ObjValue = GetFieldObjectValue(ClsWriteClass(0), ClsPrv_FileInfo(IntVal_FileNo(0)).DataUseFieldName)
                     If ObjValue IsNot Nothing AndAlso IsNumeric(ObjValue) Then
-                        UseKind(0) = CType(ObjValue, CYRIBEX_DATA_USE_KIND)
+                        UseKind(0) = CType(ObjValue, NSD_DATA_USE_KIND)
                     End If
                 End If
             End If
@@ -114,7 +105,7 @@ Partial Public Class CYRIBEXDataFile
             If Int64Ref_WriteRecodeNo Then  '書き込みレコードナンバーがゼロ以外は修正時の前の値を取得する
                 '既存の値と比較し違いがあった場合は検索キー更新
                 For IntCount As Integer = 0 To IntClassCount - 1
-                    Dim FileInfo As CYRIBEX_DataFileInfo = ClsPrv_FileInfo(IntVal_FileNo(IntCount))
+                    Dim FileInfo As NSD_DataFileInfo = ClsPrv_FileInfo(IntVal_FileNo(IntCount))
                     If FileInfo.UniqueDataFieldInfo Is Nothing Then Continue For
                     Dim IntInfoCount As Integer = 0
                     Dim IntSearchNo As Integer
@@ -156,44 +147,44 @@ Partial Public Class CYRIBEXDataFile
 Try_DuplicationData:
             If BlnCheck Then   '重複を調べる
                 Dim StrErrItem As String = Nothing
-                Dim DataUseKind As CYRIBEX_DATA_USE_KIND
+                Dim DataUseKind As NSD_DATA_USE_KIND
                 ' The search runs once for each use kind, so a key already held by an active,
                 ' suspended or deleted record all count as duplicates.
                 For IntCount As Integer = 0 To 2
                     Select Case IntCount
                         Case 0
-                            DataUseKind = CYRIBEX_DATA_USE_KIND.USE_OK
+                            DataUseKind = NSD_DATA_USE_KIND.USE_OK
                         Case 1
-                            DataUseKind = CYRIBEX_DATA_USE_KIND.USE_STOP
+                            DataUseKind = NSD_DATA_USE_KIND.USE_STOP
                         Case 2
-                            DataUseKind = CYRIBEX_DATA_USE_KIND.USE_DELETE
+                            DataUseKind = NSD_DATA_USE_KIND.USE_DELETE
                     End Select
                     ' A search key is the use kind padded to two digits, followed by the field
                     ' value. For example, kind 3 with value "ABC" gives "03ABC".
                     Dim StrKind As String = Convert.ToString(CInt(DataUseKind)).PadLeft(2, "0"c)
                     For IntCount2 As Integer = 0 To IntClassCount - 1
-                        Dim FileInfo As CYRIBEX_DataFileInfo = ClsPrv_FileInfo(IntVal_FileNo(IntCount2))
+                        Dim FileInfo As NSD_DataFileInfo = ClsPrv_FileInfo(IntVal_FileNo(IntCount2))
                         If FileInfo.UniqueDataFieldInfo Is Nothing Then Continue For
                         Dim IntSearchData As Integer = 0
                         Dim IntSearchNo As Integer
-                        Dim SearchBoxSearchArgument As CYRIBEX_SEARCH_ARGUMENT_INFO
+                        Dim SearchBoxSearchArgument As NSD_SEARCH_ARGUMENT_INFO
                         Dim FldInfo As System.Reflection.FieldInfo
                         Dim ObjValue As Object
-                        Dim SearchFields As CYRIBEX_SEARCH_DATA_NAME_INFO
+                        Dim SearchFields As NSD_SEARCH_DATA_NAME_INFO
                         Dim blnGetInputSearchKeyData As Boolean
                         Dim IntSearchModel As Integer
-                        Dim ArySearchGetStyle() As CYRIBEX_SEARCH_GET_STYLE
-                        Dim SearchKeyInfo() As CYRIBEX_DATA_SearchKeyInfo
+                        Dim ArySearchGetStyle() As NSD_SEARCH_GET_STYLE
+                        Dim SearchKeyInfo() As NSD_DATA_SearchKeyInfo
                         For IntJ As Integer = 0 To FileInfo.UniqueDataFieldInfo.UniqueInfoCount - 1
                             IntSearchNo = FileInfo.UniqueDataFieldInfo(IntJ).SearchDataNameNo
                             SearchFields = ClsPrv_FileInfo(IntVal_FileNo(IntCount2)).SearchInfo(IntSearchNo)
 
                             'ArgumentInfoの設定
                             IntSearchData = FileInfo.SearchInfo(IntSearchNo).FieldNames.Length
-                            Dim SearchDataKeyFieldsInfo As New CYRIBEX_SEARCH_KEY_FIELDS_INFO
-                            SearchDataKeyFieldsInfo.Item = New CYRIBEX_SEARCH_KEY_FIELD_INFO(IntSearchData - 1) {}
+                            Dim SearchDataKeyFieldsInfo As New NSD_SEARCH_KEY_FIELDS_INFO
+                            SearchDataKeyFieldsInfo.Item = New NSD_SEARCH_KEY_FIELD_INFO(IntSearchData - 1) {}
                             For IntNumber As Integer = 0 To IntSearchData - 1
-                                SearchDataKeyFieldsInfo.Item(IntNumber) = New CYRIBEX_SEARCH_KEY_FIELD_INFO()    '初期化
+                                SearchDataKeyFieldsInfo.Item(IntNumber) = New NSD_SEARCH_KEY_FIELD_INFO()    '初期化
                                 With SearchDataKeyFieldsInfo.Item(IntNumber)
                                     .FieldName = CType(ClsPrv_FileInfo(IntVal_FileNo(IntCount2)).SearchInfo(IntSearchNo).FieldNames(IntNumber).Clone(), String)
                                     .SearchData = New Object(0) {}
@@ -210,17 +201,17 @@ Try_DuplicationData:
                             Next
                             Dim ObjCallBackData As Object
                             ObjCallBackData = SetDataClassSearchKeyData(ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), SearchDataKeyFieldsInfo)
-                            SearchBoxSearchArgument = New CYRIBEX_SEARCH_ARGUMENT_INFO()
+                            SearchBoxSearchArgument = New NSD_SEARCH_ARGUMENT_INFO()
                             SearchBoxSearchArgument = GetArgumentInfo(ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), IntSearchNo, 0, ObjCallBackData, SearchFields, Nothing, -1)
 
                             IntSearchModel = 2  '複合検索
                             SearchKeyInfo = Nothing
                             ReDim ArySearchGetStyle(IntSearchData - 1)
                             For IntNumber As Integer = 0 To ArySearchGetStyle.Length - 1
-                                ArySearchGetStyle(IntNumber) = CYRIBEX_SEARCH_GET_STYLE.GET_EQUAL
+                                ArySearchGetStyle(IntNumber) = NSD_SEARCH_GET_STYLE.GET_EQUAL
                             Next
 
-                            blnGetInputSearchKeyData = GetInputSearchKeyData(SearchBoxSearchArgument, ArySearchGetStyle, SearchFields, IntSearchNo, SearchKeyInfo, IntSearchModel, CYRIBEX_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL, False)
+                            blnGetInputSearchKeyData = GetInputSearchKeyData(SearchBoxSearchArgument, ArySearchGetStyle, SearchFields, IntSearchNo, SearchKeyInfo, IntSearchModel, NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL, False)
                             If blnGetInputSearchKeyData Then
                                 If SearchKeyInfo IsNot Nothing Then
                                     '複数一致する場合は'重複エラー'
@@ -249,7 +240,7 @@ Try_DuplicationData:
                 Next
 Check_DuplicationResult:
                 If BlnTrue = False Then
-                    SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_DUPLICATION_DATA)
+                    SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_DUPLICATION_DATA)
                     StrPrv_ERR_ITEM = StrErrItem
                     Exit Try
                 End If
@@ -263,13 +254,13 @@ Check_DuplicationResult:
                 ' with the stored kind to every file written in the block.
                 ObjValue = GetFieldObjectValue(ClsRef_Class(0), ClsPrv_FileInfo(IntVal_FileNo(0)).DataUseFieldName)
                 If ObjValue IsNot Nothing AndAlso IsNumeric(ObjValue) Then
-                    UseKind(1) = CType(ObjValue, CYRIBEX_DATA_USE_KIND)
+                    UseKind(1) = CType(ObjValue, NSD_DATA_USE_KIND)
                 End If
             End If
 
             For IntCount2 As Integer = 0 To ClsRef_Class.Length - 1
                 Dim IntLoopCount As Integer
-                Dim WriteData() As CYRIBEX_DATA_DataInfo
+                Dim WriteData() As NSD_DATA_DataInfo
 
                 WriteData = Write_CleateWriteData(ClsRef_Class(IntCount2), ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), 0)  '書き込みデータ作成
                 ' ClsID is filled only by the read on the edit path, so on an append it stays
@@ -311,7 +302,7 @@ Check_DuplicationResult:
             Int32Ref_ChangeCount = IntChangeCount   '正常に処理が終わったので親クラスにコピー
             BlnRtn = True
         Catch ex As Exception
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_WRITE_ONE_BLOCK_DATA)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_WRITE_ONE_BLOCK_DATA)
         Finally
             ' The lock is released before the files are closed, and both always happen, whether
             ' the method succeeds, fails or throws.
@@ -338,13 +329,13 @@ Check_DuplicationResult:
     ''' <param name="StrVal_FieldName">更新するフィールド名</param>
     ''' <param name="ObjVal_Value">書き込む値</param>
     ''' <returns>結果</returns>
-    Public Function Write_OneFiledData(ByVal IntVal_FileNo As CYRIBEX_FILE_NO, ByVal Int64Val_ReadWriteRecodeNo As Int64, ByVal ClsVal_Class As Object, _
+    Public Function Write_OneFiledData(ByVal IntVal_FileNo As NSD_FILE_NO, ByVal Int64Val_ReadWriteRecodeNo As Int64, ByVal ClsVal_Class As Object, _
                                        ByVal StrVal_FieldName As String, ByVal ObjVal_Value As Object) As Boolean
         ' Rewrites one field of a stored record. The rest of the record keeps its stored values
         ' because the record is read in first. No duplicate-key or change-count check is done
         ' here.
         Dim BlnRtn As Boolean = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Dim BlnLock As Boolean = False  '記録中排他中
         Dim IntChangeCount As Integer = 0  '書き込みをチェックする
 
@@ -368,16 +359,16 @@ Check_DuplicationResult:
 
             '現在の書き込みデータを取得する
             Select Case ClsPrv_FileInfo(IntVal_FileNo).DataTableStyle
-                Case CYRIBEX_DATA_TABLE_STYLE.STYLE_DENPYOU
-                    Dim DenpyouStyle As CYRIBEX_DENPYOU_DATA_STYLE = ClsPrv_FileInfo(IntVal_FileNo).DataTableDenpyouStyle
-                    If DenpyouStyle = CYRIBEX_DENPYOU_DATA_STYLE.STYLE_ONE_ANY_STYLE_DATA Then      '任意フィールドの振り分けを１つのクラスに設定する
+                Case NSD_DATA_TABLE_STYLE.STYLE_DENPYOU
+                    Dim DenpyouStyle As NSD_DENPYOU_DATA_STYLE = ClsPrv_FileInfo(IntVal_FileNo).DataTableDenpyouStyle
+                    If DenpyouStyle = NSD_DENPYOU_DATA_STYLE.STYLE_ONE_ANY_STYLE_DATA Then      '任意フィールドの振り分けを１つのクラスに設定する
 
                         '標準データファイル
                         Read_AnyStyleDataFile(WriteClass, IntChangeCount, ClsPrv_FileInfo(IntVal_FileNo).FileNo, Int64Val_ReadWriteRecodeNo, ClsPrv_FileInfo(IntVal_FileNo).DenpyouKindFieldName, IntDenpyouKind, ClsID)
                     Else
                         Exit Select
                     End If
-                Case CYRIBEX_DATA_TABLE_STYLE.STYLE_MASTER
+                Case NSD_DATA_TABLE_STYLE.STYLE_MASTER
                     '標準データファイル
                     Read_DataFile(WriteClass, IntChangeCount, ClsPrv_FileInfo(IntVal_FileNo).FileNo, Int64Val_ReadWriteRecodeNo, ClsID)
                 Case Else
@@ -393,7 +384,7 @@ Check_DuplicationResult:
                 ObjFieldValue = GetValue_SettingFieldValue(FldInfo, ObjVal_Value)   '値を設定用にフォーマットするフーマットにあった形で返す
                 FldInfo.SetValue(WriteClass, ObjFieldValue)
 
-                Dim WriteData() As CYRIBEX_DATA_DataInfo   '書き込みデータ
+                Dim WriteData() As NSD_DATA_DataInfo   '書き込みデータ
                 WriteData = Write_CleateWriteData(WriteClass, ClsPrv_FileInfo(IntVal_FileNo), IntDenpyouKind)  '書き込みデータ作成
                 If ClsID IsNot Nothing Then  '修正の場合は書き込みデータにレコードIDを書き込む(元に戻すデータのため)
                     For IntCount As Integer = 0 To WriteData.Length - 1
@@ -404,9 +395,9 @@ Check_DuplicationResult:
 
                 ' Both the before and after use kinds are given as USE_OK, whatever kind the
                 ' record actually has.
-                Dim UseKind(1) As CYRIBEX_DATA_USE_KIND   '使用区分、第１引数：追加前の値、第２：追加後の値
-                UseKind(0) = CYRIBEX_DATA_USE_KIND.USE_OK
-                UseKind(1) = CYRIBEX_DATA_USE_KIND.USE_OK
+                Dim UseKind(1) As NSD_DATA_USE_KIND   '使用区分、第１引数：追加前の値、第２：追加後の値
+                UseKind(0) = NSD_DATA_USE_KIND.USE_OK
+                UseKind(1) = NSD_DATA_USE_KIND.USE_OK
 
                 If Write_OneDataFile(WriteData, ClsPrv_FileInfo(IntVal_FileNo), UseKind, Int64Val_ReadWriteRecodeNo) Then   '１件のファイル書き込み
                     If ConnectionData(ClsPrv_FileInfo(IntVal_FileNo), WriteData, WriteClass, -1) = False Then   '結ぶ情報がある場合は結ぶ
@@ -443,12 +434,12 @@ NO_CLOSE_END:
     ''' <param name="IntVal_SearchKeyNo">サーチキーナン番号、-1は全部</param>
     ''' <param name="IntVal_ErrNo">返り値</param>
     ''' <returns>結果</returns>
-    Public Function RefreshSearchKey(ByVal IntVal_FileNo As CYRIBEX_FILE_NO, ByVal IntVal_SearchKeyNo As Integer, ByRef IntVal_ErrNo As CYRIBEX_DATAFILE_ERROR_NO) As Boolean
+    Public Function RefreshSearchKey(ByVal IntVal_FileNo As NSD_FILE_NO, ByVal IntVal_SearchKeyNo As Integer, ByRef IntVal_ErrNo As NSD_DATAFILE_ERROR_NO) As Boolean
         ' Deletes the chosen search keys and rebuilds them from every stored record. It also
         ' recounts the active, in-use, suspended and deleted records and writes the counts back
         ' only if they changed.
         Dim BlnRtn As Boolean = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Dim BlnLock As Boolean = False  '記録中排他中
         Try
             ' Files that search in memory return False at once, with the error still set to
@@ -467,9 +458,9 @@ NO_CLOSE_END:
 
                 Dim IntStartSearchIndex As Integer
                 Dim IntEndSearchIndex As Integer
-                Dim FileInfo As CYRIBEX_DataFileInfo
+                Dim FileInfo As NSD_DataFileInfo
                 Dim SearchFile As String
-                Dim SearchManagement As CYRIBEX_DATA_SearchManagementInfo
+                Dim SearchManagement As NSD_DATA_SearchManagementInfo
 
                 IntStartSearchIndex = 0
                 IntEndSearchIndex = 0
@@ -496,12 +487,12 @@ NO_CLOSE_END:
                         SearchFile = .Folder & StrPrv_DirectorySeparatorChar & .SearchInfo(IntNumber).SearchManagementFileName
                         Try
                             If OpenSearchFile(.SearchManagementFileNo, SearchFile) = False Then GoTo ERROR_PROC
-                            SearchManagement = New CYRIBEX_DATA_SearchManagementInfo()   '管理ファイル作成
+                            SearchManagement = New NSD_DATA_SearchManagementInfo()   '管理ファイル作成
                             ' Key index 0 maps to management record 1, so record numbers run one
                             ' above the key index.
                             ReadWrite_SearchManagement(
-                                 CYRIBEX_FILE_READ_WRITE.FILE_WRITE, .SearchManagementFileNo,
-                                 CType(IntNumber + 1, CYRIBEX_FILE_MANAGEMENT_RECODE_INFO), SearchManagement)                               '初期値を書き込む
+                                 NSD_FILE_READ_WRITE.FILE_WRITE, .SearchManagementFileNo,
+                                 CType(IntNumber + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), SearchManagement)                               '初期値を書き込む
 
                             ' The jump still runs Finally, so the search file is closed. An
                             ' exception in this block is ignored and the loop goes on.
@@ -518,17 +509,17 @@ SUCCESS_PROC:
                 '---------------------------------------
                 '管理レコードを全件読み込みサーチキーを再構築する
                 '---------------------------------------
-                Dim MngRec As New CYRIBEX_DATA_ManagementInfo
-                Dim CurMngRec As New CYRIBEX_DATA_ManagementInfo
-                ReadWrite_Management(CYRIBEX_FILE_READ_WRITE.FILE_READ, _
-                                     CType(ClsPrv_FileInfo(IntVal_FileNo).FileNo, CYRIBEX_FILE_MANAGEMENT_RECODE_INFO), _
-                                     CYRIBEX_FILE_STATE.STATE_SERVER, MngRec, CurMngRec)
+                Dim MngRec As New NSD_DATA_ManagementInfo
+                Dim CurMngRec As New NSD_DATA_ManagementInfo
+                ReadWrite_Management(NSD_FILE_READ_WRITE.FILE_READ, _
+                                     CType(ClsPrv_FileInfo(IntVal_FileNo).FileNo, NSD_FILE_MANAGEMENT_RECODE_INFO), _
+                                     NSD_FILE_STATE.STATE_SERVER, MngRec, CurMngRec)
                 Dim BlnErrExists As Boolean = False  'エラーがあった
 
-                Dim IntArray() As CYRIBEX_DATA_DataInfo
+                Dim IntArray() As NSD_DATA_DataInfo
                 Dim BlnInvalid As Boolean   '無効データ
 
-                Dim ArgEventInfo As New CYRIBEX_DATA_RefreshSearchKeyInfo   'リフレッシュ中イベント引数
+                Dim ArgEventInfo As New NSD_DATA_RefreshSearchKeyInfo   'リフレッシュ中イベント引数
                 ArgEventInfo.Int64_AllDataCount = MngRec.Int64_DataCount
                 Dim UseCount As Int64 = 0, StopCount As Int64 = 0, DeleteCount As Int64 = 0, ActiveDataCount As Int64 = 0
                 ' This loop runs over every physical slot, deleted ones included, while the
@@ -538,7 +529,7 @@ SUCCESS_PROC:
                     ' stops the rebuild by setting Bln_Stop. A stop leaves only the records
                     ' already processed with rebuilt keys.
                     If ArgEventInfo.Bln_Stop Then   '強制中止
-                        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_USER_STOP)
+                        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_USER_STOP)
                         GoTo ERROR_PROC
                     End If
                     ' Progress advances before the read, so skipped slots count as processed too.
@@ -553,10 +544,10 @@ SUCCESS_PROC:
                             ' Unreadable records are skipped. Any other read error aborts the
                             ' rebuild and is reported through IntVal_ErrNo, which is set only in
                             ' this case.
-                            Case CYRIBEX_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA, CYRIBEX_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA_ID   '不正データの場合は無視する
+                            Case NSD_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA, NSD_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA_ID   '不正データの場合は無視する
                                 BlnInvalid = True
                             Case Else
-                                IntVal_ErrNo = CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_FILE
+                                IntVal_ErrNo = NSD_DATAFILE_ERROR_NO.ERR_READ_FILE
                                 GoTo ERROR_PROC
                         End Select
                     End If
@@ -569,7 +560,7 @@ SUCCESS_PROC:
                     For IntFldCount As Integer = 0 To IntArray.Length - 1
                         ' If any block of the record is marked as physically deleted, the whole
                         ' record is dropped.
-                        If IntArray(IntFldCount).Cls_DataRecodeInfo.Int32_UseData = CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATA Then   '物理的削除データ
+                        If IntArray(IntFldCount).Cls_DataRecodeInfo.Int32_UseData = NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA Then   '物理的削除データ
                             BlnInvalid = True
                             Exit For
                         End If
@@ -583,7 +574,7 @@ SUCCESS_PROC:
                     'データをクラスに変換
                     Dim Obj_Class As Object = Nothing
                     Dim ObjValue As Object
-                    Dim UseKind As CYRIBEX_DATA_USE_KIND
+                    Dim UseKind As NSD_DATA_USE_KIND
                     Dim FInfo As System.Reflection.FieldInfo
                     Dim IntIsArray As Integer = 0  '配列に入っている
                     ' A FileClass that is an array of more than one element is converted as an
@@ -611,13 +602,13 @@ SUCCESS_PROC:
                             FInfo = Obj_Class.GetType().GetField(StrPub_Field_Name_UseKind)   '使用区分
                             If FInfo IsNot Nothing Then
                                 ObjValue = FInfo.GetValue(Obj_Class)
-                                UseKind = CType(ConvertInteger(ObjValue), CYRIBEX_DATA_USE_KIND)
+                                UseKind = CType(ConvertInteger(ObjValue), NSD_DATA_USE_KIND)
                                 Select Case UseKind
-                                    Case CYRIBEX_DATA_USE_KIND.USE_OK
+                                    Case NSD_DATA_USE_KIND.USE_OK
                                         UseCount += 1
-                                    Case CYRIBEX_DATA_USE_KIND.USE_STOP
+                                    Case NSD_DATA_USE_KIND.USE_STOP
                                         StopCount += 1
-                                    Case CYRIBEX_DATA_USE_KIND.USE_DELETE
+                                    Case NSD_DATA_USE_KIND.USE_DELETE
                                         DeleteCount += 1
                                 End Select
                             End If
@@ -639,15 +630,15 @@ SUCCESS_PROC:
                     MngRec.Int64_DataUseCount = UseCount
                     MngRec.Int64_DataStopCount = StopCount
                     MngRec.Int64_DataDeleteCount = DeleteCount
-                    ReadWrite_Management(CYRIBEX_FILE_READ_WRITE.FILE_WRITE, _
-                                         CType(ClsPrv_FileInfo(IntVal_FileNo).FileNo, CYRIBEX_FILE_MANAGEMENT_RECODE_INFO), _
-                                         CYRIBEX_FILE_STATE.STATE_SERVER, MngRec, CurMngRec)
+                    ReadWrite_Management(NSD_FILE_READ_WRITE.FILE_WRITE, _
+                                         CType(ClsPrv_FileInfo(IntVal_FileNo).FileNo, NSD_FILE_MANAGEMENT_RECODE_INFO), _
+                                         NSD_FILE_STATE.STATE_SERVER, MngRec, CurMngRec)
                 End If
                 BlnRtn = True   '成功
 ' The success path also reaches this label, after BlnRtn has already been set.
 ERROR_PROC:
             Catch ex As Exception
-                SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_REFRESH_SEARCH_KEY1)   '　全くわからないエラー
+                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_REFRESH_SEARCH_KEY1)   '　全くわからないエラー
             Finally
                 If BlnLock Then
                     UnLock_Management(ClsPrv_FileInfo(IntVal_FileNo).FileNo)
@@ -656,7 +647,7 @@ ERROR_PROC:
             End Try
         Catch ex As Exception
             '全くわからないエラー
-            SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_REFRESH_SEARCH_KEY)
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_REFRESH_SEARCH_KEY)
         Finally
         End Try
         Return BlnRtn

@@ -1,11 +1,9 @@
 Option Explicit On
 Imports System.Runtime.InteropServices
 
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
     Implements IDisposable
 
-    ''' <summary>各データブロックに付加する情報の量を格納する変数 宣言【 CYRIBEX_DATA_DataRecodeInfo構造体の大きさ が返る 】</summary>
-    Private IntPrv_DataBlockInfo_Size As Integer
 
     '''========================================================================
     ''' <summary>
@@ -16,12 +14,12 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="BlnVal_DeleteSearchManagementFile">検索管理ファイルも削除する場合、True　その他、False</param>
     ''' <returns>True:成功、False:失敗</returns>
     '''========================================================================
-    Private Function DeleteSearchFileAll(ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo _
-                                         , ByVal ClsVal_SearchInfo As CYRIBEX_SEARCH_DATA_NAME_INFO _
+    Private Function DeleteSearchFileAll(ByVal ClsVal_FileInfo As NSD_DataFileInfo _
+                                         , ByVal ClsVal_SearchInfo As NSD_SEARCH_DATA_NAME_INFO _
                                          , ByVal BlnVal_DeleteSearchManagementFile As Boolean) As Boolean
 
         DeleteSearchFileAll = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Dim FilePath As String
         Dim LoopCount As Integer
@@ -72,7 +70,7 @@ Partial Public Class CYRIBEXDataFile
             '例外が発生した時
 
             'エラーメッセージ退避
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_DELETE_FILE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_DELETE_FILE)
         End Try
 
     End Function
@@ -84,15 +82,15 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="ClsVal_FileInfo">対象ファイルの情報が格納されたクラス</param>
     ''' <returns>True:成功、False:失敗</returns>
     '''========================================================================
-    Private Function Write_CleateWriteData(ByRef ClsRef_Class As Object, ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo, Optional ByVal IntVal_DataTypeNo As Integer = Nothing) As CYRIBEX_DATA_DataInfo()
+    Private Function Write_CleateWriteData(ByRef ClsRef_Class As Object, ByVal ClsVal_FileInfo As NSD_DataFileInfo, Optional ByVal IntVal_DataTypeNo As Integer = Nothing) As NSD_DATA_DataInfo()
 
         ' Nothing is the failure result, from GetWriteData returning False or from an exception.
         Write_CleateWriteData = Nothing
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             Dim Bytes As Byte()
-            Dim WriteData() As CYRIBEX_DATA_DataInfo
+            Dim WriteData() As NSD_DATA_DataInfo
             Bytes = Nothing
             Dim MyDataBlockSize As Integer
             With ClsVal_FileInfo
@@ -119,7 +117,7 @@ Partial Public Class CYRIBEXDataFile
                     WriteData = Nothing
                     ReDim WriteData(WrittenBlockCount - 1)
                     For LoopCount = 0 To WrittenBlockCount - 1
-                        WriteData(LoopCount) = New CYRIBEX_DATA_DataInfo
+                        WriteData(LoopCount) = New NSD_DATA_DataInfo
                         With WriteData(LoopCount)
                             ' Every block carries the full record length, while Int32_MyDataSize
                             ' holds this block's share; only the last block can be shorter. ID and
@@ -142,7 +140,7 @@ Partial Public Class CYRIBEXDataFile
             '例外が発生した時
 
             'エラーメッセージ退避
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_WRITE_CLEATE_WRITE_DATA)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_WRITE_CLEATE_WRITE_DATA)
         Finally
 
         End Try
@@ -182,16 +180,16 @@ Partial Public Class CYRIBEXDataFile
     '''========================================================================
     Public Function Read_DataFile(ByRef ClsRef_Class As Object _
                                   , ByRef Int32Ref_ChangeCount As Integer _
-                                  , ByVal IntVal_FileNo As CYRIBEX_FILE_NO _
+                                  , ByVal IntVal_FileNo As NSD_FILE_NO _
                                   , ByVal Int64Val_ReadRecodeNo As Int64 _
                                   , Optional ByRef Int64Ref_ID() As Int64 = Nothing) As Boolean
 
         Read_DataFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             Dim ClsBuff_Class() As Object
-            Dim AryVal_FileNo() As CYRIBEX_FILE_NO
+            Dim AryVal_FileNo() As NSD_FILE_NO
 
             ClsBuff_Class = Nothing
             AryVal_FileNo = Nothing
@@ -208,7 +206,7 @@ Partial Public Class CYRIBEXDataFile
         Catch ex As Exception
             '例外が発生した時
             'エラーナンバー取得
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_DATA_FILE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_DATA_FILE)
         Finally
 
         End Try
@@ -231,16 +229,16 @@ Partial Public Class CYRIBEXDataFile
     '''========================================================================
     Public Function Read_DataFile(ByRef ClsRef_Class() As Object _
                                   , ByRef Int32Ref_ChangeCount As Integer _
-                                  , ByVal IntVal_FileNo() As CYRIBEX_FILE_NO _
+                                  , ByVal IntVal_FileNo() As NSD_FILE_NO _
                                   , ByVal Int64Val_ReadRecodeNo As Int64 _
                                   , Optional ByRef Int64Ref_ID() As Int64 = Nothing) As Boolean
 
         Read_DataFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             Dim CntVal As Integer
-            Dim AryCls_DataRead() As CYRIBEX_DATA_DataInfo
+            Dim AryCls_DataRead() As NSD_DATA_DataInfo
 
 
             ' Int64Ref_ID is always replaced by a new array holding one ID per file number,
@@ -262,7 +260,7 @@ Partial Public Class CYRIBEXDataFile
 
             Read_DataFile = True
         Catch ex As Exception
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_DATA_FILE01)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_DATA_FILE01)
         Finally
 
         End Try
@@ -278,34 +276,34 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="ClsVal_FileInfo">対象ファイルの情報が格納されたクラス</param>
     ''' <param name="Int64Val_ReadRecodeNo">読み込み要求されたID ex.レコードNo(BeforeNo)</param>
     ''' <param name="IntVal_ReadStyle">ALL :すべて
-    '''                                OK_ONLY　（CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATAのみ）
-    '''                                DELETE_ONLY　（CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATAのみ）
-    '''                                NOT_OK　（CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA以外）
-    '''                                NOT_DELETE　（CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATA以外）
+    '''                                OK_ONLY　（NSD_MASTERDATA_DELETE_STYLE.OK_DATAのみ）
+    '''                                DELETE_ONLY　（NSD_MASTERDATA_DELETE_STYLE.DELETE_DATAのみ）
+    '''                                NOT_OK　（NSD_MASTERDATA_DELETE_STYLE.OK_DATA以外）
+    '''                                NOT_DELETE　（NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA以外）
     ''' </param>
-    ''' <param name="Int32Val_DeleteStyle">削除する場合、CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATAを
+    ''' <param name="Int32Val_DeleteStyle">削除する場合、NSD_MASTERDATA_DELETE_STYLE.DELETE_DATAを
     '''                                     設定する
     ''' </param>
     ''' <returns>True:成功、False:失敗</returns>
     '''========================================================================
-    Private Function Read_OneDataFile(ByRef ClsRef_ReadData() As CYRIBEX_DATA_DataInfo _
+    Private Function Read_OneDataFile(ByRef ClsRef_ReadData() As NSD_DATA_DataInfo _
                                       , ByRef Int32Ref_ChangeCount As Integer _
-                                      , ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo _
+                                      , ByVal ClsVal_FileInfo As NSD_DataFileInfo _
                                       , ByVal Int64Val_ReadRecodeNo As Int64 _
-                                      , Optional ByVal IntVal_ReadStyle As CYRIBEX_MASTER_READ_STYLE = CYRIBEX_MASTER_READ_STYLE.ALL _
-                                      , Optional ByVal Int32Val_DeleteStyle As CYRIBEX_MASTERDATA_DELETE_STYLE = CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA) As Boolean
+                                      , Optional ByVal IntVal_ReadStyle As NSD_MASTER_READ_STYLE = NSD_MASTER_READ_STYLE.ALL _
+                                      , Optional ByVal Int32Val_DeleteStyle As NSD_MASTERDATA_DELETE_STYLE = NSD_MASTERDATA_DELETE_STYLE.OK_DATA) As Boolean
 
         ' Walks a block chain from the given record number, following each header's AfterRecodeNo
         ' until a link of 0. The result is True only when that 0 is reached. A failed block read,
         ' a filter mismatch on any block or a bad header ends the walk with False and leaves
         ' ClsRef_ReadData as Nothing.
         Read_OneDataFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             Dim DataCount As Integer
             Dim MyDataBlockSize As Integer
-            Dim AryCls_MasterReadData() As CYRIBEX_DATA_DataInfo
+            Dim AryCls_MasterReadData() As NSD_DATA_DataInfo
             Dim Bln_First As Boolean
             Dim Bln_Last As Boolean
             Dim Byte_ReadData() As Byte
@@ -329,24 +327,24 @@ Partial Public Class CYRIBEXDataFile
                 End If
                 Byte_ReadData = Nothing
                 ReDim Byte_ReadData(ClsVal_FileInfo.OneDataBlockSize - 1)
-                If ReadWrite_Data(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.FileNo, CntVal, Byte_ReadData, True, 0) = False Then Exit Do
+                If ReadWrite_Data(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.FileNo, CntVal, Byte_ReadData, True, 0) = False Then Exit Do
                 ReDim Preserve AryCls_MasterReadData(DataCount)
-                AryCls_MasterReadData(DataCount) = New CYRIBEX_DATA_DataInfo
+                AryCls_MasterReadData(DataCount) = New NSD_DATA_DataInfo
                 ConvertDataRecodeInfo(Byte_ReadData, AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo)
                 ' The read style is checked on every block, not only the head, so a single block
                 ' with a different UseData value fails the whole record. No error number is set
                 ' for such a mismatch.
                 Select Case IntVal_ReadStyle
-                    Case CYRIBEX_MASTER_READ_STYLE.ALL
+                    Case NSD_MASTER_READ_STYLE.ALL
                         '条件なし
-                    Case CYRIBEX_MASTER_READ_STYLE.OK_ONLY
-                        If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int32_UseData <> CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA Then Exit Do
-                    Case CYRIBEX_MASTER_READ_STYLE.DELETE_ONLY
-                        If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int32_UseData <> CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATA Then Exit Do
-                    Case CYRIBEX_MASTER_READ_STYLE.NOT_OK
-                        If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int32_UseData = CYRIBEX_MASTERDATA_DELETE_STYLE.OK_DATA Then Exit Do
-                    Case CYRIBEX_MASTER_READ_STYLE.NOT_DELETE
-                        If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int32_UseData = CYRIBEX_MASTERDATA_DELETE_STYLE.DELETE_DATA Then Exit Do
+                    Case NSD_MASTER_READ_STYLE.OK_ONLY
+                        If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int32_UseData <> NSD_MASTERDATA_DELETE_STYLE.OK_DATA Then Exit Do
+                    Case NSD_MASTER_READ_STYLE.DELETE_ONLY
+                        If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int32_UseData <> NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA Then Exit Do
+                    Case NSD_MASTER_READ_STYLE.NOT_OK
+                        If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int32_UseData = NSD_MASTERDATA_DELETE_STYLE.OK_DATA Then Exit Do
+                    Case NSD_MASTER_READ_STYLE.NOT_DELETE
+                        If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int32_UseData = NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA Then Exit Do
                 End Select
 
                 ' Every block keeps the full payload size, including any trailing bytes past the
@@ -359,7 +357,7 @@ Partial Public Class CYRIBEXDataFile
                         ' The requested number must be the head of a chain, whose BeforeRecodeNo
                         ' is 0.
                         If .Int64_BeforeRecodeNo <> 0 Then
-                            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA)
+                            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA)
                             Exit Do
                         End If
                         WorkInt64 = .Int64_ID
@@ -372,7 +370,7 @@ Partial Public Class CYRIBEXDataFile
                     ' Every later block must carry the head's ID, so a link into another record's
                     ' chain stops the walk here.
                     If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int64_ID <> WorkInt64 Then
-                        Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA_ID)
+                        Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA_ID)
                         Exit Do
                     End If
                 End If
@@ -389,7 +387,7 @@ Partial Public Class CYRIBEXDataFile
             '例外が発生した時
 
             'エラーメッセージ退避
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_READ_ONE_DATA_FILE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_ONE_DATA_FILE)
 
         Finally
         End Try
@@ -405,13 +403,13 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="Int64Val_ReadRecodeNo">読み込み要求されたID ex.レコードNo(BeforeNo)</param>
     ''' <returns>True:成功、False:失敗</returns>
     '''------------------------------------------------------------------------
-    Private Function LowRead_OneDataFile(ByRef ClsRef_ReadData() As CYRIBEX_DATA_DataInfo _
-                                        , ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo _
+    Private Function LowRead_OneDataFile(ByRef ClsRef_ReadData() As NSD_DATA_DataInfo _
+                                        , ByVal ClsVal_FileInfo As NSD_DataFileInfo _
                                         , ByVal Int64Val_ReadRecodeNo As Int64 _
                                         , ByRef BlnRef_Skip As Boolean) As Boolean
         Dim DataCount As Integer
         Dim MyDataBlockSize As Integer
-        Dim AryCls_MasterReadData() As CYRIBEX_DATA_DataInfo
+        Dim AryCls_MasterReadData() As NSD_DATA_DataInfo
         Dim Bln_First As Boolean
         Dim Bln_Last As Boolean
         Dim Byte_ReadData() As Byte
@@ -421,7 +419,7 @@ Partial Public Class CYRIBEXDataFile
         ' Uses the same chain walk as Read_OneDataFile, but with no read-style filter and no
         ' change count returned.
         LowRead_OneDataFile = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             DataCount = 0
@@ -439,9 +437,9 @@ Partial Public Class CYRIBEXDataFile
                 End If
                 Byte_ReadData = Nothing
                 ReDim Byte_ReadData(ClsVal_FileInfo.OneDataBlockSize - 1)
-                If ReadWrite_Data(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.FileNo, CntVal, Byte_ReadData, True, 0) = False Then Exit Do
+                If ReadWrite_Data(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.FileNo, CntVal, Byte_ReadData, True, 0) = False Then Exit Do
                 ReDim Preserve AryCls_MasterReadData(DataCount)
-                AryCls_MasterReadData(DataCount) = New CYRIBEX_DATA_DataInfo
+                AryCls_MasterReadData(DataCount) = New NSD_DATA_DataInfo
                 ConvertDataRecodeInfo(Byte_ReadData, AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo)
                 ' A head whose BeforeRecodeNo is not 0 is reported through BlnRef_Skip with a True
                 ' result and ClsRef_ReadData left as Nothing. BlnRef_Skip is never set to False
@@ -457,14 +455,14 @@ Partial Public Class CYRIBEXDataFile
                 If Bln_First = True Then
                     With AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo
                         If .Int64_BeforeRecodeNo <> 0 Then
-                            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA)
+                            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA)
                             Exit Do
                         End If
                         WorkInt64 = .Int64_ID
                     End With
                 Else
                     If AryCls_MasterReadData(DataCount).Cls_DataRecodeInfo.Int64_ID <> WorkInt64 Then
-                        Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA_ID)
+                        Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_ILLEGAL_DATA_ID)
                         Exit Do
                     End If
                 End If
@@ -482,7 +480,7 @@ Partial Public Class CYRIBEXDataFile
             '例外が発生した時
 
             'エラーメッセージ退避
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_LOW_READ_ONE_DATA_FILE)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_LOW_READ_ONE_DATA_FILE)
 
         Finally
         End Try
@@ -490,7 +488,7 @@ Partial Public Class CYRIBEXDataFile
 
     '''========================================================================
     ''' <summary>
-    ''' データブロックの情報を取得する関数 CYRIBEX_DATA_DataRecodeInfo構造体から取得
+    ''' データブロックの情報を取得する関数 NSD_DATA_DataRecodeInfo構造体から取得
     ''' </summary>
     ''' <param name="ByteVal_Data">変換元のデータ</param>
     ''' <param name="ClsRef_DataRecodeInfo">処理結果を格納する変数</param>
@@ -501,16 +499,16 @@ Partial Public Class CYRIBEXDataFile
     ''' </history>
     '''========================================================================
     Private Function ConvertDataRecodeInfo(ByVal ByteVal_Data() As Byte _
-                                           , ByRef ClsRef_DataRecodeInfo As CYRIBEX_DATA_DataRecodeInfo) As Boolean
+                                           , ByRef ClsRef_DataRecodeInfo As NSD_DATA_DataRecodeInfo) As Boolean
         Dim RetryCount As Integer
         Dim AllocData As IntPtr
         ConvertDataRecodeInfo = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             ' The header object is created here when it is Nothing, and because the parameter is
             ' ByRef the caller receives it.
-            If ClsRef_DataRecodeInfo Is Nothing Then ClsRef_DataRecodeInfo = New CYRIBEX_DATA_DataRecodeInfo
+            If ClsRef_DataRecodeInfo Is Nothing Then ClsRef_DataRecodeInfo = New NSD_DATA_DataRecodeInfo
             AllocData = System.IntPtr.Zero
             RetryCount = IntPrv_StructureToPtrRetryCount
             ' Do...Loop While tests at the end, so one attempt always runs, even when the retry
@@ -564,7 +562,7 @@ Partial Public Class CYRIBEXDataFile
             '例外が発生した時
 
             'エラーメッセージ退避
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_DATA_RECODE_INFO)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_DATA_RECODE_INFO)
         Finally
 
         End Try
@@ -573,7 +571,7 @@ Partial Public Class CYRIBEXDataFile
 
     '''========================================================================
     ''' <summary>
-    ''' データブロックに書き込む情報を取得する関数 CYRIBEX_DATA_DataRecodeInfo構造体を取得
+    ''' データブロックに書き込む情報を取得する関数 NSD_DATA_DataRecodeInfo構造体を取得
     ''' </summary>
     ''' <param name="ClsVal_DataInfo">変換元のデータ</param>
     ''' <param name="ByteRef_Data">処理結果を格納する変数</param>
@@ -581,7 +579,7 @@ Partial Public Class CYRIBEXDataFile
     ''' <history>Date 2009/12/07 作成
     ''' </history>
     '''========================================================================
-    Private Function ConvertWriteRecodeInfo(ByVal ClsVal_DataInfo As CYRIBEX_DATA_DataRecodeInfo _
+    Private Function ConvertWriteRecodeInfo(ByVal ClsVal_DataInfo As NSD_DATA_DataRecodeInfo _
                                             , ByRef ByteRef_Data() As Byte) As Boolean
         Dim RetryCount As Integer
         Dim AllocData As IntPtr
@@ -592,7 +590,7 @@ Partial Public Class CYRIBEXDataFile
         Dim ConvertSize As Integer
         Dim Offset As Integer
         ConvertWriteRecodeInfo = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             AllocData = System.IntPtr.Zero
@@ -655,7 +653,7 @@ Partial Public Class CYRIBEXDataFile
             '例外が発生した時
 
             'エラーメッセージ退避
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_RECODE_INFO)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_RECODE_INFO)
         Finally
 
         End Try
@@ -663,13 +661,13 @@ Partial Public Class CYRIBEXDataFile
     End Function
 
     ''' <summary>
-    ''' データブロックに書き込む情報を取得する関数 CYRIBEX_DATA_SearchDataRecodeInfo構造体を取得
+    ''' データブロックに書き込む情報を取得する関数 NSD_DATA_SearchDataRecodeInfo構造体を取得
     ''' </summary>
     ''' <param name="ClsVal_DataInfo">変換元のデータ</param>
     ''' <param name="ByteRef_Data">処理結果を格納する変数</param>
     ''' <returns>True:成功、False:失敗</returns>
     ''' <history>Date 2017/01/18 作成 基幹NSDBへ追加</history>
-    Private Function ConvertWriteSearchDataRecodeInfo(ByVal ClsVal_DataInfo As CYRIBEX_DATA_SearchDataRecodeInfo _
+    Private Function ConvertWriteSearchDataRecodeInfo(ByVal ClsVal_DataInfo As NSD_DATA_SearchDataRecodeInfo _
                                             , ByRef ByteRef_Data() As Byte) As Boolean
         Dim RetryCount As Integer
         Dim AllocData As IntPtr
@@ -680,7 +678,7 @@ Partial Public Class CYRIBEXDataFile
         Dim ConvertSize As Integer
         Dim Offset As Integer
         ConvertWriteSearchDataRecodeInfo = False
-        SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
             AllocData = System.IntPtr.Zero
@@ -734,7 +732,7 @@ Partial Public Class CYRIBEXDataFile
             '例外が発生した時
 
             'エラーメッセージ退避
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_SEARCH_DATA_RECODE_INFO)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_CONVERT_WRITE_SEARCH_DATA_RECODE_INFO)
         Finally
 
         End Try

@@ -2,13 +2,9 @@ Option Explicit On
 Imports System.IO
 
 
-Partial Public Class CYRIBEXDataFile
+Partial Public Class NSDDataFile
     Implements IDisposable
 
-    ''' <summary>
-    ''' The record count held here sets how many records the shift moves.
-    ''' </summary>
-    Private ClsPrv_Management_SearchFile As CYRIBEX_DATA_SearchManagementInfo
 
 #Region "データメソッド"
     ''' <summary>
@@ -17,7 +13,7 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="ClsRef_SearchArg"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function MoveSearchRecodePointer(ByRef ClsRef_SearchArg As CYRIBEX_SEARCH_ARGUMENT_INFO, _
+    Private Function MoveSearchRecodePointer(ByRef ClsRef_SearchArg As NSD_SEARCH_ARGUMENT_INFO, _
                                               ByVal IntVal_InserPointer As Long) As Boolean
 
         Dim I64Val_ReadWriteCount As Long
@@ -28,7 +24,7 @@ Partial Public Class CYRIBEXDataFile
         ' the caller.
         MoveSearchRecodePointer = False
         ' The error number is reset first, so a later check sees only errors from this call.
-        Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
 
         Try
@@ -41,13 +37,13 @@ Partial Public Class CYRIBEXDataFile
                 '挿入位置からのデータを読み込み次の行に書き込み
 
                 'データの読み込み
-                If ReadWrite_SearchRecodeBlockData(CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsRef_SearchArg.FileInfo.SearchFileNoS, _
+                If ReadWrite_SearchRecodeBlockData(NSD_FILE_READ_WRITE.FILE_READ, ClsRef_SearchArg.FileInfo.SearchFileNoS, _
                                                    IntVal_InserPointer, I64Val_ReadWriteCount, ByteArr_SearchReadKey, True) = False Then
                     Exit Function
                 End If
 
                 'データの書き込み
-                If ReadWrite_SearchRecodeBlockData(CYRIBEX_FILE_READ_WRITE.FILE_WRITE, ClsRef_SearchArg.FileInfo.SearchFileNoS, _
+                If ReadWrite_SearchRecodeBlockData(NSD_FILE_READ_WRITE.FILE_WRITE, ClsRef_SearchArg.FileInfo.SearchFileNoS, _
                                                    IntVal_InserPointer + 1, I64Val_ReadWriteCount, ByteArr_SearchReadKey, True) = False Then
                     Exit Function
                 End If
@@ -60,7 +56,7 @@ Partial Public Class CYRIBEXDataFile
         Catch ex As Exception
             ' Exceptions are turned into this error number and the function returns False. The
             ' shift may have been partly written.
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_MOVE_SEARCH_RECODE_POINTER)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_MOVE_SEARCH_RECODE_POINTER)
 
         Finally
 
@@ -77,17 +73,17 @@ Partial Public Class CYRIBEXDataFile
     ''' <param name="IntVal_GetStyle"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function SearchKeyCompea(ByVal ClsVal_SearchKey1 As CYRIBEX_DATA_SearchKeyInfo, _
-                                     ByVal ClsVal_SearchKey2 As CYRIBEX_DATA_SearchKeyInfo, _
-                                     ByVal ClsVal_SearchInfo As CYRIBEX_SEARCH_DATA_INFO, _
-                                     ByVal IntVal_GetStyle() As CYRIBEX_SEARCH_GET_STYLE, _
+    Private Function SearchKeyCompea(ByVal ClsVal_SearchKey1 As NSD_DATA_SearchKeyInfo, _
+                                     ByVal ClsVal_SearchKey2 As NSD_DATA_SearchKeyInfo, _
+                                     ByVal ClsVal_SearchInfo As NSD_SEARCH_DATA_INFO, _
+                                     ByVal IntVal_GetStyle() As NSD_SEARCH_GET_STYLE, _
                                      Optional ByVal IntVal_CheckIndexNo As Integer = -1) As Integer
 
         ' The result is -1, 0 or 1. It starts at -1, which is what is returned if an exception
         ' occurs before any item is compared.
         Dim Cmp As Integer = -1
 
-        Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SUCCESS)
+        Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         '検索時はスレッドのカルチャーを固定する
         Dim Old_Cul As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
@@ -100,7 +96,7 @@ Partial Public Class CYRIBEXDataFile
             Dim IntVal_Loop As Integer = 0
 
             '比較のソート順を取得------------------------------------------------
-            Dim Variant_SortType() As CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE = Nothing
+            Dim Variant_SortType() As NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE = Nothing
             Call ClsVal_SearchInfo.GetSortType(Variant_SortType)
 
             '特殊比較のアサインを判断--------------------------------------------
@@ -149,7 +145,7 @@ Partial Public Class CYRIBEXDataFile
                                 Case Else
                                     ' DESC only negates a nonzero result. Equal items stay 0 and
                                     ' let the next item decide.
-                                    If Variant_SortType(IntVal_Loop) = CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC Then
+                                    If Variant_SortType(IntVal_Loop) = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC Then
                                         Cmp = Cmp * -1
                                     End If
 
@@ -172,7 +168,7 @@ Partial Public Class CYRIBEXDataFile
                                     Cmp = 1
                                 End If
 
-                                If Variant_SortType(IntVal_Loop) = CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC Then
+                                If Variant_SortType(IntVal_Loop) = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC Then
                                     Cmp = Cmp * -1
                                 End If
 
@@ -195,11 +191,11 @@ Partial Public Class CYRIBEXDataFile
 
                                 Dim Obj_Search1 As Object
                                 Dim Obj_Search2 As Object
-                                Dim Enum_UseKind_1 As CYRIBEX_DATA_USE_KIND
-                                Dim Enum_UseKind_2 As CYRIBEX_DATA_USE_KIND
+                                Dim Enum_UseKind_1 As NSD_DATA_USE_KIND
+                                Dim Enum_UseKind_2 As NSD_DATA_USE_KIND
 
-                                Enum_UseKind_1 = CYRIBEX_DATA_USE_KIND.USE_OK
-                                Enum_UseKind_2 = CYRIBEX_DATA_USE_KIND.USE_OK
+                                Enum_UseKind_1 = NSD_DATA_USE_KIND.USE_OK
+                                Enum_UseKind_2 = NSD_DATA_USE_KIND.USE_OK
                                 Obj_Search1 = GetDateValueAndUsekind(StrArr_SearchWork(0), Enum_UseKind_1)
                                 Obj_Search2 = GetDateValueAndUsekind(StrArr_SearchWork(1), Enum_UseKind_2)
 
@@ -274,7 +270,7 @@ Partial Public Class CYRIBEXDataFile
                                     Case 0
                                         Is_SpecialCompeaOK = True
                                     Case Else
-                                        If Variant_SortType(IntVal_Loop) = CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC Then
+                                        If Variant_SortType(IntVal_Loop) = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC Then
                                             Cmp = Cmp * -1
                                         End If
 
@@ -294,7 +290,7 @@ Partial Public Class CYRIBEXDataFile
                                 Cmp = 1
                             End If
 
-                            If Variant_SortType(IntVal_Loop) = CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC Then
+                            If Variant_SortType(IntVal_Loop) = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC Then
                                 Cmp = Cmp * -1
                             End If
                     End Select
@@ -321,12 +317,12 @@ Partial Public Class CYRIBEXDataFile
                     Is_SpecialCompeaOK = False
                     ' Only the low 16 bits select the style. Any bits above them are ignored by
                     ' every Select Case here.
-                    Select Case CType(IntVal_GetStyle(IntVal_Loop), CYRIBEX_SEARCH_GET_STYLE) And &HFFFF
-                        Case CYRIBEX_SEARCH_GET_STYLE.GET_KEY_PART_THROW, _
-                             CYRIBEX_SEARCH_GET_STYLE.GET_PART_THROW, _
-                             CYRIBEX_SEARCH_GET_STYLE.GET_PART_REVERSE, _
-                             CYRIBEX_SEARCH_GET_STYLE.GET_SPECIAL_KEY_COMPEA1, _
-                             CYRIBEX_SEARCH_GET_STYLE.GET_SPECIAL_KEY_COMPEA2
+                    Select Case CType(IntVal_GetStyle(IntVal_Loop), NSD_SEARCH_GET_STYLE) And &HFFFF
+                        Case NSD_SEARCH_GET_STYLE.GET_KEY_PART_THROW, _
+                             NSD_SEARCH_GET_STYLE.GET_PART_THROW, _
+                             NSD_SEARCH_GET_STYLE.GET_PART_REVERSE, _
+                             NSD_SEARCH_GET_STYLE.GET_SPECIAL_KEY_COMPEA1, _
+                             NSD_SEARCH_GET_STYLE.GET_SPECIAL_KEY_COMPEA2
 
                             ' Only the match flag comes back from SearchKeySpecialCompea. Cmp is
                             ' not updated here and keeps its value from an earlier item, or -1.
@@ -338,37 +334,37 @@ Partial Public Class CYRIBEXDataFile
                                 Case "String", "Char"
                                     '一致率によって検索を行う
 
-                                    Select Case CType(IntVal_GetStyle(IntVal_Loop), CYRIBEX_SEARCH_GET_STYLE) And &HFFFF
-                                        Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_MATCH, _
-                                             CYRIBEX_SEARCH_GET_STYLE.GET_ALL_SMALL, _
-                                             CYRIBEX_SEARCH_GET_STYLE.GET_ALL_LARGE, _
-                                             CYRIBEX_SEARCH_GET_STYLE.GET_PART_SMALL_MATCH, _
-                                             CYRIBEX_SEARCH_GET_STYLE.GET_PART_LARGE_MATCH
+                                    Select Case CType(IntVal_GetStyle(IntVal_Loop), NSD_SEARCH_GET_STYLE) And &HFFFF
+                                        Case NSD_SEARCH_GET_STYLE.GET_ALL_MATCH, _
+                                             NSD_SEARCH_GET_STYLE.GET_ALL_SMALL, _
+                                             NSD_SEARCH_GET_STYLE.GET_ALL_LARGE, _
+                                             NSD_SEARCH_GET_STYLE.GET_PART_SMALL_MATCH, _
+                                             NSD_SEARCH_GET_STYLE.GET_PART_LARGE_MATCH
 
                                             '完全一致
-                                            If (IntVal_GetStyle(IntVal_Loop) And CYRIBEX_SEARCH_GET_STYLE.GET_ALL_LARGE) <> 0 Then
+                                            If (IntVal_GetStyle(IntVal_Loop) And NSD_SEARCH_GET_STYLE.GET_ALL_LARGE) <> 0 Then
                                                 Cmp = -1
                                             Else
                                                 Cmp = String.Compare(CType(ClsVal_SearchKey1.Obj_Data(IntVal_Loop), String), _
                                                 CType(ClsVal_SearchKey2.Obj_Data(IntVal_Loop), String), ClsVal_SearchInfo.ComparisonType)
                                             End If
 
-                                            Select Case CType(IntVal_GetStyle(IntVal_Loop), CYRIBEX_SEARCH_GET_STYLE) And &HFFFF
-                                                Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_MATCH
+                                            Select Case CType(IntVal_GetStyle(IntVal_Loop), NSD_SEARCH_GET_STYLE) And &HFFFF
+                                                Case NSD_SEARCH_GET_STYLE.GET_ALL_MATCH
                                                     Select Case Cmp
                                                         Case 0
                                                             Is_SpecialCompeaOK = True
                                                         Case Else
-                                                            If Variant_SortType(IntVal_Loop) = CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC Then
+                                                            If Variant_SortType(IntVal_Loop) = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC Then
                                                                 Cmp = Cmp * -1
                                                             End If
                                                     End Select
-                                                Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_SMALL, CYRIBEX_SEARCH_GET_STYLE.GET_PART_SMALL_MATCH
+                                                Case NSD_SEARCH_GET_STYLE.GET_ALL_SMALL, NSD_SEARCH_GET_STYLE.GET_PART_SMALL_MATCH
                                                     Select Case Cmp
                                                         Case 0
                                                             Is_SpecialCompeaOK = True
                                                         Case Else
-                                                            If Variant_SortType(IntVal_Loop) = CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC Then
+                                                            If Variant_SortType(IntVal_Loop) = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC Then
                                                                 Cmp = Cmp * -1
                                                             End If
                                                             ' SMALL styles accept an item that is equal, or
@@ -379,14 +375,14 @@ Partial Public Class CYRIBEXDataFile
                                                     End Select
 
                                                     ' 2004.05.20
-                                                Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_LARGE, _
-                                                     CYRIBEX_SEARCH_GET_STYLE.GET_PART_LARGE_MATCH
+                                                Case NSD_SEARCH_GET_STYLE.GET_ALL_LARGE, _
+                                                     NSD_SEARCH_GET_STYLE.GET_PART_LARGE_MATCH
 
                                                     Select Case Cmp
                                                         Case 0
                                                             Is_SpecialCompeaOK = True
                                                         Case Else
-                                                            If Variant_SortType(IntVal_Loop) = CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC Then
+                                                            If Variant_SortType(IntVal_Loop) = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC Then
                                                                 Cmp = Cmp * -1
                                                             End If
                                                             ' LARGE styles accept an item that is equal, or
@@ -409,7 +405,7 @@ Partial Public Class CYRIBEXDataFile
                                 Case Else
                                     '値による検索を行う
 
-                                    If (IntVal_GetStyle(IntVal_Loop) And CYRIBEX_SEARCH_GET_STYLE.GET_ALL_LARGE) <> 0 Then
+                                    If (IntVal_GetStyle(IntVal_Loop) And NSD_SEARCH_GET_STYLE.GET_ALL_LARGE) <> 0 Then
                                         Cmp = 1
                                     Else
                                         If CType(ClsVal_SearchKey1.Obj_Data(IntVal_Loop), Object) < _
@@ -423,7 +419,7 @@ Partial Public Class CYRIBEXDataFile
                                         End If
                                     End If
 
-                                    If Variant_SortType(IntVal_Loop) = CYRIBEX_SEARCH_DATA_INFO.CYRIBEX_SEARCH_SORT_TYPE.DESC Then
+                                    If Variant_SortType(IntVal_Loop) = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC Then
                                         Cmp = Cmp * -1
                                     End If
 
@@ -434,32 +430,32 @@ Partial Public Class CYRIBEXDataFile
                                     If IntVal_Loop <> ClsVal_SearchInfo.ItemType.Length - 1 Then
                                         'キーの最後の項目以外の時
 
-                                        Select Case CType(IntVal_GetStyle(IntVal_Loop), CYRIBEX_SEARCH_GET_STYLE) And &HFFFF
-                                            Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_MATCH
+                                        Select Case CType(IntVal_GetStyle(IntVal_Loop), NSD_SEARCH_GET_STYLE) And &HFFFF
+                                            Case NSD_SEARCH_GET_STYLE.GET_ALL_MATCH
                                                 If Cmp = 0 Then
                                                     Is_SpecialCompeaOK = True
                                                 Else
                                                     Exit For
                                                 End If
-                                            Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_SMALL
+                                            Case NSD_SEARCH_GET_STYLE.GET_ALL_SMALL
                                                 If Cmp < 0 Then
                                                     Is_SpecialCompeaOK = True
                                                 Else
                                                     Exit For
                                                 End If
-                                            Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_LARGE
+                                            Case NSD_SEARCH_GET_STYLE.GET_ALL_LARGE
                                                 If Cmp > 0 Then
                                                     Is_SpecialCompeaOK = True
                                                 Else
                                                     Exit For
                                                 End If
-                                            Case CYRIBEX_SEARCH_GET_STYLE.GET_PART_SMALL_MATCH
+                                            Case NSD_SEARCH_GET_STYLE.GET_PART_SMALL_MATCH
                                                 If Cmp <= 0 Then
                                                     Is_SpecialCompeaOK = True
                                                 Else
                                                     Exit For
                                                 End If
-                                            Case CYRIBEX_SEARCH_GET_STYLE.GET_PART_LARGE_MATCH
+                                            Case NSD_SEARCH_GET_STYLE.GET_PART_LARGE_MATCH
                                                 If Cmp >= 0 Then
                                                     Is_SpecialCompeaOK = True
                                                 End If
@@ -488,14 +484,14 @@ Partial Public Class CYRIBEXDataFile
                     '全域一致以外
 
 
-                    Select Case CType(IntVal_GetStyle(0), CYRIBEX_SEARCH_GET_STYLE) And &HFFFF
-                        Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_MATCH
+                    Select Case CType(IntVal_GetStyle(0), NSD_SEARCH_GET_STYLE) And &HFFFF
+                        Case NSD_SEARCH_GET_STYLE.GET_ALL_MATCH
                             Cmp = 0
 
-                        Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_SMALL
+                        Case NSD_SEARCH_GET_STYLE.GET_ALL_SMALL
                             Cmp = -1
 
-                        Case CYRIBEX_SEARCH_GET_STYLE.GET_ALL_LARGE
+                        Case NSD_SEARCH_GET_STYLE.GET_ALL_LARGE
                             Cmp = 1
 
                     End Select
@@ -505,7 +501,7 @@ Partial Public Class CYRIBEXDataFile
         Catch ex As Exception
             ' On an exception the error number is set and the Cmp reached so far is returned. No
             ' exception leaves this function.
-            Call SetErrorNo(CYRIBEX_DATAFILE_ERROR_NO.ERR_SEARCH_KEY_COMPEA)
+            Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SEARCH_KEY_COMPEA)
 
         Finally
             System.Threading.Thread.CurrentThread.CurrentCulture = Old_Cul

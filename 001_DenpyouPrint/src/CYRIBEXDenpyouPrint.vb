@@ -2,7 +2,7 @@
 ''' Draws slip layouts for direct printing, for preview with a background picture, and for a setting
 ''' check that only measures items against the paper. It also records which data keys were printed.
 ''' </summary>
-Public Class CYRIBEXDenpyouPrint
+Public Class NSDDenpyouPrint
     Implements IDisposable
 
     Private IntCls_DenpyouKind As Integer = 0
@@ -11,7 +11,7 @@ Public Class CYRIBEXDenpyouPrint
     Private BlnCls_CheckPrintUnitOneData As Boolean = False     '印刷単位：「一つのデータ（伝票枚数はシステム設定の枚数）」を一時無視するかどうか
     Private BlnCls_PrintUnitOneData As Boolean = False '印刷単位：「一つのデータ（伝票枚数はシステム設定の枚数）」で印刷するかどうか（プログラム側の設定）
     Private Cls_KeysList As ArrayList = Nothing
-    Private Cls_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo = Nothing
+    Private Cls_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Nothing
     ''' <summary>
     ''' The saved slip names are indexed like ClsPub_Denpyou_PRunInfo.
     ''' </summary>
@@ -84,11 +84,11 @@ Public Class CYRIBEXDenpyouPrint
     '---------------------------------------------------
     '　伝票印刷項目コントロールクラス　
     '---------------------------------------------------
-    Public Property DKind() As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+    Public Property DKind() As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
         Get
             Return Cls_DKind
         End Get
-        Set(value As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo)
+        Set(value As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
             Cls_DKind = value
         End Set
     End Property
@@ -141,18 +141,18 @@ Public Class CYRIBEXDenpyouPrint
     '---------------------------------------------------
     '　戻値：　なし　
     '---------------------------------------------------
-    Public Sub Denpyou_PrintPreview(ByVal sender As Object, ByRef e As CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEXPrintPreviewEventArgs)
+    Public Sub Denpyou_PrintPreview(ByVal sender As Object, ByRef e As NSDClass.NSD_PrinterInfo.NSDPrintPreviewEventArgs)
         Try
 
             '内部データクラスの作成
             Select Case e.PreviewShowDataStyle
                 ' The run mode is set first, because every page handler branches on it.
-                Case DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintPreview_ShowDataStyle.Data_SampleCheck
+                Case DenpyouPrint.NSDClass.NSD_PrintPreview_ShowDataStyle.Data_SampleCheck
                     Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode =
-                    CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck
+                    NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck
                 Case Else
                     Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode =
-                        CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrintPreview
+                        NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrintPreview
             End Select
 
             ' The picture number selects the background file, the rotation and the preview margins
@@ -163,26 +163,26 @@ Public Class CYRIBEXDenpyouPrint
             '-----------------------------
             '伝票クラスの取得＆項目テンプレ作成
             '-----------------------------
-            Dim tmpDKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo = Nothing
+            Dim tmpDKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Nothing
             If Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Obj_Info IsNot Nothing Then
                 ' Obj_Info must hold the slip control object. Otherwise tmpDKind stays Nothing,
                 ' the next line throws, and the outer Catch ends the call without a preview.
                 tmpDKind = CType(
                     Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Obj_Info,
-                    CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo)
+                    NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
             End If
 
             '印刷項目のコピー
             tmpDKind.Cls_PPI = Nothing
             ' The setting check works on a Clone of the passed layout.
-            tmpDKind.Cls_PPI = CType(e.PrinterPrintInfo.Clone(), CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+            tmpDKind.Cls_PPI = CType(e.PrinterPrintInfo.Clone(), NSDPrinterPrintInfo.NSD_P_LayoutInfo)
 
 
             '内部データクラスの作成
             Select Case e.PreviewShowDataStyle
-                Case DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintPreview_ShowDataStyle.Data_SampleCheck
+                Case DenpyouPrint.NSDClass.NSD_PrintPreview_ShowDataStyle.Data_SampleCheck
                     Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode =
-                        CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck
+                        NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck
 
                     ' 要求項目NO.260(0000382):設定チェックのともない、PrintDocumentが設定されていないと、DefaultPageSettingsにアクセスできない。
                     ' 設定チェックでは、ダミーのPrintDocumentを作成し、設定した内容を反映して、チェックを行うようにする。
@@ -216,7 +216,7 @@ Public Class CYRIBEXDenpyouPrint
 
                 Case Else
                     Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode =
-                        CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrintPreview
+                        NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrintPreview
             End Select
 
             '-----------------------------
@@ -227,7 +227,7 @@ Public Class CYRIBEXDenpyouPrint
             '------------------------------
             Select Case e.PreviewShowDataStyle
                 ' Only input-data previews use the real data. Every other style uses sample data.
-                Case DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintPreview_ShowDataStyle.Data_Input
+                Case DenpyouPrint.NSDClass.NSD_PrintPreview_ShowDataStyle.Data_Input
                     'プレビュー時にサンプルデータを使用しない（名前表示項目入力をしている場合は印刷しないデータがない場合は印刷しない）
                     Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Bln_PrintPreviewDataSample = False
                 Case Else
@@ -245,7 +245,7 @@ Public Class CYRIBEXDenpyouPrint
                 tmpPreview.Event_PrintPage = tmpDKind.Int_Instance_Event_PrintPage
 
                 'プリンター名をコピー
-                If Mdl_Common.CYRIBEXIsNullOrEmpty(e.PrinterSetting.Str_PrinterName) = False Then
+                If Mdl_Common.NSDIsNullOrEmpty(e.PrinterSetting.Str_PrinterName) = False Then
                     tmpPreview.PrinterName = e.PrinterSetting.Str_PrinterName
                 End If
 
@@ -279,7 +279,7 @@ Public Class CYRIBEXDenpyouPrint
                     tmpPreview.ShowDialog()
                 Else
                     '見つからない場合、メッセージ表示
-                    Call Mdl_Msg.CYRIBEXMsgBox("設定されている" & vbCrLf &
+                    Call Mdl_Msg.NSDMsgBox("設定されている" & vbCrLf &
                                             " プリンタ:" & tmpPreview.PrinterName & vbCrLf &
                                             "が見つかりません。" & vbCrLf &
                                             "プリンター設定でプリンター名を指定してください。",
@@ -323,7 +323,7 @@ Public Class CYRIBEXDenpyouPrint
                     Exit Sub
                 End If
 
-                Dim tmpDKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+                Dim tmpDKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
                 ' The backup is indexed like ClsPub_Denpyou_PRunInfo. Entries without run info or
                 ' Obj_Info stay Nothing.
                 ReDim StrCls_DenpyouNameBk(0 To Mdl_SystemMain.ClsPub_Denpyou_PRunInfo.Length)
@@ -333,7 +333,7 @@ Public Class CYRIBEXDenpyouPrint
                         AndAlso Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(i).Obj_Info IsNot Nothing Then
 
                         tmpDKind = CType(Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(i).Obj_Info,
-                                         CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo)
+                                         NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
 
                         StrCls_DenpyouNameBk(i) = tmpDKind.Str_Name
                     End If
@@ -344,7 +344,7 @@ Public Class CYRIBEXDenpyouPrint
                 '伝票の名前復元の場合
                 '--------------------
             ElseIf StrCls_DenpyouNameBk IsNot Nothing Then
-                Dim tmpDKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+                Dim tmpDKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
 
                 For i As Integer = 0 To StrCls_DenpyouNameBk.Length - 1
                     If Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(i) IsNot Nothing _
@@ -352,7 +352,7 @@ Public Class CYRIBEXDenpyouPrint
 
                         tmpDKind = CType(
                             Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(i).Obj_Info,
-                            CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo)
+                            NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
                         ' Restore writes every saved slot back, including Nothing for kinds that
                         ' had no name when the backup was taken.
                         tmpDKind.Str_Name = StrCls_DenpyouNameBk(i)
@@ -381,7 +381,7 @@ Public Class CYRIBEXDenpyouPrint
     '---------------------------------------------------
     Public Sub PrintPage_Start(ByVal sender As Object,
                                ByRef e As System.Drawing.Printing.PrintPageEventArgs,
-                               ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo,
+                               ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo,
                                ByRef BlnRef_NextPrint As Boolean,
                                ByRef BlnRef_UseSampleData As Boolean)
         Try
@@ -392,7 +392,7 @@ Public Class CYRIBEXDenpyouPrint
             If Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Obj_Info IsNot Nothing Then
                 ' If there is no Obj_Info, ClsRef_DKind keeps the value the caller passed in.
                 ClsRef_DKind = CType(Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Obj_Info,
-                                     CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo)
+                                     NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
             End If
 
             '-----------------------------
@@ -410,7 +410,7 @@ Public Class CYRIBEXDenpyouPrint
 
 
             Select Case Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode
-                Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrinterPrint  '設定されたプリンターに直接印刷
+                Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrinterPrint  '設定されたプリンターに直接印刷
                     '--------------------------------
                     '印刷データの取得（発生イベント）
                     '--------------------------------
@@ -427,7 +427,7 @@ Public Class CYRIBEXDenpyouPrint
                             IntCls_PrintPageNo += 1
                         End If
 
-                        Dim tmpNPEventArgs As New CYRIBEXPrintEventArgs
+                        Dim tmpNPEventArgs As New NSDPrintEventArgs
                         '----------------
                         '印刷関係処理読み込み
                         '----------------
@@ -459,13 +459,13 @@ Public Class CYRIBEXDenpyouPrint
 
                     End If
 
-                Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrintPreview  '印刷プレビュー表示
+                Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrintPreview  '印刷プレビュー表示
                     'プレビューの設定(サンプルデータを使うかどうか)
                     BlnRef_UseSampleData =
                         ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Bln_PrintPreviewDataSample
 
 
-                Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
+                Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
                     BlnRef_UseSampleData = True '強制的にサンプルデータを使用
 
                 Case Else
@@ -483,14 +483,14 @@ Public Class CYRIBEXDenpyouPrint
     '---------------------------------------------------
     '　引数：　(INP)ByVal sender As System.Object                      ：イベント発生元
     '　　　　：(INP)ByRef e As System.Drawing.Printing.PrintPageEventArgs：PrinPageEventArgsデータクラス
-    '　　　　：(OUT)ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo　：伝票情報
+    '　　　　：(OUT)ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo　：伝票情報
     '　　　　：(OUT)ByRef BlnRef_NextPrint As Boolean　　　　　　　　　　　　　　　　：次も印刷する場合はTrue
     '---------------------------------------------------
     '　戻値：　なし　
     '---------------------------------------------------
     Public Sub PrintPage_End(ByVal sender As Object,
                                ByRef e As System.Drawing.Printing.PrintPageEventArgs,
-                               ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo,
+                               ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo,
                                ByRef BlnRef_NextPrint As Boolean)
 
         Dim intLoc_VCnt As Integer
@@ -519,20 +519,20 @@ Public Class CYRIBEXDenpyouPrint
             sngLoc_Margin_LEFT = 0
             sngLoc_Margin_Top = 0
             Select Case Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode
-                Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrinterPrint  '設定されたプリンターに直接印刷
+                Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrinterPrint  '設定されたプリンターに直接印刷
                     'プリンターに印刷開始位置を取得
                     sngLoc_Margin_LEFT = ClsRef_DKind.Cls_PPI.Sng_Margin_LEFT
                     sngLoc_Margin_Top = ClsRef_DKind.Cls_PPI.Sng_Margin_Top
 
                 ' The preview margins depend on the background picture. The top margin gets an
                 ' extra 1 mm.
-                Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrintPreview  '印刷プレビュー表示
+                Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrintPreview  '印刷プレビュー表示
                     'プレビュー表示のマージン値設定
                     sngLoc_Margin_LEFT = 0 + Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Sng_Preview_Margin_Left(Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_DenpyouPictureNo)
                     sngLoc_Margin_Top = 1 + Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Sng_Preview_Margin_Top(Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_DenpyouPictureNo)
 
                 ' The setting check uses the printer margins, so its bounds match a real print.
-                Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
+                Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
                     'プレビュー表示のマージン値設定
                     sngLoc_Margin_LEFT = ClsRef_DKind.Cls_PPI.Sng_Margin_LEFT
                     sngLoc_Margin_Top = ClsRef_DKind.Cls_PPI.Sng_Margin_Top
@@ -553,7 +553,7 @@ Public Class CYRIBEXDenpyouPrint
             intLoc_VCnt = 0
             Dim BlnLoc_Quit As Boolean = False
             Select Case Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode
-                Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
+                Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
                     Dim tmpItemName As String = Nothing
                     ' The first item that fails ends the check, and its name is reported.
                     For intLoc_VCnt = 0 To ClsRef_DKind.Cls_PPI.EntryItems.Length - 1
@@ -562,7 +562,7 @@ Public Class CYRIBEXDenpyouPrint
 
                         ' tmpItemName keeps the most recent name item seen so far, including the
                         ' current item if it is one.
-                        If ClsRef_DKind.Cls_PPI.EntryItems(intLoc_VCnt).Int_ItemStyle = DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name Then
+                        If ClsRef_DKind.Cls_PPI.EntryItems(intLoc_VCnt).Int_ItemStyle = DenpyouPrint.NSDClass.NSD_PrintOutItem_Style.Style_Name Then
                             '名前が入力されていた場合
                             tmpItemName = ClsRef_DKind.Cls_PPI.EntryItems(intLoc_VCnt).Str_ItemName
                         End If
@@ -573,7 +573,7 @@ Public Class CYRIBEXDenpyouPrint
                                 ClsRef_DKind.Cls_PPI.EntryItems(intLoc_VCnt).Str_ItemName
                             ' The reported item becomes "name item - failing item" when a name
                             ' item came before it.
-                            If Mdl_Common.CYRIBEXIsNullOrEmpty(tmpItemName) = False Then
+                            If Mdl_Common.NSDIsNullOrEmpty(tmpItemName) = False Then
                                 Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Str_SettingErrItem =
                                 tmpItemName & " - " &
                                     Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Str_SettingErrItem
@@ -592,7 +592,7 @@ Public Class CYRIBEXDenpyouPrint
             'サンプル印刷の場合
             If Mdl_ProgramRegKeyCheck.BlnPub_SampleProgram = False Then
                 Select Case Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode
-                    Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrinterPrint  '設定されたプリンターに直接印刷
+                    Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrinterPrint  '設定されたプリンターに直接印刷
                         'フォントの設定
                         Mdl_SystemMain.ClsPub_NSDPBPS.SetFont(Drawing.SystemFonts.DefaultFont.Name, 11, False, False, False, False)
 
@@ -632,7 +632,7 @@ Public Class CYRIBEXDenpyouPrint
 
                         Dim StrLoc_ONE As String = Nothing
                         Dim StrLoc_LINE As String = Nothing
-                        Dim clsLoc_Date As New CYRIBEXCalendar.CYRIBEXDate
+                        Dim clsLoc_Date As New NSDCalendar.NSDDate
                         StrLoc_ONE = "この伝票は印刷サンプルです　" _
                                        & clsLoc_Date.DateFormat(Now, "yyyy/MM/dd HH:mm") _
                                        & " 架空ソフト社(www.vendor.example)"
@@ -644,7 +644,7 @@ Public Class CYRIBEXDenpyouPrint
                         ' The loop is inclusive, so linecount+1 copies are joined with " ** ", and
                         ' the first copy starts with "** ".
                         For intLoc_VCnt = 0 To intLoc_linecount
-                            If CYRIBEXIsNullOrEmpty(StrLoc_LINE) = False Then
+                            If NSDIsNullOrEmpty(StrLoc_LINE) = False Then
                                 StrLoc_LINE = StrLoc_LINE & " ** "
                             Else
                                 StrLoc_LINE = "** "
@@ -701,11 +701,11 @@ Public Class CYRIBEXDenpyouPrint
                     ' The key index is the page counter minus one, with a floor of 0.
                     ' PrintPage_Start advances the counter before the page is drawn, so page 1
                     ' records key 0. The index must stay below KeysList.Count.
-                    lngLoc_RecodeNo = DirectCast(Cls_KeysList(intLoc_KeyIndex), CYRIBEXDataFile.CYRIBEX_DATA_SearchKeyInfo).Int64_RecodeNo
+                    lngLoc_RecodeNo = DirectCast(Cls_KeysList(intLoc_KeyIndex), NSDDataFile.NSD_DATA_SearchKeyInfo).Int64_RecodeNo
 
                     'データファイルに書き込み
                     ClsPub_DataFile.Write_OneFiledData(
-                        CType(.IntCls_FileNo, CYRIBEXDataFile.CYRIBEX_FILE_NO),
+                        CType(.IntCls_FileNo, NSDDataFile.NSD_FILE_NO),
                         lngLoc_RecodeNo,
                         .ObjCls_DataClassObject,
                         Mdl_Common.StrPub_Field_Name_DenpyouPrint,
@@ -720,7 +720,7 @@ Public Class CYRIBEXDenpyouPrint
             Select Case Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode
                 ' A setting check is a single measuring pass. Cancel stops the dummy job, and the
                 ' exit skips the HasMorePages decision.
-                Case CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
+                Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
                     '設定チェックなので、印刷しない
                     e.Cancel = True
                     Exit Sub
@@ -756,11 +756,11 @@ Public Class CYRIBEXDenpyouPrint
     ''' This returns True only when the pattern has a printer name. A pattern number out of range
     ''' gives False through the Catch.
     ''' </summary>
-    Public Function IsSettingOkPrinter(ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo, ByVal IntVal_PrintPattern As Integer) As Boolean
+    Public Function IsSettingOkPrinter(ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo, ByVal IntVal_PrintPattern As Integer) As Boolean
         IsSettingOkPrinter = False
         Try
             IsSettingOkPrinter =
-                Not CYRIBEXIsNullOrEmpty(ClsRef_DKind.Cls_Printer_SettingInfoList(IntVal_PrintPattern).Str_PrinterName)
+                Not NSDIsNullOrEmpty(ClsRef_DKind.Cls_Printer_SettingInfoList(IntVal_PrintPattern).Str_PrinterName)
         Catch ex As Exception
 
         End Try
@@ -775,7 +775,7 @@ Public Class CYRIBEXDenpyouPrint
     '---------------------------------------------------
     '　戻値：　なし　
     '---------------------------------------------------
-    Public Sub DispDenpyou_Print(ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo, ByVal IntVal_PrintPattern As Integer)
+    Public Sub DispDenpyou_Print(ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo, ByVal IntVal_PrintPattern As Integer)
 
         Try
             '-----------------------
@@ -792,11 +792,11 @@ Public Class CYRIBEXDenpyouPrint
                 '印刷位置印刷単位をセット
                 ClsRef_DKind.Cls_PPI = Nothing
                 ' Each print starts from a Clone of the pattern's layout.
-                ClsRef_DKind.Cls_PPI = CType(ClsRef_DKind.Cls_PPI_List(IntVal_PrintPattern).Clone(), CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+                ClsRef_DKind.Cls_PPI = CType(ClsRef_DKind.Cls_PPI_List(IntVal_PrintPattern).Clone(), NSDPrinterPrintInfo.NSD_P_LayoutInfo)
 
                 If ClsRef_DKind.Cls_RunInfo IsNot Nothing Then
                     ' The mode is set before Print, because the page handlers branch on it.
-                    ClsRef_DKind.Cls_RunInfo.Int_Mode = CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrinterPrint
+                    ClsRef_DKind.Cls_RunInfo.Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrinterPrint
                 End If
 
                 ' StandardPrintController prints without the progress dialog.
@@ -824,13 +824,13 @@ Public Class CYRIBEXDenpyouPrint
     '---------------------------------------------------
     '　戻値：　なし　
     '---------------------------------------------------
-    Public Sub SetPDocument(ByRef ClsRef_PSetting As CYRIBEXPrinterInfo.SettingInfo, ByRef ClsRef_PDocument As System.Drawing.Printing.PrintDocument)
+    Public Sub SetPDocument(ByRef ClsRef_PSetting As NSDPrinterInfo.SettingInfo, ByRef ClsRef_PDocument As System.Drawing.Printing.PrintDocument)
 
         Try
             With ClsRef_PSetting
 
                 'プリンター名
-                If Mdl_Common.CYRIBEXIsNullOrEmpty(.Str_PrinterName) = False Then
+                If Mdl_Common.NSDIsNullOrEmpty(.Str_PrinterName) = False Then
                     ' The paper source, size and resolution lists below come from the printer
                     ' chosen here, so the name must be set first.
                     ClsRef_PDocument.DefaultPageSettings.PrinterSettings.PrinterName = .Str_PrinterName
@@ -866,9 +866,9 @@ Public Class CYRIBEXDenpyouPrint
                 If .Bln_PaperLandscape = True Then
                     ' Values other than vertical or horizontal leave the orientation unchanged.
                     Select Case .Int_PaperLandscape
-                        Case CYRIBEXPrinterInfo.CYRIBEX_PG_PaperLandscape.Paper_Vertical
+                        Case NSDPrinterInfo.NSD_PG_PaperLandscape.Paper_Vertical
                             ClsRef_PDocument.DefaultPageSettings.Landscape = False
-                        Case CYRIBEXPrinterInfo.CYRIBEX_PG_PaperLandscape.Paper_Horizontal
+                        Case NSDPrinterInfo.NSD_PG_PaperLandscape.Paper_Horizontal
                             ClsRef_PDocument.DefaultPageSettings.Landscape = True
                     End Select
                 End If
@@ -903,11 +903,11 @@ Public Class CYRIBEXDenpyouPrint
     '---------------------------------------------------
     '　戻値：　なし　
     '---------------------------------------------------
-    Public Sub SetAllFont(ByVal ClsVal_Font As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+    Public Sub SetAllFont(ByVal ClsVal_Font As NSDClass.NSD_FontInfo.NSDFontInfo)
         Try
 
             ' A Clone is kept as the fallback font for items that have no font of their own.
-            ClsPub_AllFont = CType(ClsVal_Font.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+            ClsPub_AllFont = CType(ClsVal_Font.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
             With ClsVal_Font
                 ClsPub_NSDPBPS.SetFont(
                          .FontName, .FontSize, .FontBold, .FontItalic, .FontStrikeout, .FontUnderline)
@@ -931,29 +931,29 @@ Public Class CYRIBEXDenpyouPrint
     '　戻値：　なし　
     '---------------------------------------------------
     Public Sub PrintItem(ByVal e As System.Drawing.Printing.PrintPageEventArgs,
-                         ByVal ClsVal_PrintItem As CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo,
+                         ByVal ClsVal_PrintItem As NSDPrinterPrintInfo.NSDPPI_ItemInfo,
                          ByVal SngVal_Margin_Left As Single,
                          ByVal SngVal_Margin_Top As Single,
-                         ByRef ClsRef_RunInfo As CYRIBEXPrinterInfo.RunInfo)
+                         ByRef ClsRef_RunInfo As NSDPrinterInfo.RunInfo)
         Try
             If ClsVal_PrintItem.Bln_Print = False Then Exit Sub
             ' Empty data skips every item except name items. Name items have no case below, so
             ' they are never drawn. The setting check uses their Str_ItemName only to label
             ' errors.
-            If ClsVal_PrintItem.Int_ItemStyle <> DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name AndAlso
-                    CYRIBEXIsNullOrEmpty(ClsVal_PrintItem.Str_PrintData) = True Then Exit Sub
+            If ClsVal_PrintItem.Int_ItemStyle <> DenpyouPrint.NSDClass.NSD_PrintOutItem_Style.Style_Name AndAlso
+                    NSDIsNullOrEmpty(ClsVal_PrintItem.Str_PrintData) = True Then Exit Sub
 
             With ClsVal_PrintItem
                 Select Case .Int_ItemStyle
-                    Case DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data  '項目
+                    Case DenpyouPrint.NSDClass.NSD_PrintOutItem_Style.Style_Data  '項目
                         'フォントを再設定するか？チェック
-                        Dim ClsLoc_Font As New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+                        Dim ClsLoc_Font As New NSDClass.NSD_FontInfo.NSDFontInfo
                         'フォント指定がない場合
                         If ClsVal_PrintItem.Cls_Font Is Nothing Then
                             ' Items without their own font use the whole-slip font.
-                            ClsLoc_Font = CType(ClsPub_AllFont.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            ClsLoc_Font = CType(ClsPub_AllFont.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                         Else
-                            ClsLoc_Font = CType(ClsVal_PrintItem.Cls_Font.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            ClsLoc_Font = CType(ClsVal_PrintItem.Cls_Font.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                         End If
 
                         'フォント一致で比較
@@ -978,29 +978,29 @@ Public Class CYRIBEXDenpyouPrint
                             sngLoc_Width_Size = 2.54 * ClsVal_PrintItem.Sng_Print_Width_Count
 
                             Select Case ClsVal_PrintItem.Int_Print_Width_Align
-                                Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left  '横幅調整タイプ-左端
-                                    ClsPub_NSDPBPS.TextHState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_TOP
-                                Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Center  '横幅調整タイプ-中央
-                                    ClsPub_NSDPBPS.TextHState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_CENTER
-                                Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right  '横幅調整タイプ-右端
-                                    ClsPub_NSDPBPS.TextHState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_BOTTOM
+                                Case NSDClass.NSD_HorizontalAlignment.Left  '横幅調整タイプ-左端
+                                    ClsPub_NSDPBPS.TextHState = NSDPrintOut.NSDTextPositionStyle.Position_V_TOP
+                                Case NSDClass.NSD_HorizontalAlignment.Center  '横幅調整タイプ-中央
+                                    ClsPub_NSDPBPS.TextHState = NSDPrintOut.NSDTextPositionStyle.Position_V_CENTER
+                                Case NSDClass.NSD_HorizontalAlignment.Right  '横幅調整タイプ-右端
+                                    ClsPub_NSDPBPS.TextHState = NSDPrintOut.NSDTextPositionStyle.Position_V_BOTTOM
                             End Select
 
 
                             '行
                         ElseIf ClsVal_PrintItem.Sng_Print_Row_Count > 1 Then
                             Select Case ClsVal_PrintItem.Int_Print_Width_Align
-                                Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left  '横幅調整タイプ-左端
-                                    ClsPub_NSDPBPS.TextHState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_TOP
-                                Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Center  '横幅調整タイプ-中央
-                                    ClsPub_NSDPBPS.TextHState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_CENTER
-                                Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right  '横幅調整タイプ-右端
-                                    ClsPub_NSDPBPS.TextHState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_BOTTOM
+                                Case NSDClass.NSD_HorizontalAlignment.Left  '横幅調整タイプ-左端
+                                    ClsPub_NSDPBPS.TextHState = NSDPrintOut.NSDTextPositionStyle.Position_V_TOP
+                                Case NSDClass.NSD_HorizontalAlignment.Center  '横幅調整タイプ-中央
+                                    ClsPub_NSDPBPS.TextHState = NSDPrintOut.NSDTextPositionStyle.Position_V_CENTER
+                                Case NSDClass.NSD_HorizontalAlignment.Right  '横幅調整タイプ-右端
+                                    ClsPub_NSDPBPS.TextHState = NSDPrintOut.NSDTextPositionStyle.Position_V_BOTTOM
                             End Select
 
                         Else
                             ' Single-cell items are placed at the top-left.
-                            ClsPub_NSDPBPS.TextHState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_TOP
+                            ClsPub_NSDPBPS.TextHState = NSDPrintOut.NSDTextPositionStyle.Position_V_TOP
                         End If
 
                         '縦の設定がスタイルの場合 35ﾐﾘ(4.233333ｲﾝﾁ/大きさMAX)×縦で割る
@@ -1009,24 +1009,24 @@ Public Class CYRIBEXDenpyouPrint
                             ' count of 3 gives a 12.7 mm box.
                             sngLoc_Row_Size = 4.233333333333333 * ClsVal_PrintItem.Sng_Print_Row_Count
                             Select Case ClsVal_PrintItem.Int_Print_Row_Align
-                                Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Top  '縦調整タイプ-上部
-                                    ClsPub_NSDPBPS.TextVState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_TOP
-                                Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Center  '縦調整タイプ-中央
-                                    ClsPub_NSDPBPS.TextVState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_CENTER
-                                Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Bottom  '縦調整タイプ-下部
-                                    ClsPub_NSDPBPS.TextVState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_BOTTOM
+                                Case NSDClass.NSD_VerticalAlignment.Top  '縦調整タイプ-上部
+                                    ClsPub_NSDPBPS.TextVState = NSDPrintOut.NSDTextPositionStyle.Position_V_TOP
+                                Case NSDClass.NSD_VerticalAlignment.Center  '縦調整タイプ-中央
+                                    ClsPub_NSDPBPS.TextVState = NSDPrintOut.NSDTextPositionStyle.Position_V_CENTER
+                                Case NSDClass.NSD_VerticalAlignment.Bottom  '縦調整タイプ-下部
+                                    ClsPub_NSDPBPS.TextVState = NSDPrintOut.NSDTextPositionStyle.Position_V_BOTTOM
                             End Select
                         ElseIf ClsVal_PrintItem.Sng_Print_Width_Count > 1 Then
                             Select Case ClsVal_PrintItem.Int_Print_Row_Align
-                                Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Top  '縦調整タイプ-上部
-                                    ClsPub_NSDPBPS.TextVState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_TOP
-                                Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Center  '縦調整タイプ-中央
-                                    ClsPub_NSDPBPS.TextVState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_CENTER
-                                Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Bottom  '縦調整タイプ-下部
-                                    ClsPub_NSDPBPS.TextVState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_BOTTOM
+                                Case NSDClass.NSD_VerticalAlignment.Top  '縦調整タイプ-上部
+                                    ClsPub_NSDPBPS.TextVState = NSDPrintOut.NSDTextPositionStyle.Position_V_TOP
+                                Case NSDClass.NSD_VerticalAlignment.Center  '縦調整タイプ-中央
+                                    ClsPub_NSDPBPS.TextVState = NSDPrintOut.NSDTextPositionStyle.Position_V_CENTER
+                                Case NSDClass.NSD_VerticalAlignment.Bottom  '縦調整タイプ-下部
+                                    ClsPub_NSDPBPS.TextVState = NSDPrintOut.NSDTextPositionStyle.Position_V_BOTTOM
                             End Select
                         Else
-                            ClsPub_NSDPBPS.TextVState = CYRIBEXPrintOut.CYRIBEXTextPositionStyle.Position_V_TOP
+                            ClsPub_NSDPBPS.TextVState = NSDPrintOut.NSDTextPositionStyle.Position_V_TOP
                         End If
 
                         '印刷内容（必要な体裁に変更）
@@ -1034,12 +1034,12 @@ Public Class CYRIBEXDenpyouPrint
 
 
                         '項目入力値の設定が固定桁数の場合
-                        If ClsVal_PrintItem.Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount Then
+                        If ClsVal_PrintItem.Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount Then
                             ' 横位置の揃え
                             Select Case ClsVal_PrintItem.Int_Print_FixCount_Align
-                                Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left  '横幅調整タイプ-左端
+                                Case NSDClass.NSD_HorizontalAlignment.Left  '横幅調整タイプ-左端
 
-                                Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right  '横幅調整タイプ-右端
+                                Case NSDClass.NSD_HorizontalAlignment.Right  '横幅調整タイプ-右端
                                     If ClsVal_PrintItem.Int_Print_FixCount > 1 Then
                                         StrLoc_Data = Space(ClsVal_PrintItem.Int_Print_FixCount) & StrLoc_Data
                                         ' For right alignment, the data is padded on the left with
@@ -1060,7 +1060,7 @@ Public Class CYRIBEXDenpyouPrint
                                   .Sng_Print_Hosei_X + SngVal_Margin_Left,
                                   .Sng_Print_Hosei_Y + SngVal_Margin_Top, .Sng_Print_Width_Space, , , ClsRef_RunInfo)
 
-                    Case DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle    '円
+                    Case DenpyouPrint.NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle    '円
                         ' The data string is compared as a Boolean, so the mark is drawn only when
                         ' it converts to True.
                         If .Str_PrintData = True Then
@@ -1068,16 +1068,16 @@ Public Class CYRIBEXDenpyouPrint
                                     .Sng_Print_Width_Count, .Sng_Print_Row_Count, .Sng_Print_Width_Space,
                                     .Sng_Print_Hosei_X + SngVal_Margin_Left, .Sng_Print_Hosei_Y + SngVal_Margin_Top, ClsRef_RunInfo)
                         End If
-                    Case DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark    'check
+                    Case DenpyouPrint.NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark    'check
                         If .Str_PrintData = True Then
                             PrintCheckMark(e, .Sng_Print_X, .Sng_Print_Y,
                                     .Sng_Print_Width_Count, .Sng_Print_Row_Count,
                                     .Sng_Print_Width_Space, .Sng_Print_Hosei_X + SngVal_Margin_Left,
                                     .Sng_Print_Hosei_Y + SngVal_Margin_Top, ClsRef_RunInfo)
                         End If
-                    Case DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark       'ｘマーク
+                    Case DenpyouPrint.NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark       'ｘマーク
                         If .Str_PrintData = True Then
-                            PrintXMark(e, CType(.Int_ItemSubStyle, DenpyouPrint.CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style),
+                            PrintXMark(e, CType(.Int_ItemSubStyle, DenpyouPrint.NSDClass.NSD_PrintOutItem_XMark_Style),
                                        .Sng_Print_X, .Sng_Print_Y,
                                         .Sng_Print_Width_Count, .Sng_Print_Row_Count, .Sng_Print_Width_Space,
                                         .Sng_Print_Hosei_X + SngVal_Margin_Left,
@@ -1106,7 +1106,7 @@ Public Class CYRIBEXDenpyouPrint
                     Optional ByVal SngVal_WidthSpace As Single = Nothing,
                     Optional ByVal BlnVal_FontSizeAuto As Boolean = True,
                     Optional ByVal ClsVal_Color As Color = Nothing,
-                        Optional ByRef ClsRef_RunInfo As CYRIBEXPrinterInfo.RunInfo = Nothing)
+                        Optional ByRef ClsRef_RunInfo As NSDPrinterInfo.RunInfo = Nothing)
         Try
             '色設定無し
             If ClsVal_Color = Nothing Then
@@ -1121,7 +1121,7 @@ Public Class CYRIBEXDenpyouPrint
 
             ' ClsRef_RunInfo must be set, because the mode is read from it. In a setting check,
             ' nothing is drawn and only the text box is tested against the page.
-            If ClsRef_RunInfo.Int_Mode = CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck Then  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
+            If ClsRef_RunInfo.Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck Then  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
                 'ミリメートル単位
                 If sngLoc_X < 0 OrElse sngLoc_Y < 0 Then
                     '設定チェックエラー
@@ -1188,7 +1188,7 @@ Public Class CYRIBEXDenpyouPrint
                                ByVal SngVal_LineWidth As Single,
                                Optional ByVal SngVal_HoseiX As Single = Nothing,
                                Optional ByVal SngVal_HoseiY As Single = Nothing,
-                               Optional ByRef ClsRef_RunInfo As CYRIBEXPrinterInfo.RunInfo = Nothing)
+                               Optional ByRef ClsRef_RunInfo As NSDPrinterInfo.RunInfo = Nothing)
         Try
             Dim sngLocX As Single = (SngVal_X / 10) * 25.4 + SngVal_HoseiX      'm->ﾐﾘ ﾐﾘ単位を単位に合わせる
             Dim sngLocY As Single = (SngVal_Y / 6) * 25.4 + SngVal_HoseiY      'm->ﾐﾘ ﾐﾘ単位を単位に合わせる
@@ -1198,7 +1198,7 @@ Public Class CYRIBEXDenpyouPrint
             Dim sngLocWidth As Single = 2.54 * SngVal_Width
             Dim sngLocHeight As Single = (4.233333333333333 * SngVal_Height)
 
-            If ClsRef_RunInfo.Int_Mode = CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck Then  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
+            If ClsRef_RunInfo.Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck Then  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
                 If sngLocX < 0 OrElse sngLocY < 0 Then
                     '設定チェックエラー
                     ClsRef_RunInfo.Bln_SettingCheckResultErr = True
@@ -1232,7 +1232,7 @@ Public Class CYRIBEXDenpyouPrint
                            ByVal SngVal_LineWidth As Single,
                            Optional ByVal SngVal_HoseiX As Single = Nothing,
                            Optional ByVal SngVal_HoseiY As Single = Nothing,
-                           Optional ByRef ClsRef_RunInfo As CYRIBEXPrinterInfo.RunInfo = Nothing)
+                           Optional ByRef ClsRef_RunInfo As NSDPrinterInfo.RunInfo = Nothing)
         Try
             Dim ClsLoc_Lines(0 To 2) As System.Drawing.PointF
 
@@ -1251,7 +1251,7 @@ Public Class CYRIBEXDenpyouPrint
             ClsLoc_Lines(2).X = ClsLoc_Lines(0).X + (2.54 * SngVal_Width)
             ClsLoc_Lines(2).Y = sngLocY
 
-            If ClsRef_RunInfo.Int_Mode = CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck Then  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
+            If ClsRef_RunInfo.Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck Then  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
                 Dim intLoc_LineCnt As Integer
                 For intLoc_LineCnt = 0 To ClsLoc_Lines.Length - 1
                     ' Checking stops at the first point that is out of bounds.
@@ -1273,7 +1273,7 @@ Public Class CYRIBEXDenpyouPrint
                 Exit Sub
             End If
 
-            ClsPub_NSDPBPS.PrintLines(e, ClsLoc_Lines, Color.Black, SngVal_LineWidth, System.Drawing.Drawing2D.DashStyle.Solid, CYRIBEXPrintOut.ArrowCapStyle.NoStyle)
+            ClsPub_NSDPBPS.PrintLines(e, ClsLoc_Lines, Color.Black, SngVal_LineWidth, System.Drawing.Drawing2D.DashStyle.Solid, NSDPrintOut.ArrowCapStyle.NoStyle)
 
 
         Catch ex As Exception
@@ -1283,7 +1283,7 @@ Public Class CYRIBEXDenpyouPrint
 
     '//////////////////////////////////////////////////////////////////////////////////////////////////////
     Public Sub PrintXMark(ByVal e As System.Drawing.Printing.PrintPageEventArgs,
-                           ByVal IntVal_X_Style As CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style,
+                           ByVal IntVal_X_Style As NSDClass.NSD_PrintOutItem_XMark_Style,
                            ByVal SngVal_X As Single,
                            ByVal SngVal_Y As Single,
                            ByVal SngVal_Width As Single,
@@ -1291,7 +1291,7 @@ Public Class CYRIBEXDenpyouPrint
                            ByVal SngVal_LineWidth As Single,
                            Optional ByVal SngVal_HoseiX As Single = Nothing,
                            Optional ByVal SngVal_HoseiY As Single = Nothing,
-                           Optional ByRef ClsRef_RunInfo As CYRIBEXPrinterInfo.RunInfo = Nothing)
+                           Optional ByRef ClsRef_RunInfo As NSDPrinterInfo.RunInfo = Nothing)
         Try
             Dim ClsLoc_Line(0 To 1) As System.Drawing.PointF
             Dim ClsLoc_Line2(0 To 1) As System.Drawing.PointF
@@ -1304,15 +1304,15 @@ Public Class CYRIBEXDenpyouPrint
             Dim sngLoc_cut2 As Single
             '線を書く
             Select Case IntVal_X_Style
-                Case CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_UpRight_HalfDownRight,
-                    CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_UpRight_QuarterDownRight
+                Case NSDClass.NSD_PrintOutItem_XMark_Style.Style_UpRight_HalfDownRight,
+                    NSDClass.NSD_PrintOutItem_XMark_Style.Style_UpRight_QuarterDownRight
                     '開始位置
                     '中心を0にする
                     '右下
 
 
                     Select Case IntVal_X_Style
-                        Case CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_UpRight_HalfDownRight
+                        Case NSDClass.NSD_PrintOutItem_XMark_Style.Style_UpRight_HalfDownRight
                             ' The Half styles trim a quarter of the width and height from each
                             ' end, so the middle half of the diagonal is kept. With width 4, the
                             ' box is 10.16 mm wide and 2.54 mm is cut from each end.
@@ -1348,14 +1348,14 @@ Public Class CYRIBEXDenpyouPrint
             End Select
 
             Select Case IntVal_X_Style
-                Case CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_DownRight_HalfUpRight,
-                    CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_DownRight_QuarterUpRight
+                Case NSDClass.NSD_PrintOutItem_XMark_Style.Style_DownRight_HalfUpRight,
+                    NSDClass.NSD_PrintOutItem_XMark_Style.Style_DownRight_QuarterUpRight
                     '開始位置
                     '中心を0にする
                     '右上
 
                     Select Case IntVal_X_Style
-                        Case CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_DownRight_HalfUpRight
+                        Case NSDClass.NSD_PrintOutItem_XMark_Style.Style_DownRight_HalfUpRight
                             sngLoc_CutWidth = ((2.54 * (SngVal_Width / 4)))
                             sngLoc_CutHight = ((4.233333333333333 * SngVal_Height) / 4)
                         Case Else
@@ -1383,7 +1383,7 @@ Public Class CYRIBEXDenpyouPrint
 
             End Select
 
-            If ClsRef_RunInfo.Int_Mode = CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_SettingCheck Then  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
+            If ClsRef_RunInfo.Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck Then  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
 
                 Dim intLoc_StyleCnt As Integer
                 For intLoc_StyleCnt = 0 To 1
@@ -1395,14 +1395,14 @@ Public Class CYRIBEXDenpyouPrint
                     Select Case intLoc_StyleCnt
                         Case 0
                             Select Case IntVal_X_Style
-                                Case CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_UpRight
+                                Case NSDClass.NSD_PrintOutItem_XMark_Style.Style_UpRight
                                     Continue For
                                 Case Else
                                     ClsLoc_check_Lines = ClsLoc_Line
                             End Select
                         Case 1
                             Select Case IntVal_X_Style
-                                Case CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_DownRight
+                                Case NSDClass.NSD_PrintOutItem_XMark_Style.Style_DownRight
                                     Continue For
                                 Case Else
                                     ClsLoc_check_Lines = ClsLoc_Line2
@@ -1431,13 +1431,13 @@ Public Class CYRIBEXDenpyouPrint
             End If
 
             Select Case IntVal_X_Style
-                Case Is <> CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_UpRight
-                    ClsPub_NSDPBPS.PrintLines(e, ClsLoc_Line, Color.Black, SngVal_LineWidth, System.Drawing.Drawing2D.DashStyle.Solid, CYRIBEXPrintOut.ArrowCapStyle.NoStyle)
+                Case Is <> NSDClass.NSD_PrintOutItem_XMark_Style.Style_UpRight
+                    ClsPub_NSDPBPS.PrintLines(e, ClsLoc_Line, Color.Black, SngVal_LineWidth, System.Drawing.Drawing2D.DashStyle.Solid, NSDPrintOut.ArrowCapStyle.NoStyle)
             End Select
 
             Select Case IntVal_X_Style
-                Case Is <> CYRIBEXClass.CYRIBEX_PrintOutItem_XMark_Style.Style_DownRight
-                    ClsPub_NSDPBPS.PrintLines(e, ClsLoc_Line2, Color.Black, SngVal_LineWidth, System.Drawing.Drawing2D.DashStyle.Solid, CYRIBEXPrintOut.ArrowCapStyle.NoStyle)
+                Case Is <> NSDClass.NSD_PrintOutItem_XMark_Style.Style_DownRight
+                    ClsPub_NSDPBPS.PrintLines(e, ClsLoc_Line2, Color.Black, SngVal_LineWidth, System.Drawing.Drawing2D.DashStyle.Solid, NSDPrintOut.ArrowCapStyle.NoStyle)
             End Select
 
         Catch ex As Exception
@@ -1445,11 +1445,11 @@ Public Class CYRIBEXDenpyouPrint
         End Try
     End Sub
 
-    Public Sub PrintPreview_Picture(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal ClsVal_RunInfo As CYRIBEXPrinterInfo.RunInfo, ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo)
+    Public Sub PrintPreview_Picture(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal ClsVal_RunInfo As NSDPrinterInfo.RunInfo, ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
         Try
 
             ' Outside preview, this returns unless a grid or background flag is set.
-            If Not (ClsVal_RunInfo.Int_Mode = CYRIBEXPrinterInfo.RunInfo.CYRIBEX_PrintRun_Mode.Run_PrintPreview) Then
+            If Not (ClsVal_RunInfo.Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrintPreview) Then
                 If Not ClsVal_RunInfo.Bln_Sample_Horizontal_Line Then
                     If Not ClsVal_RunInfo.Bln_Sample_Vertical_Line Then
                         If Not ClsVal_RunInfo.Bln_PrintImage Then
@@ -1460,7 +1460,7 @@ Public Class CYRIBEXDenpyouPrint
             End If
 
             'プレビュー表示のための背景イメージ設定(設定値より)
-            Using tmp_PrinterPrintOut As New CYRIBEXPrinterPrintOut
+            Using tmp_PrinterPrintOut As New NSDPrinterPrintOut
                 With ClsVal_RunInfo
                     ' The file name and rotation are picked by picture number, and the image is
                     ' sized in inches.
@@ -1498,7 +1498,7 @@ Public Class CYRIBEXDenpyouPrint
 
                         Dim intLoc_Cnt As Integer
                         For intLoc_Cnt = 0 To sngLoc_PY Step intLoc_GapPointY
-                            ClsPub_NSDPBPS.PrintLineBmp(e, 0, intLoc_Cnt, sngLoc_PX, intLoc_Cnt, System.Drawing.Color.Black, Nothing, 1, System.Drawing.Drawing2D.DashStyle.Solid, CYRIBEXPrintOut.ArrowCapStyle.NoStyle)
+                            ClsPub_NSDPBPS.PrintLineBmp(e, 0, intLoc_Cnt, sngLoc_PX, intLoc_Cnt, System.Drawing.Color.Black, Nothing, 1, System.Drawing.Drawing2D.DashStyle.Solid, NSDPrintOut.ArrowCapStyle.NoStyle)
                         Next
 
                     End If
@@ -1509,7 +1509,7 @@ Public Class CYRIBEXDenpyouPrint
 
                         Dim intLoc_Cnt As Integer
                         For intLoc_Cnt = 0 To sngLoc_PX Step intLoc_GapPointY
-                            ClsPub_NSDPBPS.PrintLineBmp(e, intLoc_Cnt, 0, intLoc_Cnt, sngLoc_PY, System.Drawing.Color.Black, Nothing, 1, System.Drawing.Drawing2D.DashStyle.Solid, CYRIBEXPrintOut.ArrowCapStyle.NoStyle)
+                            ClsPub_NSDPBPS.PrintLineBmp(e, intLoc_Cnt, 0, intLoc_Cnt, sngLoc_PY, System.Drawing.Color.Black, Nothing, 1, System.Drawing.Drawing2D.DashStyle.Solid, NSDPrintOut.ArrowCapStyle.NoStyle)
                         Next
 
                     End If
@@ -1525,7 +1525,7 @@ Public Class CYRIBEXDenpyouPrint
                             '全体フォントの再設定
                             Call SetAllFont(ClsRef_DKind.Cls_PPI.Cls_AllFont)
 
-                            Dim clsLoc_AllFont As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+                            Dim clsLoc_AllFont As NSDClass.NSD_FontInfo.NSDFontInfo
                             clsLoc_AllFont = ClsPub_AllFont
                             ClsPub_NSDPBPS.SetFont(
                                                  clsLoc_AllFont.FontName,
@@ -1584,7 +1584,7 @@ Public Class CYRIBEXDenpyouPrint
                             If intLoc_yarf Mod 5 = 0 Then
 
                                 ClsPub_NSDPBPS.PrintLineBmp(
-                                    e, 0, intLoc_yhalfx, sngLoc_PX, intLoc_yhalfx, System.Drawing.Color.Blue, Nothing, 1, System.Drawing.Drawing2D.DashStyle.Solid, CYRIBEXPrintOut.ArrowCapStyle.NoStyle)
+                                    e, 0, intLoc_yhalfx, sngLoc_PX, intLoc_yhalfx, System.Drawing.Color.Blue, Nothing, 1, System.Drawing.Drawing2D.DashStyle.Solid, NSDPrintOut.ArrowCapStyle.NoStyle)
                             End If
                             intLoc_yarf = intLoc_yarf + 1
                         Next intLoc_yhalfx
@@ -1597,7 +1597,7 @@ Public Class CYRIBEXDenpyouPrint
                         For intLoc_yhalfx = intLoc_yhalfStart To sngLoc_PX Step intLoc_GapPointY
                             If intLoc_yarf Mod 5 = 0 Then
                                 ClsPub_NSDPBPS.PrintLineBmp(
-                                    e, intLoc_yhalfx, 0, intLoc_yhalfx, sngLoc_PY, System.Drawing.Color.Blue, Nothing, 1, System.Drawing.Drawing2D.DashStyle.Solid, CYRIBEXPrintOut.ArrowCapStyle.NoStyle)
+                                    e, intLoc_yhalfx, 0, intLoc_yhalfx, sngLoc_PY, System.Drawing.Color.Blue, Nothing, 1, System.Drawing.Drawing2D.DashStyle.Solid, NSDPrintOut.ArrowCapStyle.NoStyle)
                             End If
                             intLoc_yarf = intLoc_yarf + 1
                         Next intLoc_yhalfx
@@ -1617,7 +1617,7 @@ Public Class CYRIBEXDenpyouPrint
 
 #Region "イベントデータクラス"
 
-    Public Class CYRIBEXPrintEventArgs
+    Public Class NSDPrintEventArgs
         ''' <summary>
         ''' Because of this default, a handler that does nothing keeps printing until
         ''' PrintEndPageNo.
@@ -1630,7 +1630,7 @@ Public Class CYRIBEXDenpyouPrint
     '********************************************
     'イベントデリゲート宣言
     '********************************************
-    Public Delegate Sub E_PrintReadData(ByRef sender As Object, ByRef e As CYRIBEXPrintEventArgs)
+    Public Delegate Sub E_PrintReadData(ByRef sender As Object, ByRef e As NSDPrintEventArgs)
 
 #End Region
 

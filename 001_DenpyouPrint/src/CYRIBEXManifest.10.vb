@@ -1,13 +1,13 @@
 Option Strict On
 Option Explicit On
 
-Imports CYRIBEXClass
-Imports CYRIBEXPrinterPrintInfo
-Imports CYRIBEXSystemTable
-Partial Public Class CYRIBEXManifest
+Imports NSDClass
+Imports NSDPrinterPrintInfo
+Imports NSDSystemTable
+Partial Public Class NSDManifest
     Implements ICloneable
 
-    Partial Public Class CYRIBEXManifest_ClericalWastes
+    Partial Public Class NSDManifest_ClericalWastes
         Implements IDisposable
 
         ''' <summary>
@@ -16,41 +16,41 @@ Partial Public Class CYRIBEXManifest
         ''' recorded but marked not to print. ClsRef_PPI is ByRef so that a layout created here when
         ''' the caller passes Nothing reaches the caller.
         ''' </summary>
-        Public Sub Init_ManifestClericalWastes_Item(ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+        Public Sub Init_ManifestClericalWastes_Item(ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
             Try
-                If ClsRef_PPI Is Nothing Then ClsRef_PPI = New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo
+                If ClsRef_PPI Is Nothing Then ClsRef_PPI = New NSDPrinterPrintInfo.NSD_P_LayoutInfo
                 ' The array holds 59 slots, indexes 0 to 58. Each slot index is the same number
                 ' that SetReadDataToPrintData uses to fill that slot, so a field added here needs
                 ' a matching Case there, and both upper bounds must change together. ReDim without
                 ' Preserve discards any items the layout already held.
                 ReDim ClsRef_PPI.EntryItems(58)
-                Dim Obj_FontAll As New CYRIBEX_FontInfo.CYRIBEXFontInfo
+                Dim Obj_FontAll As New NSD_FontInfo.NSDFontInfo
                 ' Per-item font changes are made on clones of this object, never on Cls_AllFont
                 ' itself. The shared font settings of the layout therefore stay as they were.
-                Obj_FontAll = CType(ClsRef_PPI.Cls_AllFont.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                Obj_FontAll = CType(ClsRef_PPI.Cls_AllFont.Clone, NSD_FontInfo.NSDFontInfo)
                 For intCnt As Integer = 0 To 58
                     ' All of these are declared inside the loop, so every slot starts from the
                     ' same defaults: printable data, width style, no font override and no sample.
                     ' A case only sets what differs from those defaults.
                     Dim Print As Boolean = True
                     Dim Str_ItemName As String = Nothing
-                    Dim Obj_Style As CYRIBEX_PrintOutItem_Style = CYRIBEX_PrintOutItem_Style.Style_Data
+                    Dim Obj_Style As NSD_PrintOutItem_Style = NSD_PrintOutItem_Style.Style_Data
                     Dim Sng_Print_X As Single = 0.0!
                     Dim Sng_Print_Y As Single = 0.0!
-                    Dim int_H_P_Style As CYRIBEX_Print_Horizontal_Setting_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                    Dim int_H_P_Style As NSD_Print_Horizontal_Setting_Style = NSD_Print_Horizontal_Setting_Style.Style_Width
                     Dim Print_H_Set_Width_Count As Single = 0.0!
-                    Dim Print_H_A As CYRIBEX_HorizontalAlignment = CYRIBEX_HorizontalAlignment.Left
+                    Dim Print_H_A As NSD_HorizontalAlignment = NSD_HorizontalAlignment.Left
                     ' The sample already contains 〒 because the fill code prepends 〒 to the
                     ' collector's postal code. Slot 5 prints the discharger's code without it. The
                     ' collector slot still prints 〒 when the postal code is empty.
                     Dim Print_H_F_Count As Integer = 0
-                    Dim Print_H_F_Count_Align As CYRIBEX_HorizontalAlignment = CYRIBEX_HorizontalAlignment.Left
+                    Dim Print_H_F_Count_Align As NSD_HorizontalAlignment = NSD_HorizontalAlignment.Left
                     Dim Print_H_Set_Width_Space As Single = 0.0!    'まだ使用しない(20)
                     Dim Print_V_Set_Row_Count As Single = 1.0!      'まだ使用しない(20)
-                    Dim Print_V_A As CYRIBEX_VerticalAlignment = CYRIBEX_VerticalAlignment.Top 'まだ使用しない(20)
+                    Dim Print_V_A As NSD_VerticalAlignment = NSD_VerticalAlignment.Top 'まだ使用しない(20)
                     Dim Sng_Print_Hosei_X As Single = 0.0!
                     Dim Sng_Print_Hosei_Y As Single = 0.0!
-                    Dim Obj_Font As CYRIBEX_FontInfo.CYRIBEXFontInfo = Nothing
+                    Dim Obj_Font As NSD_FontInfo.NSDFontInfo = Nothing
                     Dim Str_Print_Sample As String = Nothing
                     ' The cases are not in numeric order: 27 to 32 and 37 follow 47. Only the
                     ' index decides which slot an entry describes, so moving a block of cases
@@ -61,14 +61,14 @@ Partial Public Class CYRIBEXManifest
                             ' Style_Name slots with Print = False act as group headings: 0, 4, 13,
                             ' 16, 27, 33 and 40. The fill code writes nothing into them.
                             Print = False
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Obj_Style = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "伝票作成"
                         Case 1
                             Str_ItemName = "年"
                             Sng_Print_X = 16.0!
                             Sng_Print_Y = 8.5!
                             Str_Print_Sample = "99"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_Width
                         Case 2
                             Str_ItemName = "月"
                             Sng_Print_X = 21.0!
@@ -77,22 +77,22 @@ Partial Public Class CYRIBEXManifest
                             ' Style_FixInputCount with Print_H_F_Count = 2 lays the value out as
                             ' two right-aligned character positions. The year in slot 1 keeps the
                             ' width style and has no character count.
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 2
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 1.0!
                         Case 3
                             Str_ItemName = "日"
                             Sng_Print_X = 25.5!
                             Sng_Print_Y = 8.5!
                             Str_Print_Sample = "99"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 2
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 1.0!
                         Case 4
                             Print = False
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Obj_Style = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "排出事業者"
                         Case 5
                             Str_ItemName = "〒"
@@ -143,7 +143,7 @@ Partial Public Class CYRIBEXManifest
                             Print_H_Set_Width_Count = 30.0!
                         Case 13
                             Print = False
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Obj_Style = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "伝票作成者"
                         Case 14
                             Str_ItemName = "氏名"
@@ -160,7 +160,7 @@ Partial Public Class CYRIBEXManifest
                             Print_H_Set_Width_Count = 18.0!
                         Case 16
                             Print = False
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Obj_Style = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "事務系一般廃棄物種類・量（㎏）"
                         Case 17
                             Str_ItemName = "全体量"
@@ -170,75 +170,75 @@ Partial Public Class CYRIBEXManifest
                             ' The per-type quantity boxes share one format: four right-aligned
                             ' positions spaced 3.3 apart, in size 14. The fill code pads these
                             ' values to four characters to match.
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 4
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
                             ' Only slots that print boxed digits get their own font, sized 14.
                             ' Every other slot leaves Obj_Font as Nothing, and Cls_Font is then
                             ' stored as Nothing.
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
                         Case 18
                             Str_ItemName = "1 生ごみ"
                             Sng_Print_X = 55.5!
                             Sng_Print_Y = 13.5!
                             Str_Print_Sample = "9999"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 4
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
                         Case 19
                             Str_ItemName = "2 木くず"
                             Sng_Print_X = 55.5!
                             Sng_Print_Y = 14.8!
                             Str_Print_Sample = "9999"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 4
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
                         Case 20
                             Str_ItemName = "3 刈草・剪定枝"
                             Sng_Print_X = 55.5!
                             Sng_Print_Y = 16.2!
                             Str_Print_Sample = "9999"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 4
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
                         Case 21
                             Str_ItemName = "4 紙くず"
                             Sng_Print_X = 55.5!
                             Sng_Print_Y = 17.5!
                             Str_Print_Sample = "9999"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 4
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
                         Case 22
                             Str_ItemName = "5 大型ごみ"
                             Sng_Print_X = 55.5!
                             Sng_Print_Y = 18.8!
                             Str_Print_Sample = "9999"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 4
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
                         Case 23
                             Print = True
@@ -256,12 +256,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 55.5!
                             Sng_Print_Y = 20.2!
                             Str_Print_Sample = "999999"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 4
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
                         Case 25
                             Print = True
@@ -276,16 +276,16 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 55.5!
                             Sng_Print_Y = 21.4!
                             Str_Print_Sample = "999999"
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 4
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
                         Case 33
                             Print = False
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Obj_Style = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "収集・運搬業者"
                         Case 34
                             Str_ItemName = "〒"
@@ -299,39 +299,39 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Y = 28.1!
                             Str_Print_Sample = "* 収集・運搬業者　住所 *"
                             Print_H_Set_Width_Count = 27.0!
-                            Print_V_A = CYRIBEX_VerticalAlignment.Center
+                            Print_V_A = NSD_VerticalAlignment.Center
                         Case 36
                             Str_ItemName = "事業者名"
                             Sng_Print_X = 13.0!
                             Sng_Print_Y = 29.4!
                             Str_Print_Sample = "* 収集・運搬業者　名称 *"
                             Print_H_Set_Width_Count = 27.0!
-                            Print_V_A = CYRIBEX_VerticalAlignment.Center
+                            Print_V_A = NSD_VerticalAlignment.Center
                         Case 38
                             Str_ItemName = "運転者名"
                             Sng_Print_X = 10.0!
                             Sng_Print_Y = 30.8!
                             Str_Print_Sample = "* - 運転者名 - *"
                             Print_H_Set_Width_Count = 14.0!
-                            Print_V_A = CYRIBEX_VerticalAlignment.Center
+                            Print_V_A = NSD_VerticalAlignment.Center
                         Case 39
                             Str_ItemName = "運転者TEL"
                             Sng_Print_X = 27.5!
                             Sng_Print_Y = 30.8!
                             Str_Print_Sample = "000-000-0000"
                             Print_H_Set_Width_Count = 29.0!
-                            Print_V_A = CYRIBEX_VerticalAlignment.Center
+                            Print_V_A = NSD_VerticalAlignment.Center
                         Case 40
                             Print = False
                             Str_ItemName = "車情報"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Obj_Style = NSD_PrintOutItem_Style.Style_Name
                         Case 41
                             Print = True
                             Str_ItemName = "車種(ダンプ)"
                             ' Style_PrintCircle slots print a circle at this position when their
                             ' data is "1". The fill code sets "1" in at most one of the five
                             ' vehicle slots 41 to 45, chosen by Int_Collection_CarStyle.
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 17.0!
                             Sng_Print_Y = 32.0!
                             Str_Print_Sample = "1"
@@ -341,7 +341,7 @@ Partial Public Class CYRIBEXManifest
                         Case 42
                             Print = True
                             Str_ItemName = "車種(平ボデー)"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 24.0!
                             Sng_Print_Y = 32.0!
                             Str_Print_Sample = "1"
@@ -351,7 +351,7 @@ Partial Public Class CYRIBEXManifest
                         Case 43
                             Print = True
                             Str_ItemName = "車種(パッカー)"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 33.0!
                             Sng_Print_Y = 32.0!
                             Str_Print_Sample = "1"
@@ -361,7 +361,7 @@ Partial Public Class CYRIBEXManifest
                         Case 44
                             Print = True
                             Str_ItemName = "車種(コンテナ)"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 40.0!
                             Sng_Print_Y = 32.0!
                             Str_Print_Sample = "1"
@@ -371,7 +371,7 @@ Partial Public Class CYRIBEXManifest
                         Case 45
                             Print = True
                             Str_ItemName = "車種(その他)"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 47.0!
                             Sng_Print_Y = 32.0!
                             Str_Print_Sample = "1"
@@ -393,14 +393,14 @@ Partial Public Class CYRIBEXManifest
                         Case 27
                             Print = False
                             Str_ItemName = "搬入先"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Obj_Style = NSD_PrintOutItem_Style.Style_Name
                         Case 28
                             Print = True
                             Str_ItemName = "搬入先(北部クリーンセンター)"
                             ' Slots 28 to 31 mark one destination each, for
                             ' Int_Collection_Destination values 1 to 4. Slot 32 prints the
                             ' free-text name only when value 4, "other", is chosen.
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 55.6!
                             Sng_Print_Y = 24.2!
                             Str_Print_Sample = "1"
@@ -410,7 +410,7 @@ Partial Public Class CYRIBEXManifest
                         Case 29
                             Print = True
                             Str_ItemName = "搬入先(環境美化センター)"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 55.6!
                             Sng_Print_Y = 25.2!
                             Str_Print_Sample = "1"
@@ -420,7 +420,7 @@ Partial Public Class CYRIBEXManifest
                         Case 30
                             Print = True
                             Str_ItemName = "搬入先(大津クリーンセンター)"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 55.6!
                             Sng_Print_Y = 26.1!
                             Str_Print_Sample = "1"
@@ -430,7 +430,7 @@ Partial Public Class CYRIBEXManifest
                         Case 31
                             Print = True
                             Str_ItemName = "搬入先(その他)"
-                            Obj_Style = CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Obj_Style = NSD_PrintOutItem_Style.Style_PrintCircle
                             Sng_Print_X = 55.6!
                             Sng_Print_Y = 27.1!
                             Str_Print_Sample = "1"
@@ -452,12 +452,12 @@ Partial Public Class CYRIBEXManifest
                             ' The permit number uses three fixed, right-aligned positions, but its
                             ' fill code does no padding. A shorter value is placed only by this
                             ' alignment.
-                            int_H_P_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            int_H_P_Style = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Print_H_F_Count = 3
-                            Print_H_F_Count_Align = CYRIBEX_HorizontalAlignment.Right
+                            Print_H_F_Count_Align = NSD_HorizontalAlignment.Right
                             Print_H_Set_Width_Space = 3.3!
-                            Obj_Font = New CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Obj_Font = CType(Obj_FontAll.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Obj_Font = New NSD_FontInfo.NSDFontInfo
+                            Obj_Font = CType(Obj_FontAll.Clone, NSD_FontInfo.NSDFontInfo)
                             Obj_Font.FontSize = 14.0!
 
                         Case 48
@@ -543,7 +543,7 @@ Partial Public Class CYRIBEXManifest
                         If Obj_Font Is Nothing Then
                             .Cls_Font = Nothing
                         Else
-                            .Cls_Font = CType(Obj_Font.Clone, CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            .Cls_Font = CType(Obj_Font.Clone, NSD_FontInfo.NSDFontInfo)
                         End If
                         .Str_SampleData = Str_Print_Sample
                     End With
@@ -558,10 +558,10 @@ Partial Public Class CYRIBEXManifest
         ''' record's value. Before this runs, the layout must already have been built by
         ''' Init_ManifestClericalWastes_Item.
         ''' </summary>
-        Public Sub SetReadDataToPrintData(ClsVal_ClericalWastes_Data As CYRIBEXSystemTable.CYRIBEXTbl_Manifest_ClericalWastes_Info, ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo, Optional BlnVal_SampleDataSet As Boolean = False)
+        Public Sub SetReadDataToPrintData(ClsVal_ClericalWastes_Data As NSDSystemTable.NSDTbl_Manifest_ClericalWastes_Info, ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo, Optional BlnVal_SampleDataSet As Boolean = False)
             Try
                 Dim intYC As Integer = 0
-                Dim ObjYMD As New CYRIBEXDate
+                Dim ObjYMD As New NSDDate
 
                 ' Str_PrintYMD(2) declares three elements, indexes 0 to 2, one for each date on
                 ' the slip.

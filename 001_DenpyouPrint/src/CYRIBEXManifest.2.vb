@@ -1,12 +1,12 @@
 Imports System.Xml.Serialization
 
-Imports CYRIBEX.PDFPageFullScan.PDF_PageFullScan
+Imports NSD.PDFPageFullScan.PDF_PageFullScan
 
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
     Implements ICloneable
 
 
-    Partial Public Class CYRIBEXManifest_IndustrialWaste_A_Nonstop
+    Partial Public Class NSDManifest_IndustrialWaste_A_Nonstop
         Implements IDisposable
 
 
@@ -15,7 +15,7 @@ Partial Public Class CYRIBEXManifest
         '''' </summary>
         '''' <param name="ClsRef_PPI"></param>
         '''' <remarks></remarks>
-        Public Sub Init_ManifestIndustrialWaste_A_Nonstop_Data_Item(ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+        Public Sub Init_ManifestIndustrialWaste_A_Nonstop_Data_Item(ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
 
             ' Fills the 168 print entries of this manifest layout, giving each box on the
             ' preprinted form its name, style, position, width, alignment, spacing, rows, font
@@ -26,7 +26,7 @@ Partial Public Class CYRIBEXManifest
 
                 ' ClsRef_PPI is ByRef, so a layout created here also replaces the caller's
                 ' Nothing.
-                If ClsRef_PPI Is Nothing Then ClsRef_PPI = New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo()
+                If ClsRef_PPI Is Nothing Then ClsRef_PPI = New NSDPrinterPrintInfo.NSD_P_LayoutInfo()
 
                 ' Slots are addressed by index, and each Case number is the slot it fills.
                 ' Cases 158 to 167 are written next to the group they print in rather than at
@@ -37,7 +37,7 @@ Partial Public Class CYRIBEXManifest
                 ' call rebuilds all 168 from scratch.
                 ReDim ClsRef_PPI.EntryItems(ITEM_MAX_COUNT - 1)
 
-                Dim BaseFontSet As New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo()
+                Dim BaseFontSet As New NSDClass.NSD_FontInfo.NSDFontInfo()
                 ' Items work from a copy of Cls_AllFont, so a per-slot size change, as in slot
                 ' 4, cannot alter the shared font. If Cls_AllFont is Nothing this call throws
                 ' before any slot is filled, and all 168 slots stay Nothing.
@@ -54,21 +54,21 @@ Partial Public Class CYRIBEXManifest
                     ' no font override and no sample text.
                     Dim MY_Bln_Print As Boolean = True
                     Dim My_Str_Name As String = Nothing
-                    Dim MY_Int_Style As CYRIBEXClass.CYRIBEX_PrintOutItem_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data
+                    Dim MY_Int_Style As NSDClass.NSD_PrintOutItem_Style = NSDClass.NSD_PrintOutItem_Style.Style_Data
                     Dim MY_Sng_Print_X As Single = 0.0F
                     Dim MY_Sng_Print_Y As Single = 0.0F
-                    Dim MY_Int_Hosei_Style As CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                    Dim MY_Int_Hosei_Style As NSDClass.NSD_Print_Horizontal_Setting_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                     Dim MY_Sng_Width_Count As Single = 0.0F
-                    Dim MY_Int_Align As CYRIBEXClass.CYRIBEX_HorizontalAlignment = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                    Dim MY_Int_Align As NSDClass.NSD_HorizontalAlignment = NSDClass.NSD_HorizontalAlignment.Left
                     Dim MY_Int_Fix_Count As Integer = 0
-                    Dim MY_Int_Fix_Align As CYRIBEXClass.CYRIBEX_HorizontalAlignment = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                    Dim MY_Int_Fix_Align As NSDClass.NSD_HorizontalAlignment = NSDClass.NSD_HorizontalAlignment.Left
                     Dim MY_Sng_Space As Single = 0.0F
                     Dim My_Sng_Row_Count As Single = 1.0F
-                    Dim My_Int_Row_Align As CYRIBEXClass.CYRIBEX_VerticalAlignment = CYRIBEXClass.CYRIBEX_VerticalAlignment.Top
+                    Dim My_Int_Row_Align As NSDClass.NSD_VerticalAlignment = NSDClass.NSD_VerticalAlignment.Top
                     Dim MY_Int_SubStyle As Integer = 0
                     Dim My_Sng_Hosei_X As Single = 0.0F
                     Dim My_Sng_Hosei_Y As Single = 0.0F
-                    Dim MY_Font As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo = Nothing
+                    Dim MY_Font As NSDClass.NSD_FontInfo.NSDFontInfo = Nothing
                     Dim MY_Str_SampleData As String = Nothing
 
                     Select Case i
@@ -79,7 +79,7 @@ Partial Public Class CYRIBEXManifest
                         ' slots.
                         Case 0 'N_M_F/MainPrint/交付情報/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "交付情報"
 
                             'MainPrint 
@@ -91,9 +91,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 11.5!
                             MY_Sng_Print_Y = 2.9!
                             MY_Str_SampleData = "9999"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             MY_Sng_Width_Count = 4.0!
-                            MY_Int_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Align = NSDClass.NSD_HorizontalAlignment.Right
                             'MainPrint 
                         Case 2 'N_M_F/MainPrint/月/月 <ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "月"
@@ -103,9 +103,9 @@ Partial Public Class CYRIBEXManifest
                             ' The month uses the fixed-count layout, with 2 positions, right
                             ' alignment and spacing 1.0, instead of a plain width. The day in
                             ' slot 3 uses the same settings, 3.1 further right at X 19.9.
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             MY_Int_Fix_Count = 2
-                            MY_Int_Fix_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Fix_Align = NSDClass.NSD_HorizontalAlignment.Right
                             MY_Sng_Space = 1.0!
                             'MainPrint 
                         Case 3 'N_M_F/MainPrint/日/日 <ViewStatus & PrintStatus & PrintEnable>
@@ -113,9 +113,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 19.9!
                             MY_Sng_Print_Y = 2.9!
                             MY_Str_SampleData = "99"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             MY_Int_Fix_Count = 2
-                            MY_Int_Fix_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Fix_Align = NSDClass.NSD_HorizontalAlignment.Right
                             MY_Sng_Space = 1.0!
                             'MainPrint 
                         Case 4 'N_M_F/MainPrint/交付番号/@名称 <PrintStatus & PrintDisable & Rotation>
@@ -126,9 +126,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 28.0!
                             MY_Sng_Print_Y = 2.2!
                             MY_Str_SampleData = "99999999999"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             MY_Sng_Space = 1.5!
-                            MY_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo()
+                            MY_Font = New NSDClass.NSD_FontInfo.NSDFontInfo()
                             ' The 18.0 size is set on a copy of BaseFontSet, so the other
                             ' slots keep the base size.
                             MY_Font = BaseFontSet.Clone()
@@ -142,9 +142,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Str_SampleData = "01234567"
                             ' Eight fixed positions, right aligned. The sample "01234567"
                             ' starts with a zero and fills all eight positions.
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             MY_Int_Fix_Count = 8
-                            MY_Int_Fix_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Fix_Align = NSDClass.NSD_HorizontalAlignment.Right
                             MY_Sng_Space = 1.0!
                             'MainPrint 
                         Case 6 'N_M_F/MainPrint/交付担当者/交付担当者 <DBSET & ViewStatus & PrintStatus & PrintEnable>
@@ -157,7 +157,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 7 'N_M_F/MainPrint/事業者(排出者)/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "事業者(排出者)"
 
                             'MainPrint 
@@ -200,7 +200,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 13 'N_M_F/MainPrint/事業場(排出事業場)/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "事業場(排出事業場)"
 
                             'MainPrint 
@@ -241,7 +241,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 19 'N_M_F/MainPrint/産業廃棄物/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "産業廃棄物"
                             'MainPrint 
                         Case 20 'N_M_F/MainPrint/産業廃棄物/種類(普通の産業廃棄物) <DBSET & ViewStatus & PrintStatus & PrintEnable>
@@ -255,7 +255,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                             'MainPrint 
                         Case 21 'N_M_F/MainPrint/産業廃棄物/0100 燃えがら <DBSET & ViewStatus & PrintStatus & PrintEnable>
@@ -271,7 +271,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 22 'N_M_F/MainPrint/産業廃棄物/0200 汚泥 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "0200 汚泥"
@@ -281,7 +281,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 23 'N_M_F/MainPrint/産業廃棄物/0300 廃油 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "0300 廃油"
@@ -291,7 +291,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 24 'N_M_F/MainPrint/産業廃棄物/0400 廃酸 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "0400 廃酸"
@@ -301,7 +301,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 25 'N_M_F/MainPrint/産業廃棄物/0500 廃アルカリ <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "0500 廃アルカリ"
@@ -311,7 +311,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 26 'N_M_F/MainPrint/産業廃棄物/0600 廃プラスチック類 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "0600 廃プラスチック類"
@@ -321,7 +321,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 27 'N_M_F/MainPrint/産業廃棄物/0700 紙くず <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "0700 紙くず"
@@ -331,7 +331,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 28 'N_M_F/MainPrint/産業廃棄物/0800 木くず <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "0800 木くず"
@@ -341,7 +341,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 29 'N_M_F/MainPrint/産業廃棄物/0900 繊維くず <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "0900 繊維くず"
@@ -351,7 +351,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 30 'N_M_F/MainPrint/産業廃棄物/1000 動植物性残さ <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1000 動植物性残さ"
@@ -361,7 +361,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 31 'N_M_F/MainPrint/産業廃棄物/1100 ゴムくず <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1100 ゴムくず"
@@ -371,7 +371,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 32 'N_M_F/MainPrint/産業廃棄物/1200 金属くず <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1200 金属くず"
@@ -381,7 +381,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 33 'N_M_F/MainPrint/産業廃棄物/1300 ガラス・コンクリート・陶磁器くず <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1300 ガラス・コンクリート・陶磁器くず"
@@ -391,7 +391,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 34 'N_M_F/MainPrint/産業廃棄物/1400 鉱さい <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1400 鉱さい"
@@ -401,7 +401,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 35 'N_M_F/MainPrint/産業廃棄物/1500 がれき類 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1500 がれき類"
@@ -411,7 +411,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 36 'N_M_F/MainPrint/産業廃棄物/1600 家畜のふん尿 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1600 家畜のふん尿"
@@ -421,7 +421,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 37 'N_M_F/MainPrint/産業廃棄物/1700 家畜の死体 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1700 家畜の死体"
@@ -431,7 +431,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 38 'N_M_F/MainPrint/産業廃棄物/1800 ばいじん <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1800 ばいじん"
@@ -441,7 +441,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 39 'N_M_F/MainPrint/産業廃棄物/1900 13号廃棄物 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "1900 13号廃棄物"
@@ -451,7 +451,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 40 'N_M_F/MainPrint/産業廃棄物/4000 動物系固形不要物 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "4000 動物系固形不要物"
@@ -461,7 +461,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 41 'N_M_F/MainPrint/産業廃棄物/普通の産業廃棄物の追加項目1 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "普通の産業廃棄物の追加項目1"
@@ -471,7 +471,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 42 'N_M_F/MainPrint/産業廃棄物/普通の産業廃棄物の追加項目1の名前 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "普通の産業廃棄物の追加項目1の名前"
@@ -492,7 +492,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 44 'N_M_F/MainPrint/産業廃棄物/普通の産業廃棄物の追加項目2の名前 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "普通の産業廃棄物の追加項目2の名前"
@@ -509,7 +509,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 46 'N_M_F/MainPrint/産業廃棄物/7000 引火性廃油 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7000 引火性廃油"
@@ -519,7 +519,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 47 'N_M_F/MainPrint/産業廃棄物/7010 引火性廃油(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7010 引火性廃油(有害)"
@@ -529,7 +529,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 48 'N_M_F/MainPrint/産業廃棄物/7100 強酸 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7100 強酸"
@@ -539,7 +539,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 49 'N_M_F/MainPrint/産業廃棄物/7110 強酸(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7110 強酸(有害)"
@@ -549,7 +549,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 50 'N_M_F/MainPrint/産業廃棄物/7200 強アルカリ <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7200 強アルカリ"
@@ -559,7 +559,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 51 'N_M_F/MainPrint/産業廃棄物/7210 強アルカリ(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7210 強アルカリ(有害)"
@@ -569,7 +569,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 52 'N_M_F/MainPrint/産業廃棄物/7300 感染性廃棄物 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7300 感染性廃棄物"
@@ -579,7 +579,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 53 'N_M_F/MainPrint/産業廃棄物/7410 PCB等 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7410 PCB等"
@@ -589,7 +589,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 54 'N_M_F/MainPrint/産業廃棄物/7421 廃石綿等 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7421 廃石綿等"
@@ -599,7 +599,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 55 'N_M_F/MainPrint/産業廃棄物/7422 指定下水汚泥 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7422 指定下水汚泥"
@@ -609,7 +609,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 56 'N_M_F/MainPrint/産業廃棄物/7423 鉱さい(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7423 鉱さい(有害)"
@@ -619,7 +619,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 57 'N_M_F/MainPrint/産業廃棄物/7424 燃えがら(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7424 燃えがら(有害)"
@@ -629,7 +629,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 58 'N_M_F/MainPrint/産業廃棄物/7425 廃油(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7425 廃油(有害)"
@@ -639,7 +639,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 59 'N_M_F/MainPrint/産業廃棄物/7426 汚泥(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7426 汚泥(有害)"
@@ -649,7 +649,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 60 'N_M_F/MainPrint/産業廃棄物/7427 廃酸(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7427 廃酸(有害)"
@@ -659,7 +659,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 61 'N_M_F/MainPrint/産業廃棄物/7428 廃アルカリ(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7428 廃アルカリ(有害)"
@@ -669,7 +669,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 62 'N_M_F/MainPrint/産業廃棄物/7429 ばいじん(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7429 ばいじん(有害)"
@@ -679,7 +679,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 63 'N_M_F/MainPrint/産業廃棄物/7430 13号廃棄物(有害) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7430 13号廃棄物(有害)"
@@ -689,7 +689,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 159 'N_M_F/MainPrint/産業廃棄物/7440 廃水銀等 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "7440 廃水銀等"
@@ -700,7 +700,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 64 'N_M_F/MainPrint/産業廃棄物/特別管理産業廃棄物の追加項目1 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "特別管理産業廃棄物の追加項目1"
                             MY_Sng_Print_X = 47.0!
@@ -709,7 +709,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 65 'N_M_F/MainPrint/産業廃棄物/特別管理産業廃棄物の追加項目1の名前 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "特別管理産業廃棄物の追加項目1の名前"
@@ -726,7 +726,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 67 'N_M_F/MainPrint/産業廃棄物/特別管理産業廃棄物の追加項目2の名前 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "特別管理産業廃棄物の追加項目2の名前"
@@ -743,7 +743,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 69 'N_M_F/MainPrint/産業廃棄物/特別管理産業廃棄物の追加項目3の名前 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "特別管理産業廃棄物の追加項目3の名前"
@@ -760,7 +760,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 71 'N_M_F/MainPrint/産業廃棄物/特別管理産業廃棄物の追加項目4の名前 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "特別管理産業廃棄物の追加項目4の名前"
@@ -817,7 +817,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 2.4!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 78 'N_M_F/MainPrint/産業廃棄物/有害物質等(上段) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "有害物質等(上段)"
@@ -859,7 +859,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 3.3!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 164 'N_M_F/MainPrint/産業廃棄物/備考・通信欄の斜線2 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "備考・通信欄の斜線2"
@@ -873,7 +873,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 9.3!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 160 'N_M_F/MainPrint/産業廃棄物/水銀使用製品産業廃棄物 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "水銀使用製品産業廃棄物"
@@ -883,7 +883,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 161 'N_M_F/MainPrint/産業廃棄物/水銀含有ばいじん等 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "水銀含有ばいじん等"
                             MY_Sng_Print_X = 59.0!
@@ -892,7 +892,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 162 'N_M_F/MainPrint/産業廃棄物/石綿含有産業廃棄物 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "石綿含有産業廃棄物"
                             MY_Sng_Print_X = 59.0!
@@ -901,7 +901,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 163 'N_M_F/MainPrint/産業廃棄物/特定産業廃棄物 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "特定産業廃棄物"
@@ -911,7 +911,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
 
                         Case 83 'N_M_F/MainPrint/産業廃棄物/備考・通信欄(上段) <DBSET & ViewStatus & PrintStatus & PrintEnable>
@@ -961,7 +961,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 86 'N_M_F/MainPrint/中間処理産業廃棄物/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "中間処理産業廃棄物"
 
                             'MainPrint 
@@ -973,7 +973,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 88 'N_M_F/MainPrint/中間処理産業廃棄物/当欄記載のとおり <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "当欄記載のとおり"
@@ -983,7 +983,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 89 'N_M_F/MainPrint/中間処理産業廃棄物/斜線 <DBSET & ViewStatus>
                             My_Str_Name = "斜線"
@@ -996,7 +996,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 2.5!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 158 'N_M_F/MainPrint/中間処理産業廃棄物/中間処理産業廃棄物の斜線2 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "中間処理産業廃棄物の斜線2"
@@ -1009,7 +1009,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 2.1!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 90 'N_M_F/MainPrint/中間処理産業廃棄物/管理票交付者(処分委託者)の氏名又は名称 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "管理票交付者(処分委託者)の氏名又は名称"
@@ -1027,7 +1027,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 92 'N_M_F/MainPrint/最終処分の場所/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "最終処分の場所"
 
                             'MainPrint 
@@ -1039,7 +1039,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 94 'N_M_F/MainPrint/最終処分の場所/当欄記載のとおり <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "当欄記載のとおり"
@@ -1049,7 +1049,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Width_Count = 0.8!
                             MY_Sng_Row_Count = 0.6!
                             MY_Sng_Space = 0.4!
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                             'MainPrint 
                         Case 95 'N_M_F/MainPrint/最終処分の場所/名称 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "名称"
@@ -1074,7 +1074,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 98 'N_M_F/MainPrint/運搬受託者/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "運搬受託者"
 
                             'MainPrint 
@@ -1090,7 +1090,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 4.3!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 100 'N_M_F/MainPrint/運搬受託者/名称 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "名称"
@@ -1129,7 +1129,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 105 'N_M_F/MainPrint/運搬先の事業場(処分事業場)/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "運搬先の事業場(処分事業場)"
 
                             'MainPrint 
@@ -1145,7 +1145,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 4.3!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 107 'N_M_F/MainPrint/運搬先の事業場(処分事業場)/名称 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "名称"
@@ -1184,7 +1184,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 112 'N_M_F/MainPrint/処分受託者/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "処分受託者"
 
                             'MainPrint 
@@ -1199,7 +1199,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 4.3!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 114 'N_M_F/MainPrint/処分受託者/名称 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "名称"
@@ -1238,7 +1238,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 119 'N_M_F/MainPrint/積替え又は保管/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "積替え又は保管"
 
                             'MainPrint 
@@ -1252,7 +1252,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 4.3!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 121 'N_M_F/MainPrint/積替え又は保管/名称 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "名称"
@@ -1291,7 +1291,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 126 'N_M_F/MainPrint/運搬の受託/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "運搬の受託"
 
                             'MainPrint 
@@ -1306,7 +1306,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 1.9!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 128 'N_M_F/MainPrint/運搬の受託/受託者の氏名 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "受託者の氏名"
@@ -1331,9 +1331,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 59.5!
                             MY_Sng_Print_Y = 38.3!
                             MY_Str_SampleData = "9999"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             MY_Sng_Width_Count = 4.0!
-                            MY_Int_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Align = NSDClass.NSD_HorizontalAlignment.Right
                             'MainPrint 
                         Case 131 'N_M_F/MainPrint/運搬の受託/運搬終了月 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "運搬終了月"
@@ -1361,7 +1361,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 134 'N_M_F/MainPrint/処分の委託/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "処分の委託"
 
                             'MainPrint 
@@ -1376,7 +1376,7 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Row_Count = 1.9!
                             MY_Sng_Space = 0.5!
                             MY_Int_SubStyle = 1
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                             'MainPrint 
                         Case 136 'N_M_F/MainPrint/処分の委託/受託者の氏名 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "受託者の氏名"
@@ -1397,9 +1397,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 59.5!
                             MY_Sng_Print_Y = 40.8!
                             MY_Str_SampleData = "9999"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             MY_Sng_Width_Count = 4.0!
-                            MY_Int_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Align = NSDClass.NSD_HorizontalAlignment.Right
                             'MainPrint 
                         Case 139 'N_M_F/MainPrint/処分の委託/処分終了月 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "処分終了月"
@@ -1422,9 +1422,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 75.5!
                             MY_Sng_Print_Y = 40.8!
                             MY_Str_SampleData = "9999"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             MY_Sng_Width_Count = 4.0!
-                            MY_Int_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Align = NSDClass.NSD_HorizontalAlignment.Right
                             'MainPrint 
                         Case 142 'N_M_F/MainPrint/処分の委託/最終処分終了月 <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "最終処分終了月"
@@ -1443,7 +1443,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 144 'N_M_F/MainPrint/最終処分を行った場所/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "最終処分を行った場所"
 
                             'MainPrint 
@@ -1471,7 +1471,7 @@ Partial Public Class CYRIBEXManifest
                             'MainPrint 
                         Case 148 'N_M_F/MainPrint/照合確認/@名称 <ViewStatus & PrintStatus & PrintEnable>
                             MY_Bln_Print = False
-                            MY_Int_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            MY_Int_Style = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             My_Str_Name = "照合確認"
 
                             'MainPrint 
@@ -1484,9 +1484,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 71.0!
                             MY_Sng_Print_Y = 42.4!
                             MY_Str_SampleData = "9999"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             MY_Sng_Width_Count = 4.0!
-                            MY_Int_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Align = NSDClass.NSD_HorizontalAlignment.Right
                             'MainPrint 
                         Case 150 'N_M_F/MainPrint/照合確認/B2票(月) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "B2票(月)"
@@ -1510,9 +1510,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 71.0!
                             MY_Sng_Print_Y = 44.2!
                             MY_Str_SampleData = "9999"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             MY_Sng_Width_Count = 4.0!
-                            MY_Int_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Align = NSDClass.NSD_HorizontalAlignment.Right
                             'MainPrint 
                         Case 153 'N_M_F/MainPrint/照合確認/D 票(月) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "D 票(月)"
@@ -1533,9 +1533,9 @@ Partial Public Class CYRIBEXManifest
                             MY_Sng_Print_X = 71.0!
                             MY_Sng_Print_Y = 45.9!
                             MY_Str_SampleData = "9999"
-                            MY_Int_Hosei_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            MY_Int_Hosei_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             MY_Sng_Width_Count = 4.0!
-                            MY_Int_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            MY_Int_Align = NSDClass.NSD_HorizontalAlignment.Right
                             'MainPrint 
                         Case 156 'N_M_F/MainPrint/照合確認/E 票(月) <DBSET & ViewStatus & PrintStatus & PrintEnable>
                             My_Str_Name = "E 票(月)"
@@ -1564,7 +1564,7 @@ Partial Public Class CYRIBEXManifest
 
                     ' A fresh item object is made for every slot, so no two slots share one
                     ' instance.
-                    ClsRef_PPI.EntryItems(i) = New CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo
+                    ClsRef_PPI.EntryItems(i) = New NSDPrinterPrintInfo.NSDPPI_ItemInfo
                     With ClsRef_PPI.EntryItems(i)
                         .Str_ItemName = My_Str_Name
                         .Int_ItemStyle = MY_Int_Style

@@ -1,11 +1,11 @@
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
 
     ''' <summary>
     ''' 伝票固有の機能を有する部品
     ''' </summary>
-    Partial Public Class CYRIBEXManifest_IndustrialWaste_A_Nonstop
+    Partial Public Class NSDManifest_IndustrialWaste_A_Nonstop
         Implements IDisposable
 
 
@@ -466,7 +466,7 @@ Partial Public Class CYRIBEXManifest
         ''' キー＝コントロール名称＝XML保存用とする
         ''' 値＝中間処理産業廃棄物管理票A表(1枚目下部)(2枚目上部)(内訳一覧) を参照
         ''' </remarks>
-        Public Enum CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_InputState_Index As Integer
+        Public Enum NSDManifest_IndustrialWaste_A_Nonstop_Data_InputState_Index As Integer
             ''' <summary>
             ''' Text indices run from 0 to 70. They follow the String and Date fields of the data
             ''' record in the same order, except IWA000 (Str_JisyaDenpyouNo), which has no entry

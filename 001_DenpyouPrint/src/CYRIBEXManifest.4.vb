@@ -1,8 +1,8 @@
 Option Explicit On
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
     Implements System.ICloneable
 
-    Partial Public Class CYRIBEXManifest_IndustrialWaste_A_Nonstop2
+    Partial Public Class NSDManifest_IndustrialWaste_A_Nonstop2
         Implements System.IDisposable
 
         ''' <summary>
@@ -10,21 +10,21 @@ Partial Public Class CYRIBEXManifest
         ''' Entries are indexed by the Case number below, 0 to 151. ClsRef_PPI is ByRef, so an
         ''' instance created here when the caller passes Nothing is handed back to the caller.
         ''' </summary>
-        Public Sub Init_ManifestIndustrialWaste_A_Nonstop2_Data_Item(ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+        Public Sub Init_ManifestIndustrialWaste_A_Nonstop2_Data_Item(ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
             Dim Str_ItemName As String
             Dim Bln_Print As Boolean
-            Dim Cls_Font As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-            Dim Int_ItemStyle As CYRIBEXClass.CYRIBEX_PrintOutItem_Style
+            Dim Cls_Font As NSDClass.NSD_FontInfo.NSDFontInfo
+            Dim Int_ItemStyle As NSDClass.NSD_PrintOutItem_Style
             Dim Sng_Print_X As Single
             Dim Sng_Print_Y As Single
-            Dim Int_HorizontalSettingStyle As CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style
+            Dim Int_HorizontalSettingStyle As NSDClass.NSD_Print_Horizontal_Setting_Style
             Dim Sng_Print_Width_Count As Single
-            Dim Int_Print_Width_Align As CYRIBEXClass.CYRIBEX_HorizontalAlignment
+            Dim Int_Print_Width_Align As NSDClass.NSD_HorizontalAlignment
             Dim Int_Print_FixCount As Integer
-            Dim Int_Print_FixCount_Align As CYRIBEXClass.CYRIBEX_HorizontalAlignment
+            Dim Int_Print_FixCount_Align As NSDClass.NSD_HorizontalAlignment
             Dim Sng_Print_Width_Space As Single
             Dim Sng_Print_Row_Count As Single
-            Dim Int_Print_Row_Align As CYRIBEXClass.CYRIBEX_VerticalAlignment
+            Dim Int_Print_Row_Align As NSDClass.NSD_VerticalAlignment
             Dim Sng_Print_Hosei_X As Single
             Dim Sng_Print_Hosei_Y As Single
             Dim Str_SampleData As String
@@ -32,14 +32,14 @@ Partial Public Class CYRIBEXManifest
             Try
                 ' The ReDim on the next line would throw on a Nothing reference, so an instance
                 ' must exist first.
-                If ClsRef_PPI Is Nothing Then ClsRef_PPI = New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo
+                If ClsRef_PPI Is Nothing Then ClsRef_PPI = New NSDPrinterPrintInfo.NSD_P_LayoutInfo
                 ' Upper bound 151 gives 152 slots, 0 to 151, one per Case. The bound and the last
                 ' Case number must change together, because a Case 152 would write past the end.
                 ' ReDim without Preserve also drops any entries the caller already had.
                 ReDim ClsRef_PPI.EntryItems(151)
 
                 '帳票作成に使用するフォントを割り当てます。
-                Dim ManifestFont As New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+                Dim ManifestFont As New NSDClass.NSD_FontInfo.NSDFontInfo
                 '個別にフォント情報を変更したい場合は、ここでフォントの内容を変更します。
                 ManifestFont = ClsRef_PPI.Cls_AllFont.Clone
 
@@ -53,17 +53,17 @@ Partial Public Class CYRIBEXManifest
                     ' carries into the next. A Case only lists what differs from these defaults.
                     Bln_Print = True
                     Str_ItemName = Nothing
-                    Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data
+                    Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Data
                     Sng_Print_X = 0
                     Sng_Print_Y = 0
-                    Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                    Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                     Sng_Print_Width_Count = 0
-                    Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                    Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Left
                     Int_Print_FixCount = 0
-                    Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                    Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Left
                     Sng_Print_Width_Space = 0
                     Sng_Print_Row_Count = 1
-                    Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Top
+                    Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Top
                     ' No Case changes the correction offsets, so every entry is stored with Hosei
                     ' X and Y of 0.
                     Sng_Print_Hosei_X = 0
@@ -80,7 +80,7 @@ Partial Public Class CYRIBEXManifest
                         ' that follow, up to the next header, belong to that section.
                         Case 0 '1 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "交付情報"
                         Case 1 '1 年
                             Str_ItemName = "年"
@@ -92,9 +92,9 @@ Partial Public Class CYRIBEXManifest
                             Str_SampleData = "9999"
                             ' Width style with 4 units, right-aligned, so the four-digit sample
                             ' year "9999" fills the box flush right.
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Right
 
                         Case 2 '1 月
                             Str_ItemName = "月"
@@ -104,9 +104,9 @@ Partial Public Class CYRIBEXManifest
                             ' Month and day use a fixed input count of 2 with right alignment and
                             ' a spacing of 1 between positions. A one-digit value therefore lands
                             ' in the right-hand position.
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 2
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
 
                         Case 3 '1 日
@@ -114,9 +114,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 19.9
                             Sng_Print_Y = 2.9
                             Str_SampleData = "99"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 2
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
 
                         Case 4 '1 交付番号
@@ -127,12 +127,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 28.0#
                             Sng_Print_Y = 2.2
                             Str_SampleData = "99999999999"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             ' This entry keeps Int_Print_FixCount at the reset value 0, unlike the
                             ' other fixed-count entries, which set 2 or 8.
                             Sng_Print_Width_Space = 1.5
 
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
                             Cls_Font = ManifestFont.Clone
                             ' The only entry with its own font size, 18. Every other entry keeps
                             ' Cls_Font as Nothing.
@@ -143,10 +143,10 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 50!
                             Sng_Print_Y = 2.9
                             Str_SampleData = "01234567"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             ' Eight positions match the eight characters of the sample "01234567".
                             Int_Print_FixCount = 8
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
 
                         Case 6 '1 交付担当者
@@ -158,7 +158,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 7 '2 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "事業者(排出者)"
                         Case 8 '2 名称
                             Str_ItemName = "名称"
@@ -198,7 +198,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 13 '3 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "事業場(排出事業場)"
                         Case 14 '3 名称
                             Str_ItemName = "名称"
@@ -236,7 +236,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 19 '4 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "産業廃棄物"
                         ' All check mark entries share one box size: width 0.8, row height 0.6,
                         ' spacing 0.4, with sample "1". The section-level type boxes sit at Y 9.0,
@@ -249,7 +249,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         ' Ordinary waste boxes form two columns, X 11 for Cases 21 to 31 and X 23
                         ' for Cases 32 to 43. Each column has one row per code from Y 10 to Y 20.
@@ -261,7 +261,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 22 '4 ■普通の産業廃棄物 【0200】 汚泥
                             Str_ItemName = "0200 汚泥"
@@ -271,7 +271,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 23 '4 ■普通の産業廃棄物 【0300】 廃油
                             Str_ItemName = "0300 廃油"
@@ -281,7 +281,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 24 '4 ■普通の産業廃棄物 【0400】 廃酸
                             Str_ItemName = "0400 廃酸"
@@ -291,7 +291,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 25 '4 ■普通の産業廃棄物 【0500】 廃アルカリ
                             Str_ItemName = "0500 廃アルカリ"
@@ -301,7 +301,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 26 '4 ■普通の産業廃棄物 【0600】 廃プラスチック類
                             Str_ItemName = "0600 廃プラスチック類"
@@ -311,7 +311,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 27 '4 ■普通の産業廃棄物 【0700】 紙くず
                             Str_ItemName = "0700 紙くず"
@@ -321,7 +321,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 28 '4 ■普通の産業廃棄物 【0800】 木くず
                             Str_ItemName = "0800 木くず"
@@ -331,7 +331,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 29 '4 ■普通の産業廃棄物 【0900】 繊維くず
                             Str_ItemName = "0900 繊維くず"
@@ -341,7 +341,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 30 '4 ■普通の産業廃棄物 【1000】 動植物性残さ
                             Str_ItemName = "1000 動植物性残さ"
@@ -351,7 +351,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 31 '4 ■普通の産業廃棄物 【1100】 ゴムくず
                             Str_ItemName = "1100 ゴムくず"
@@ -361,7 +361,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 32 '4 ■普通の産業廃棄物 【1200】 金属くず
                             Str_ItemName = "1200 金属くず"
@@ -371,7 +371,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 33 '4 ■普通の産業廃棄物 【1300】 ガラス・コンクリート・陶磁器くず
                             Str_ItemName = "1300 ガラス・コンクリート・陶磁器くず"
@@ -381,7 +381,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 34 '4 ■普通の産業廃棄物 【1400】 鉱さい
                             Str_ItemName = "1400 鉱さい"
@@ -391,7 +391,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 35 '4 ■普通の産業廃棄物 【1500】 がれき類
                             Str_ItemName = "1500 がれき類"
@@ -401,7 +401,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 36 '4 ■普通の産業廃棄物 【1600】 家畜のふん尿
                             Str_ItemName = "1600 家畜のふん尿"
@@ -411,7 +411,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 37 '4 ■普通の産業廃棄物 【1700】 家畜の死体
                             Str_ItemName = "1700 家畜の死体"
@@ -421,7 +421,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 38 '4 ■普通の産業廃棄物 【1800】 ばいじん
                             Str_ItemName = "1800 ばいじん"
@@ -431,7 +431,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 39 '4 ■普通の産業廃棄物 【1900】 13号廃棄物
                             Str_ItemName = "1900 13号廃棄物"
@@ -441,7 +441,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 40 '4 ■普通の産業廃棄物 【4000】 動物系固形不要物
                             Str_ItemName = "4000 動物系固形不要物"
@@ -451,7 +451,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 41 '4 普通の産業廃棄物の追加項目1
                             Str_ItemName = "普通の産業廃棄物の追加項目1"
@@ -461,7 +461,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         ' Each additional item's name prints 2 to the right of its check box on
                         ' the same row. For example, the box is at X 23 and the name at X 25, both
@@ -481,7 +481,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 44
                             Str_ItemName = "普通の産業廃棄物の追加項目2の名前"
@@ -498,7 +498,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         ' Specially controlled waste boxes form two columns, X 35 for Cases 46 to
                         ' 56 and X 47 for Cases 57 to 69, again from Y 10 to Y 20. The three
@@ -511,7 +511,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 47 '4 ■特別管理産業廃棄物 【7010】 引火性廃油(有害)
                             Str_ItemName = "7010 引火性廃油(有害)"
@@ -521,7 +521,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 48 '4 ■特別管理産業廃棄物 【7100】 強酸
                             Str_ItemName = "7100 強酸"
@@ -531,7 +531,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 49 '4 ■特別管理産業廃棄物 【7110】 強酸(有害)
                             Str_ItemName = "7110 強酸(有害)"
@@ -541,7 +541,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 50 '4 ■特別管理産業廃棄物 【7200】 強アルカリ
                             Str_ItemName = "7200 強アルカリ"
@@ -551,7 +551,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 51 '4 ■特別管理産業廃棄物 【7210】 強アルカリ(有害)
                             Str_ItemName = "7210 強アルカリ(有害)"
@@ -561,7 +561,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 52 '4 ■特別管理産業廃棄物 【7300】 感染性廃棄物
                             Str_ItemName = "7300 感染性廃棄物"
@@ -571,7 +571,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 53 '4 ■特別管理産業廃棄物 【7410】 PCB等
                             Str_ItemName = "7410 PCB等"
@@ -581,7 +581,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 54 '4 ■特別管理産業廃棄物 【7421】 廃石綿等
                             Str_ItemName = "7421 廃石綿等"
@@ -591,7 +591,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 55 '4 ■特別管理産業廃棄物 【7422】 指定下水汚泥
                             Str_ItemName = "7422 指定下水汚泥"
@@ -601,7 +601,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 56 '4 ■特別管理産業廃棄物 【7423】 鉱さい(有害)
                             Str_ItemName = "7423 鉱さい(有害)"
@@ -611,7 +611,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 57 '4 ■特別管理産業廃棄物 【7424】 燃えがら(有害)
                             Str_ItemName = "7424 燃えがら(有害)"
@@ -621,7 +621,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 58 '4 ■特別管理産業廃棄物 【7425】 廃油(有害)
                             Str_ItemName = "7425 廃油(有害)"
@@ -631,7 +631,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 59 '4 ■特別管理産業廃棄物 【7426】 汚泥(有害)
                             Str_ItemName = "7426 汚泥(有害)"
@@ -641,7 +641,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 60 '4 ■特別管理産業廃棄物 【7427】 廃酸(有害)
                             Str_ItemName = "7427 廃酸(有害)"
@@ -651,7 +651,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 61 '4 ■特別管理産業廃棄物 【7428】 廃アルカリ(有害)
                             Str_ItemName = "7428 廃アルカリ(有害)"
@@ -661,7 +661,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 62 '4 ■特別管理産業廃棄物 【7429】 ばいじん(有害)
                             Str_ItemName = "7429 ばいじん(有害)"
@@ -671,7 +671,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 63 '4 ■特別管理産業廃棄物 【7430】 13号廃棄物(有害)
                             Str_ItemName = "7430 13号廃棄物(有害)"
@@ -681,7 +681,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 64 '4 ■特別管理産業廃棄物 【7440】 廃水銀等
                             Str_ItemName = "7440 廃水銀等"
@@ -691,7 +691,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         ' Additional item names in this column start at X 49, which is 2 to the
                         ' right of the boxes at X 47, with width 9.
@@ -703,7 +703,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 66
                             Str_ItemName = "特別管理産業廃棄物の追加項目1の名前"
@@ -720,7 +720,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 68
                             Str_ItemName = "特別管理産業廃棄物の追加項目2の名前"
@@ -737,7 +737,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 70
                             Str_ItemName = "特別管理産業廃棄物の追加項目3の名前"
@@ -823,7 +823,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 81 '4 水銀含有ばいじん等
                             Str_ItemName = "水銀含有ばいじん等"
@@ -833,7 +833,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 82 '4 石綿含有産業廃棄物
                             Str_ItemName = "石綿含有産業廃棄物"
@@ -843,7 +843,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 83 '4 特定産業廃棄物
                             Str_ItemName = "特定産業廃棄物"
@@ -853,7 +853,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         ' The remarks field uses three rows at Y 23.0, 24.0 and 25.0, each with
                         ' width 23 from X 59.
@@ -880,7 +880,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 87 '4 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "中間処理産業廃棄物"
                         ' The two choice boxes sit at X 11 at Y 21.8 and 22.8. The text lines at X
                         ' 28 sit 0.1 higher, at Y 21.7 and 22.7.
@@ -892,7 +892,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 89 '5 当欄記載のとおり
                             Str_ItemName = "当欄記載のとおり"
@@ -902,7 +902,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 90 '5 管理票交付者(処分委託者)の氏名又は名称
                             Str_ItemName = "管理票交付者(処分委託者)の氏名又は名称"
@@ -920,7 +920,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 92 '6 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "最終処分の場所"
                         ' The two choice boxes at X 11, Y 24.8 and 25.8, share rows with the
                         ' location and phone lines at X 28.
@@ -932,7 +932,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 94 '6 当欄記載のとおり
                             Str_ItemName = "当欄記載のとおり"
@@ -942,7 +942,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
 
                         Case 95 '6 最終処分の場所 名称
                             Str_ItemName = "名称"
@@ -967,7 +967,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 98 '7 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬受託者"
                         ' Carrier and destination blocks mirror each other. Name and address lines
                         ' start at X 12 and X 52 with width 31, and the postcode and phone lines
@@ -1008,7 +1008,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 104 '8 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬先の事業場(処分事業場)"
                         Case 105 '8 名称
                             Str_ItemName = "名称"
@@ -1046,7 +1046,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 110 '9 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "処分受託者"
                         Case 111 '9 名称
                             Str_ItemName = "名称"
@@ -1084,7 +1084,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 116 '10 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "積替え又は保管"
                         Case 117 '10 名称
                             Str_ItemName = "名称"
@@ -1122,7 +1122,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 122 '11 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬の受託"
                         Case 123 '11 受託者の氏名
                             Str_ItemName = "受託者の氏名"
@@ -1146,9 +1146,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 59.5
                             Sng_Print_Y = 38.3
                             Str_SampleData = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Right
 
                         Case 126 '11 運搬終了月
                             Str_ItemName = "運搬終了月"
@@ -1177,7 +1177,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 129 '12 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "処分の委託"
                         Case 130 '12 受託者の氏名
                             Str_ItemName = "受託者の氏名"
@@ -1198,9 +1198,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 59.5
                             Sng_Print_Y = 40.8
                             Str_SampleData = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Right
 
                         Case 133 '12 処分終了月
                             Str_ItemName = "処分終了月"
@@ -1223,9 +1223,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 75.5
                             Sng_Print_Y = 40.8
                             Str_SampleData = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Right
 
                         Case 136 '12 最終処分終了月
                             Str_ItemName = "最終処分終了月"
@@ -1243,7 +1243,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 138 '13 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "最終処分を行った場所"
                         ' The final disposal location lines all start at X 12 with width 48 and
                         ' step by 1.0 from Y 42.6.
@@ -1270,7 +1270,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case 142 '14 ----------------------------------------------------
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "照合確認"
                         ' The three check dates B2, D and E share X 71, 77.5 and 81.5 and differ
                         ' only in Y: 42.4, 44.2 and 45.9.
@@ -1279,9 +1279,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 71
                             Sng_Print_Y = 42.4
                             Str_SampleData = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Right
 
                         ' Months and days here use width 2, wider than the 1.5 of the end dates
                         ' above.
@@ -1304,9 +1304,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 71
                             Sng_Print_Y = 44.2
                             Str_SampleData = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Right
 
                         Case 147 '14 D 票(月)
                             Str_ItemName = "D 票(月)"
@@ -1327,9 +1327,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 71
                             Sng_Print_Y = 45.9
                             Str_SampleData = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Right
 
                         Case 150 '14 E 票(月)
                             Str_ItemName = "E 票(月)"
@@ -1353,7 +1353,7 @@ Partial Public Class CYRIBEXManifest
 
                     ' A new item is created each pass, so no two entries share one ItemInfo
                     ' object.
-                    ClsRef_PPI.EntryItems(Int_PageNO) = New CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo
+                    ClsRef_PPI.EntryItems(Int_PageNO) = New NSDPrinterPrintInfo.NSDPPI_ItemInfo
                     With ClsRef_PPI.EntryItems(Int_PageNO)
                         .Str_ItemName = Str_ItemName
                         .Int_ItemStyle = Int_ItemStyle

@@ -2,19 +2,19 @@ Option Explicit On
 Option Strict On
 Imports Microsoft.VisualBasic.FileIO
 
-Imports CYRIBEXListView
+Imports NSDListView
 
-Imports CYRIBEXDataGridView
-Imports CYRIBEXGroupBox
+Imports NSDDataGridView
+Imports NSDGroupBox
 
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
     Implements System.ICloneable
 
-    Partial Public Class CYRIBEXManifest_IndustrialWaste_A_Nonstop2
+    Partial Public Class NSDManifest_IndustrialWaste_A_Nonstop2
         Implements System.IDisposable
 
         'データの型指定用
-        Enum CYRIBEXManifest_IndustrialWaste_A_Nonstop2_Data_Move_Index
+        Enum NSDManifest_IndustrialWaste_A_Nonstop2_Data_Move_Index
             ''' <summary>
             ''' Values run 0 to 123 with no gaps, in the order the fields are listed, so each member
             ''' can serve as a position in a 124-slot array. Inserting a member mid-list shifts
@@ -161,7 +161,7 @@ Partial Public Class CYRIBEXManifest
 
         End Enum
         'データ内容出力状況設定用
-        Enum CYRIBEX_IndustrialWaste_A_Nonstop2_Data_PrintState_Index
+        Enum NSD_IndustrialWaste_A_Nonstop2_Data_PrintState_Index
             ''' <summary>
             ''' This index does not line up number for number with the data index above. For
             ''' example, Entrepreneur_Name is 8 here but Txt_Entrepreneur_Name is 4 there, so one
@@ -341,7 +341,7 @@ Partial Public Class CYRIBEXManifest
 
     End Class
 
-    Partial Public Class CYRIBEXManifest_IndustrialWaste_A_Transshipment
+    Partial Public Class NSDManifest_IndustrialWaste_A_Transshipment
         Implements System.IDisposable
 
         ''' <summary>
@@ -351,12 +351,12 @@ Partial Public Class CYRIBEXManifest
         Private Const StrCstCls_MyName As String = "ManifestIndustrialWaste_A_Transshipment"
 
         '印字位置の情報
-        Private Cls_PrinterInfo As CYRIBEXClass.CYRIBEX_PrinterInfo
+        Private Cls_PrinterInfo As NSDClass.NSD_PrinterInfo
 
         '伝票構造の情報
-        Private Cls_DenpyoReadStructureInfo As CYRIBEXClass.CYRIBEX_DenpyoReadStructureInfo
+        Private Cls_DenpyoReadStructureInfo As NSDClass.NSD_DenpyoReadStructureInfo
 
-        Private Cls_Manifest As CYRIBEXManifest
+        Private Cls_Manifest As NSDManifest
 
         ''' <summary>
         ''' All setup runs inside one Try whose Catch discards the exception. If a step throws, the
@@ -366,12 +366,12 @@ Partial Public Class CYRIBEXManifest
         Public Sub New()
             ' Cls_Manifest is created before the Try, so an exception here is not caught and
             ' propagates to the caller.
-            Cls_Manifest = New CYRIBEXManifest
+            Cls_Manifest = New NSDManifest
             Try
                 ' The field starts as Nothing in a new instance, so this branch runs on every
                 ' construction.
                 If Cls_PrinterInfo Is Nothing Then
-                    Cls_PrinterInfo = New CYRIBEXClass.CYRIBEX_PrinterInfo()
+                    Cls_PrinterInfo = New NSDClass.NSD_PrinterInfo()
                 End If
                 ' Runs only after the object above exists. Moving it ahead of the creation would
                 ' call into Nothing.
@@ -388,7 +388,7 @@ Partial Public Class CYRIBEXManifest
                 ' Created after the style registration, so an exception from the style list step
                 ' leaves this field as Nothing.
                 If Cls_DenpyoReadStructureInfo Is Nothing Then
-                    Cls_DenpyoReadStructureInfo = New CYRIBEXClass.CYRIBEX_DenpyoReadStructureInfo()
+                    Cls_DenpyoReadStructureInfo = New NSDClass.NSD_DenpyoReadStructureInfo()
                 End If
                 ' Uses the same identifier as the printer information, so both settings sets are
                 ' read under one name.

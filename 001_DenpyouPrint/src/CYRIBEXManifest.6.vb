@@ -1,20 +1,20 @@
-Imports DenpyouPrint.CYRIBEXPrinterPrintInfo
-Imports CYRIBEXClass
-Imports CYRIBEXClass.CYRIBEX_FontInfo
-Imports CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style
-Imports CYRIBEXClass.CYRIBEX_PrintOutItem_Style
+Imports DenpyouPrint.NSDPrinterPrintInfo
+Imports NSDClass
+Imports NSDClass.NSD_FontInfo
+Imports NSDClass.NSD_Print_Horizontal_Setting_Style
+Imports NSDClass.NSD_PrintOutItem_Style
 
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
 
     ''' <summary>
     ''' 産業廃棄物マニフェスト用データ関連の外部格納クラスです
     ''' </summary>
-    Partial Class CYRIBEXManifest_IndustrialWaste_A_Transshipment
+    Partial Class NSDManifest_IndustrialWaste_A_Transshipment
 
         ''' <summary>
         ''' マニフェスト項目設定を行います
         ''' </summary>
-        Public Sub Init_ManifestIndustrialWaste_A_Transshipment_Data_Item(ByRef ClsRef_PPI As CYRIBEX_P_LayoutInfo)
+        Public Sub Init_ManifestIndustrialWaste_A_Transshipment_Data_Item(ByRef ClsRef_PPI As NSD_P_LayoutInfo)
             ' This fills ClsRef_PPI.EntryItems with one entry per form field, in case order. Each
             ' entry holds the position, width style, alignment, optional font and sample text for
             ' that field.
@@ -23,7 +23,7 @@ Partial Public Class CYRIBEXManifest
                 ' The parameter is ByRef, so when the caller passes Nothing, the new layout
                 ' created here is what the caller gets back.
                 If ClsRef_PPI Is Nothing Then
-                    ClsRef_PPI = New CYRIBEX_P_LayoutInfo
+                    ClsRef_PPI = New NSD_P_LayoutInfo
                 End If
 
                 '項目情報を作成します
@@ -31,8 +31,8 @@ Partial Public Class CYRIBEXManifest
 
                 ' FontInfo is taken from the layout's Cls_AllFont through Clone. Any item that
                 ' needs its own font starts from FontInfo.
-                Dim FontInfo As New CYRIBEXFontInfo                 'フォント サイズなど基本設定
-                FontInfo = CType(ClsRef_PPI.Cls_AllFont.Clone, CYRIBEXFontInfo)
+                Dim FontInfo As New NSDFontInfo                 'フォント サイズなど基本設定
+                FontInfo = CType(ClsRef_PPI.Cls_AllFont.Clone, NSDFontInfo)
 
                 ' The ReDim above sets upper bound 147, giving slots 0 to 147, one for each case
                 ' below. Adding a field means raising that bound and adding its case together.
@@ -49,24 +49,24 @@ Partial Public Class CYRIBEXManifest
                     ' item, wherever the next case does not set that field itself.
                     Dim Bln_Print As Boolean = True
                     Dim Str_ItemName As String = Nothing
-                    Dim Int_ItemStyle As CYRIBEX_PrintOutItem_Style = CYRIBEX_PrintOutItem_Style.Style_Data
+                    Dim Int_ItemStyle As NSD_PrintOutItem_Style = NSD_PrintOutItem_Style.Style_Data
                     Dim Sng_Print_X As Single = 0
                     Dim Sng_Print_Y As Single = 0
-                    Dim Int_HorizontalSettingStyle As CYRIBEX_Print_Horizontal_Setting_Style = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                    Dim Int_HorizontalSettingStyle As NSD_Print_Horizontal_Setting_Style = NSD_Print_Horizontal_Setting_Style.Style_Width
                     Dim Sng_Print_Width_Count As Single = 0
-                    Dim Int_Print_Width_Align As CYRIBEX_HorizontalAlignment = CYRIBEX_HorizontalAlignment.Left
+                    Dim Int_Print_Width_Align As NSD_HorizontalAlignment = NSD_HorizontalAlignment.Left
                     Dim Int_Print_FixCount As Integer = 0
-                    Dim Int_Print_FixCount_Align As CYRIBEX_HorizontalAlignment = CYRIBEX_HorizontalAlignment.Left
+                    Dim Int_Print_FixCount_Align As NSD_HorizontalAlignment = NSD_HorizontalAlignment.Left
                     Dim Sng_Print_Width_Space As Single = 0
                     ' The default row count of 1 is changed only for check marks, at 0.6, and X
                     ' marks, at 1.3, 1.8 or 4.3.
                     Dim Sng_Print_Row_Count As Single = 1
-                    Dim Int_Print_Row_Align As CYRIBEX_VerticalAlignment = CYRIBEX_VerticalAlignment.Top
+                    Dim Int_Print_Row_Align As NSD_VerticalAlignment = NSD_VerticalAlignment.Top
                     Dim Int_ItemSubStyle As Integer = 0
                     Dim Sng_Print_Hosei_X As Single = 0
                     Dim Sng_Print_Hosei_Y As Single = 0
                     ' Leaving this as Nothing makes the entry's Cls_Font Nothing.
-                    Dim Cls_ItemFont As CYRIBEXFontInfo = Nothing
+                    Dim Cls_ItemFont As NSDFontInfo = Nothing
                     Dim Str_SampleText As String = Nothing
 
                     ' An entry is stored at the index of its case number. Renumbering, inserting
@@ -79,7 +79,7 @@ Partial Public Class CYRIBEXManifest
                         ' index of every field that follows them.
                         Case 0 'マニフェスト交付情報 ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "交付情報"
                         ' The issuance date fields all share row Y 2.9. The year is right aligned
                         ' in a width of 4, so a shorter value ends where the sample "9999" would
@@ -89,9 +89,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 12.0
                             Sng_Print_Y = 2.9
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 2  '月 ●
                             Str_ItemName = "月"
                             Sng_Print_X = 16.8
@@ -100,18 +100,18 @@ Partial Public Class CYRIBEXManifest
                             ' The month is printed in 2 fixed cells, right aligned, with spacing
                             ' 1. A value like "3" therefore fills the right hand cell, where the
                             ' year instead uses a plain right aligned width.
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 2
-                            Int_Print_FixCount_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
                         Case 3  '日 ●
                             Str_ItemName = "日"
                             Sng_Print_X = 19.8
                             Sng_Print_Y = 2.9
                             Str_SampleText = "99"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 2
-                            Int_Print_FixCount_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
                         ' This item is positioned and sized, but Bln_Print is False, so it is the
                         ' only field outside the header rows that is switched off here. It is also
@@ -123,10 +123,10 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 27.6
                             Sng_Print_Y = 2.2
                             Str_SampleText = "99999999999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Sng_Print_Width_Space = 1.5
-                            Cls_ItemFont = New CYRIBEXFontInfo
-                            Cls_ItemFont = CType(FontInfo.Clone, CYRIBEXFontInfo)
+                            Cls_ItemFont = New NSDFontInfo
+                            Cls_ItemFont = CType(FontInfo.Clone, NSDFontInfo)
                             Cls_ItemFont.FontSize = 18
                         ' The 8 fixed cells match the 8 characters of the sample "01234567".
                         Case 5  '整理番号 ●
@@ -134,9 +134,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 49.9
                             Sng_Print_Y = 2.9
                             Str_SampleText = "01234567"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 8
-                            Int_Print_FixCount_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
                         Case 6  '交付担当者 ●
                             Str_ItemName = "交付担当者"
@@ -148,7 +148,7 @@ Partial Public Class CYRIBEXManifest
                         ' 6.9 and 7.9. The discharger block is at X 12 and the site block at X 52.
                         Case 7  '事業者(排出者) ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "事業者(排出者)"
                         Case 8  '名前 ●
                             Str_ItemName = "名称"
@@ -194,7 +194,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 31
                         Case 13  '事業場(排出事業場) ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "事業場(排出事業場)"
                         Case 14  '事業場名称　●
                             Str_ItemName = "名称"
@@ -227,7 +227,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 31
                         Case 19 '産業廃棄物 ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "産業廃棄物"
                         Case 20  '種類１　●
                             Sng_Print_X = 14
@@ -272,7 +272,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 1.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 26  '有害物質等　●
                             Sng_Print_X = 45
                             Sng_Print_Y = 11.9
@@ -287,7 +287,7 @@ Partial Public Class CYRIBEXManifest
                             Str_ItemName = "処分方法"
                         Case 28 '中間処理産業廃棄物 ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "中間処理産業廃棄物"
                         ' This check mark and the next one sit on the same row, Y 13.9, at X 11
                         ' and X 27. Check marks print the sample "1" inside a 0.8 by 0.6 box.
@@ -299,7 +299,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 30  '当欄記入のとおり　●
                             Str_ItemName = "当欄記載のとおり"
                             Sng_Print_X = 27
@@ -308,7 +308,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         ' The box spans X 40 to 84, since 40 + 44 = 84, and Y 13.2 to 14.5, since
                         ' 13.2 + 1.3 = 14.5. That covers the 管理票交付者 field at X 40, Y 13.9, which
                         ' is 43 wide.
@@ -321,7 +321,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 1.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 32  '管理票交付者・管理票の交付番号　●　
                             Str_ItemName = "管理票交付者・管理票の交付番号"
                             Sng_Print_X = 40
@@ -330,7 +330,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 43
                         Case 33 '最終処分の場所 ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "最終処分の場所"
                         Case 34 '名称/電話番号
                             Str_ItemName = "名称／電話番号"
@@ -348,7 +348,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 36 '当欄記入のとおり
                             Str_ItemName = "当欄記載のとおり"
                             Sng_Print_X = 27
@@ -357,7 +357,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 37 '所在地
                             Str_ItemName = "所在地"
                             Sng_Print_X = 40
@@ -370,7 +370,7 @@ Partial Public Class CYRIBEXManifest
                         ' need matching changes.
                         Case 38 '運搬受託者(区間1)　●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬受託者(区間1)"
                         ' The box spans X 10.5 to 44, since 10.5 + 33.5 = 44, and Y 17.2 to 21.5,
                         ' since 17.2 + 4.3 = 21.5. That covers all five carrier rows, from Y 17.9
@@ -384,7 +384,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 4.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 40 '名称　●
                             Str_ItemName = "名称"
                             Sng_Print_X = 12.0
@@ -416,7 +416,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 31
                         Case 45 '運搬先の事業場1　●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬先の事業場1"
                         ' The box spans X 50.5 to 83.5 and Y 17.2 to 21.5, which covers the
                         ' destination rows at Y 17.9 through 20.9. It also stays right of the
@@ -430,7 +430,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 4.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         ' The two destination check marks share X 45 and are one row apart, at Y
                         ' 19.8 and 20.8. Each box is 0.8 wide and 0.6 high with a spacing of 0.4,
                         ' the same size as every other check mark here.
@@ -442,7 +442,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 48 '積替保管　●　
                             Str_ItemName = "積替保管"
                             Sng_Print_X = 45
@@ -451,7 +451,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 49 '名称　●
                             Str_ItemName = "名称"
                             Sng_Print_X = 52.0
@@ -483,7 +483,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 31
                         Case 54 '運搬受託者(区間2)	 	●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬受託者(区間2)"
                         Case 55 '斜線●
                             Str_ItemName = "斜線"
@@ -494,7 +494,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 4.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
 
                         Case 56 '名称	　●
                             Str_ItemName = "名称"
@@ -527,7 +527,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 31
                         Case 61 '運搬先の事業場2	 	  		●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬先の事業場2"
                         Case 62 '斜線	　●
                             Str_ItemName = "斜線"
@@ -538,7 +538,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 4.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 63 '処分施設	　●	
                             Str_ItemName = "処分施設"
                             Sng_Print_X = 45
@@ -547,7 +547,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 64 '積替保管	　●	
                             Str_ItemName = "積替保管"
                             Sng_Print_X = 45
@@ -556,7 +556,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 65 '名称	　●
                             Str_ItemName = "名称"
                             Sng_Print_X = 52.0
@@ -588,7 +588,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 31
                         Case 70 '運搬受託者(区間3)	 	 	●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬受託者(区間3)"
                         Case 71 '斜線●
                             Str_ItemName = "斜線"
@@ -599,7 +599,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 4.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 72 '名称	　●
                             Str_ItemName = "名称"
                             Sng_Print_X = 12.0
@@ -631,7 +631,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 31
                         Case 77 '運搬先の事業場3	 	  		●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬先の事業場3"
                         Case 78 '斜線	　●
                             Str_ItemName = "斜線"
@@ -642,7 +642,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 4.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 79 '処分施設	　●	
                             Str_ItemName = "処分施設"
                             Sng_Print_X = 45
@@ -651,7 +651,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 80 '積替保管	　●	
                             Str_ItemName = "積替保管"
                             Sng_Print_X = 45
@@ -660,7 +660,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 0.8
                             Sng_Print_Row_Count = 0.6
                             Sng_Print_Width_Space = 0.4
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintCheckMark
                         Case 81 '名称	　●
                             Str_ItemName = "名称"
                             Sng_Print_X = 52.0
@@ -695,7 +695,7 @@ Partial Public Class CYRIBEXManifest
                         ' is at Y 32.9 instead of 27.9.
                         Case 86 '処分受託者	 	●	 	
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "処分受託者"
                         Case 87 '斜線●
                             Str_ItemName = "斜線"
@@ -706,7 +706,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 4.3
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 88 '名称	　●
                             Str_ItemName = "名称"
                             Sng_Print_X = 12.0
@@ -741,7 +741,7 @@ Partial Public Class CYRIBEXManifest
                         ' at Y 38.4, 40.9, 43.4 and 45.9.
                         Case 93 '運搬の受託(区間1)  		●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬の受託(区間1)"
                         ' The box spans X 10.5 to 52.5 and Y 37.1 to 38.9. That covers the name
                         ' and person rows, but it ends left of the date columns, which start at X
@@ -755,7 +755,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 1.8
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 95 '受託者の氏名又は名称	　●
                             Str_ItemName = "受託者の氏名又は名称"
                             Sng_Print_X = 21.0
@@ -777,9 +777,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58.9
                             Sng_Print_Y = 38.4
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         ' The month starts 5.0 to the right of the year, at 63.9 against 58.9. The
                         ' day starts 2.0 to the right of the month, at 65.9. Widening the year
                         ' means moving both of these.
@@ -806,7 +806,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 10
                         Case 101 '運搬の受託(区間2)  		●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬の受託(区間2)"
                         Case 102 '斜線●
                             Str_ItemName = "斜線"
@@ -817,7 +817,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 1.8
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 103 '受託者の氏名又は名称	　●
                             Str_ItemName = "受託者の氏名又は名称"
                             Sng_Print_X = 21.0
@@ -835,9 +835,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58.9
                             Sng_Print_Y = 40.9
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 106 '運搬終了月	　●
                             Str_ItemName = "運搬終了月"
                             Sng_Print_X = 63.9
@@ -858,7 +858,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 10
                         Case 109 '運搬の受託(区間3)  		●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "運搬の受託(区間3)"
                         Case 110 '斜線●
                             Str_ItemName = "斜線"
@@ -869,7 +869,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 1.8
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 111 '受託者の氏名又は名称	　●
                             Str_ItemName = "受託者の氏名又は名称"
                             Sng_Print_X = 21.0
@@ -887,9 +887,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58.9
                             Sng_Print_Y = 43.4
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 114 '運搬終了月	　●
                             Str_ItemName = "運搬終了月"
                             Sng_Print_X = 63.9
@@ -910,7 +910,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 10
                         Case 117 '処分の委託  		●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "処分の委託"
                         Case 118 '斜線●
                             Str_ItemName = "斜線"
@@ -921,7 +921,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Row_Count = 1.8
                             Sng_Print_Width_Space = 0.5
                             Int_ItemSubStyle = 1
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 119 '受託者の氏名又は名称	　●
                             Str_ItemName = "受託者の氏名又は名称"
                             Sng_Print_X = 21.0
@@ -939,9 +939,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58.9
                             Sng_Print_Y = 45.9
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 122 '処分終了月	　●
                             Str_ItemName = "処分終了月"
                             Sng_Print_X = 63.9
@@ -959,9 +959,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 75
                             Sng_Print_Y = 45.9
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 125 '最終処分終了月	　●
                             Str_ItemName = "最終処分終了月"
                             Sng_Print_X = 79.8
@@ -976,7 +976,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 1.5
                         Case 127 '最終処分を行った場所 ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "最終処分を行った場所"
                         Case 128 '名称／電話番号	　●
                             Str_ItemName = "名称／電話番号"
@@ -992,7 +992,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 48
                         Case 130 '備考 ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "備考"
                         Case 131 '備考・通信欄	　●
                             Str_ItemName = "備考・通信欄"
@@ -1002,16 +1002,16 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Width_Count = 53
                         Case 132 '照合確認 ●
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "照合確認"
                         Case 133 'B2票(年)	　●
                             Str_ItemName = "B2票(年)"
                             Sng_Print_X = 71.0
                             Sng_Print_Y = 47.4
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 134 'B2票(月)	　●
                             Str_ItemName = "B2票(月)"
                             Sng_Print_X = 77.0
@@ -1027,9 +1027,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 71.0
                             Sng_Print_Y = 48.6
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 137 'B4票(月)	　●
                             Str_ItemName = "B4票(月)"
                             Sng_Print_X = 77.0
@@ -1045,9 +1045,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 71.0
                             Sng_Print_Y = 49.8
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 140 'B6票(月)	　●
                             Str_ItemName = "B6票(月)"
                             Sng_Print_X = 77.0
@@ -1063,9 +1063,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 71.0
                             Sng_Print_Y = 51.0
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 143 'D 票(月)	　●
                             Str_ItemName = "D 票(月)"
                             Sng_Print_X = 77.0
@@ -1084,9 +1084,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 71
                             Sng_Print_Y = 52.2
                             Str_SampleText = "9999"
-                            Int_HorizontalSettingStyle = CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Int_HorizontalSettingStyle = NSD_Print_Horizontal_Setting_Style.Style_Width
                             Sng_Print_Width_Count = 4
-                            Int_Print_Width_Align = CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_Width_Align = NSD_HorizontalAlignment.Right
                         Case 146 'E 票(月)	　●
                             Str_ItemName = "E 票(月)"
                             Sng_Print_X = 77.0
@@ -1133,7 +1133,7 @@ Partial Public Class CYRIBEXManifest
                         If Cls_ItemFont Is Nothing = True Then
                             .Cls_Font = Nothing
                         Else
-                            .Cls_Font = CType(Cls_ItemFont.Clone, CYRIBEXFontInfo)
+                            .Cls_Font = CType(Cls_ItemFont.Clone, NSDFontInfo)
                         End If
                         ' Header rows have no sample text, so their Str_SampleData stays Nothing.
                         .Str_SampleData = Str_SampleText

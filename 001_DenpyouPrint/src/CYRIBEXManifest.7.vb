@@ -4,32 +4,32 @@ Option Strict On
 Imports System.Drawing.Printing
 Imports Microsoft.VisualBasic
 
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
     Implements System.ICloneable
 
     ''' <summary>
     ''' 管理票の各エントリのデータを格納しておくクラス(産業廃棄物)
     ''' </summary>
     ''' <remarks></remarks>
-    Public Partial Class CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste
+    Public Partial Class NSDManifest_IndustrialWaste_Construction_Relation_Waste
         Implements System.IDisposable
 
         ''' <summary>
         ''' 印字項目の初期設定
         ''' </summary>
         ''' <remarks></remarks>
-        Public Sub Init_ManifestIndustrialWaste_Construction_Relation_Waste_Data_Item(ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
-            Dim clsAllFont As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+        Public Sub Init_ManifestIndustrialWaste_Construction_Relation_Waste_Data_Item(ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
+            Dim clsAllFont As NSDClass.NSD_FontInfo.NSDFontInfo
             Dim intIdx As Integer
             Dim blnPrint As Boolean
-            Dim clsFont As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-            Dim intHSetStyle As CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style
-            Dim intItemStyle As CYRIBEXClass.CYRIBEX_PrintOutItem_Style
+            Dim clsFont As NSDClass.NSD_FontInfo.NSDFontInfo
+            Dim intHSetStyle As NSDClass.NSD_Print_Horizontal_Setting_Style
+            Dim intItemStyle As NSDClass.NSD_PrintOutItem_Style
             Dim intSubStyle As Integer
             Dim intFixCount As Integer
-            Dim intFixAlign As CYRIBEXClass.CYRIBEX_HorizontalAlignment
-            Dim intRowAlign As CYRIBEXClass.CYRIBEX_VerticalAlignment
-            Dim intWidthAlign As CYRIBEXClass.CYRIBEX_HorizontalAlignment
+            Dim intFixAlign As NSDClass.NSD_HorizontalAlignment
+            Dim intRowAlign As NSDClass.NSD_VerticalAlignment
+            Dim intWidthAlign As NSDClass.NSD_HorizontalAlignment
             Dim sngHoseiX As Single
             Dim sngHoseiY As Single
             Dim sngRowCount As Single
@@ -46,18 +46,18 @@ Partial Public Class CYRIBEXManifest
                 ' ClsRef_PPI is passed ByRef, so a layout created here replaces the caller's
                 ' Nothing and is what the caller holds after the call.
                 If ClsRef_PPI Is Nothing Then
-                    ClsRef_PPI = New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo()
+                    ClsRef_PPI = New NSDPrinterPrintInfo.NSD_P_LayoutInfo()
                 End If
                 ' An upper bound of 245 gives 246 slots, indices 0 to 245, one for each Case
                 ' below. The array is replaced on every call, so entries from an earlier call are
                 ' dropped. To add an entry, raise this bound and add a matching Case. A Case
                 ' numbered above the bound throws IndexOutOfRangeException on store, and the
                 ' handler then ends the fill at that point.
-                ClsRef_PPI.EntryItems = New CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo(245) {}
-                clsAllFont = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo()
+                ClsRef_PPI.EntryItems = New NSDPrinterPrintInfo.NSDPPI_ItemInfo(245) {}
+                clsAllFont = New NSDClass.NSD_FontInfo.NSDFontInfo()
                 ' This is a working copy of the layout-wide font. Per-entry fonts are cloned from
                 ' this copy, not from Cls_AllFont itself.
-                clsAllFont = CType(ClsRef_PPI.Cls_AllFont.Clone(), CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                clsAllFont = CType(ClsRef_PPI.Cls_AllFont.Clone(), NSDClass.NSD_FontInfo.NSDFontInfo)
                 ' The index is both the Case selector and the array slot, so the numbering fixes
                 ' where each entry is stored. Renumbering a Case moves its entry to another slot.
                 ' Item names repeat (郵便番号, 電話番号, 斜線, 運搬終了日(年)), and the numbers inside names
@@ -73,19 +73,19 @@ Partial Public Class CYRIBEXManifest
                     ' each pass keeps a value set by one case from carrying into the next.
                     blnPrint = True
                     strItemName = Nothing
-                    intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data
+                    intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Data
                     sngX = 0.0F
                     sngY = 0.0F
-                    intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                    intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                     sngWidthCount = 0.0F
-                    intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                    intWidthAlign = NSDClass.NSD_HorizontalAlignment.Left
                     intFixCount = 0
-                    intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                    intFixAlign = NSDClass.NSD_HorizontalAlignment.Left
                     sngWidthSpace = 0.0F
                     ' The default row count is 1.0. Check circles and strike lines override it,
                     ' and text fields keep it.
                     sngRowCount = 1.0F
-                    intRowAlign = CYRIBEXClass.CYRIBEX_VerticalAlignment.Top
+                    intRowAlign = NSDClass.NSD_VerticalAlignment.Top
                     intSubStyle = 0
                     ' sngHoseiX and sngHoseiY are never changed from 0 in this method. They are
                     ' only copied into each entry.
@@ -102,7 +102,7 @@ Partial Public Class CYRIBEXManifest
                         ' entries of its group.
                         Case 0
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "交付情報"
                         ' This is the issue date year. Its width count of 6 matches the six
                         ' characters of its sample, a two-character prefix followed by two digits.
@@ -120,18 +120,18 @@ Partial Public Class CYRIBEXManifest
                             sngX = 11.9F
                             sngY = 2.7F
                             strSample = "99"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 2
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                             sngWidthSpace = 1.0F
                         Case 3
                             strItemName = "日"
                             sngX = 14.8F
                             sngY = 2.7F
                             strSample = "99"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 2
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                             sngWidthSpace = 1.0F
                         ' This is the issue number. It is marked not printed, but it keeps its
                         ' position, the Style_FixInputCount style, a width space of 1.5 and its
@@ -142,13 +142,13 @@ Partial Public Class CYRIBEXManifest
                             sngX = 21.0F
                             sngY = 2.4F
                             strSample = "99999999999"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             sngWidthSpace = 1.5F
-                            clsFont = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo()
+                            clsFont = New NSDClass.NSD_FontInfo.NSDFontInfo()
                             ' The entry's font starts as a clone of the layout-wide copy, and only
                             ' its FontSize is changed, to 18. The other font settings follow
                             ' Cls_AllFont.
-                            clsFont = CType(clsAllFont.Clone(), CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            clsFont = CType(clsAllFont.Clone(), NSDClass.NSD_FontInfo.NSDFontInfo)
                             clsFont.FontSize = 18.0F
                         Case 5
                             ' The issuer's department and name share Y 3.0. The department starts
@@ -182,7 +182,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 25.0F
                         Case 9
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "排出事業者"
                         ' This starts the discharger block. Its fields step down by 1.0 in Y, from
                         ' 4.9 to 8.9.
@@ -253,7 +253,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 14.0F
                         Case 20
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "産業廃棄物の種類"
                         ' These are the unit check circles. Each uses Style_PrintCircle with width
                         ' count 1.2, row count 0.7, width space 0.3 and sample "1". Every circle
@@ -261,7 +261,7 @@ Partial Public Class CYRIBEXManifest
                         ' at X 25.2, 27.0, 28.8 and 31.0.
                         Case 21
                             strItemName = "単位(t)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 25.2F
                             sngY = 10.8F
                             strSample = "1"
@@ -270,7 +270,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 22
                             strItemName = "単位(Kg)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 27.0F
                             sngY = 10.8F
                             strSample = "1"
@@ -279,7 +279,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 23
                             strItemName = "単位(立法メートル(㎥))"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 28.8F
                             sngY = 10.8F
                             strSample = "1"
@@ -288,7 +288,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 24
                             strItemName = "単位(リットル(ℓ))"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 31.0F
                             sngY = 10.8F
                             strSample = "1"
@@ -297,7 +297,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 25
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "安定型品目"
                         ' These are the stable-type item rows. The circle is at X 6.0 and the
                         ' quantity at X 18.0. Each circle's Y is 0.05 greater than its quantity's
@@ -305,7 +305,7 @@ Partial Public Class CYRIBEXManifest
                         ' and its quantity take consecutive indices.
                         Case 26
                             strItemName = "01 コンクリートがら"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 6.0F
                             sngY = 12.85F
                             strSample = "1"
@@ -321,12 +321,12 @@ Partial Public Class CYRIBEXManifest
                             ' Quantities use Style_FixInputCount with a count of 4, right aligned,
                             ' matching the "9999" sample and the width count of 4.0. Every
                             ' quantity field on the slip uses these settings.
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 28
                             strItemName = "02 アスコンがら"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 6.0F
                             sngY = 13.85F
                             strSample = "1"
@@ -339,12 +339,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 13.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 30
                             strItemName = "03 その他がれき類"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 6.0F
                             sngY = 14.85F
                             strSample = "1"
@@ -357,12 +357,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 14.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 32
                             strItemName = "04 ガラス・陶磁器くず"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 6.0F
                             sngY = 15.85F
                             strSample = "1"
@@ -375,12 +375,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 15.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 34
                             strItemName = "05 廃プラスチック類"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 6.0F
                             sngY = 16.85F
                             strSample = "1"
@@ -393,12 +393,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 16.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 36
                             strItemName = "06 金属くず"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 6.0F
                             sngY = 17.85F
                             strSample = "1"
@@ -411,14 +411,14 @@ Partial Public Class CYRIBEXManifest
                             sngY = 17.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 38
                             ' The second stable column, items 07 to 12, has its circle at X 22.9
                             ' and its quantity at X 34.0, on the same Y rows as items 01 to 06.
                             strItemName = "07 混合(安定型のみ)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 22.9F
                             sngY = 12.85F
                             strSample = "1"
@@ -431,12 +431,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 12.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 40
                             strItemName = "08 石綿含有産業廃棄物"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 22.9F
                             sngY = 13.85F
                             strSample = "1"
@@ -449,14 +449,14 @@ Partial Public Class CYRIBEXManifest
                             sngY = 13.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 42
                             ' Items 09 to 12 are added items, each with three consecutive entries:
                             ' circle, name and quantity.
                             strItemName = "09 安定型品目追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 22.9F
                             sngY = 14.85F
                             strSample = "1"
@@ -478,12 +478,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 14.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 45
                             strItemName = "10 安定型品目追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 22.9F
                             sngY = 15.85F
                             strSample = "1"
@@ -502,12 +502,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 15.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 48
                             strItemName = "11 安定型品目追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 22.9F
                             sngY = 16.85F
                             strSample = "1"
@@ -526,12 +526,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 16.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 51
                             strItemName = "12 安定型品目追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 22.9F
                             sngY = 17.85F
                             strSample = "1"
@@ -550,18 +550,18 @@ Partial Public Class CYRIBEXManifest
                             sngY = 17.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         ' These are the managed item rows. The circle is at X 38.9 and the
                         ' quantity at X 50.0, with the same Y pattern as the stable rows.
                         Case 54
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "管理型品目"
                         Case 55
                             strItemName = "11 建設汚泥"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 38.9F
                             sngY = 12.85F
                             strSample = "1"
@@ -574,12 +574,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 12.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 57
                             strItemName = "12 紙くず"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 38.9F
                             sngY = 13.85F
                             strSample = "1"
@@ -592,12 +592,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 13.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 59
                             strItemName = "13 木くず"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 38.9F
                             sngY = 14.85F
                             strSample = "1"
@@ -610,12 +610,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 14.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 61
                             strItemName = "14 繊維くず"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 38.9F
                             sngY = 15.85F
                             strSample = "1"
@@ -628,12 +628,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 15.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 63
                             strItemName = "15 廃石膏ボード"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 38.9F
                             sngY = 16.85F
                             strSample = "1"
@@ -646,12 +646,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 16.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 65
                             strItemName = "16 混合(管理型含む)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 38.9F
                             sngY = 17.85F
                             strSample = "1"
@@ -664,15 +664,15 @@ Partial Public Class CYRIBEXManifest
                             sngY = 17.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         ' The second managed column has its circle at X 54.5, its name at X 54.6
                         ' and its quantity at X 66.0. An added item's name of width 11.0 ends at
                         ' 65.6, before the quantity.
                         Case 67
                             strItemName = "17 石綿含有産業廃棄物"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 54.5F
                             sngY = 12.85F
                             strSample = "1"
@@ -685,12 +685,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 12.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 69
                             strItemName = "18 管理型品目追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 54.5F
                             sngY = 13.85F
                             strSample = "1"
@@ -709,12 +709,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 13.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 72
                             strItemName = "19 管理型品目追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 54.5F
                             sngY = 14.85F
                             strSample = "1"
@@ -733,12 +733,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 14.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 75
                             strItemName = "20 管理型品目追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 54.5F
                             sngY = 15.85F
                             strSample = "1"
@@ -757,9 +757,9 @@ Partial Public Class CYRIBEXManifest
                             sngY = 15.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         ' The total sits in the X 66.0 quantity column at Y 17.3. That is below
                         ' the last managed added-item row, at 15.8, and 0.5 above the 17.8 rows of
                         ' the other columns. It uses the same four right-aligned places as the
@@ -770,19 +770,19 @@ Partial Public Class CYRIBEXManifest
                             sngY = 17.3F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         ' These are the specially controlled rows. The circle is at X 70.9, the
                         ' name at X 71.0 and the quantity at X 81.2, on the same rows from 12.8 to
                         ' 17.8.
                         Case 79
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "特別管理産廃"
                         Case 80
                             strItemName = "21 廃石綿等"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 70.9F
                             sngY = 12.85F
                             strSample = "1"
@@ -795,12 +795,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 12.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 82
                             strItemName = "22 特別管理産廃追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 70.9F
                             sngY = 13.85F
                             strSample = "1"
@@ -819,12 +819,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 13.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 85
                             strItemName = "23 特別管理産廃追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 70.9F
                             sngY = 14.85F
                             strSample = "1"
@@ -843,12 +843,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 14.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 88
                             strItemName = "24 特別管理産廃追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 70.9F
                             sngY = 15.85F
                             strSample = "1"
@@ -867,12 +867,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 15.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 91
                             strItemName = "25 特別管理産廃追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 70.9F
                             sngY = 16.85F
                             strSample = "1"
@@ -891,12 +891,12 @@ Partial Public Class CYRIBEXManifest
                             sngY = 16.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 94
                             strItemName = "26 特別管理産廃追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 70.9F
                             sngY = 17.85F
                             strSample = "1"
@@ -915,18 +915,18 @@ Partial Public Class CYRIBEXManifest
                             sngY = 17.8F
                             strSample = "9999"
                             sngWidthCount = 4.0F
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             intFixCount = 4
-                            intFixAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intFixAlign = NSDClass.NSD_HorizontalAlignment.Right
                         ' The shape circles start one row higher than the waste rows, at Y 11.85,
                         ' and step by 1.0 to 17.85.
                         Case 97
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "形状"
                         Case 98
                             strItemName = "1 固形型"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 86.5F
                             sngY = 11.85F
                             strSample = "1"
@@ -935,7 +935,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 99
                             strItemName = "2 泥　状"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 86.5F
                             sngY = 12.85F
                             strSample = "1"
@@ -944,7 +944,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 100
                             strItemName = "3 液　状"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 86.5F
                             sngY = 13.85F
                             strSample = "1"
@@ -953,7 +953,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 101
                             strItemName = "4 形状追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 86.5F
                             sngY = 14.85F
                             strSample = "1"
@@ -971,7 +971,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 6.0F
                         Case 103
                             strItemName = "5 形状追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 86.5F
                             sngY = 15.85F
                             strSample = "1"
@@ -986,7 +986,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 6.0F
                         Case 105
                             strItemName = "6 形状追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 86.5F
                             sngY = 16.85F
                             strSample = "1"
@@ -1001,7 +1001,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 6.0F
                         Case 107
                             strItemName = "7 形状追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 86.5F
                             sngY = 17.85F
                             strSample = "1"
@@ -1016,13 +1016,13 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 6.0F
                         Case 109
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "荷姿"
                         ' The packing circles and added packing names repeat the shape layout at X
                         ' 93.5, on the same Y rows.
                         Case 110
                             strItemName = "1 バラ"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 93.5F
                             sngY = 11.85F
                             strSample = "1"
@@ -1031,7 +1031,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 111
                             strItemName = "2 コンテナ"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 93.5F
                             sngY = 12.85F
                             strSample = "1"
@@ -1040,7 +1040,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 112
                             strItemName = "3 ドラム缶"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 93.5F
                             sngY = 13.85F
                             strSample = "1"
@@ -1049,7 +1049,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 113
                             strItemName = "4 袋"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 93.5F
                             sngY = 14.85F
                             strSample = "1"
@@ -1058,7 +1058,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 114
                             strItemName = "5 荷姿追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 93.5F
                             sngY = 15.85F
                             strSample = "1"
@@ -1073,7 +1073,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 6.0F
                         Case 116
                             strItemName = "6 荷姿追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 93.5F
                             sngY = 16.85F
                             strSample = "1"
@@ -1088,7 +1088,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 6.0F
                         Case 118
                             strItemName = "7 荷姿追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 93.5F
                             sngY = 17.85F
                             strSample = "1"
@@ -1103,7 +1103,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 6.0F
                         Case 120
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "中間処理産業廃棄物"
                         ' This is a strike line: Style_PrintX_Mark with sub style 1, like every 斜線
                         ' entry. It has the same X and Y as the next entry, 66.0 and 19.5. It
@@ -1119,7 +1119,7 @@ Partial Public Class CYRIBEXManifest
                             sngRowCount = 0.9F
                             sngWidthSpace = 0.5F
                             intSubStyle = 1
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 122
                             strItemName = "管理票交付者　及び　管理票の交付番号"
                             sngX = 66.0F
@@ -1130,7 +1130,7 @@ Partial Public Class CYRIBEXManifest
                         ' recorded. Their X values are 38.5 and 54.95.
                         Case 123
                             strItemName = "記載種類 (帳簿記載のとおり)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 38.5F
                             sngY = 19.9F
                             strSample = "1"
@@ -1139,7 +1139,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 124
                             strItemName = "記載種類 (当欄記載のとおり)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 54.95F
                             sngY = 19.9F
                             strSample = "1"
@@ -1148,7 +1148,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 125
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "最終処分(埋立処分、再生等)の場所(予定)"
                         ' The final disposal place is on Y 21.5. It starts at X 61.0 with width 35
                         ' and reaches 96.0. The two circles on Y 21.9, at X 28.6 and 49.0, choose
@@ -1161,7 +1161,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 35.0F
                         Case 127
                             strItemName = "記載種類 (委託契約書記載のとおり)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 28.6F
                             sngY = 21.9F
                             strSample = "1"
@@ -1170,7 +1170,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 128
                             strItemName = "記載種類 (当欄記載のとおり)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 49.0F
                             sngY = 21.9F
                             strSample = "1"
@@ -1179,7 +1179,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 129
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "運搬受託者(収集運搬業者)(1)"
                         ' This is the carrier (1) block. Postal code, address, name and phone step
                         ' by 1.0 in Y, from 24.7 to 27.7, all at or left of X 13.0.
@@ -1211,7 +1211,7 @@ Partial Public Class CYRIBEXManifest
                         ' 14.2 with width 12 and ends at 26.2, before the vehicle type at 27.0.
                         Case 134
                             strItemName = "積替え・保管(有)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 6.0F
                             sngY = 29.8F
                             strSample = "1"
@@ -1220,7 +1220,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 135
                             strItemName = "積替え・保管(無)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 10.0F
                             sngY = 29.8F
                             strSample = "1"
@@ -1245,7 +1245,7 @@ Partial Public Class CYRIBEXManifest
                             ' columns start at X 6.0 for carrier (1), 18.0 for carrier (2), 30.5
                             ' for receipt and 42.0 for disposal.
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "運搬の受託(1)"
                         Case 139
                             strItemName = "運搬受託者(1) 会社名(上段)"
@@ -1268,9 +1268,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 7.5F
                             sngY = 42.0F
                             strSample = "9999"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 142
                             strItemName = "運搬終了日(月)"
                             sngX = 12.0F
@@ -1285,7 +1285,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 1.5F
                         Case 144
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "運搬受託者(収集運搬業者)(2)"
                         Case 145
                             ' This strike covers the carrier (2) block. It runs from X 38.0 for
@@ -1301,7 +1301,7 @@ Partial Public Class CYRIBEXManifest
                             sngRowCount = 5.7F
                             sngWidthSpace = 0.5F
                             intSubStyle = 1
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 146
                             strItemName = "郵便番号"
                             sngX = 43.0F
@@ -1329,7 +1329,7 @@ Partial Public Class CYRIBEXManifest
                         ' block's X 38.0. That still lies inside the strike's width.
                         Case 150
                             strItemName = "積替え・保管(有)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 37.9F
                             sngY = 29.8F
                             strSample = "1"
@@ -1338,7 +1338,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 151
                             strItemName = "積替え・保管(無)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 41.9F
                             sngY = 29.8F
                             strSample = "1"
@@ -1359,7 +1359,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 9.0F
                         Case 154
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "運搬の受託(2)"
                         Case 155
                             strItemName = "運搬受託者(2) 会社名(上段)"
@@ -1381,9 +1381,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 19.3F
                             sngY = 42.0F
                             strSample = "9999"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 158
                             strItemName = "運搬終了日(月)"
                             sngX = 23.9F
@@ -1398,7 +1398,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 1.5F
                         Case 160
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "運搬先の事業場"
                         ' The destination block is at X 70.0 to 76.0 on the same Y rows as the
                         ' carrier blocks, 24.7 to 27.7. It has no strike entry.
@@ -1427,14 +1427,14 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 14.0F
                         Case 165
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "中間処理"
                         ' The intermediate treatment circles on Y 28.9 are at X 76.9, 80.7, 84.5,
                         ' 88.4, 92.1 and 95.9, roughly 3.8 apart. Added items 4 to 6 place their
                         ' 2.5-wide name between 0.8 and 1.1 right of the circle, on the same row.
                         Case 166
                             strItemName = "1.脱水"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 76.9F
                             sngY = 28.9F
                             strSample = "1"
@@ -1443,7 +1443,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 167
                             strItemName = "2.焼却"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 80.7F
                             sngY = 28.9F
                             strSample = "1"
@@ -1452,7 +1452,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 168
                             strItemName = "3.破砕"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 84.5F
                             sngY = 28.9F
                             strSample = "1"
@@ -1461,7 +1461,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 169
                             strItemName = "4. 中間処理追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 88.4F
                             sngY = 28.9F
                             strSample = "1"
@@ -1476,7 +1476,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 2.5F
                         Case 171
                             strItemName = "5. 中間処理追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 92.1F
                             sngY = 28.9F
                             strSample = "1"
@@ -1491,7 +1491,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 2.5F
                         Case 173
                             strItemName = "6. 中間処理追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 95.9F
                             sngY = 28.9F
                             strSample = "1"
@@ -1508,7 +1508,7 @@ Partial Public Class CYRIBEXManifest
                         ' Their names sit 0.1 lower, at Y 29.9.
                         Case 175
                             strItemName = "7. 中間処理追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 92.1F
                             sngY = 29.8F
                             strSample = "1"
@@ -1523,7 +1523,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 2.5F
                         Case 177
                             strItemName = "8. 中間処理追加項目"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 95.9F
                             sngY = 29.8F
                             strSample = "1"
@@ -1538,13 +1538,13 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 2.5F
                         Case 179
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "最終処分"
                         ' The final disposal type circles share Y 29.8 with intermediate items 7
                         ' and 8. They stay left of 92.1, at X 76.9, 82.0 and 87.2.
                         Case 180
                             strItemName = "1.安定型"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 76.9F
                             sngY = 29.8F
                             strSample = "1"
@@ -1553,7 +1553,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 181
                             strItemName = "2.管理型"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 82.0F
                             sngY = 29.8F
                             strSample = "1"
@@ -1562,7 +1562,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 182
                             strItemName = "3.遮断型"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 87.2F
                             sngY = 29.8F
                             strSample = "1"
@@ -1571,7 +1571,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 183
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "処分受託者(処分業者)"
                         ' The disposer block repeats the carrier (1) layout 8.0 lower in Y, from
                         ' 32.7 to 35.7.
@@ -1600,7 +1600,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 14.0F
                         Case 188
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "積替え又は保管"
                         Case 189
                             ' This strike covers the transfer or storage block. It runs from X
@@ -1615,7 +1615,7 @@ Partial Public Class CYRIBEXManifest
                             sngRowCount = 3.7F
                             sngWidthSpace = 0.5F
                             intSubStyle = 1
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 190
                             strItemName = "郵便番号"
                             sngX = 44.0F
@@ -1635,7 +1635,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 14.0F
                         Case 193
                             strItemName = "有価物拾集 (有)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 45.0F
                             sngY = 35.9F
                             strSample = "1"
@@ -1644,7 +1644,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 194
                             strItemName = "有価物拾集 (無)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 48.9F
                             sngY = 35.9F
                             strSample = "1"
@@ -1661,7 +1661,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 6.0F
                         Case 196
                             strItemName = "単位 (t)"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 65.0F
                             sngY = 35.9F
                             strSample = "1"
@@ -1670,7 +1670,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 197
                             strItemName = "単位 (立法メートル(㎥))"
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             sngX = 66.8F
                             sngY = 35.9F
                             strSample = "1"
@@ -1679,7 +1679,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthSpace = 0.3F
                         Case 198
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "処分の委託(受領)"
                         Case 199
                             strItemName = "処分の委託(受領) 会社名(上段)"
@@ -1701,9 +1701,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 31.0F
                             sngY = 42.0F
                             strSample = "99"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 202
                             strItemName = "受領日(月)"
                             sngX = 36.0F
@@ -1718,7 +1718,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 1.5F
                         Case 204
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "処分の委託(処分)"
                         Case 205
                             strItemName = "処分の委託(処分) 会社名(上段)"
@@ -1740,9 +1740,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 43.9F
                             sngY = 42.0F
                             strSample = "9999"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 208
                             strItemName = "処分終了日(月)"
                             sngX = 48.4F
@@ -1757,7 +1757,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 1.5F
                         Case 210
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "最終処分終了日(埋立処分、再生等)"
                         ' The final disposal end date is on Y 38.9, above the signature rows at
                         ' 39.5 and 40.5. Here 57.8 + 4.0 = 61.8, which stays left of the month at
@@ -1767,9 +1767,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 57.8F
                             sngY = 38.9F
                             strSample = "9999"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 212
                             strItemName = "最終処分終了日(月)"
                             sngX = 62.5F
@@ -1804,7 +1804,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 58.0F
                         Case 217
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "追加記載事項"
                         Case 218
                             strItemName = "追加記載事項　記載事項1行目"
@@ -1868,7 +1868,7 @@ Partial Public Class CYRIBEXManifest
                             sngWidthCount = 28.0F
                         Case 228
                             blnPrint = False
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             strItemName = "照合確認"
                         ' These are the verification stamps. Each of B1, B2, D and E has a name at
                         ' Y 7.0 and a year, month and day on Y 9.1. The names are at X 70.0, 78.0,
@@ -1885,7 +1885,7 @@ Partial Public Class CYRIBEXManifest
                             sngRowCount = 4.5F
                             sngWidthSpace = 0.5F
                             intSubStyle = 1
-                            intItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                            intItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                         Case 230
                             strItemName = "B1票(名前)"
                             sngX = 70.0F
@@ -1899,9 +1899,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 67.9F
                             sngY = 9.1F
                             strSample = "9999"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 232
                             strItemName = "B1票(月)"
                             sngX = 72.2F
@@ -1925,9 +1925,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 75.4F
                             sngY = 9.1F
                             strSample = "9999"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 236
                             strItemName = "B2票(月)"
                             sngX = 79.7F
@@ -1951,9 +1951,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 82.9F
                             sngY = 9.1F
                             strSample = "99"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 240
                             strItemName = "D票(月)"
                             sngX = 87.2F
@@ -1977,9 +1977,9 @@ Partial Public Class CYRIBEXManifest
                             sngX = 90.4F
                             sngY = 9.1F
                             strSample = "9999"
-                            intHSetStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            intHSetStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                             sngWidthCount = 4.0F
-                            intWidthAlign = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            intWidthAlign = NSDClass.NSD_HorizontalAlignment.Right
                         Case 244
                             strItemName = "E票(月)"
                             sngX = 94.7F
@@ -2000,7 +2000,7 @@ Partial Public Class CYRIBEXManifest
                     End Select
 
                     ' Each slot gets its own new item object, so no two entries share one.
-                    ClsRef_PPI.EntryItems(intIdx) = New CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo()
+                    ClsRef_PPI.EntryItems(intIdx) = New NSDPrinterPrintInfo.NSDPPI_ItemInfo()
                     With ClsRef_PPI.EntryItems(intIdx)
                         .Str_ItemName = strItemName
                         .Int_ItemStyle = intItemStyle
@@ -2025,7 +2025,7 @@ Partial Public Class CYRIBEXManifest
                         If clsFont Is Nothing Then
                             .Cls_Font = Nothing
                         Else
-                            .Cls_Font = CType(clsFont.Clone(), CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            .Cls_Font = CType(clsFont.Clone(), NSDClass.NSD_FontInfo.NSDFontInfo)
                         End If
                         ' Str_SampleData holds the sample text for the entry. Check circles and
                         ' strike lines all carry "1".

@@ -1,9 +1,9 @@
 Option Explicit On
 Option Strict Off
 
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
 
-    Partial Public Class CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste
+    Partial Public Class NSDManifest_IndustrialWaste_Construction_Relation_Waste
         Implements IDisposable
 
         ''' <summary>
@@ -13,7 +13,7 @@ Partial Public Class CYRIBEXManifest
         ''' <param name="ClsRef_PPI">印刷クラス</param>
         ''' <param name="BlnVal_SampleDataSet">サンプルデータセットTrue/ブランクデータセット</param>
         ''' <remarks></remarks>
-        Public Sub SetReadDataToPrintData(ByVal ClsVal_Data As CYRIBEXSystemTable.CYRIBEXTbl_IndustrialWaste_Construction_Relation_Waste_Data_Info, ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo, Optional ByVal BlnVal_SampleDataSet As Boolean = False)
+        Public Sub SetReadDataToPrintData(ByVal ClsVal_Data As NSDSystemTable.NSDTbl_IndustrialWaste_Construction_Relation_Waste_Data_Info, ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo, Optional ByVal BlnVal_SampleDataSet As Boolean = False)
             ' Writes Str_PrintData for EntryItems 0 to 245 in one pass. Each value comes from the
             ' matching field of ClsVal_Data, or from the entry's own Str_SampleData when
             ' BlnVal_SampleDataSet is True. The ten dates are formatted once up front, and the
@@ -21,7 +21,7 @@ Partial Public Class CYRIBEXManifest
             Try
 
                 Dim IntCnt As Integer = 0
-                Dim ClsDate As CYRIBEXDate = New CYRIBEXDate
+                Dim ClsDate As NSDDate = New NSDDate
                 Dim StrDateStr(9) As String
                 ' A DateTime set to Nothing takes its default value, DateTime.MinValue (0001-01-01
                 ' 00:00:00). The same value is passed as the second argument for every one of the

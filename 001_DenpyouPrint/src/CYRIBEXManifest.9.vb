@@ -3,14 +3,14 @@ Option Explicit On
 Imports System.Xml.Serialization
 Imports System.Windows.Forms
 
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
     Implements ICloneable
 
 #Region "共通記載 --産業廃棄物建設系混合廃棄物記録--"
     '--------------------------------
     '共通記載(産業廃棄物建設系混合廃棄物記録)用クラス+データ列挙
     '--------------------------------
-    Partial Public Class CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste
+    Partial Public Class NSDManifest_IndustrialWaste_Construction_Relation_Waste
         Implements IDisposable
 
 #Region "共通記載データ項目--産業廃棄物建設系混合廃棄物記録用データ Enum"
@@ -20,7 +20,7 @@ Partial Public Class CYRIBEXManifest
         ''' value plus one. Inserting or removing a member renumbers everything after it, and the
         ''' hand-written MaxIndex below then has to be changed as well.
         ''' </summary>
-        Public Enum CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index As Integer
+        Public Enum NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index As Integer
             '-------------------------------------------------
             '記載していいデータ項目Index
             '-------------------------------------------------
@@ -290,7 +290,7 @@ Partial Public Class CYRIBEXManifest
         ''' year, month and day switches, and a number can have two switches. One data entry can
         ''' therefore have several switches here.
         ''' </summary>
-        Public Enum CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_PrintState_Index As Integer
+        Public Enum NSD_IndustrialWaste_Construction_Relation_Waste_Data_PrintState_Index As Integer
             '基本情報
             '交付日
             Grant_Info                                                          ' 0
@@ -631,7 +631,7 @@ Partial Public Class CYRIBEXManifest
     '   産業廃棄物管理票 A票 5枚綴り A,B1,C1,D,E 
     '   用クラス+データ列挙
     '--------------------------------
-    Partial Public Class CYRIBEXManifest_ClericalWastes
+    Partial Public Class NSDManifest_ClericalWastes
         Implements IDisposable
 
 #Region " 変数・オブジェクト"
@@ -645,23 +645,23 @@ Partial Public Class CYRIBEXManifest
         ''' <summary>
         ''' This field is Nothing until the constructor sets it. It is Nothing again after Dispose.
         ''' </summary>
-        Private Cls_PrinterInfo As CYRIBEXClass.CYRIBEX_PrinterInfo                               ' プリンタ操作クラス
+        Private Cls_PrinterInfo As NSDClass.NSD_PrinterInfo                               ' プリンタ操作クラス
 
         ''' <summary>
         ''' This field is also Nothing before construction finishes and after Dispose. It can stay
         ''' Nothing if the constructor fails before reaching it.
         ''' </summary>
-        Private Cls_DenpyoReadStructureInfo As CYRIBEXClass.CYRIBEX_DenpyoReadStructureInfo       ' 伝票構成情報読み取り用（シート毎）
+        Private Cls_DenpyoReadStructureInfo As NSDClass.NSD_DenpyoReadStructureInfo       ' 伝票構成情報読み取り用（シート毎）
 
-        Private Cls_Manifest As CYRIBEXManifest                                               ' マニフェストクラス
+        Private Cls_Manifest As NSDManifest                                               ' マニフェストクラス
 
 #End Region
 
 #Region " コンストラクタ/デストラクタ"
         Sub New()
-            ' This line is outside the Try. An exception from the CYRIBEXManifest constructor
+            ' This line is outside the Try. An exception from the NSDManifest constructor
             ' reaches the caller, while failures in the steps below are swallowed.
-            Cls_Manifest = New CYRIBEXManifest()
+            Cls_Manifest = New NSDManifest()
 
             ' Any exception in these steps is caught and dropped, and the remaining steps are
             ' skipped. For example, if printer setup throws, style 1 is not checked and
@@ -670,7 +670,7 @@ Partial Public Class CYRIBEXManifest
             Try
                 ' プリンタ情報
                 If Cls_PrinterInfo Is Nothing Then
-                    Cls_PrinterInfo = New CYRIBEXClass.CYRIBEX_PrinterInfo
+                    Cls_PrinterInfo = New NSDClass.NSD_PrinterInfo
                 End If
                 ' The printer settings are loaded under this class name before any caller can set
                 ' PrinterInformationFolder.
@@ -685,7 +685,7 @@ Partial Public Class CYRIBEXManifest
 
                 ' DenpyoReadStructureInfo(伝票構成情報リーダー)
                 If Cls_DenpyoReadStructureInfo Is Nothing Then
-                    Cls_DenpyoReadStructureInfo = New CYRIBEXClass.CYRIBEX_DenpyoReadStructureInfo()
+                    Cls_DenpyoReadStructureInfo = New NSDClass.NSD_DenpyoReadStructureInfo()
                 End If
                 ' The structure reader is set up under the same class name, after the style check.
                 ' If the printer or style steps throw, this line does not run.

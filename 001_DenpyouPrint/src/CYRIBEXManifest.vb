@@ -1,8 +1,8 @@
 #Region "imports"
 Option Explicit On
 
-Imports CYRIBEXListView
-Imports CYRIBEXDataGridView
+Imports NSDListView
+Imports NSDDataGridView
 #End Region
 
 ''' <summary>
@@ -10,7 +10,7 @@ Imports CYRIBEXDataGridView
 ''' </summary>
 ''' <remarks>2013</remarks>
 <Xml.Serialization.XmlRoot("N_M_F")>
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
     Implements ICloneable
 
     ''' <summary>印字日情報を取得</summary>
@@ -21,7 +21,7 @@ Partial Public Class CYRIBEXManifest
     ''' <remarks>2013/03/26</remarks>
     Public Function GetPrnYMDStr(ByVal DateVal_CheckDay As Date, _
                               ByVal DateVal_Tmp As Date, _
-                              ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo) As String
+                              ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo) As String
         ' Stays Nothing when the slip date equals the blank marker, and CStr of Nothing is then
         ' returned instead of a formatted date.
         Dim ReturnVal As Object = Nothing
@@ -30,18 +30,18 @@ Partial Public Class CYRIBEXManifest
         ' differs from the blank marker only in its time still prints.
         If DateVal_CheckDay <> DateVal_Tmp Then
             'あり
-            Dim Cls_Date As New CYRIBEXDate
+            Dim Cls_Date As New NSDDate
             Select Case ClsRef_PPI.Int_EraStyle
-                Case CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo.CYRIBEX_ERA_STYLE.STYLE_JAPAN_2
+                Case NSDPrinterPrintInfo.NSD_P_LayoutInfo.NSD_ERA_STYLE.STYLE_JAPAN_2
                     '和暦２桁
                     ReturnVal = Cls_Date.GetDay_DateFormat("和暦yyMMdd", DateVal_CheckDay)
-                Case CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo.CYRIBEX_ERA_STYLE.STYLE_JAPAN_A2
+                Case NSDPrinterPrintInfo.NSD_P_LayoutInfo.NSD_ERA_STYLE.STYLE_JAPAN_A2
                     '和暦A２桁
                     ReturnVal = Cls_Date.GetDay_DateFormat("和暦ByyMMdd", DateVal_CheckDay)
-                Case CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo.CYRIBEX_ERA_STYLE.STYLE_JAPAN_K2
+                Case NSDPrinterPrintInfo.NSD_P_LayoutInfo.NSD_ERA_STYLE.STYLE_JAPAN_K2
                     '和暦K２桁
                     ReturnVal = Cls_Date.GetDay_DateFormat("和暦ggyyMMdd", DateVal_CheckDay)
-                Case CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo.CYRIBEX_ERA_STYLE.STYLE_Year_4
+                Case NSDPrinterPrintInfo.NSD_P_LayoutInfo.NSD_ERA_STYLE.STYLE_Year_4
                     '西暦４桁
                     ReturnVal = Cls_Date.GetDay_DateFormat("yyyyMMdd", DateVal_CheckDay)
                 ' Unknown era styles fall back to the two-digit Japanese-era format. So a date
@@ -60,7 +60,7 @@ Partial Public Class CYRIBEXManifest
     ''' <param name="ClsRef_PPI">印字設定情報</param>
     ''' <returns>表示年</returns>
     ''' <remarks>2013/03/26</remarks>
-    Public Function GetPrnYearStr(ByVal StrVal_YMD As String, ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo) As String
+    Public Function GetPrnYearStr(ByVal StrVal_YMD As String, ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo) As String
         Dim ReturnStrVal As Object = Nothing
 
         ' Nothing or an empty string skips the cut and returns CStr of Nothing.
@@ -69,18 +69,18 @@ Partial Public Class CYRIBEXManifest
             ' Unlike GetPrnYMDStr, there is no Case Else here. An era style not listed returns
             ' CStr of Nothing even when a date string was given.
             Select Case ClsRef_PPI.Int_EraStyle
-                Case CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo.CYRIBEX_ERA_STYLE.STYLE_JAPAN_2
+                Case NSDPrinterPrintInfo.NSD_P_LayoutInfo.NSD_ERA_STYLE.STYLE_JAPAN_2
                     '和暦２桁
                     ReturnStrVal = StrVal_YMD.Substring(0, 2)
-                Case CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo.CYRIBEX_ERA_STYLE.STYLE_JAPAN_A2
+                Case NSDPrinterPrintInfo.NSD_P_LayoutInfo.NSD_ERA_STYLE.STYLE_JAPAN_A2
                     '和暦A２桁
                     ReturnStrVal = StrVal_YMD.Substring(0, 3)
-                Case CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo.CYRIBEX_ERA_STYLE.STYLE_JAPAN_K2
+                Case NSDPrinterPrintInfo.NSD_P_LayoutInfo.NSD_ERA_STYLE.STYLE_JAPAN_K2
                     '和暦K２桁
                     ReturnStrVal = StrVal_YMD.Substring(0, 4)
                 ' For an eight-character yyyyMMdd string this yields its first four characters,
                 ' the four-digit year.
-                Case CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo.CYRIBEX_ERA_STYLE.STYLE_Year_4
+                Case NSDPrinterPrintInfo.NSD_P_LayoutInfo.NSD_ERA_STYLE.STYLE_Year_4
                     '西暦４桁
                     ReturnStrVal = StrVal_YMD.Substring(0, 4)
             End Select
@@ -103,14 +103,14 @@ Partial Public Class CYRIBEXManifest
     ''' マニフェスト 収集運搬票 印字設定クラス
     ''' </summary>
     ''' <remarks>2022/08/01</remarks>
-    Partial Public Class CYRIBEXManifest_Wastes
+    Partial Public Class NSDManifest_Wastes
         Implements IDisposable
 
         'クラス共通定数
         Private Const StrCstCls_MyName As String = "ManifestWastes"
-        Private Cls_PrinterInfo As CYRIBEXClass.CYRIBEX_PrinterInfo 'プリンタ情報クラス
-        Private Cls_DenpyoReadStructureInfo As CYRIBEXClass.CYRIBEX_DenpyoReadStructureInfo '伝票ファイル情報クラス
-        Private Cls_Manifest As New CYRIBEXManifest
+        Private Cls_PrinterInfo As NSDClass.NSD_PrinterInfo 'プリンタ情報クラス
+        Private Cls_DenpyoReadStructureInfo As NSDClass.NSD_DenpyoReadStructureInfo '伝票ファイル情報クラス
+        Private Cls_Manifest As New NSDManifest
 
         ''' <summary>
         ''' 初期化処理
@@ -124,7 +124,7 @@ Partial Public Class CYRIBEXManifest
             Try
 
                 'プリンタ情報クラスを生成
-                If Cls_PrinterInfo Is Nothing Then Cls_PrinterInfo = New CYRIBEXClass.CYRIBEX_PrinterInfo
+                If Cls_PrinterInfo Is Nothing Then Cls_PrinterInfo = New NSDClass.NSD_PrinterInfo
                 'プリンタ情報クラス初期化
                 Cls_PrinterInfo.SetInfomation(StrCstCls_MyName, True)
 
@@ -137,7 +137,7 @@ Partial Public Class CYRIBEXManifest
                 End If
 
                 '読み取り位置情報クラスを生成
-                If Cls_DenpyoReadStructureInfo Is Nothing Then Cls_DenpyoReadStructureInfo = New CYRIBEXClass.CYRIBEX_DenpyoReadStructureInfo
+                If Cls_DenpyoReadStructureInfo Is Nothing Then Cls_DenpyoReadStructureInfo = New NSDClass.NSD_DenpyoReadStructureInfo
                 ' Both info objects are set up with the same StrCstCls_MyName. Renaming the
                 ' constant changes the name both of them use.
                 Cls_DenpyoReadStructureInfo.SetInfomation(StrCstCls_MyName, True)
@@ -195,7 +195,7 @@ Partial Public Class CYRIBEXManifest
         ''' <summary>マニフェスト 収集運搬票 初期情報を設定します。</summary>
         ''' <param name="ClsRef_PPI">印字設定関係クラス</param>
         ''' <remarks>2022/08/01</remarks>
-        Public Sub Init_ManifestWastes_Item(ByRef ClsRef_PPI As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+        Public Sub Init_ManifestWastes_Item(ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
 
             ' Any exception ends this method quietly. That includes Cls_AllFont being Nothing when
             ' the base font is cloned. Entries filled before the failure stay, and the rest remain
@@ -204,16 +204,16 @@ Partial Public Class CYRIBEXManifest
             ' argument is replaced and the caller gets the new layout object.
             Try
                 '印字设定クラス判定
-                If ClsRef_PPI Is Nothing Then ClsRef_PPI = New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo
+                If ClsRef_PPI Is Nothing Then ClsRef_PPI = New NSDPrinterPrintInfo.NSD_P_LayoutInfo
 
                 '項目数を設定します。
                 ReDim ClsRef_PPI.EntryItems(60)
 
                 '基本フォント情報クラスを生成
-                Dim Cls_HonFontInfo As New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+                Dim Cls_HonFontInfo As New NSDClass.NSD_FontInfo.NSDFontInfo
 
                 'フォント情報クラスをデフォルトクラスからコピー
-                Cls_HonFontInfo = DirectCast(ClsRef_PPI.Cls_AllFont.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                Cls_HonFontInfo = DirectCast(ClsRef_PPI.Cls_AllFont.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                 '項目情報クラスを生成します。
                 For WK_int_RowIndex As Integer = 0 To 60
@@ -225,20 +225,20 @@ Partial Public Class CYRIBEXManifest
                     ' data style, width-based layout with zero width count, one row, top
                     ' alignment, no correction offset and no font of its own.
                     Dim Str_ItemName As String = Nothing
-                    Dim Int_ItemStyle As CYRIBEXClass.CYRIBEX_PrintOutItem_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data
+                    Dim Int_ItemStyle As NSDClass.NSD_PrintOutItem_Style = NSDClass.NSD_PrintOutItem_Style.Style_Data
                     Dim Sng_Print_X As Single = 0
                     Dim Sng_Print_Y As Single = 0
-                    Dim IntTmp_HorizontalSettingStyle As CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                    Dim IntTmp_HorizontalSettingStyle As NSDClass.NSD_Print_Horizontal_Setting_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                     Dim Sng_Print_Width_Count As Single = 0
-                    Dim Int_Print_Width_Align As CYRIBEXClass.CYRIBEX_HorizontalAlignment = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                    Dim Int_Print_Width_Align As NSDClass.NSD_HorizontalAlignment = NSDClass.NSD_HorizontalAlignment.Left
                     Dim Int_Print_FixCount As Integer = 0
-                    Dim Int_Print_FixCount_Align As CYRIBEXClass.CYRIBEX_HorizontalAlignment = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                    Dim Int_Print_FixCount_Align As NSDClass.NSD_HorizontalAlignment = NSDClass.NSD_HorizontalAlignment.Left
                     Dim Sng_Print_Width_Space As Single = 0
                     Dim Sng_Print_Row_Count As Single = 1
-                    Dim Int_Print_Row_Align As CYRIBEXClass.CYRIBEX_VerticalAlignment = CYRIBEXClass.CYRIBEX_VerticalAlignment.Top
+                    Dim Int_Print_Row_Align As NSDClass.NSD_VerticalAlignment = NSDClass.NSD_VerticalAlignment.Top
                     Dim Sng_Print_Hosei_X As Single = 0
                     Dim Sng_Print_Hosei_Y As Single = 0
-                    Dim Cls_Font As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo = Nothing
+                    Dim Cls_Font As NSDClass.NSD_FontInfo.NSDFontInfo = Nothing
                     Dim Str_SampleData As String = Nothing
 
                     ' Each WIDX constant must match exactly one index from 0 to 60. An index with
@@ -249,7 +249,7 @@ Partial Public Class CYRIBEXManifest
                         ' get no position; they carry only a label.
                         Case Manifest_Wastes.WIDX_EntSts_EntItem_Name
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "伝票作成"
 
                             '#Region "操作年月日" '--------------------------------------------------------------------------------↓↓↓
@@ -262,37 +262,37 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 16
                             Sng_Print_Y = 6
                             Str_SampleData = "9999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                         Case Manifest_Wastes.WIDX_D_Date_M
                             Str_ItemName = "月"
                             Sng_Print_X = 22.5F
                             Sng_Print_Y = 6
                             Str_SampleData = "99"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             ' For fixed-count items the sample text has as many characters as
                             ' Int_Print_FixCount. That is "99" for 2, "012345" for 6, "0123456"
                             ' for 7, and "9999" or "0123" for 4. Keep the two in step when
                             ' changing either.
                             Int_Print_FixCount = 2
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
                         Case Manifest_Wastes.WIDX_D_Date_D
                             Str_ItemName = "日"
                             Sng_Print_X = 27.5F
                             Sng_Print_Y = 6
                             Str_SampleData = "99"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 2
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
                         Case Manifest_Wastes.WIDX_D_Date_H
                             Str_ItemName = "時"
                             Sng_Print_X = 32.5F
                             Sng_Print_Y = 6
                             Str_SampleData = "99"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 2
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
 
                             '#End Region '----------------------------------------------------------------------------------------↑↑↑
@@ -304,9 +304,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 51
                             Sng_Print_Y = 6
                             Str_SampleData = "012345"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 1
 
                             '#End Region '----------------------------------------------------------------------------------------↑↑↑
@@ -315,7 +315,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part1_Title
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "排出事業者"
                         Case Manifest_Wastes.WIDX_Part1_Zip
                             Str_ItemName = "〒"
@@ -340,7 +340,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Y = 12.5
                             Str_SampleData = "一般廃棄物収集運搬処理業"
                             Sng_Print_Width_Count = 12
-                            Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Center
+                            Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Center
                         Case Manifest_Wastes.WIDX_Part1_Tel
                             Str_ItemName = "☎"
                             Sng_Print_X = 26
@@ -353,9 +353,9 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 20.5
                             Sng_Print_Y = 14.8
                             Str_SampleData = "0123456"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 7
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             ' Fixed-count items with their own 14-point font use spacing 3.4 here,
                             ' 3.3 for the weights and 3.2 for the transport numbers. The date and
                             ' slip number fields use 1.
@@ -363,8 +363,8 @@ Partial Public Class CYRIBEXManifest
                             ' The New is replaced at once by a clone of the base font. So the size
                             ' change below alters only this item and leaves Cls_HonFontInfo as it
                             ' was copied from Cls_AllFont.
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                             Cls_Font.FontSize = 14
 
                         Case Manifest_Wastes.WIDX_Part1_CmpPlaceAddr
@@ -401,7 +401,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part2_Title
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "伝票作成者"
                         Case Manifest_Wastes.WIDX_Part2_Position
                             Str_ItemName = "所属"
@@ -428,7 +428,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part3_Title
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "検印"
                         ' Check-stamp month and day share Y 24 at X 36.5 and 40. The receipt month
                         ' and day further down use Y 28 at X 72 and 76.
@@ -449,7 +449,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part4_Title
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "事務系一般廃棄物種類・量（㎏）"
 
                         Case Manifest_Wastes.WIDX_Part4_Zentai
@@ -457,12 +457,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 9.7
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                             Cls_Font.FontSize = 14
 
                         ' Weight rows step down by 1.5 from Y 11: item n sits at 11 + 1.5 × (n −
@@ -474,12 +474,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 11
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                             Cls_Font.FontSize = 14
 
                         Case Manifest_Wastes.WIDX_Part4_02Kamikuzu
@@ -487,12 +487,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 12.5
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                             Cls_Font.FontSize = 14
 
                         Case Manifest_Wastes.WIDX_Part4_03Kikuzu
@@ -500,12 +500,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 14
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                             Cls_Font.FontSize = 14
 
@@ -514,12 +514,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 15.5
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                             Cls_Font.FontSize = 14
 
@@ -528,12 +528,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 17
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                             Cls_Font.FontSize = 14
 
@@ -542,12 +542,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 18.5
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                             Cls_Font.FontSize = 14
 
@@ -556,12 +556,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 20
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                             Cls_Font.FontSize = 14
 
@@ -582,12 +582,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 21.5
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                             Cls_Font.FontSize = 14
 
@@ -605,12 +605,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 23
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                             Cls_Font.FontSize = 14
 
@@ -628,12 +628,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 58
                             Sng_Print_Y = 24.5
                             Str_SampleData = "999999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 6
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.3!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
 
                             Cls_Font.FontSize = 14
 
@@ -643,7 +643,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part5_Title
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "収集・運搬業者"
 
                         ' Unprinted by default, yet laid out as four fixed cells with its own
@@ -654,12 +654,12 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_X = 13
                             Sng_Print_Y = 29
                             Str_SampleData = "9999"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 4
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.2!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                             Cls_Font.FontSize = 14
 
                         ' Driver and vehicle rows are centred vertically, like the transporter's
@@ -670,7 +670,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Y = 31
                             Str_SampleData = "* - 運転者名 - *"
                             Sng_Print_Width_Count = 14
-                            Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Center
+                            Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Center
 
                         Case Manifest_Wastes.WIDX_Part5_Vehicle_ID
                             Str_ItemName = "車両番号"
@@ -678,7 +678,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Y = 32.5
                             Str_SampleData = "●●●●nnn x 00-00"
                             Sng_Print_Width_Count = 14
-                            Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Center
+                            Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Center
 
                         Case Manifest_Wastes.WIDX_Part5_Manager_Zip
                             Str_ItemName = "〒"
@@ -692,7 +692,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Y = 28.3
                             Sng_Print_Width_Count = 16
                             Str_SampleData = "* 収集・運搬業者　住所 *"
-                            Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Center
+                            Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Center
 
                         Case Manifest_Wastes.WIDX_Part5_Manager_Store
                             Str_ItemName = "業者名"
@@ -700,7 +700,7 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Y = 29.6
                             Sng_Print_Width_Count = 27
                             Str_SampleData = "* 収集・運搬業者　名称 *"
-                            Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Center
+                            Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Center
 
                         Case Manifest_Wastes.WIDX_Part5_Manager_Tel
                             Str_ItemName = "☎"
@@ -708,19 +708,19 @@ Partial Public Class CYRIBEXManifest
                             Sng_Print_Y = 31
                             Str_SampleData = "000-000-0000"
                             Sng_Print_Width_Count = 29
-                            Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Center
+                            Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Center
 
                         Case Manifest_Wastes.WIDX_Part5_ID
                             Str_ItemName = "業者番号"
                             Sng_Print_X = 58
                             Sng_Print_Y = 26.8
                             Str_SampleData = "0123"
-                            IntTmp_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            IntTmp_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                             Int_Print_FixCount = 4
-                            Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                             Sng_Print_Width_Space = 3.2!
-                            Cls_Font = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
-                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            Cls_Font = New NSDClass.NSD_FontInfo.NSDFontInfo
+                            Cls_Font = DirectCast(Cls_HonFontInfo.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                             Cls_Font.FontSize = 14
                             '#End Region '----------------------------------------------------------------------------------------↑↑↑
 
@@ -728,14 +728,14 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part6_Title
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "積替・保管"
 
                         ' Yes at X 61.7 and No at X 67 share Y 30.4. Each is a circle mark with
                         ' width count 2.2, one row and sample "1".
                         Case Manifest_Wastes.WIDX_Part6_Yes
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             Str_ItemName = "積替・保管(有り)"
                             Sng_Print_X = 61.7
                             Sng_Print_Y = 30.4
@@ -746,7 +746,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part6_No
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             Str_ItemName = "積替・保管(無し)"
                             Sng_Print_X = 67
                             Sng_Print_Y = 30.4
@@ -760,7 +760,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part7_Title
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "車情報"
 
                         ' The five body-type circles sit on Y 32.5 at X 33, 38, 44, 51 and 57,
@@ -768,7 +768,7 @@ Partial Public Class CYRIBEXManifest
                         ' at X 12.
                         Case Manifest_Wastes.WIDX_Part7_TypeDamp
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             Str_ItemName = "車種(ダンプ)"
                             Sng_Print_X = 33
                             Sng_Print_Y = 32.5
@@ -779,7 +779,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part7_TypeHiraBody
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             Str_ItemName = "車種(平ボデー)"
                             Sng_Print_X = 38
                             Sng_Print_Y = 32.5
@@ -790,7 +790,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part7_TypePacker
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             Str_ItemName = "車種(パッカー)"
                             Sng_Print_X = 44
                             Sng_Print_Y = 32.5
@@ -801,7 +801,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part7_TypeContena
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             Str_ItemName = "車種(コンテナ)"
                             Sng_Print_X = 51
                             Sng_Print_Y = 32.5
@@ -812,7 +812,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part7_TypeOther
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                             Str_ItemName = "車種(その他)"
                             Sng_Print_X = 57
                             Sng_Print_Y = 32.5
@@ -836,7 +836,7 @@ Partial Public Class CYRIBEXManifest
 
                         Case Manifest_Wastes.WIDX_Part8_Title
                             Bln_Print = False
-                            Int_ItemStyle = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Name
+                            Int_ItemStyle = NSDClass.NSD_PrintOutItem_Style.Style_Name
                             Str_ItemName = "受領印"
 
                         Case Manifest_Wastes.WIDX_Part8_M
@@ -864,7 +864,7 @@ Partial Public Class CYRIBEXManifest
                     End Select
 
                     '項目情報クラスを生成
-                    ClsRef_PPI.EntryItems(WK_int_RowIndex) = New CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo
+                    ClsRef_PPI.EntryItems(WK_int_RowIndex) = New NSDPrinterPrintInfo.NSDPPI_ItemInfo
 
                     '取得した情報を設定
                     With ClsRef_PPI.EntryItems(WK_int_RowIndex)
@@ -890,7 +890,7 @@ Partial Public Class CYRIBEXManifest
                         If Cls_Font Is Nothing = True Then
                             .Cls_Font = Nothing
                         Else
-                            .Cls_Font = DirectCast(Cls_Font.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                            .Cls_Font = DirectCast(Cls_Font.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                         End If
                         .Str_SampleData = Str_SampleData
 

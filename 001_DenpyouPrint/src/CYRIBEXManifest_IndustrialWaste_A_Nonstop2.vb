@@ -1,4 +1,4 @@
 Option Explicit On
-Partial Public Class CYRIBEXManifest
+Partial Public Class NSDManifest
 
 End Class

@@ -4,7 +4,7 @@ Imports System.Runtime.InteropServices
 ''' バイト配列とデータ型の相互変換などに用いるクラス
 ''' </summary>
 ''' <remarks></remarks>
-Public Class CYRIBEXMemory
+Public Class NSDMemory
 
     ''' <summary>
     ''' OffsetIDから、該当するデータをバイト配列から取得します
@@ -16,7 +16,7 @@ Public Class CYRIBEXMemory
     ''' <remarks>failed・・・false  返り値NOTHING</remarks>
     Friend Function ChangeByteToSelectDataType(ByVal ByteVal_Data() As Byte, _
                                                ByVal IntVal_StartOffset As Integer, _
-                                               ByVal IntVal_DataStyle As CYRIBEXData.CYRIBEX_DATA_STYLE) As Object
+                                               ByVal IntVal_DataStyle As NSDData.NSD_DATA_STYLE) As Object
         Dim RetryCount As Integer = 5
         Dim ReturnObj As Object = Nothing
 
@@ -37,121 +37,121 @@ Public Class CYRIBEXMemory
                     Marshal.Copy(ByteVal_Data, IntVal_StartOffset, UsingPointer, datasize)
 
                     Select Case IntVal_DataStyle
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_ENUM
+                        Case NSDData.NSD_DATA_STYLE.STYLE_ENUM
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_BYTE
+                        Case NSDData.NSD_DATA_STYLE.STYLE_BYTE
                             ' This reads straight from the array. The copy above still had to
                             ' succeed, so an out-of-range offset fails here too.
                             ReturnObj = ByteVal_Data(IntVal_StartOffset)
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_SBYTE
+                        Case NSDData.NSD_DATA_STYLE.STYLE_SBYTE
                             ReturnObj = CSByte(ByteVal_Data(IntVal_StartOffset))
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_SHORT, CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_USHORT
+                        Case NSDData.NSD_DATA_STYLE.STYLE_SHORT, NSDData.NSD_DATA_STYLE.STYLE_USHORT
                             Dim tmpval As Short() = {0S}
                             ' The unmanaged copy is reinterpreted in native byte order. For
                             ' example, FF FF reads as -1.
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             Select Case IntVal_DataStyle
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_USHORT
+                                Case NSDData.NSD_DATA_STYLE.STYLE_USHORT
                                     ReturnObj = CUShort(tmpval(0))
 
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_SHORT
+                                Case NSDData.NSD_DATA_STYLE.STYLE_SHORT
                                     ReturnObj = tmpval(0)
                             End Select
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INTEGER, CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINTEGER
+                        Case NSDData.NSD_DATA_STYLE.STYLE_INTEGER, NSDData.NSD_DATA_STYLE.STYLE_UINTEGER
                             Dim tmpval As Integer() = {0I}
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             Select Case IntVal_DataStyle
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINTEGER
+                                Case NSDData.NSD_DATA_STYLE.STYLE_UINTEGER
                                     ReturnObj = CUInt(tmpval(0))
 
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INTEGER
+                                Case NSDData.NSD_DATA_STYLE.STYLE_INTEGER
                                     ReturnObj = tmpval(0)
                             End Select
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_LONG, CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_ULONG
+                        Case NSDData.NSD_DATA_STYLE.STYLE_LONG, NSDData.NSD_DATA_STYLE.STYLE_ULONG
                             Dim tmpval As Long() = {0L}
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             Select Case IntVal_DataStyle
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_ULONG
+                                Case NSDData.NSD_DATA_STYLE.STYLE_ULONG
                                     ReturnObj = tmpval(0)
 
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_LONG
+                                Case NSDData.NSD_DATA_STYLE.STYLE_LONG
                                     ReturnObj = tmpval(0)
                             End Select
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_SINGLE
+                        Case NSDData.NSD_DATA_STYLE.STYLE_SINGLE
                             Dim tmpval As Single() = {0.0F}
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             ReturnObj = tmpval(0)
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_DOUBLE
+                        Case NSDData.NSD_DATA_STYLE.STYLE_DOUBLE
                             Dim tmpval As Double() = {0.0}
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             ReturnObj = tmpval(0)
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_CHAR
+                        Case NSDData.NSD_DATA_STYLE.STYLE_CHAR
                             ' Only the one byte at StartOffset is used, and it maps to the
                             ' same code point. For example, &H41 gives "A".
                             ReturnObj = Convert.ToChar(ByteVal_Data(IntVal_StartOffset))
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_STRING
+                        Case NSDData.NSD_DATA_STYLE.STYLE_STRING
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_BOOLEAN
+                        Case NSDData.NSD_DATA_STYLE.STYLE_BOOLEAN
                             Dim tmpval As Double() = {0}
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             ReturnObj = tmpval(0)
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_DATE
+                        Case NSDData.NSD_DATA_STYLE.STYLE_DATE
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_DATETIME
+                        Case NSDData.NSD_DATA_STYLE.STYLE_DATETIME
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_DECIMAL
+                        Case NSDData.NSD_DATA_STYLE.STYLE_DECIMAL
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT16, CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT16
+                        Case NSDData.NSD_DATA_STYLE.STYLE_INT16, NSDData.NSD_DATA_STYLE.STYLE_UINT16
                             Dim tmp As Int16() = {0S}
                             Marshal.Copy(UsingPointer, tmp, 0, 1)
                             Select Case IntVal_DataStyle
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT16
+                                Case NSDData.NSD_DATA_STYLE.STYLE_INT16
                                     ReturnObj = tmp(0)
 
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT16
+                                Case NSDData.NSD_DATA_STYLE.STYLE_UINT16
                                     ReturnObj = CUShort(tmp(0))
                             End Select
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT32, CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT32
+                        Case NSDData.NSD_DATA_STYLE.STYLE_INT32, NSDData.NSD_DATA_STYLE.STYLE_UINT32
                             Dim tmp As Int32() = {0I}
                             Marshal.Copy(UsingPointer, tmp, 0, 1)
                             Select Case IntVal_DataStyle
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT32
+                                Case NSDData.NSD_DATA_STYLE.STYLE_INT32
                                     ReturnObj = tmp(0)
 
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT32
+                                Case NSDData.NSD_DATA_STYLE.STYLE_UINT32
                                     ReturnObj = CUInt(tmp(0))
                             End Select
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT64, CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT64
+                        Case NSDData.NSD_DATA_STYLE.STYLE_INT64, NSDData.NSD_DATA_STYLE.STYLE_UINT64
                             Dim tmp As Int64() = {0L}
                             Marshal.Copy(UsingPointer, tmp, 0, 1)
                             Select Case IntVal_DataStyle
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT64
+                                Case NSDData.NSD_DATA_STYLE.STYLE_INT64
                                     ReturnObj = tmp(0)
 
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT64
+                                Case NSDData.NSD_DATA_STYLE.STYLE_UINT64
                                     ReturnObj = CULng(tmp(0))
                             End Select
 
-                        Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INTPTR, CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINTPTR
+                        Case NSDData.NSD_DATA_STYLE.STYLE_INTPTR, NSDData.NSD_DATA_STYLE.STYLE_UINTPTR
                             Dim tmp As IntPtr() = {IntPtr.Zero}
                             ' This reads pointer-sized data: 4 bytes in a 32-bit process and 8
                             ' in a 64-bit one. The buffer layout therefore depends on process
                             ' bitness.
                             Marshal.Copy(UsingPointer, tmp, 0, 1)
                             Select Case IntVal_DataStyle
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INTPTR
+                                Case NSDData.NSD_DATA_STYLE.STYLE_INTPTR
                                     ReturnObj = tmp(0)
 
-                                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINTPTR
+                                Case NSDData.NSD_DATA_STYLE.STYLE_UINTPTR
                                     ReturnObj = CType(tmp(0), UInt16)
                             End Select
                     End Select
@@ -188,115 +188,115 @@ Public Class CYRIBEXMemory
     ''' <param name="IntVal_DataStyle"> </param>
     ''' <returns></returns>
     ''' <remarks>該当データが無い場合、0を返します</remarks>
-    Private Function GetDataTypeSize(ByVal IntVal_DataStyle As CYRIBEXData.CYRIBEX_DATA_STYLE) As Integer
+    Private Function GetDataTypeSize(ByVal IntVal_DataStyle As NSDData.NSD_DATA_STYLE) As Integer
         ' Zero is returned for ENUM, STRING, OBJECT and any style not listed here, so callers
         ' read nothing for those styles.
         Dim typesize As Integer = 0
         Try
             Select Case IntVal_DataStyle
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_ENUM
+                Case NSDData.NSD_DATA_STYLE.STYLE_ENUM
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_BYTE
+                Case NSDData.NSD_DATA_STYLE.STYLE_BYTE
                     Dim tmp As Byte = 0
                     ' Marshal.SizeOf on a boxed value gives its unmanaged size: Byte 1, Int16
                     ' 2, Int32 4, Int64 8, Single 4, Double 8.
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_SBYTE
+                Case NSDData.NSD_DATA_STYLE.STYLE_SBYTE
                     Dim tmp As SByte = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_USHORT
+                Case NSDData.NSD_DATA_STYLE.STYLE_USHORT
                     Dim tmp As UInt16 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_SHORT
+                Case NSDData.NSD_DATA_STYLE.STYLE_SHORT
                     Dim tmp As Int16 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINTEGER
+                Case NSDData.NSD_DATA_STYLE.STYLE_UINTEGER
                     Dim tmp As UInt32 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INTEGER
+                Case NSDData.NSD_DATA_STYLE.STYLE_INTEGER
                     Dim tmp As Int32 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_ULONG
+                Case NSDData.NSD_DATA_STYLE.STYLE_ULONG
                     Dim tmp As UInt64 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_LONG
+                Case NSDData.NSD_DATA_STYLE.STYLE_LONG
                     Dim tmp As Int64 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_SINGLE
+                Case NSDData.NSD_DATA_STYLE.STYLE_SINGLE
                     Dim tmp As Single = 0.0
                     typesize = Marshal.SizeOf(tmp)
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_DOUBLE
+                Case NSDData.NSD_DATA_STYLE.STYLE_DOUBLE
                     Dim tmp As Double = 0.0
                     typesize = Marshal.SizeOf(tmp)
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_CHAR
+                Case NSDData.NSD_DATA_STYLE.STYLE_CHAR
                     Dim tmp As Char = Chr(0)
                     ' Char marshals as a single byte here, which matches the one-byte read in
                     ' ChangeByteToSelectDataType.
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_STRING
+                Case NSDData.NSD_DATA_STYLE.STYLE_STRING
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_BOOLEAN
+                Case NSDData.NSD_DATA_STYLE.STYLE_BOOLEAN
                     Dim tmp As Boolean = False
                     ' Boolean marshals as a 4-byte value, not 1.
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_DATE
+                Case NSDData.NSD_DATA_STYLE.STYLE_DATE
                     ' Only the type matters for the size. The value taken from Now is
                     ' irrelevant.
                     Dim tmp As DateTime = Now
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_DATETIME
+                Case NSDData.NSD_DATA_STYLE.STYLE_DATETIME
                     Dim tmp As DateTime = Now
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_DECIMAL
+                Case NSDData.NSD_DATA_STYLE.STYLE_DECIMAL
                     Dim tmp As Decimal = New Decimal
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT16
+                Case NSDData.NSD_DATA_STYLE.STYLE_INT16
                     Dim tmp As Int16 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT32
+                Case NSDData.NSD_DATA_STYLE.STYLE_INT32
                     Dim tmp As Int32 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INT64
+                Case NSDData.NSD_DATA_STYLE.STYLE_INT64
                     Dim tmp As Int64 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT16
+                Case NSDData.NSD_DATA_STYLE.STYLE_UINT16
                     Dim tmp As UInt16 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT32
+                Case NSDData.NSD_DATA_STYLE.STYLE_UINT32
                     Dim tmp As UInt32 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINT64
+                Case NSDData.NSD_DATA_STYLE.STYLE_UINT64
                     Dim tmp As UInt64 = 0
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_INTPTR
+                Case NSDData.NSD_DATA_STYLE.STYLE_INTPTR
                     Dim tmp As IntPtr = Nothing
                     ' IntPtr and UIntPtr give 4 or 8 depending on process bitness.
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_UINTPTR
+                Case NSDData.NSD_DATA_STYLE.STYLE_UINTPTR
                     Dim tmp As UIntPtr = Nothing
                     typesize = Marshal.SizeOf(tmp)
 
-                Case CYRIBEXData.CYRIBEX_DATA_STYLE.STYLE_OBJECT
+                Case NSDData.NSD_DATA_STYLE.STYLE_OBJECT
             End Select
         Catch ex As Exception
         End Try

@@ -5,7 +5,7 @@ Imports System.Xml.Serialization
 <CodeAnalysis.SuppressMessage("Performance", "CA1815")> _
 <CodeAnalysis.SuppressMessage("Microsoft.Naming", "CA1726")> _
 <XmlRoot("CYRIBEX_PI")> _
-Partial Public Class CYRIBEXPrinterInfo
+Partial Public Class NSDPrinterInfo
 #Region "変数"
 
     ''' <summary>印刷レイアウトファイル名</summary>
@@ -43,7 +43,7 @@ Partial Public Class CYRIBEXPrinterInfo
     ''' <remarks></remarks>
     Public Sub ReadInfo_PrinterSetting(ByVal StrVal_PathName As String, _
                                                       ByVal IntVal_PattenNo As Integer, _
-                                                      ByRef ClsRef_PrinterSettingList() As CYRIBEXPrinterInfo.SettingInfo, _
+                                                      ByRef ClsRef_PrinterSettingList() As NSDPrinterInfo.SettingInfo, _
                                                       ByVal BlnVal_RestStarting As Boolean)
         ' The outer Try swallows every error, so a caller cannot tell a failed or partial read
         ' from a successful one; the ByRef array may be partly filled.
@@ -64,7 +64,7 @@ Partial Public Class CYRIBEXPrinterInfo
                 ' A missing or empty array is sized to MaxIndex, giving slots 0 to 10, all
                 ' Nothing. A non-empty array of any length is used as it is, and its length bounds
                 ' the loop.
-                ReDim ClsRef_PrinterSettingList(CYRIBEX_PG_PatternNo.MaxIndex)
+                ReDim ClsRef_PrinterSettingList(NSD_PG_PatternNo.MaxIndex)
 
             End If
 
@@ -135,7 +135,7 @@ Partial Public Class CYRIBEXPrinterInfo
                         Loop Until BlnVar_WorkRestEngage = False
 
                     Else
-                        Using ClsVar_File As New CYRIBEXFile
+                        Using ClsVar_File As New NSDFile
                             ClsVar_File.DeleteFile(StrVar_WorkPathName)
                         End Using
                     End If
@@ -152,7 +152,7 @@ Partial Public Class CYRIBEXPrinterInfo
     ''' <remarks></remarks>
     Public Sub WriteInfo_PrinterSetting(ByVal StrVal_PathName As String, _
                                         ByVal IntVal_PattenNo As Integer, _
-                                        ByVal ClsVal_PrinterSettingList() As CYRIBEXPrinterInfo.SettingInfo)
+                                        ByVal ClsVal_PrinterSettingList() As NSDPrinterInfo.SettingInfo)
 
         ' Writes each SettingInfo slot to P_Setting_<n>. ClsVal_PrinterSettingList must not be
         ' Nothing, because its length sets the range when IntVal_PattenNo is -1; all errors are
@@ -233,8 +233,8 @@ Partial Public Class CYRIBEXPrinterInfo
     ''' </summary>
     Public Sub ReadInfo_PrinterLayOut(ByVal StrVal_PathName As String, _
                                                     ByVal IntVal_PattenNo As Integer, _
-                                                    ByRef ClsRef_PPrintInfoList() As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo, _
-                                                    ByVal ClsVal_PPrintInfoInit As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo, _
+                                                    ByRef ClsRef_PPrintInfoList() As NSDPrinterPrintInfo.NSD_P_LayoutInfo, _
+                                                    ByVal ClsVal_PPrintInfoInit As NSDPrinterPrintInfo.NSD_P_LayoutInfo, _
                                                     ByVal BlnVal_RestStarting As Boolean, _
                                                     Optional ByVal BlnVal_PrintPatternConvert As Boolean = False)
 
@@ -250,7 +250,7 @@ Partial Public Class CYRIBEXPrinterInfo
             If ClsRef_PPrintInfoList Is Nothing OrElse _
                ClsRef_PPrintInfoList.Length = 0 Then
 
-                ReDim ClsRef_PPrintInfoList(CYRIBEX_PG_PatternNo.MaxIndex)
+                ReDim ClsRef_PPrintInfoList(NSD_PG_PatternNo.MaxIndex)
 
             End If
 
@@ -281,7 +281,7 @@ Partial Public Class CYRIBEXPrinterInfo
                         Do
                             BlnVar_WorkRestEngage = False
                             Dim XmlSerializerVar_PrinterSettingInfo As _
-                                        New XmlSerializer(GetType(CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo))
+                                        New XmlSerializer(GetType(NSDPrinterPrintInfo.NSD_P_LayoutInfo))
                             Dim FileStreamVar_PrinterSetting As System.IO.FileStream
 
                             Try
@@ -294,17 +294,17 @@ Partial Public Class CYRIBEXPrinterInfo
                                     '読み込んでデシリアライズする
                                     If ClsRef_PPrintInfoList(IntVar_LoopCounter) Is Nothing Then
                                         ClsRef_PPrintInfoList(IntVar_LoopCounter) = _
-                                                    New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo
+                                                    New NSDPrinterPrintInfo.NSD_P_LayoutInfo
                                     End If
 
                                     Dim BlnVar_PrintPatternChange As Boolean
 
                                     BlnVar_PrintPatternChange = False
                                     If BlnVal_PrintPatternConvert = True Then
-                                        Dim ClsVar_PPInfo As New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo
+                                        Dim ClsVar_PPInfo As New NSDPrinterPrintInfo.NSD_P_LayoutInfo
 
                                         ClsVar_PPInfo = DirectCast(XmlSerializerVar_PrinterSettingInfo.Deserialize(FileStreamVar_PrinterSetting), _
-                                                            CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+                                                            NSDPrinterPrintInfo.NSD_P_LayoutInfo)
 
                                         ' This is always true here, because an empty slot was
                                         ' given a new layout just above. A new layout has
@@ -338,7 +338,7 @@ Partial Public Class CYRIBEXPrinterInfo
                                                             ' shares its Cls_Font reference with the
                                                             ' deserialized item.
                                                             ClsRef_PPrintInfoList(IntVar_LoopCounter).EntryItems(IntVar_ItemLoop) = _
-                                                                    DirectCast(ClsVar_PPInfo.EntryItems(IntVar_ReadLoop).Clone, CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo)
+                                                                    DirectCast(ClsVar_PPInfo.EntryItems(IntVar_ReadLoop).Clone, NSDPrinterPrintInfo.NSDPPI_ItemInfo)
                                                             IntVar_SearchStart = IntVar_ItemLoop + 1
                                                             Exit For
                                                         End If
@@ -355,9 +355,9 @@ Partial Public Class CYRIBEXPrinterInfo
                                                 .Sng_Margin_LEFT = ClsVar_PPInfo.Sng_Margin_LEFT
                                                 If ClsVar_PPInfo.Cls_AllFont IsNot Nothing Then
                                                     If .Cls_AllFont Is Nothing Then
-                                                        .Cls_AllFont = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+                                                        .Cls_AllFont = New NSDClass.NSD_FontInfo.NSDFontInfo
                                                     End If
-                                                    .Cls_AllFont = DirectCast(ClsVar_PPInfo.Cls_AllFont.Clone, CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo)
+                                                    .Cls_AllFont = DirectCast(ClsVar_PPInfo.Cls_AllFont.Clone, NSDClass.NSD_FontInfo.NSDFontInfo)
                                                 End If
                                                 .Int_EraStyle = ClsVar_PPInfo.Int_EraStyle
                                                 .Int_SelectImageNo = ClsVar_PPInfo.Int_SelectImageNo
@@ -378,7 +378,7 @@ Partial Public Class CYRIBEXPrinterInfo
 
                                         ClsRef_PPrintInfoList(IntVar_LoopCounter) = _
                                                 DirectCast(XmlSerializerVar_PrinterSettingInfo.Deserialize(FileStreamVar_PrinterSetting), _
-                                                            CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+                                                            NSDPrinterPrintInfo.NSD_P_LayoutInfo)
                                     End If
 
                                     If ClsRef_PPrintInfoList(IntVar_LoopCounter) IsNot Nothing Then
@@ -399,7 +399,7 @@ Partial Public Class CYRIBEXPrinterInfo
 
                                                 For IntVar_EnterLoop As Integer = IntVar_LoopEnterMinCount To ClsRef_PPrintInfoList(IntVar_LoopCounter).EntryItems.Length - 1
                                                     ClsRef_PPrintInfoList(IntVar_LoopCounter).EntryItems(IntVar_EnterLoop) = _
-                                                                            DirectCast(ClsVal_PPrintInfoInit.EntryItems(IntVar_EnterLoop).Clone, CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo)
+                                                                            DirectCast(ClsVal_PPrintInfoInit.EntryItems(IntVar_EnterLoop).Clone, NSDPrinterPrintInfo.NSDPPI_ItemInfo)
 
                                                 Next
 
@@ -441,7 +441,7 @@ Partial Public Class CYRIBEXPrinterInfo
                         Loop Until BlnVar_WorkRestEngage = False
 
                     Else
-                        Using ClsVar_File As New CYRIBEXFile
+                        Using ClsVar_File As New NSDFile
                             ClsVar_File.DeleteFile(StrVar_WorkPathName)
                         End Using
                     End If
@@ -466,7 +466,7 @@ Partial Public Class CYRIBEXPrinterInfo
     ''' </summary>
     Public Sub WriteInfo_PrinterLayOut(ByVal StrVal_PathName As String, _
                                        ByVal IntVal_PattenNo As Integer, _
-                                       ByVal ClsVal_PPrintInfoList() As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+                                       ByVal ClsVal_PPrintInfoList() As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
 
         Try
 
@@ -499,7 +499,7 @@ Partial Public Class CYRIBEXPrinterInfo
                     BlnVar_WorkRestEngage = False
                     'シリアライズ用のオブジェクトを作成
                     Dim XmlSerializerVar_Person As _
-                         New XmlSerializer(GetType(CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo))
+                         New XmlSerializer(GetType(NSDPrinterPrintInfo.NSD_P_LayoutInfo))
                     Dim FileStreamVar_Person As FileStream
                     'StreamWriterオブジェクトを作成
                     Try
@@ -541,12 +541,12 @@ End Class
 ''' <summary>印刷情報[P_Layout_0 ～ P_Layout_xxx]</summary>
 ''' <remarks></remarks>
 <XmlRoot("NSDPPI")> _
-Public Class CYRIBEXPrinterPrintInfo
+Public Class NSDPrinterPrintInfo
     ''' <summary>
     ''' 印刷レイアウト印刷情報クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_P_LayoutInfo
+    Public Class NSD_P_LayoutInfo
         Implements ICloneable
 
         ''' <summary>初期化</summary>
@@ -562,14 +562,14 @@ Public Class CYRIBEXPrinterPrintInfo
             Me.EntryItems = Nothing
             ' Int_EraStyle is declared as Object, so it holds an enum value here but is written to
             ' XML as an untyped object.
-            Me.Int_EraStyle = CYRIBEX_ERA_STYLE.STYLE_JAPAN_2
+            Me.Int_EraStyle = NSD_ERA_STYLE.STYLE_JAPAN_2
             Me.Int_SelectImageNo = -1
 
             ' The font is always created just above, so this block always sets the default font
             ' name and size.
             Try
                 If Me.Cls_AllFont Is Nothing Then
-                    Me.Cls_AllFont = New CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+                    Me.Cls_AllFont = New NSDClass.NSD_FontInfo.NSDFontInfo
                 End If
                 With Me.Cls_AllFont
                     .FontName = "ＭＳ ゴシック"
@@ -590,7 +590,7 @@ Public Class CYRIBEXPrinterPrintInfo
         Public Sng_Margin_LEFT As Single
         ''' <summary>印刷プレビュー用印刷フォント</summary>
         <XmlElement("AFont")> _
-        Public Cls_AllFont As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo
+        Public Cls_AllFont As NSDClass.NSD_FontInfo.NSDFontInfo
         ''' <summary>印刷項目情報</summary>
         <XmlElement("Item")> _
         Public EntryItems() As NSDPPI_ItemInfo
@@ -605,7 +605,7 @@ Public Class CYRIBEXPrinterPrintInfo
         ''' レイアウトの年号形式一覧
         ''' </summary>
         ''' <remarks></remarks>
-        Public Enum CYRIBEX_ERA_STYLE As Integer
+        Public Enum NSD_ERA_STYLE As Integer
             ''' <summary>令和2</summary>
             STYLE_JAPAN_2 = 0
             ''' <summary>令和Ⅱ年</summary>
@@ -638,7 +638,7 @@ Public Class CYRIBEXPrinterPrintInfo
         Public Str_ItemName As String = Nothing
         ''' <summary>アイテムスタイル</summary>
         <XmlElement("IS")> _
-        Public Int_ItemStyle As CYRIBEXClass.CYRIBEX_PrintOutItem_Style = CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data
+        Public Int_ItemStyle As NSDClass.NSD_PrintOutItem_Style = NSDClass.NSD_PrintOutItem_Style.Style_Data
         ''' <summary>印刷します。</summary>
         <XmlElement("BP")> _
         Public Bln_Print As Boolean = True
@@ -656,16 +656,16 @@ Public Class CYRIBEXPrinterPrintInfo
         Public Sng_Print_Hosei_Y As Single = 0
         ''' <summary>印字 フォント</summary>
         <XmlElement("IFont")> _
-        Public Cls_Font As CYRIBEXClass.CYRIBEX_FontInfo.CYRIBEXFontInfo = Nothing
+        Public Cls_Font As NSDClass.NSD_FontInfo.NSDFontInfo = Nothing
         ''' <summary>印字 横設定区分</summary>
         <XmlElement("IHSS")> _
-        Public Int_HorizontalSettingStyle As CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+        Public Int_HorizontalSettingStyle As NSDClass.NSD_Print_Horizontal_Setting_Style = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
         ''' <summary>印字幅文字数</summary>
         <XmlElement("SPWC")> _
         Public Sng_Print_Width_Count As Single = 0
         ''' <summary>印字 幅文字位置</summary>
         <XmlElement("IPWA")> _
-        Public Int_Print_Width_Align As CYRIBEXClass.CYRIBEX_HorizontalAlignment = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+        Public Int_Print_Width_Align As NSDClass.NSD_HorizontalAlignment = NSDClass.NSD_HorizontalAlignment.Left
         ''' <summary>印字 幅文字間隔</summary>
         <XmlElement("SPWS")> _
         Public Sng_Print_Width_Space As Single = 0
@@ -674,13 +674,13 @@ Public Class CYRIBEXPrinterPrintInfo
         Public Int_Print_FixCount As Integer = 0
         ''' <summary>印字 固定 文字位置</summary>
         <XmlElement("IPFCA")> _
-        Public Int_Print_FixCount_Align As CYRIBEXClass.CYRIBEX_HorizontalAlignment = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+        Public Int_Print_FixCount_Align As NSDClass.NSD_HorizontalAlignment = NSDClass.NSD_HorizontalAlignment.Left
         ''' <summary>印字行数</summary>
         <XmlElement("SPVC")> _
         Public Sng_Print_Row_Count As Single = 1
         ''' <summary>印字 行位置</summary>
         <XmlElement("IPVA")> _
-        Public Int_Print_Row_Align As CYRIBEXClass.CYRIBEX_VerticalAlignment = CYRIBEXClass.CYRIBEX_VerticalAlignment.Top
+        Public Int_Print_Row_Align As NSDClass.NSD_VerticalAlignment = NSDClass.NSD_VerticalAlignment.Top
         ''' <summary>アイテムサブスタイル</summary>
         <XmlElement("IS2")> _
         Public Int_ItemSubStyle As Integer = 0
@@ -711,12 +711,12 @@ End Class
 
 ''' <summary>印刷情報[P_Setting_0 ～ P_Setting_xxx]</summary>
 ''' <remarks></remarks>
-Partial Public Class CYRIBEXPrinterInfo
+Partial Public Class NSDPrinterInfo
     ''' <summary>
     ''' This is stored in the PR2 element of P_Setting files, so changing the numbers would change
     ''' how existing files are read.
     ''' </summary>
-    Public Enum CYRIBEX_PG_PaperLandscape
+    Public Enum NSD_PG_PaperLandscape
         ''' <summary>[Landscape(False)]；縦印字</summary>
         Paper_Vertical = 0
         ''' <summary>[Landscape(True )]；横印字</summary>
@@ -726,7 +726,7 @@ Partial Public Class CYRIBEXPrinterInfo
     ''' MaxIndex fixes how many slots the read methods allocate, namely MaxIndex + 1. Adding a
     ''' pattern needs MaxIndex moved to the new last value.
     ''' </summary>
-    Public Enum CYRIBEX_PG_PatternNo
+    Public Enum NSD_PG_PatternNo
         Pattern_0 = 0
         Pattern_1 = 1
         Pattern_2 = 2
@@ -745,7 +745,7 @@ Partial Public Class CYRIBEXPrinterInfo
     End Enum
 
     Public Class RunInfo
-        Public Enum CYRIBEX_PrintRun_Mode
+        Public Enum NSD_PrintRun_Mode
             ''' <summary>プリンタ印刷実行</summary>
             Run_PrinterPrint
             ''' <summary>印刷プレビュー表示実行</summary>
@@ -754,7 +754,7 @@ Partial Public Class CYRIBEXPrinterInfo
             Run_SettingCheck
         End Enum
         ''' <summary>実行タイプ</summary>
-        Public Int_Mode As CYRIBEX_PrintRun_Mode = CYRIBEX_PrintRun_Mode.Run_PrinterPrint
+        Public Int_Mode As NSD_PrintRun_Mode = NSD_PrintRun_Mode.Run_PrinterPrint
         ''' <summary>伝票用紙名称</summary>
         Public Str_DenpyouPaperName As String = Nothing
         ''' <summary>伝票画像ファイル名称</summary>
@@ -849,7 +849,7 @@ Partial Public Class CYRIBEXPrinterInfo
         Public Bln_PaperLandscape As Boolean
         ''' <summary>縦横設定</summary>
         <XmlElement("PR2")> _
-        Public Int_PaperLandscape As CYRIBEX_PG_PaperLandscape
+        Public Int_PaperLandscape As NSD_PG_PaperLandscape
         ''' <summary>解像度アクティブフラグ</summary>
         <XmlElement("IPR1")> _
         Public Bln_PrinterResolutions As Boolean
@@ -879,7 +879,7 @@ Partial Public Class CYRIBEXPrinterInfo
             Me.Int_PaperKind = 9
             Me.Str_PaperName = Nothing
             Me.Bln_PaperLandscape = False
-            Me.Int_PaperLandscape = CYRIBEXPrinterInfo.CYRIBEX_PG_PaperLandscape.Paper_Vertical
+            Me.Int_PaperLandscape = NSDPrinterInfo.NSD_PG_PaperLandscape.Paper_Vertical
             Me.Bln_PrinterResolutions = False
             Me.Int_PrinterResolutions = 0
             Me.Bln_PrintUnitOneData = False

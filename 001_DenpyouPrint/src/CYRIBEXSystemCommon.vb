@@ -1,4 +1,4 @@
-Public Class CYRIBEXSystemCommon
+Public Class NSDSystemCommon
 
     ''' <summary>
     ''' システム名

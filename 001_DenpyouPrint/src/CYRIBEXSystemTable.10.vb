@@ -3,21 +3,21 @@ Option Explicit On
 
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXSystemTable
+Partial Public Class NSDSystemTable
     Implements IDisposable
 
     ''' <summary>
     ''' 産業廃棄物処理委託契約書の関連廃棄物情報
     ''' </summary>
     <XmlRoot("N_Denpyo4")> _
-    Partial Public Class CYRIBEXTbl_IndustrialWaste_Construction_Relation_Waste_Data_Info
+    Partial Public Class NSDTbl_IndustrialWaste_Construction_Relation_Waste_Data_Info
         Implements ICloneable
 
         '伝票
         '---------------------------------------------------------------------------------------------------------------------------------------------------------
         ''' <summary>発生元伝票区分</summary>
         <XmlElement(ElementName:="DKIND", Order:=0)> _
-        Public Int_DenpyouKind As Integer
+        Public Int_DenpyouKind As Integer = Mdl_SystemMain.CstIntPub_DStyle_ManifestIndustrialWaste_Construction_Relation_Waste
 
         ''' <summary>自社伝票番号</summary>
         <XmlElement(ElementName:="JDNO", Order:=1)> _

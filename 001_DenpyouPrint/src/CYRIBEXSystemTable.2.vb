@@ -1,16 +1,16 @@
 Option Strict Off
 Option Explicit On
-Partial Public Class CYRIBEXSystemTable
+Partial Public Class NSDSystemTable
     Implements IDisposable
 
 
 #Region "「検索、一覧割り」系項目定義 - 担当者マスタ"
-    Partial Public Class CYRIBEXSearch_Tantousya
+    Partial Public Class NSDSearch_Tantousya
         ''' <summary>
         ''' 項目名
         ''' </summary>
         ''' <remarks></remarks>
-        Public Item() As CYRIBEXSystemTable.CYRIBEXSearch_ItemName = Nothing
+        Public Item() As NSDSystemTable.NSDSearch_ItemName = Nothing
 
         ''' <summary>
         ''' Builds the search-list columns for the staff master in case order. The widths are 60,
@@ -57,7 +57,7 @@ Partial Public Class CYRIBEXSystemTable
                     ' ReDim Preserve grows the array by one and keeps the entries already built.
                     ' With seven cases the array ends as Item(0 To 6).
                     ReDim Preserve Item(i)
-                    Item(i) = New CYRIBEXSystemTable.CYRIBEXSearch_ItemName(aryItemInfo)
+                    Item(i) = New NSDSystemTable.NSDSearch_ItemName(aryItemInfo)
                     i += 1
                 Loop
 
@@ -73,20 +73,20 @@ Partial Public Class CYRIBEXSystemTable
     ''' Export layout for the staff master: ten entries, with ColNo running from 0 to 9 in case
     ''' order.
     ''' </summary>
-    Public Class CYRIBEXOut_TantousyaInfo
+    Public Class NSDOut_TantousyaInfo
         ''' <summary>
         ''' 項目名
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXSystemTable.CYRIBEXOut_ItemName = Nothing
+        Public Items() As NSDSystemTable.NSDOut_ItemName = Nothing
 
         Public Sub New()
 
             Dim i As Integer = 0
             Dim intCol_No As Integer = 0
             Dim aryItemInfo As Object() = Nothing
-            Dim cItemNameInfo As CYRIBEXSystemTable.CYRIBEXOut_ItemNameInfo = Nothing
-            Dim cValueInfo As CYRIBEXSystemTable.CYRIBEXOut_ItemName_ValueInfo = Nothing
+            Dim cItemNameInfo As NSDSystemTable.NSDOut_ItemNameInfo = Nothing
+            Dim cValueInfo As NSDSystemTable.NSDOut_ItemName_ValueInfo = Nothing
 
             Try
 
@@ -94,7 +94,7 @@ Partial Public Class CYRIBEXSystemTable
                 'Col0
                 i = 0
                 intCol_No = 0
-                cItemNameInfo = New CYRIBEXSystemTable.CYRIBEXOut_ItemNameInfo
+                cItemNameInfo = New NSDSystemTable.NSDOut_ItemNameInfo
 
                 Do
                     aryItemInfo = Nothing
@@ -104,40 +104,40 @@ Partial Public Class CYRIBEXSystemTable
 
                     Select Case (i)
                         Case 0
-                            aryItemInfo = New Object() {"担当者№.", StrPub_Field_Name_No, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"担当者№.", StrPub_Field_Name_No, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 1
-                            aryItemInfo = New Object() {"所属", "Str_Syozoku", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"所属", "Str_Syozoku", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 2
-                            aryItemInfo = New Object() {"名前", "Str_PersonalName", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"名前", "Str_PersonalName", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 3
-                            aryItemInfo = New Object() {"フリガナ", "Str_KanaName", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"フリガナ", "Str_KanaName", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 4
-                            aryItemInfo = New Object() {"電話番号", "Str_Tel_1", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"電話番号", "Str_Tel_1", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 5
-                            aryItemInfo = New Object() {"分類", "Str_Bunrui1", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"分類", "Str_Bunrui1", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 6
-                            aryItemInfo = New Object() {"メモ", StrPub_Field_Name_Memo, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"メモ", StrPub_Field_Name_Memo, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 7
-                            aryItemInfo = New Object() {"使用種類", StrPub_Field_Name_UseKind, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"使用種類", StrPub_Field_Name_UseKind, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                             ' Only this entry gets value info, taken from a
-                            ' CYRIBEXOut_ItemNameInfo created once before the loop.
+                            ' NSDOut_ItemNameInfo created once before the loop.
                             cValueInfo = cItemNameInfo.GetItemNameValueInfo_UseInfo()
                         Case 8
                             ' The two format strings use different letters. In the first, which
                             ' follows .NET custom date format, MM is the month. The second is kept
                             ' exactly as written.
-                            aryItemInfo = New Object() {"更新日", StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
+                            aryItemInfo = New Object() {"更新日", StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
                         Case 9
                             ' Reads the same field as the entry above and adds the time. Its last
                             ' flag is False, while every other entry in this list has True.
-                            aryItemInfo = New Object() {"更新日時", StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
+                            aryItemInfo = New Object() {"更新日時", StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
 
                         Case Else
                             Exit Do
                     End Select
 
                     ReDim Preserve Me.Items(i)
-                    Me.Items(i) = New CYRIBEXSystemTable.CYRIBEXOut_ItemName(aryItemInfo)
+                    Me.Items(i) = New NSDSystemTable.NSDOut_ItemName(aryItemInfo)
                     ' When an entry's display name comes back empty, its output name is used
                     ' instead, so every exported column has a heading.
                     If String.IsNullOrEmpty(Me.Items(i).DispName) = True Then
@@ -169,19 +169,19 @@ Partial Public Class CYRIBEXSystemTable
     ''' Entry layout for the staff master: one entry per text index, from Txt_No to
     ''' Txt_DataInputLastDay, in case order.
     ''' </summary>
-    Public Class CYRIBEXWrite_TantousyaInfo
+    Public Class NSDWrite_TantousyaInfo
         ''' <summary>
         ''' 項目名
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXSystemTable.CYRIBEXWrite_ItemName
+        Public Items() As NSDSystemTable.NSDWrite_ItemName
 
         Public Sub New()
             Dim i As Integer = 0
             Dim intCol_No As Integer = 0
             Dim aryItemInfo As Object() = Nothing
-            Dim cItemNameInfo As CYRIBEXSystemTable.CYRIBEXOut_ItemNameInfo = Nothing
-            Dim _Info As CYRIBEXSystemTable.CYRIBEXWrite_ItemName = Nothing
+            Dim cItemNameInfo As NSDSystemTable.NSDOut_ItemNameInfo = Nothing
+            Dim _Info As NSDSystemTable.NSDWrite_ItemName = Nothing
 
             Try
 
@@ -189,7 +189,7 @@ Partial Public Class CYRIBEXSystemTable
                 'Col0
                 i = 0
                 intCol_No = 0
-                cItemNameInfo = New CYRIBEXSystemTable.CYRIBEXOut_ItemNameInfo
+                cItemNameInfo = New NSDSystemTable.NSDOut_ItemNameInfo
 
                 Do
                     aryItemInfo = Nothing
@@ -197,18 +197,18 @@ Partial Public Class CYRIBEXSystemTable
                     Select Case (i)
                         Case 0
                             ' Each entry is a seven-value array passed by position to
-                            ' CYRIBEXWrite_ItemName, so every array has to keep the same value
+                            ' NSDWrite_ItemName, so every array has to keep the same value
                             ' order.
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_No,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_No,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                 -1, -1
                             }
                         Case 1
                             ' This is the only entry in this list whose fifth value is True.
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_Syozoku,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, True,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_Syozoku,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, True,
                                 -1, -1
                             }
                         Case 2
@@ -216,44 +216,44 @@ Partial Public Class CYRIBEXSystemTable
                             ' whose sixth value is not -1. Its 3 is also the case number of the
                             ' Txt_KanaName entry.
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_PersonalName,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NameToFurigana, False,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_PersonalName,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NameToFurigana, False,
                                 3, -1
                             }
                         Case 3
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_KanaName,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_KanaName,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                 -1, -1
                             }
                         Case 4
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_Tel_1,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_Tel_1,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                 -1, -1
                             }
                         Case 5
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_Bunrui1,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_Bunrui1,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                 -1, -1
                             }
                         Case 6
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_Memo,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_Memo,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                 -1, -1
                             }
                         Case 7 '2020.07.01 DEV017
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_UseKind,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_UseKind,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                 -1, -1
                             }
                         Case 8
                             aryItemInfo = New Object() {
-                                100, CYRIBEXSystemTableWrite.CYRIBEX_Tantousya_TextIndex.Txt_DataInputLastDay,
-                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                                100, NSDSystemTableWrite.NSD_Tantousya_TextIndex.Txt_DataInputLastDay,
+                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                 -1, -1
                             }
                         Case Else
@@ -262,7 +262,7 @@ Partial Public Class CYRIBEXSystemTable
 
                     ' The array grows one entry per case, so nine cases give Items(0 To 8).
                     ReDim Preserve Items(i)
-                    Items(i) = New CYRIBEXSystemTable.CYRIBEXWrite_ItemName(aryItemInfo)
+                    Items(i) = New NSDSystemTable.NSDWrite_ItemName(aryItemInfo)
 
                     i += 1
                 Loop
@@ -279,12 +279,12 @@ Partial Public Class CYRIBEXSystemTable
     ''' <summary>
     ''' Search-list layout for the vehicle master: six columns, each 100 wide, 600 in all.
     ''' </summary>
-    Public Class CYRIBEXSearch_Syaryou
+    Public Class NSDSearch_Syaryou
         ''' <summary>
         ''' 項目名
         ''' </summary>
         ''' <remarks></remarks>
-        Public Item() As CYRIBEXSystemTable.CYRIBEXSearch_ItemName = Nothing
+        Public Item() As NSDSystemTable.NSDSearch_ItemName = Nothing
 
         Public Sub New()
             Dim i As Integer = 0
@@ -317,7 +317,7 @@ Partial Public Class CYRIBEXSystemTable
                     ' Same growth as in the other lists: each case adds one entry, and Case Else
                     ' stops the loop.
                     ReDim Preserve Item(i)
-                    Item(i) = New CYRIBEXSystemTable.CYRIBEXSearch_ItemName(aryItemInfo)
+                    Item(i) = New NSDSystemTable.NSDSearch_ItemName(aryItemInfo)
                     i += 1
                 Loop
 
@@ -332,20 +332,20 @@ Partial Public Class CYRIBEXSystemTable
     ''' <summary>
     ''' Export layout for the vehicle master: nine entries, with ColNo running from 0 to 8.
     ''' </summary>
-    Public Class CYRIBEXOut_SyaryouInfo
+    Public Class NSDOut_SyaryouInfo
         ''' <summary>
         ''' 項目名
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXSystemTable.CYRIBEXOut_ItemName
+        Public Items() As NSDSystemTable.NSDOut_ItemName
 
         Public Sub New()
 
             Dim i As Integer = 0
             Dim intCol_No As Integer = 0
             Dim aryItemInfo As Object() = Nothing
-            Dim cItemNameInfo As CYRIBEXSystemTable.CYRIBEXOut_ItemNameInfo = Nothing
-            Dim cValueInfo As CYRIBEXSystemTable.CYRIBEXOut_ItemName_ValueInfo = Nothing
+            Dim cItemNameInfo As NSDSystemTable.NSDOut_ItemNameInfo = Nothing
+            Dim cValueInfo As NSDSystemTable.NSDOut_ItemName_ValueInfo = Nothing
 
             Try
 
@@ -353,7 +353,7 @@ Partial Public Class CYRIBEXSystemTable
                 'Col0
                 i = 0
                 intCol_No = 0
-                cItemNameInfo = New CYRIBEXSystemTable.CYRIBEXOut_ItemNameInfo
+                cItemNameInfo = New NSDSystemTable.NSDOut_ItemNameInfo
 
                 Do
                     aryItemInfo = Nothing
@@ -363,35 +363,35 @@ Partial Public Class CYRIBEXSystemTable
 
                     Select Case (i)
                         Case 0
-                            aryItemInfo = New Object() {"車両№", StrPub_Field_Name_No, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"車両№", StrPub_Field_Name_No, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 1
-                            aryItemInfo = New Object() {"車両番号", "Str_SyaryouBangou", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"車両番号", "Str_SyaryouBangou", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 2
-                            aryItemInfo = New Object() {"車種", "Str_Syasyu", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"車種", "Str_Syasyu", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 3
-                            aryItemInfo = New Object() {"車種№", "Str_SyasyuNo", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"車種№", "Str_SyasyuNo", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 4
-                            aryItemInfo = New Object() {"分類", "Str_Bunrui1", -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"分類", "Str_Bunrui1", -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 5
-                            aryItemInfo = New Object() {"メモ", StrPub_Field_Name_Memo, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"メモ", StrPub_Field_Name_Memo, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 6
-                            aryItemInfo = New Object() {"使用種類", StrPub_Field_Name_UseKind, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            aryItemInfo = New Object() {"使用種類", StrPub_Field_Name_UseKind, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                             ' Only the UseKind entry gets value info here, the same as in the
                             ' staff export.
                             cValueInfo = cItemNameInfo.GetItemNameValueInfo_UseInfo()
                         Case 7
                             ' Date only. The next entry reads the same field and adds the time,
                             ' and its last flag is False.
-                            aryItemInfo = New Object() {"更新日", StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
+                            aryItemInfo = New Object() {"更新日", StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
                         Case 8
-                            aryItemInfo = New Object() {"更新日時", StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
+                            aryItemInfo = New Object() {"更新日時", StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSDSystemTable.NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
 
                         Case Else
                             Exit Do
                     End Select
 
                     ReDim Preserve Me.Items(i)
-                    Me.Items(i) = New CYRIBEXSystemTable.CYRIBEXOut_ItemName(aryItemInfo)
+                    Me.Items(i) = New NSDSystemTable.NSDOut_ItemName(aryItemInfo)
                     ' An empty display name falls back to the output name, so every column has a
                     ' heading.
                     If String.IsNullOrEmpty(Me.Items(i).DispName) = True Then
@@ -420,19 +420,19 @@ Partial Public Class CYRIBEXSystemTable
     ''' <summary>
     ''' Entry layout for the vehicle master: eight entries, from Txt_No to Txt_DataInputLastDay.
     ''' </summary>
-    Public Class CYRIBEXWrite_SyaryouInfo
+    Public Class NSDWrite_SyaryouInfo
         ''' <summary>
         ''' 項目名
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXSystemTable.CYRIBEXWrite_ItemName
+        Public Items() As NSDSystemTable.NSDWrite_ItemName
 
         Public Sub New()
             Dim i As Integer = 0
             Dim intCol_No As Integer = 0
             Dim aryItemInfo As Object() = Nothing
-            Dim cItemNameInfo As CYRIBEXSystemTable.CYRIBEXOut_ItemNameInfo = Nothing
-            Dim _Info As CYRIBEXSystemTable.CYRIBEXWrite_ItemName = Nothing
+            Dim cItemNameInfo As NSDSystemTable.NSDOut_ItemNameInfo = Nothing
+            Dim _Info As NSDSystemTable.NSDWrite_ItemName = Nothing
 
             Try
 
@@ -440,7 +440,7 @@ Partial Public Class CYRIBEXSystemTable
                 'Col0
                 i = 0
                 intCol_No = 0
-                cItemNameInfo = New CYRIBEXSystemTable.CYRIBEXOut_ItemNameInfo
+                cItemNameInfo = New NSDSystemTable.NSDOut_ItemNameInfo
 
                 Do
                     aryItemInfo = Nothing
@@ -449,36 +449,36 @@ Partial Public Class CYRIBEXSystemTable
                         Case 0
                             ' The same seven-value layout as the staff entries, in the same
                             ' positions.
-                            aryItemInfo = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Syaryou_TextIndex.Txt_No,
-                                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                            aryItemInfo = New Object() {100, NSDSystemTableWrite.NSD_Syaryou_TextIndex.Txt_No,
+                                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                                 -1, -1}
                         Case 1
-                            aryItemInfo = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Syaryou_TextIndex.Txt_SyaryouBangou,
-                                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                            aryItemInfo = New Object() {100, NSDSystemTableWrite.NSD_Syaryou_TextIndex.Txt_SyaryouBangou,
+                                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                                 -1, -1}
                         Case 2
-                            aryItemInfo = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Syaryou_TextIndex.Txt_Syasyu,
-                                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                            aryItemInfo = New Object() {100, NSDSystemTableWrite.NSD_Syaryou_TextIndex.Txt_Syasyu,
+                                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                                 -1, -1}
                         Case 3
-                            aryItemInfo = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Syaryou_TextIndex.Txt_SyasyuNo,
-                                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                            aryItemInfo = New Object() {100, NSDSystemTableWrite.NSD_Syaryou_TextIndex.Txt_SyasyuNo,
+                                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                                 -1, -1}
                         Case 4
-                            aryItemInfo = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Syaryou_TextIndex.Txt_Bunrui1,
-                                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                            aryItemInfo = New Object() {100, NSDSystemTableWrite.NSD_Syaryou_TextIndex.Txt_Bunrui1,
+                                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                                 -1, -1}
                         Case 5
-                            aryItemInfo = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Syaryou_TextIndex.Txt_Memo,
-                                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                            aryItemInfo = New Object() {100, NSDSystemTableWrite.NSD_Syaryou_TextIndex.Txt_Memo,
+                                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                                 -1, -1}
                         Case 6
-                            aryItemInfo = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Syaryou_TextIndex.Txt_UseKind,
-                                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                            aryItemInfo = New Object() {100, NSDSystemTableWrite.NSD_Syaryou_TextIndex.Txt_UseKind,
+                                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                                 -1, -1}
                         Case 7
-                            aryItemInfo = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Syaryou_TextIndex.Txt_DataInputLastDay,
-                                                0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
+                            aryItemInfo = New Object() {100, NSDSystemTableWrite.NSD_Syaryou_TextIndex.Txt_DataInputLastDay,
+                                                0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False,
                                                 -1, -1}
 
                         Case Else
@@ -487,7 +487,7 @@ Partial Public Class CYRIBEXSystemTable
 
                     ' Grows one entry per case, so eight cases give Items(0 To 7).
                     ReDim Preserve Items(i)
-                    Items(i) = New CYRIBEXSystemTable.CYRIBEXWrite_ItemName(aryItemInfo)
+                    Items(i) = New NSDSystemTable.NSDWrite_ItemName(aryItemInfo)
 
                     i += 1
                 Loop
@@ -502,12 +502,12 @@ Partial Public Class CYRIBEXSystemTable
 
 #Region "「検索、一覧割り」系項目定義 - 荷姿マスタ"
     '2021.03.15 <begin>
-    Public Class CYRIBEXSearch_Nisugata
+    Public Class NSDSearch_Nisugata
         ''' <summary>
         ''' 項目名
         ''' </summary>
         ''' <remarks></remarks>
-        Public Item() As CYRIBEXSystemTable.CYRIBEXSearch_ItemName = Nothing
+        Public Item() As NSDSystemTable.NSDSearch_ItemName = Nothing
 
         ''' <summary>
         ''' Search-list layout for the packing-style master: four columns, each 100 wide, 400 in
@@ -540,7 +540,7 @@ Partial Public Class CYRIBEXSystemTable
 
                     ' Each case adds one entry, and Case Else ends the list at four entries.
                     ReDim Preserve Item(i)
-                    Item(i) = New CYRIBEXSystemTable.CYRIBEXSearch_ItemName(aryItemInfo)
+                    Item(i) = New NSDSystemTable.NSDSearch_ItemName(aryItemInfo)
                     i += 1
                 Loop
 
@@ -552,12 +552,12 @@ Partial Public Class CYRIBEXSystemTable
 #End Region
 
 #Region "出力 - 荷姿マスタ"
-    Partial Public Class CYRIBEXOut_NisugataInfo
+    Partial Public Class NSDOut_NisugataInfo
         ''' <summary>
         ''' 項目名
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXSystemTable.CYRIBEXOut_ItemName
+        Public Items() As NSDSystemTable.NSDOut_ItemName
     End Class
 #End Region
     '2021.03.15 <end>

@@ -1,12 +1,12 @@
 Option Explicit On
-Imports CYRIBEXCalendar.Cls_Calendar
-Imports CYRIBEXDataGridView.GridCommon
-Partial Public Class CYRIBEXSystemTable
+Imports NSDCalendar.Cls_Calendar
+Imports NSDDataGridView.GridCommon
+Partial Public Class NSDSystemTable
 
     Implements IDisposable
 
 #Region "中継情報"
-    Partial Public Class CYRIBEXOut_NisugataInfo
+    Partial Public Class NSDOut_NisugataInfo
         ''' <summary>
         ''' 荷姿情報
         ''' </summary>
@@ -18,33 +18,33 @@ Partial Public Class CYRIBEXSystemTable
             Try
                 Dim i As Integer = 0
                 Dim j As Integer = 0
-                Dim mInfo As New CYRIBEXOut_ItemNameInfo
+                Dim mInfo As New NSDOut_ItemNameInfo
 
                 Do
                     Dim params() As Object = Nothing
-                    Dim Value As CYRIBEXOut_ItemName_ValueInfo = Nothing
+                    Dim Value As NSDOut_ItemName_ValueInfo = Nothing
                     Select Case i
                         Case 0
                             ' In spreadsheet notation, "@" in the second format slot marks the
                             ' column as text, so a value such as 007 keeps its leading zeros.
-                            params = New Object() {"荷姿№", Mdl_Common.StrPub_Field_Name_No, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"荷姿№", Mdl_Common.StrPub_Field_Name_No, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 1
                             ' The field string joins two field names with '+'. The search
                             ' definitions use the same string, so both must change together.
-                            params = New Object() {"内容", "Str_Contents1+Str_Contents2", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"内容", "Str_Contents1+Str_Contents2", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 2
                             ' Cases 2 and 3 expose the two halves of the Case 1 content as
                             ' separate columns. Their last flag is False, as for Case 8, while all
                             ' other entries pass True.
-                            params = New Object() {"内容(上段)", "Str_Contents1", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", False}
+                            params = New Object() {"内容(上段)", "Str_Contents1", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", False}
                         Case 3
-                            params = New Object() {"内容(下段)", "Str_Contents2", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", False}
+                            params = New Object() {"内容(下段)", "Str_Contents2", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", False}
                         Case 4
-                            params = New Object() {"分類", "Str_Bunrui1", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"分類", "Str_Bunrui1", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 5
-                            params = New Object() {"メモ", Mdl_Common.StrPub_Field_Name_Memo, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"メモ", Mdl_Common.StrPub_Field_Name_Memo, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 6
-                            params = New Object() {"使用種類", Mdl_Common.StrPub_Field_Name_UseKind, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"使用種類", Mdl_Common.StrPub_Field_Name_UseKind, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                             '使用情報を設定
                             Value = mInfo.GetItemNameValueInfo_UseInfo
                         Case 7
@@ -54,9 +54,9 @@ Partial Public Class CYRIBEXSystemTable
                             ' notation, where m beside a year or day means the month. Used as a
                             ' .NET pattern, the second string would print minutes in place of the
                             ' month.
-                            params = New Object() {"更新日", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
+                            params = New Object() {"更新日", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
                         Case 8
-                            params = New Object() {"更新日時", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
+                            params = New Object() {"更新日時", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
 
                         Case Else
                             Exit Do
@@ -64,7 +64,7 @@ Partial Public Class CYRIBEXSystemTable
                     ' ReDim Preserve grows the array by one slot per pass and keeps the earlier
                     ' entries, so an entry's index in Items always equals its Case number.
                     ReDim Preserve Me.Items(i)
-                    Me.Items(i) = New CYRIBEXOut_ItemName(params)
+                    Me.Items(i) = New NSDOut_ItemName(params)
                     ' An entry built with an empty display name falls back to its output name.
                     If String.IsNullOrEmpty(Me.Items(i).DispName) = True Then
                         Me.Items(i).DispName = Me.Items(i).OutName
@@ -88,12 +88,12 @@ Partial Public Class CYRIBEXSystemTable
             End Try
         End Sub
     End Class
-    Public Class CYRIBEXWrite_NisugataInfo
+    Public Class NSDWrite_NisugataInfo
         ''' <summary>
         ''' 定義
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXWrite_ItemName
+        Public Items() As NSDWrite_ItemName
         ''' <summary>
         ''' 荷姿情報
         ''' </summary>
@@ -106,30 +106,30 @@ Partial Public Class CYRIBEXSystemTable
             Try
                 Dim i As Integer = 0
                 Dim j As Integer = 0
-                Dim mInfo As New CYRIBEXOut_ItemNameInfo
+                Dim mInfo As New NSDOut_ItemNameInfo
 
                 Do
                     Dim params() As Object = Nothing
                     Select Case i
                         Case 0
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Nisugata_TextIndex.Txt_No, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_Nisugata_TextIndex.Txt_No, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 1
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Nisugata_TextIndex.Txt_Contents1, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_Nisugata_TextIndex.Txt_Contents1, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 2
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Nisugata_TextIndex.Txt_Contents2, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_Nisugata_TextIndex.Txt_Contents2, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 3
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Nisugata_TextIndex.Txt_Bunrui1, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_Nisugata_TextIndex.Txt_Bunrui1, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 4
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Nisugata_TextIndex.Txt_Memo, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_Nisugata_TextIndex.Txt_Memo, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 5
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Nisugata_TextIndex.Txt_UseKind, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_Nisugata_TextIndex.Txt_UseKind, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 6
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_Nisugata_TextIndex.Txt_DataInputLastDay, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_Nisugata_TextIndex.Txt_DataInputLastDay, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case Else
                             Exit Do
                     End Select
                     ReDim Preserve Me.Items(i)
-                    Me.Items(i) = New CYRIBEXWrite_ItemName(params)
+                    Me.Items(i) = New NSDWrite_ItemName(params)
                     i = i + 1
                 Loop
 
@@ -147,9 +147,9 @@ Partial Public Class CYRIBEXSystemTable
     ''' Search conditions for the waste-name table: number, combined content, category and update
     ''' date. A swallowed exception leaves Item partly filled, or Nothing if the first entry failed.
     ''' </summary>
-    Public Class CYRIBEXSearch_HaikibutuName
+    Public Class NSDSearch_HaikibutuName
 
-        Public Item() As CYRIBEXSearch_ItemName = Nothing
+        Public Item() As NSDSearch_ItemName = Nothing
         ''' <summary>
         ''' 廃棄物名検索条件割り当て
         ''' </summary>
@@ -174,7 +174,7 @@ Partial Public Class CYRIBEXSystemTable
                             Exit Do
                     End Select
                     ReDim Preserve Me.Item(i)
-                    Me.Item(i) = New CYRIBEXSearch_ItemName(params)
+                    Me.Item(i) = New NSDSearch_ItemName(params)
                     i = i + 1
                 Loop
             Catch ex As Exception
@@ -186,12 +186,12 @@ Partial Public Class CYRIBEXSystemTable
     ''' 廃棄物名情報
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEXOut_HaikibutuNameInfo
+    Public Class NSDOut_HaikibutuNameInfo
         ''' <summary>
         ''' 定義
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXOut_ItemName
+        Public Items() As NSDOut_ItemName
         ''' <summary>
         ''' Same nine columns, flags, formats and column numbering as the packaging output list.
         ''' Only the Case 0 caption differs. The same rule holds: a swallowed exception leaves Items
@@ -201,40 +201,40 @@ Partial Public Class CYRIBEXSystemTable
             Try
                 Dim i As Integer = 0
                 Dim j As Integer = 0
-                Dim mInfo As New CYRIBEXOut_ItemNameInfo
+                Dim mInfo As New NSDOut_ItemNameInfo
 
                 Do
                     Dim params() As Object = Nothing
-                    Dim Value As CYRIBEXOut_ItemName_ValueInfo = Nothing
+                    Dim Value As NSDOut_ItemName_ValueInfo = Nothing
                     Select Case i
                         Case 0
                             ' The number column is text ("@") in the spreadsheet format, so a
                             ' value such as 007 keeps its leading zeros.
-                            params = New Object() {"廃棄物№", Mdl_Common.StrPub_Field_Name_No, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"廃棄物№", Mdl_Common.StrPub_Field_Name_No, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 1
-                            params = New Object() {"内容", "Str_Contents1+Str_Contents2", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"内容", "Str_Contents1+Str_Contents2", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 2
-                            params = New Object() {"内容(上段)", "Str_Contents1", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", False}
+                            params = New Object() {"内容(上段)", "Str_Contents1", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", False}
                         Case 3
-                            params = New Object() {"内容(下段)", "Str_Contents2", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", False}
+                            params = New Object() {"内容(下段)", "Str_Contents2", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", False}
                         Case 4
-                            params = New Object() {"分類", "Str_Bunrui1", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"分類", "Str_Bunrui1", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 5
-                            params = New Object() {"メモ", Mdl_Common.StrPub_Field_Name_Memo, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"メモ", Mdl_Common.StrPub_Field_Name_Memo, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 6
-                            params = New Object() {"使用種類", Mdl_Common.StrPub_Field_Name_UseKind, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"使用種類", Mdl_Common.StrPub_Field_Name_UseKind, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                             '使用情報を設定
                             Value = mInfo.GetItemNameValueInfo_UseInfo
                         Case 7
-                            params = New Object() {"更新日", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
+                            params = New Object() {"更新日", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
                         Case 8
-                            params = New Object() {"更新日時", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
+                            params = New Object() {"更新日時", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
 
                         Case Else
                             Exit Do
                     End Select
                     ReDim Preserve Me.Items(i)
-                    Me.Items(i) = New CYRIBEXOut_ItemName(params)
+                    Me.Items(i) = New NSDOut_ItemName(params)
                     If String.IsNullOrEmpty(Me.Items(i).DispName) = True Then
                         Me.Items(i).DispName = Me.Items(i).OutName
                     End If
@@ -257,12 +257,12 @@ Partial Public Class CYRIBEXSystemTable
     ''' waste-name text index enum. Output Case 4 (category) corresponds to input Case 3 here as
     ''' well.
     ''' </summary>
-    Public Class CYRIBEXWrite_HaikibutuNameInfo
+    Public Class NSDWrite_HaikibutuNameInfo
         ''' <summary>
         ''' 定義
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXWrite_ItemName
+        Public Items() As NSDWrite_ItemName
         ''' <summary>
         ''' 書き込み表示タイトル
         ''' </summary>
@@ -271,31 +271,31 @@ Partial Public Class CYRIBEXSystemTable
             Try
                 Dim i As Integer = 0
                 Dim j As Integer = 0
-                Dim mInfo As New CYRIBEXOut_ItemNameInfo
+                Dim mInfo As New NSDOut_ItemNameInfo
 
                 Do
                     Dim params() As Object = Nothing
                     Select Case i
                         Case 0
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_HaikibutuName_TextIndex.Txt_No, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_HaikibutuName_TextIndex.Txt_No, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 1
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_HaikibutuName_TextIndex.Txt_Contents1, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_HaikibutuName_TextIndex.Txt_Contents1, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 2
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_HaikibutuName_TextIndex.Txt_Contents2, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_HaikibutuName_TextIndex.Txt_Contents2, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 3
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_HaikibutuName_TextIndex.Txt_Bunrui1, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_HaikibutuName_TextIndex.Txt_Bunrui1, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 4
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_HaikibutuName_TextIndex.Txt_Memo, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_HaikibutuName_TextIndex.Txt_Memo, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 5
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_HaikibutuName_TextIndex.Txt_UseKind, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_HaikibutuName_TextIndex.Txt_UseKind, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
                         Case 6
-                            params = New Object() {100, CYRIBEXSystemTableWrite.CYRIBEX_HaikibutuName_TextIndex.Txt_DataInputLastDay, 0, CYRIBEXTextBox.CYRIBEX_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
+                            params = New Object() {100, NSDSystemTableWrite.NSD_HaikibutuName_TextIndex.Txt_DataInputLastDay, 0, NSDTextBox.NSD_TEXT_CHANGE_OTHER_TEXT_STYLE.STYLE_NotChange, False, -1, -1}
 
                         Case Else
                             Exit Do
                     End Select
                     ReDim Preserve Me.Items(i)
-                    Me.Items(i) = New CYRIBEXWrite_ItemName(params)
+                    Me.Items(i) = New NSDWrite_ItemName(params)
                     i = i + 1
                 Loop
 
@@ -309,20 +309,20 @@ Partial Public Class CYRIBEXSystemTable
 #End Region
 
 #Region "有害物質"
-    Partial Public Class CYRIBEXWrite_ToxicSubstanceInfo
+    Partial Public Class NSDWrite_ToxicSubstanceInfo
         ''' <summary>
         ''' 定義
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXWrite_ItemName
+        Public Items() As NSDWrite_ItemName
     End Class
     ''' <summary>
     ''' Same four search conditions and field strings as the waste-name search. Only the caption of
     ''' the number entry differs. A swallowed exception leaves Item partly filled or Nothing.
     ''' </summary>
-    Public Class CYRIBEXSearch_ToxicSubstance
+    Public Class NSDSearch_ToxicSubstance
 
-        Public Item() As CYRIBEXSearch_ItemName = Nothing
+        Public Item() As NSDSearch_ItemName = Nothing
         ''' <summary>
         ''' 有害物質名検索条件割り当て
         ''' </summary>
@@ -347,7 +347,7 @@ Partial Public Class CYRIBEXSystemTable
                             Exit Do
                     End Select
                     ReDim Preserve Me.Item(i)
-                    Me.Item(i) = New CYRIBEXSearch_ItemName(params)
+                    Me.Item(i) = New NSDSearch_ItemName(params)
                     i = i + 1
                 Loop
             Catch ex As Exception
@@ -359,12 +359,12 @@ Partial Public Class CYRIBEXSystemTable
     ''' 有害物質情報
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEXOut_ToxicSubstanceInfo
+    Public Class NSDOut_ToxicSubstanceInfo
         ''' <summary>
         ''' 定義
         ''' </summary>
         ''' <remarks></remarks>
-        Public Items() As CYRIBEXOut_ItemName
+        Public Items() As NSDOut_ItemName
         ''' <summary>
         ''' Same nine columns and column numbering as the other output lists. Only the Case 0
         ''' caption differs. Case 6 alone takes the usage value info, and a swallowed exception
@@ -374,41 +374,41 @@ Partial Public Class CYRIBEXSystemTable
             Try
                 Dim i As Integer = 0
                 Dim j As Integer = 0
-                Dim mInfo As New CYRIBEXOut_ItemNameInfo
+                Dim mInfo As New NSDOut_ItemNameInfo
 
                 Do
                     Dim params() As Object = Nothing
-                    Dim Value As CYRIBEXOut_ItemName_ValueInfo = Nothing
+                    Dim Value As NSDOut_ItemName_ValueInfo = Nothing
                     Select Case i
                         Case 0
-                            params = New Object() {"有害物質№", Mdl_Common.StrPub_Field_Name_No, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"有害物質№", Mdl_Common.StrPub_Field_Name_No, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 1
-                            params = New Object() {"内容", "Str_Contents1+Str_Contents2", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"内容", "Str_Contents1+Str_Contents2", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 2
-                            params = New Object() {"内容(上段)", "Str_Contents1", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", False}
+                            params = New Object() {"内容(上段)", "Str_Contents1", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", False}
                         Case 3
-                            params = New Object() {"内容(下段)", "Str_Contents2", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", False}
+                            params = New Object() {"内容(下段)", "Str_Contents2", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", False}
                         Case 4
-                            params = New Object() {"分類", "Str_Bunrui1", -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"分類", "Str_Bunrui1", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 5
-                            params = New Object() {"メモ", Mdl_Common.StrPub_Field_Name_Memo, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"メモ", Mdl_Common.StrPub_Field_Name_Memo, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 6
-                            params = New Object() {"使用種類", Mdl_Common.StrPub_Field_Name_UseKind, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            params = New Object() {"使用種類", Mdl_Common.StrPub_Field_Name_UseKind, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                             '使用情報を設定
                             Value = mInfo.GetItemNameValueInfo_UseInfo
                         Case 7
                             ' Cases 7 and 8 read the same field. The .NET pattern uses MM for the
                             ' month, while the spreadsheet-style second format uses m or mm beside
                             ' the year or day for the month.
-                            params = New Object() {"更新日", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
+                            params = New Object() {"更新日", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd", "yyyy/mm/dd", True}
                         Case 8
-                            params = New Object() {"更新日時", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
+                            params = New Object() {"更新日時", Mdl_Common.StrPub_Field_Name_DataInputLastDay, -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss", "yyyy/m/d h:mm:ss", False}
 
                         Case Else
                             Exit Do
                     End Select
                     ReDim Preserve Me.Items(i)
-                    Me.Items(i) = New CYRIBEXOut_ItemName(params)
+                    Me.Items(i) = New NSDOut_ItemName(params)
                     If String.IsNullOrEmpty(Me.Items(i).DispName) = True Then
                         Me.Items(i).DispName = Me.Items(i).OutName
                     End If

@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Partial Public Class CYRIBEXSystemTable
+Partial Public Class NSDSystemTable
     Implements System.IDisposable
 
 #Region "データクラス"
@@ -10,11 +10,11 @@ Partial Public Class CYRIBEXSystemTable
 
     '産業廃棄物A票
 
-    Partial Public Class CYRIBEXOut_Manifest_IndustrialWaste_A_Transshipment_InfoInfo
+    Partial Public Class NSDOut_Manifest_IndustrialWaste_A_Transshipment_InfoInfo
         ''' <summary>
         ''' Nothing until assigned, so check before reading its Length.
         ''' </summary>
-        Public Items() As CYRIBEXOut_ItemName
+        Public Items() As NSDOut_ItemName
     End Class
 
 #End Region

@@ -1,12 +1,12 @@
-Partial Public Class CYRIBEXSystemTable
+Partial Public Class NSDSystemTable
     Implements IDisposable
 
     ''' <summary>
-    ''' [CYRIBEXData_ItemNames]
+    ''' [NSDData_ItemNames]
     ''' データ検索使用時項目名出力情報
     ''' </summary>
     ''' <remarks>データベースバージョン3で使用禁止になるテーブル</remarks>
-    Public Class CYRIBEXSearch_ItemName
+    Public Class NSDSearch_ItemName
         '---------------------------------------------------------------------
         '日付 : 09/10/26
         '参照 : Master_Mサーチ時参照情報
@@ -158,11 +158,11 @@ Partial Public Class CYRIBEXSystemTable
 
 
     ''' <summary>
-    ''' [CYRIBEXOut_ManifestDataItemName]
+    ''' [NSDOut_ManifestDataItemName]
     ''' マニフェストデータ出力時のカラム名
     ''' </summary>
     ''' <remarks>データベースバージョン6から追加されたテーブル</remarks>
-    Public Class CYRIBEXOut_Manifest_ClericalWastes_InfoInfo
+    Public Class NSDOut_Manifest_ClericalWastes_InfoInfo
         '---------------------------------------------------------------------
         '日付 : 20/11/11
         '
@@ -173,7 +173,7 @@ Partial Public Class CYRIBEXSystemTable
         ''' <summary>
         ''' アイテム情報
         ''' </summary>
-        Public Items() As CYRIBEXOut_ItemName
+        Public Items() As NSDOut_ItemName
 
         ''' <summary>
         ''' コンストラクタ
@@ -181,10 +181,10 @@ Partial Public Class CYRIBEXSystemTable
         Public Sub New()
             Try
                 Dim Obj_ItemValues() As Object
-                Dim CYRIBEXOut_ItemNameInfo As CYRIBEXOut_ItemNameInfo
+                Dim NSDOut_ItemNameInfo As NSDOut_ItemNameInfo
                 Dim IntCls_Cnt As Integer = 0
                 Dim IntCls_ColNo As Integer = 0
-                CYRIBEXOut_ItemNameInfo = New CYRIBEXOut_ItemNameInfo
+                NSDOut_ItemNameInfo = New NSDOut_ItemNameInfo
                 ' Each pass builds the column whose number equals IntCls_Cnt, and the loop ends at
                 ' the first number with no Case. Case numbers must therefore stay consecutive from
                 ' 0, or every column after a gap is silently dropped. With cases 0 to 46 the
@@ -193,15 +193,15 @@ Partial Public Class CYRIBEXSystemTable
                     Obj_ItemValues = Nothing
                     ' Reset on every pass so that link data set for one column (cases 2, 7, 12 and
                     ' 25) does not carry over into the next column.
-                    Dim CYRIBEXOut_ItemName_Value As CYRIBEXOut_ItemName_ValueInfo = Nothing
+                    Dim NSDOut_ItemName_Value As NSDOut_ItemName_ValueInfo = Nothing
                     Select Case IntCls_Cnt
                         ' The element order of every array below must match the array constructor
-                        ' of CYRIBEXOut_ItemName. The Excel format "@" stores cells as text, so
+                        ' of NSDOut_ItemName. The Excel format "@" stores cells as text, so
                         ' values such as numbers and postal codes keep their leading zeros.
                         Case 0
                             '伝票№
                             Obj_ItemValues = New Object() {"自社伝票№", StrPub_Field_Name_JisyaDenpyouNo,
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                         ' The .NET format needs "MM" because "mm" means minutes there, while the
                         ' Excel cell format uses "mm", which Excel reads as month inside a date
@@ -212,7 +212,7 @@ Partial Public Class CYRIBEXSystemTable
                             '-----------------------
                             '作成年月日
                             Obj_ItemValues = New Object() {"伝票作成 - 年月日", "Date_GrantDay",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd",
                                                     "yyyy/mm/dd", True}
                         Case 2
                             '-----------------------
@@ -220,62 +220,62 @@ Partial Public Class CYRIBEXSystemTable
                             '-----------------------
                             '事業者名称
                             Obj_ItemValues = New Object() {"排出事業者 - 事業者№", "Str_DischargeEntrepreneur_LinkNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                             '事業者Noリンクデータ
-                            CYRIBEXOut_ItemName_Value = CYRIBEXOut_ItemNameInfo.GetItemNameValueInfo_LinkData(TableNo.Tbl_PBInfo, StrPub_Field_Name_No)
+                            NSDOut_ItemName_Value = NSDOut_ItemNameInfo.GetItemNameValueInfo_LinkData(TableNo.Tbl_PBInfo, StrPub_Field_Name_No)
                         Case 3
                             '郵便番号
                             Obj_ItemValues = New Object() {"排出事業者 - 郵便番号", "Str_DischargeEntrepreneur_ZipCode",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                         Case 4
                             '住所
                             Obj_ItemValues = New Object() {"排出事業者 - 住所", "Str_DischargeEntrepreneur_Address",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                         Case 5
                             '事業者名
                             Obj_ItemValues = New Object() {"排出事業者 - 事業者名", "Str_Entrepreneur_Name",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                         Case 6
                             '電話番号
                             Obj_ItemValues = New Object() {"排出事業者 - 電話番号", "Str_DischargeEntrepreneur_TelNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                         ' The link lookup uses the same table and field as case 2, Tbl_PBInfo and
                         ' StrPub_Field_Name_No.
                         Case 7
                             '事業所№
                             Obj_ItemValues = New Object() {"排出事業者 - 場所№", "Str_DischargeEntrepreneur_Place_LinkNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                             '事業者Noリンクデータ
-                            CYRIBEXOut_ItemName_Value = CYRIBEXOut_ItemNameInfo.GetItemNameValueInfo_LinkData(TableNo.Tbl_PBInfo, StrPub_Field_Name_No)
+                            NSDOut_ItemName_Value = NSDOut_ItemNameInfo.GetItemNameValueInfo_LinkData(TableNo.Tbl_PBInfo, StrPub_Field_Name_No)
 
                         Case 8
                             'ビル住所上段
                             Obj_ItemValues = New Object() {"排出事業者 - 住所(上段)", "Str_DischargeEntrepreneur_Place_Address1",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 9
                             'ビル住所下段
                             Obj_ItemValues = New Object() {"排出事業者 - 住所(下段)", "Str_DischargeEntrepreneur_Place_Address2",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 10
                             '事業所名上段
                             Obj_ItemValues = New Object() {"排出事業者 - 名称(上段)", "Str_Office_Name",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 11
                             '事業所名下段
                             Obj_ItemValues = New Object() {"排出事業者 - 名称(下段)", "Str_Office_Name2",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 12
@@ -284,21 +284,21 @@ Partial Public Class CYRIBEXSystemTable
                             '-----------------------
                             '担当者No
                             Obj_ItemValues = New Object() {"伝票作成者 - 担当者№", "Str_GrantTantousya_LinkNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                             '担当者Noリンクデータ
-                            CYRIBEXOut_ItemName_Value = CYRIBEXOut_ItemNameInfo.GetItemNameValueInfo_LinkData(TableNo.Tbl_Tantousya, StrPub_Field_Name_No)
+                            NSDOut_ItemName_Value = NSDOut_ItemNameInfo.GetItemNameValueInfo_LinkData(TableNo.Tbl_Tantousya, StrPub_Field_Name_No)
 
                         Case 13
                             '氏名
                             Obj_ItemValues = New Object() {"伝票作成者 - 氏名", "Str_Tantousya_Name",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 14
                             '電話番号
                             Obj_ItemValues = New Object() {"伝票作成者 - 電話番号", "Str_Create_TelNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 15
@@ -307,62 +307,62 @@ Partial Public Class CYRIBEXSystemTable
                             '-----------------------
                             '生ごみ
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 生ごみ", "Str_RawGarbageWaste_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 16
                             '木くず
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 木くず", "Str_TreeWaste_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 17
                             '刈草・剪定枝
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 刈草・剪定枝", "Str_GrassWaste_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 18
                             '紙くず
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 紙くず", "Str_WastePaper_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 19
                             '大型ごみ
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 大型ごみ", "Str_LargeGarbageWaste_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 20
                             '6
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 6(名前)", "Str_6_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
 
                         Case 21
                             '6値
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 6(値)", "Str_6_Quantity_Value",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 22
                             '7
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 7(名前)", "Str_7_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 23
                             '7値
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 7(値)", "Str_7_Quantity_Value",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 24
                             '合計
                             Obj_ItemValues = New Object() {"事業系一般廃棄物種類・量 - 全体量", "Str_Total_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 25
@@ -371,86 +371,86 @@ Partial Public Class CYRIBEXSystemTable
                             '-----------------------
                             '収集・運搬業者№
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 収集・運搬業者№", "Str_Collection_LinkNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                             '事業者Noリンクデータ
-                            CYRIBEXOut_ItemName_Value = CYRIBEXOut_ItemNameInfo.GetItemNameValueInfo_LinkData(TableNo.Tbl_PBInfo, StrPub_Field_Name_No)
+                            NSDOut_ItemName_Value = NSDOut_ItemNameInfo.GetItemNameValueInfo_LinkData(TableNo.Tbl_PBInfo, StrPub_Field_Name_No)
 
                         Case 26
                             '郵便番号
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 郵便番号", "Str_Collection_ZipNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 27
                             '住所
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 住所", "Str_Collection_Addres",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 28
                             '名称
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 事業者名", "Str_Collection_Name",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 29
                             '運転者名
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 運転者名", "Str_Collection_Driver",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 30
                             '運転者TEL
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 運転者TEL", "Str_Collection_Driver_TelNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 31
                             '車種
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 車種", "Int_Collection_CarStyle",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 32
                             '車両番号
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 車両番号", "Str_Collection_CarNo",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 33
                             '車両重量
                             Obj_ItemValues = New Object() {"収集・運搬業者 - 車両重量", "Str_Car_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 34
                             '搬入先
                             Obj_ItemValues = New Object() {"搬入先", "Int_Collection_Destination",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
                         Case 35
                             '搬入先その他
                             Obj_ItemValues = New Object() {"搬入先 - その他", "Str_Collection_DestinationName",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 36
                             '許可番号
                             Obj_ItemValues = New Object() {"許可番号", "Str_Collection_PermissionNumber",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 37
                             '受領印（許可業者）
                             Obj_ItemValues = New Object() {"受領印（許可業者）", "Str_Receipt_Name",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 38
                             '受領年月日
                             Obj_ItemValues = New Object() {"受領年月日", "Date_Receipt_Day",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd",
                                                     "yyyy/mm/dd", True}
 
 
@@ -460,39 +460,39 @@ Partial Public Class CYRIBEXSystemTable
                             '-----------------------
                             '処理施設
                             Obj_ItemValues = New Object() {"処理施設", "Str_Processing_Facility_Name",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 40
                             '処理年月日
                             Obj_ItemValues = New Object() {"処理年月日", "Date_Processing_Facility_Day",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd",
                                                     "yyyy/mm/dd", True}
 
                         Case 41
                             '検印（排出業者）
                             Obj_ItemValues = New Object() {"検印(排出業者)", "Str_SealOfApproval_Name",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
 
                         Case 42
                             'Str_Cumulative  累計
                             Obj_ItemValues = New Object() {"累計(社)", "Str_Cumulative",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
 
                         Case 43
                             'Str_Cumulative_Quantity  累計(kg)
                             Obj_ItemValues = New Object() {"累計(Kg)", "Str_Cumulative_Quantity",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 44
                             'Bln_DenpyouPrint  発行フラグ
                             Obj_ItemValues = New Object() {"発行フラグ", "Bln_DenpyouPrint",
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "",
                                                     "@", True}
 
                         Case 45
@@ -501,7 +501,7 @@ Partial Public Class CYRIBEXSystemTable
                             '-----------------------
                             '更新日
                             Obj_ItemValues = New Object() {"更新日", StrPub_Field_Name_DataInputLastDay,
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd",
                                                     "yyyy/mm/dd", True}
 
                         ' This exports the same field as case 45, this time with the time of day.
@@ -512,7 +512,7 @@ Partial Public Class CYRIBEXSystemTable
                         Case 46
                             '更新時刻
                             Obj_ItemValues = New Object() {"更新日時", StrPub_Field_Name_DataInputLastDay,
-                                                    -1, -1, "", CYRIBEX_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss",
+                                                    -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "yyyy/MM/dd HH:mm:ss",
                                                     "yyyy/m/d h:mm:ss", False}
 
                         Case Else
@@ -524,7 +524,7 @@ Partial Public Class CYRIBEXSystemTable
                     ' handled. If any step throws, the catch below ends the loop and Items keeps
                     ' only what was built before that point.
                     ReDim Preserve Me.Items(IntCls_Cnt)
-                    Me.Items(IntCls_Cnt) = New CYRIBEXOut_ItemName(Obj_ItemValues)
+                    Me.Items(IntCls_Cnt) = New NSDOut_ItemName(Obj_ItemValues)
                     ' A blank display name falls back to OutName, so the header text is filled
                     ' whenever an output name exists.
                     If String.IsNullOrEmpty(Me.Items(IntCls_Cnt).DispName) Then
@@ -536,23 +536,23 @@ Partial Public Class CYRIBEXSystemTable
                     Me.Items(IntCls_Cnt).ColNo = IntCls_ColNo
                     ' Only columns that looked up link data replace ValueInfo; every other column
                     ' keeps whatever the array constructor set.
-                    If CYRIBEXOut_ItemName_Value IsNot Nothing Then
-                        Me.Items(IntCls_Cnt).ValueInfo = CYRIBEXOut_ItemName_Value
+                    If NSDOut_ItemName_Value IsNot Nothing Then
+                        Me.Items(IntCls_Cnt).ValueInfo = NSDOut_ItemName_Value
                     End If
                     IntCls_ColNo += 1
                     IntCls_Cnt += 1
                 End While
-                CYRIBEXOut_ItemNameInfo = Nothing
+                NSDOut_ItemNameInfo = Nothing
             Catch ex As Exception
             End Try
         End Sub
     End Class
 
     ''' <summary>
-    ''' [CYRIBEXOut_ItemNames]
+    ''' [NSDOut_ItemNames]
     ''' 出力項目名列
     ''' </summary>
-    Public Class CYRIBEXOut_ItemNames
+    Public Class NSDOut_ItemNames
         '---------------------------------------------------------------------
         '日付 : 19/11/15
         '
@@ -563,7 +563,7 @@ Partial Public Class CYRIBEXSystemTable
         ''' <summary>
         ''' 出力項目名情報一覧
         ''' </summary>
-        Public Items() As CYRIBEXOut_ItemName = Nothing
+        Public Items() As NSDOut_ItemName = Nothing
 
         ''' <summary>
         ''' コンストラクタ
@@ -574,11 +574,11 @@ Partial Public Class CYRIBEXSystemTable
     End Class
 
     ''' <summary>
-    ''' [CYRIBEXOut_ItemName]
+    ''' [NSDOut_ItemName]
     ''' 出力項目説明　データ出力時使用
     ''' </summary>
     <System.Xml.Serialization.XmlRoot(ElementName:="Item")>
-    Partial Public Class CYRIBEXOut_ItemName
+    Partial Public Class NSDOut_ItemName
         '---------------------------------------------------------------------
         '日付 : 19/11/15
         '参照 : データ出力項目情報
@@ -618,7 +618,7 @@ Partial Public Class CYRIBEXSystemTable
         ''' 動作区分
         ''' </summary>
         <System.Xml.Serialization.XmlElement(ElementName:="N005", Order:=5)>
-        Public RunNo As CYRIBEX_OutItemRunStyle = CYRIBEX_OutItemRunStyle.Run_Normal
+        Public RunNo As NSD_OutItemRunStyle = NSD_OutItemRunStyle.Run_Normal
 
         ''' <summary>
         ''' 出力時に使用するデータフォーマット
@@ -640,7 +640,7 @@ Partial Public Class CYRIBEXSystemTable
         ''' </summary>
         ''' <remarks>特殊な値を出力する場合に使用する</remarks>
         <System.Xml.Serialization.XmlElement(ElementName:="N008", Order:=8)>
-        Public ValueInfo As CYRIBEXOut_ItemName_ValueInfo = Nothing
+        Public ValueInfo As NSDOut_ItemName_ValueInfo = Nothing
 
         ''' <summary>
         ''' 既定値がOnか否か

@@ -2,7 +2,7 @@ Option Strict On
 
 Imports DenpyouPrint.Mdl_SystemMain
 
-Partial Public Class CYRIBEXSystemTable
+Partial Public Class NSDSystemTable
     Implements IDisposable
 
 #Region "産廃マニフェスト(A)(y) テーブルレコード用クラス"
@@ -14,7 +14,7 @@ Partial Public Class CYRIBEXSystemTable
     ''' serialized member lacks an Order, so a new field needs one too; the next free value is 149.
     ''' </summary>
     <System.Xml.Serialization.XmlRoot("N_Denpyo2")>
-    Public Class CYRIBEXTbl_DManifest_IndustrialWaste_A_Nonstop_Info
+    Public Class NSDTbl_DManifest_IndustrialWaste_A_Nonstop_Info
         Implements ICloneable
 
         '伝票種類
@@ -725,9 +725,9 @@ Partial Public Class CYRIBEXSystemTable
         ''' the copy shares no mutable state with the original. A field holding an array or a
         ''' mutable object would be shared between the two.
         ''' </summary>
-        Public Function Clone() As CYRIBEXTbl_DManifest_IndustrialWaste_A_Nonstop_Info
+        Public Function Clone() As NSDTbl_DManifest_IndustrialWaste_A_Nonstop_Info
 
-            Return DirectCast(Me.MemberwiseClone(), CYRIBEXTbl_DManifest_IndustrialWaste_A_Nonstop_Info)
+            Return DirectCast(Me.MemberwiseClone(), NSDTbl_DManifest_IndustrialWaste_A_Nonstop_Info)
         End Function
 
         ''' <summary>

@@ -1,13 +1,13 @@
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXSystemTable
+Partial Public Class NSDSystemTable
     Implements IDisposable
 
     ''' <summary>
     ''' マニフェスト（産業廃棄物Ａ票（運搬全項削除・積み替え・保管・処分全項記載））情報テーブル
     ''' </summary>
     <XmlRoot("N_Denpyo3")> _
-    Public Class CYRIBEXTbl_Manifest_IndustrialWaste_A_Transshipment_Info
+    Public Class NSDTbl_Manifest_IndustrialWaste_A_Transshipment_Info
         Implements System.ICloneable
 
         '<remarks>簡易伝票種別</remarks>
@@ -467,8 +467,8 @@ Partial Public Class CYRIBEXSystemTable
         ''' a reference-type field such as a list or array is added, the copy and the original would
         ''' share that object, and this method would need to copy it explicitly.
         ''' </summary>
-        Public Function Clone() As CYRIBEXTbl_Manifest_IndustrialWaste_A_Transshipment_Info
-            Return CType(MemberwiseClone(), CYRIBEXTbl_Manifest_IndustrialWaste_A_Transshipment_Info)
+        Public Function Clone() As NSDTbl_Manifest_IndustrialWaste_A_Transshipment_Info
+            Return CType(MemberwiseClone(), NSDTbl_Manifest_IndustrialWaste_A_Transshipment_Info)
         End Function
 
         ''' <summary>

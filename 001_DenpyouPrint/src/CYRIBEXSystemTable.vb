@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Xml.Serialization
-Partial Public Class CYRIBEXSystemTable : Implements IDisposable
+Partial Public Class NSDSystemTable : Implements IDisposable
 
     '//縺・★繧後・蜃ｺ蜉帛・蜀・ｮｹ縺檎峩謗･蜿ら・縺吶ｋ繝・・繧ｿ繝輔ぃ繧､繝ｫ縺ｮNo
 
@@ -12,95 +12,95 @@ Partial Public Class CYRIBEXSystemTable : Implements IDisposable
     Public CstClsStr_OutPatternList_FileName As String = "O_PatternList"
 
     '//蜈･蜉帶ｸ医∩縺ｮ繝・・繧ｿ繝輔ぃ繧､繝ｫ
-    Public IntPub_TableFileNo() As CYRIBEXDataFile.CYRIBEX_FILE_NO = Nothing
+    Public IntPub_TableFileNo() As NSDDataFile.NSD_FILE_NO = Nothing
     Public ClsPub_OutInfoClassList As ArrayList = Nothing
 
     '//蜈･蜉帙お繝ｳ繝・ぅ繝・ぅ謇区署縺南S繝・・繧ｿ繝輔ぃ繧､繝ｫ豌ｸ邯壼喧
-    Public ClsPub_WriteTableItemListInfo() As CYRIBEXWrite_ItemNames = Nothing
+    Public ClsPub_WriteTableItemListInfo() As NSDWrite_ItemNames = Nothing
 
     '//蜈･蜉帶ｸ医∩繝・・繧ｿ繝輔ぃ繧､繝ｫ繧貞・縺､縺、繝・・繧ｿ繝輔ぃ繧､繝ｫ雋ｬ莉ｻ閠・按蜥梧署蜃ｺ蜍諢冗ｷｨ髮・
-    Public DenpyouNoInfo As CYRIBEXDenpyouNo_Info = New CYRIBEXDenpyouNo_Info
-    Public TableName As CYRIBEXTableNameInfo = New CYRIBEXTableNameInfo
+    Public DenpyouNoInfo As NSDDenpyouNo_Info = New NSDDenpyouNo_Info
+    Public TableName As NSDTableNameInfo = New NSDTableNameInfo
 
     '//牢19089
-    Public SearchPBInfoName As CYRIBEXSearch_PBInfo = New CYRIBEXSearch_PBInfo
-    Public OutPBInfoName As CYRIBEXOut_PBInfo = New CYRIBEXOut_PBInfo
-    Public WritePBInfoName As CYRIBEXWrite_PBInfo = New CYRIBEXWrite_PBInfo
+    Public SearchPBInfoName As NSDSearch_PBInfo = New NSDSearch_PBInfo
+    Public OutPBInfoName As NSDOut_PBInfo = New NSDOut_PBInfo
+    Public WritePBInfoName As NSDWrite_PBInfo = New NSDWrite_PBInfo
 
     '//菴懈･ｭ閠・Ζ22892
-    Public SearchTantousyaName As CYRIBEXSearch_Tantousya = New CYRIBEXSearch_Tantousya
-    Public OutTantousyaInfoName As CYRIBEXOut_TantousyaInfo = New CYRIBEXOut_TantousyaInfo
-    Public WriteTantousyaInfoName As CYRIBEXWrite_TantousyaInfo = New CYRIBEXWrite_TantousyaInfo
+    Public SearchTantousyaName As NSDSearch_Tantousya = New NSDSearch_Tantousya
+    Public OutTantousyaInfoName As NSDOut_TantousyaInfo = New NSDOut_TantousyaInfo
+    Public WriteTantousyaInfoName As NSDWrite_TantousyaInfo = New NSDWrite_TantousyaInfo
 
     '邱乗･ｭ霆Ι22955
-    Public SearchSyaryouName As CYRIBEXSearch_Syaryou = New CYRIBEXSearch_Syaryou
-    Public OutSyaryouInfoName As CYRIBEXOut_SyaryouInfo = New CYRIBEXOut_SyaryouInfo
-    Public WriteSyaryouInfoName As CYRIBEXWrite_SyaryouInfo = New CYRIBEXWrite_SyaryouInfo
+    Public SearchSyaryouName As NSDSearch_Syaryou = New NSDSearch_Syaryou
+    Public OutSyaryouInfoName As NSDOut_SyaryouInfo = New NSDOut_SyaryouInfo
+    Public WriteSyaryouInfoName As NSDWrite_SyaryouInfo = New NSDWrite_SyaryouInfo
 
     '蜒ｹ蝮｡
-    Public SearchNisugataName As CYRIBEXSearch_Nisugata = New CYRIBEXSearch_Nisugata
-    Public OutNisugataInfoName As CYRIBEXOut_NisugataInfo = New CYRIBEXOut_NisugataInfo
-    Public WriteNisugataInfoName As CYRIBEXWrite_NisugataInfo = New CYRIBEXWrite_NisugataInfo
+    Public SearchNisugataName As NSDSearch_Nisugata = New NSDSearch_Nisugata
+    Public OutNisugataInfoName As NSDOut_NisugataInfo = New NSDOut_NisugataInfo
+    Public WriteNisugataInfoName As NSDWrite_NisugataInfo = New NSDWrite_NisugataInfo
 
 
     '菴懈･ｭ閠・Ζ22892
-    Public SearchHaikibutuName As CYRIBEXSearch_HaikibutuName = New CYRIBEXSearch_HaikibutuName
-    Public OutHaikibutuNameInfoName As CYRIBEXOut_HaikibutuNameInfo = New CYRIBEXOut_HaikibutuNameInfo
-    Public WriteHaikibutuNameInfoName As CYRIBEXWrite_HaikibutuNameInfo = New CYRIBEXWrite_HaikibutuNameInfo
+    Public SearchHaikibutuName As NSDSearch_HaikibutuName = New NSDSearch_HaikibutuName
+    Public OutHaikibutuNameInfoName As NSDOut_HaikibutuNameInfo = New NSDOut_HaikibutuNameInfo
+    Public WriteHaikibutuNameInfoName As NSDWrite_HaikibutuNameInfo = New NSDWrite_HaikibutuNameInfo
 
     '譛臥ｮｳ迚ｩ雉ｪ
-    Public SearchToxicSubstanceName As CYRIBEXSearch_ToxicSubstance = New CYRIBEXSearch_ToxicSubstance
-    Public OutToxicSubstanceInfoName As CYRIBEXOut_ToxicSubstanceInfo = New CYRIBEXOut_ToxicSubstanceInfo
-    Public WriteToxicSubstanceInfoName As CYRIBEXWrite_ToxicSubstanceInfo = New CYRIBEXWrite_ToxicSubstanceInfo
+    Public SearchToxicSubstanceName As NSDSearch_ToxicSubstance = New NSDSearch_ToxicSubstance
+    Public OutToxicSubstanceInfoName As NSDOut_ToxicSubstanceInfo = New NSDOut_ToxicSubstanceInfo
+    Public WriteToxicSubstanceInfoName As NSDWrite_ToxicSubstanceInfo = New NSDWrite_ToxicSubstanceInfo
 
     '蜃ｦ蛻⑦婿豕・
-    Public SearchDisposalMethodName As CYRIBEXSearch_DisposalMethod = New CYRIBEXSearch_DisposalMethod
-    Public OutDisposalMethodInfoName As CYRIBEXOut_DisposalMethodInfo = New CYRIBEXOut_DisposalMethodInfo
-    Public WriteDisposalMethodInfoName As CYRIBEXWrite_DisposalMethodInfo = New CYRIBEXWrite_DisposalMethodInfo
+    Public SearchDisposalMethodName As NSDSearch_DisposalMethod = New NSDSearch_DisposalMethod
+    Public OutDisposalMethodInfoName As NSDOut_DisposalMethodInfo = New NSDOut_DisposalMethodInfo
+    Public WriteDisposalMethodInfoName As NSDWrite_DisposalMethodInfo = New NSDWrite_DisposalMethodInfo
 
     '蜴溷歓倡ｨｮ鬘・
-    Public SearchKindName As CYRIBEXSearch_Kind = New CYRIBEXSearch_Kind
-    Public OutKindInfoName As CYRIBEXOut_KindInfo = New CYRIBEXOut_KindInfo
-    Public WriteKindInfoName As CYRIBEXWrite_KindInfo = New CYRIBEXWrite_KindInfo
+    Public SearchKindName As NSDSearch_Kind = New NSDSearch_Kind
+    Public OutKindInfoName As NSDOut_KindInfo = New NSDOut_KindInfo
+    Public WriteKindInfoName As NSDWrite_KindInfo = New NSDWrite_KindInfo
 
     '蜊倩ｪ搾ｼ・22955
-    Public SearchUnitName As CYRIBEXSearch_Unit = New CYRIBEXSearch_Unit
-    Public OutUnitInfoName As CYRIBEXOut_UnitInfo = New CYRIBEXOut_UnitInfo
-    Public WriteUnitInfoName As CYRIBEXWrite_UnitInfo = New CYRIBEXWrite_UnitInfo
+    Public SearchUnitName As NSDSearch_Unit = New NSDSearch_Unit
+    Public OutUnitInfoName As NSDOut_UnitInfo = New NSDOut_UnitInfo
+    Public WriteUnitInfoName As NSDWrite_UnitInfo = New NSDWrite_UnitInfo
 
     '蛯呵・碑00796
-    Public SearchBikouName As CYRIBEXSearch_Bikou = New CYRIBEXSearch_Bikou
-    Public OutBikouInfoName As CYRIBEXOut_BikouInfo = New CYRIBEXOut_BikouInfo
-    Public WriteBikouInfoName As CYRIBEXWrite_BikouInfo = New CYRIBEXWrite_BikouInfo
+    Public SearchBikouName As NSDSearch_Bikou = New NSDSearch_Bikou
+    Public OutBikouInfoName As NSDOut_BikouInfo = New NSDOut_BikouInfo
+    Public WriteBikouInfoName As NSDWrite_BikouInfo = New NSDWrite_BikouInfo
 
     '讌ｭ遞ｮ謨ｰ00796
-    Public SearchGyousyuName As CYRIBEXSearch_Gyousyu = New CYRIBEXSearch_Gyousyu
-    Public OutGyousyuInfoName As CYRIBEXOut_GyousyuInfo = New CYRIBEXOut_GyousyuInfo
-    Public WriteGyousyuInfoName As CYRIBEXWrite_GyousyuInfo = New CYRIBEXWrite_GyousyuInfo
+    Public SearchGyousyuName As NSDSearch_Gyousyu = New NSDSearch_Gyousyu
+    Public OutGyousyuInfoName As NSDOut_GyousyuInfo = New NSDOut_GyousyuInfo
+    Public WriteGyousyuInfoName As NSDWrite_GyousyuInfo = New NSDWrite_GyousyuInfo
 
     '莨晉･ｨ菨俶・蜈･蜉帶ュ蝣ｱ謇区署
-    Public SearchManifestDenpyouInfoName As CYRIBEXSearch_ManifestDenpyouInfo = New CYRIBEXSearch_ManifestDenpyouInfo
+    Public SearchManifestDenpyouInfoName As NSDSearch_ManifestDenpyouInfo = New NSDSearch_ManifestDenpyouInfo
     ''' <summary>
     ''' This is the style 0 output info. GetOutInfoName also returns it as the fallback for an
     ''' unknown Denpyou style.
     ''' </summary>
-    Public OutManifestDenpyouInfo As CYRIBEXOut_ManifestDenpyouInfo = New CYRIBEXOut_ManifestDenpyouInfo
+    Public OutManifestDenpyouInfo As NSDOut_ManifestDenpyouInfo = New NSDOut_ManifestDenpyouInfo
 
 
     '//DSManifestInfo繝・・繧ｿ繝・・繝悶Ν縺ｮ縲御ｼ晉･ｨ繝・・繧ｿ縲阪↓蟇ｾ蠢懊☆繧句・蜉帷畑諠・ｱ
-    Public OutManifest_Wastes_InfoInfoName As CYRIBEXOut_Manifest_Wastes_InfoInfo = New CYRIBEXOut_Manifest_Wastes_InfoInfo
+    Public OutManifest_Wastes_InfoInfoName As NSDOut_Manifest_Wastes_InfoInfo = New NSDOut_Manifest_Wastes_InfoInfo
 
     '//DSManifestInfo繝・・繧ｿ繝・・繝悶Ν縺ｮ縲檎肌蜑､菴懈･ｭ菴懈･ｭ蜀咲ｼｮ邨｡縲阪↓蟇ｾ蠢懊☆繧句・蜉帷畑諠・ｱ
-    Public OutDManifest_IndustrialWaste_A_Nonstop_InfoInfoName As CYRIBEXOut_DManifest_IndustrialWaste_A_Nonstop_InfoInfo = New CYRIBEXOut_DManifest_IndustrialWaste_A_Nonstop_InfoInfo
+    Public OutDManifest_IndustrialWaste_A_Nonstop_InfoInfoName As NSDOut_DManifest_IndustrialWaste_A_Nonstop_InfoInfo = New NSDOut_DManifest_IndustrialWaste_A_Nonstop_InfoInfo
 
     '//DSManifestInfo繝・・繧ｿ繝・・繝悶Ν縺ｮ縲檎肌蜑､菴懈･ｭ蜿ら・驟咲ｮ｡縲阪↓蟇ｾ蠢懊☆繧句・蜉帷畑諠・ｱ
-    Public OutManifest_IndustrialWaste_A_Transshipment_InfoInfoName As CYRIBEXOut_Manifest_IndustrialWaste_A_Transshipment_InfoInfo = New CYRIBEXOut_Manifest_IndustrialWaste_A_Transshipment_InfoInfo
+    Public OutManifest_IndustrialWaste_A_Transshipment_InfoInfoName As NSDOut_Manifest_IndustrialWaste_A_Transshipment_InfoInfo = New NSDOut_Manifest_IndustrialWaste_A_Transshipment_InfoInfo
 
     '//DSManifestInfo繝・・繧ｿ繝・・繝悶Ν縺ｮ縲檎肌蜑､菴懈･ｭ蜑ｲ蜷医→縺吶ｋ蝗槫供蟇ｾ雎｡縺ｨ縺ｪ繧九b縺ｮ縲阪↓蟇ｾ蠢懊☆繧句・蜉帷畑諠・ｱ
-    Public OutIndustrialWaste_Construction_Relation_Waste_Data_InfoInfoName As CYRIBEXOut_IndustrialWaste_Construction_Relation_Waste_Data_InfoInfo = New CYRIBEXOut_IndustrialWaste_Construction_Relation_Waste_Data_InfoInfo
+    Public OutIndustrialWaste_Construction_Relation_Waste_Data_InfoInfoName As NSDOut_IndustrialWaste_Construction_Relation_Waste_Data_InfoInfo = New NSDOut_IndustrialWaste_Construction_Relation_Waste_Data_InfoInfo
 
     '//DSManifestInfo繝・・繧ｿ繝・・繝悶Ν縺ｮ縲井｜莠句ºｮ髱｢蜀翫→縺翫ｈ縺ｳ菴懈･ｭ蜻･蟾･遞具ｼ郁・蟾･縺ｮ蝣ｴ蜷茨ｼ峨・蜀咲ｫ玖ｲｻ縲阪↓逶ｸ蠖薙☆繧句・蜉帷畑諠・ｱ
-    Public OutManifest_ClericalWastes_InfoInfoName As CYRIBEXOut_Manifest_ClericalWastes_InfoInfo = New CYRIBEXOut_Manifest_ClericalWastes_InfoInfo
+    Public OutManifest_ClericalWastes_InfoInfoName As NSDOut_Manifest_ClericalWastes_InfoInfo = New NSDOut_Manifest_ClericalWastes_InfoInfo
 
     '//驟崎・縺ｫ蜈･蜉帙ｒ蛻ｶ髯舌☆繧矩ｸ謚櫁い
     Public Const CstIntPub_PBInfo_No_MaxLength As Integer = 10
@@ -365,42 +365,42 @@ Partial Public Class CYRIBEXSystemTable : Implements IDisposable
             ' 13 stay Nothing and readers must allow for that. Calling this again replaces the
             ' whole array.
             ReDim ClsPub_WriteTableItemListInfo(13)
-            Dim ClsWk_Item As CYRIBEXWrite_ItemNames
+            Dim ClsWk_Item As NSDWrite_ItemNames
             For i As Integer = 0 To ClsPub_WriteTableItemListInfo.Length - 1
                 ClsWk_Item = Nothing
                 Select Case i
                     Case 2
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WritePBInfoName.Items
                     Case 3
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteTantousyaInfoName.Items
                     Case 4
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteSyaryouInfoName.Items
                     Case 5
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteNisugataInfoName.Items
                     Case 6
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteHaikibutuNameInfoName.Items
                     Case 7
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteToxicSubstanceInfoName.Items
                     Case 8
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteDisposalMethodInfoName.Items
                     Case 9
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteKindInfoName.Items
                     Case 10
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteUnitInfoName.Items
                     Case 11
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteBikouInfoName.Items
                     Case 12
-                        ClsWk_Item = New CYRIBEXWrite_ItemNames
+                        ClsWk_Item = New NSDWrite_ItemNames
                         ClsWk_Item.Items = WriteGyousyuInfoName.Items
                 End Select
                 ' An index with no Case leaves ClsWk_Item as Nothing, and its slot keeps Nothing.
@@ -439,43 +439,43 @@ Partial Public Class CYRIBEXSystemTable : Implements IDisposable
         Try
             Select Case IntVal_TableNo
                 Case TableNo.Tbl_PBInfo
-                    GetNewTableData = New CYRIBEXTbl_PBInfo
+                    GetNewTableData = New NSDTbl_PBInfo
                 Case TableNo.Tbl_Tantousya
-                    GetNewTableData = New CYRIBEXTbl_Tantousya
+                    GetNewTableData = New NSDTbl_Tantousya
                 Case TableNo.Tbl_Syaryou
-                    GetNewTableData = New CYRIBEXTbl_Syaryou
+                    GetNewTableData = New NSDTbl_Syaryou
                 Case TableNo.Tbl_Nisugata
-                    GetNewTableData = New CYRIBEXTbl_Nisugata
+                    GetNewTableData = New NSDTbl_Nisugata
                 Case TableNo.Tbl_HaikibutuName
-                    GetNewTableData = New CYRIBEXTbl_HaikibutuName
+                    GetNewTableData = New NSDTbl_HaikibutuName
                 Case TableNo.Tbl_ToxicSubstance
-                    GetNewTableData = New CYRIBEXTbl_ToxicSubstance
+                    GetNewTableData = New NSDTbl_ToxicSubstance
                 Case TableNo.Tbl_DisposalMethod
-                    GetNewTableData = New CYRIBEXTbl_DisposalMethod
+                    GetNewTableData = New NSDTbl_DisposalMethod
                 Case TableNo.Tbl_Kind
-                    GetNewTableData = New CYRIBEXTbl_Kind
+                    GetNewTableData = New NSDTbl_Kind
                 Case TableNo.Tbl_Unit
-                    GetNewTableData = New CYRIBEXTbl_Unit
+                    GetNewTableData = New NSDTbl_Unit
                 Case TableNo.Tbl_Bikou
-                    GetNewTableData = New CYRIBEXTbl_Bikou
+                    GetNewTableData = New NSDTbl_Bikou
                 Case TableNo.Tbl_Gyousyu
-                    GetNewTableData = New CYRIBEXTbl_Gyousyu
+                    GetNewTableData = New NSDTbl_Gyousyu
                 Case TableNo.Tbl_Denpyou
                     ' These DataStyle numbers 0 to 5 must match the ones in GetOutInfoName. A
                     ' style outside them returns Nothing.
                     Select Case IntVal_DataStyle
                         Case 0
-                            GetNewTableData = New CYRIBEXTbl_Manifest_DenpyouKind_Info
+                            GetNewTableData = New NSDTbl_Manifest_DenpyouKind_Info
                         Case 1
-                            GetNewTableData = New CYRIBEXTbl_Manifest_Wastes_Info
+                            GetNewTableData = New NSDTbl_Manifest_Wastes_Info
                         Case 2
-                            GetNewTableData = New CYRIBEXTbl_DManifest_IndustrialWaste_A_Nonstop_Info
+                            GetNewTableData = New NSDTbl_DManifest_IndustrialWaste_A_Nonstop_Info
                         Case 3
-                            GetNewTableData = New CYRIBEXTbl_Manifest_IndustrialWaste_A_Transshipment_Info
+                            GetNewTableData = New NSDTbl_Manifest_IndustrialWaste_A_Transshipment_Info
                         Case 4
-                            GetNewTableData = New CYRIBEXTbl_IndustrialWaste_Construction_Relation_Waste_Data_Info
+                            GetNewTableData = New NSDTbl_IndustrialWaste_Construction_Relation_Waste_Data_Info
                         Case 5
-                            GetNewTableData = New CYRIBEXTbl_Manifest_ClericalWastes_Info
+                            GetNewTableData = New NSDTbl_Manifest_ClericalWastes_Info
                     End Select
             End Select
         Catch ex As Exception
@@ -487,7 +487,7 @@ Partial Public Class CYRIBEXSystemTable : Implements IDisposable
     ''' IntVal_DataStyle is not used, so every Denpyou style shares one search item list. After
     ''' Dispose the field is Nothing, and the caught exception makes this return Nothing.
     ''' </summary>
-    Public Function GetSearchInfoNameItem(ByVal IntVal_TableNo As TableNo, ByVal IntVal_DataStyle As Integer) As CYRIBEXSearch_ItemName()
+    Public Function GetSearchInfoNameItem(ByVal IntVal_TableNo As TableNo, ByVal IntVal_DataStyle As Integer) As NSDSearch_ItemName()
         GetSearchInfoNameItem = Nothing
         Try
             Select Case IntVal_TableNo
@@ -589,9 +589,9 @@ Partial Public Class CYRIBEXSystemTable : Implements IDisposable
                     Dim IntWk_RetryCount As Integer = 0
                     Do
                         BlnWk_Retry = False
-                        ' The XML is read as an array of CYRIBEXOut_ItemName, so that array is
+                        ' The XML is read as an array of NSDOut_ItemName, so that array is
                         ' what ClsRef_Info receives.
-                        Dim serializer As New XmlSerializer(GetType(CYRIBEXOut_ItemName()))
+                        Dim serializer As New XmlSerializer(GetType(NSDOut_ItemName()))
                         Try
                             ' The file is opened read-only with the default FileShare.Read, so
                             ' opening fails while another process holds it for writing, and that

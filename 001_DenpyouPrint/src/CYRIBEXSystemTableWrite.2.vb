@@ -1,10 +1,10 @@
 Option Explicit On
 
-Imports CYRIBEXGroupBox
-Imports CYRIBEXCalendar
+Imports NSDGroupBox
+Imports NSDCalendar
 Imports WaitAnime
 
-Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
+Partial Public Class NSDSystemTableWrite : Implements IDisposable
 
 
     '********************************************************************************
@@ -15,7 +15,7 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
     '********************************************************************************
     Private Function GetFieldName_Kind _
                         (ByVal IntVal_FieldNo As Integer, _
-                         ByRef ClsRef_Info As CYRIBEXSystemTableWrite.CYRIBEX_PG_TableFieldInfo) As String
+                         ByRef ClsRef_Info As NSDSystemTableWrite.NSD_PG_TableFieldInfo) As String
         '=================<　変　数　定　義　>====================================
         Dim Str_FieldName As String
         '==========================================================================
@@ -27,7 +27,7 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
                 ' Every field is set as a text box, including the use-kind field. Its choice list
                 ' is driven by Style_SetComboBoxValue and Str_ComboBoxContents, not by the control
                 ' kind.
-                .Int_ControlKind = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSDSystemTableWrite.NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' Int_Specially_InputStyle, Int_MaxInputCount and Str_ComboBoxContents are
                 ' assigned only in some cases. The other cases leave whatever the passed object
                 ' already held, so each field number needs its own fresh field info object.
@@ -41,32 +41,32 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
                         ' IME is left as it is. The text fields switch it On so Japanese text can
                         ' be typed directly.
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
                     Case 1 : Str_FieldName = "Str_Contents1"
                         .Str_Name = "内容(上段)"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2 : Str_FieldName = "Str_Contents2"
                         .Str_Name = "内容(下段)"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3 : Str_FieldName = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4 : Str_FieldName = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         ' Only the memo field gets a length limit, 2048 characters.
                         .Int_MaxInputCount = 2048
                     Case 5 : Str_FieldName = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                     ' Although it is indented at Case level, this line belongs to Case 5, because
                     ' a Case body runs until the next Case. The list holds three entries split by
                     ' "|", and each entry has three ":"-separated parts. New choices must keep
@@ -75,7 +75,7 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
                     Case 6 : Str_FieldName = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                 End Select
                 ' This is set after the Select, so it always equals the returned name. When no
@@ -112,7 +112,7 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
     '********************************************************************************
     Private Function GetFieldName_Unit _
                       (ByVal IntVal_FieldNo As Integer, _
-                       ByRef ClsRef_Info As CYRIBEXSystemTableWrite.CYRIBEX_PG_TableFieldInfo) As String
+                       ByRef ClsRef_Info As NSDSystemTableWrite.NSD_PG_TableFieldInfo) As String
         '=================<　変　数　定　義　>====================================
         Dim Str_FieldName As String
         '==========================================================================
@@ -121,45 +121,45 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
         '-----<　処　理　>------------------------------------
         Try
             With ClsRef_Info
-                .Int_ControlKind = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSDSystemTableWrite.NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' Numbers run 0 to 6, with the same layout and the same Nothing and error rules as
                 ' GetFieldName_Kind. Only fields 1 and 2 differ.
                 Select Case IntVal_FieldNo
                     Case 0 : Str_FieldName = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "単位№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
                     Case 1 : Str_FieldName = "Str_UnitMark"
                         .Str_Name = "記号"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2 : Str_FieldName = "Str_UnitName"
                         .Str_Name = "単位名"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3 : Str_FieldName = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4 : Str_FieldName = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 5 : Str_FieldName = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                     ' This belongs to Case 5 despite the indentation, like the list in
                     ' GetFieldName_Kind.
                     .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
                     Case 6 : Str_FieldName = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                 End Select
                 .Str_InsideName = Str_FieldName
@@ -186,7 +186,7 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
     '********************************************************************************
     Private Function GetFieldName_Bikou _
                        (ByVal IntVal_FieldNo As Integer, _
-                        ByRef ClsRef_Info As CYRIBEXSystemTableWrite.CYRIBEX_PG_TableFieldInfo) As String
+                        ByRef ClsRef_Info As NSDSystemTableWrite.NSD_PG_TableFieldInfo) As String
         '=================<　変　数　定　義　>====================================
         Dim Str_FieldName As String
         '==========================================================================
@@ -195,59 +195,59 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
         '-----<　処　理　>------------------------------------
         Try
             With ClsRef_Info
-                .Int_ControlKind = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSDSystemTableWrite.NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' Numbers run 0 to 14, and fields 1 to 10 are ten content lines in order. Any
                 ' number above 14 returns Nothing.
                 Select Case IntVal_FieldNo
                     Case 0 : Str_FieldName = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "備考№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
                     Case 1 : Str_FieldName = "Str_Contents1"
                         .Str_Name = "内容1"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2 : Str_FieldName = "Str_Contents2"
                         .Str_Name = "内容2"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3 : Str_FieldName = "Str_Contents3"
                         .Str_Name = "内容3"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4 : Str_FieldName = "Str_Contents4"
                         .Str_Name = "内容4"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 5 : Str_FieldName = "Str_Contents5"
                         .Str_Name = "内容5"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 6 : Str_FieldName = "Str_Contents6"
                         .Str_Name = "内容6"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 7 : Str_FieldName = "Str_Contents7"
                         .Str_Name = "内容7"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 8 : Str_FieldName = "Str_Contents8"
                         .Str_Name = "内容8"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 9 : Str_FieldName = "Str_Contents9"
                         .Str_Name = "内容9"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 10 : Str_FieldName = "Str_Contents10"
                         .Str_Name = "内容10"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 11 : Str_FieldName = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
 
                     ' Memo, use kind and update date always close the list. Here they sit at 12 to
                     ' 14 because of the ten content lines, so inserting a column means renumbering
@@ -255,20 +255,20 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
                     Case 12 : Str_FieldName = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 13 : Str_FieldName = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                     ' This belongs to Case 13 despite the indentation.
                     .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
                     Case 14 : Str_FieldName = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                 End Select
                 .Str_InsideName = Str_FieldName
@@ -295,7 +295,7 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
     '********************************************************************************
     Private Function GetFieldName_Gyousyu _
                        (ByVal IntVal_FieldNo As Integer, _
-                        ByRef ClsRef_Info As CYRIBEXSystemTableWrite.CYRIBEX_PG_TableFieldInfo) As String
+                        ByRef ClsRef_Info As NSDSystemTableWrite.NSD_PG_TableFieldInfo) As String
         '=================<　変　数　定　義　>====================================
         Dim Str_FieldName As String
         '==========================================================================
@@ -304,56 +304,56 @@ Partial Public Class CYRIBEXSystemTableWrite : Implements IDisposable
         '-----<　処　理　>------------------------------------
         Try
             With ClsRef_Info
-                .Int_ControlKind = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSDSystemTableWrite.NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' Numbers run 0 to 8. Fields 1 to 4 pair each classification code with its name,
                 ' major level first.
                 Select Case IntVal_FieldNo
                     Case 0 : Str_FieldName = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "業種№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
                     Case 1 : Str_FieldName = "Str_Classification01"
                         .Str_Name = "大分類"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2 : Str_FieldName = "Str_Classification_Name01"
                         .Str_Name = "大分類名"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3 : Str_FieldName = "Str_Classification02"
                         .Str_Name = "中分類"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4 : Str_FieldName = "Str_Classification_Name02"
                         .Str_Name = "中分類名"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 5 : Str_FieldName = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
 
                     ' These are the same closing fields as in the other tables, placed at 6 to 8
                     ' in this table.
                     Case 6 : Str_FieldName = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.On
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 7 : Str_FieldName = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEXSystemTableWrite.CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSDSystemTableWrite.NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                     ' This belongs to Case 7 despite the indentation.
                     .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
 
                     Case 8 : Str_FieldName = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                 End Select
                 .Str_InsideName = Str_FieldName

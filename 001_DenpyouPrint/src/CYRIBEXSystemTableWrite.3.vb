@@ -1,13 +1,13 @@
 Option Strict On
 
-Partial Public Class CYRIBEXSystemTableWrite
+Partial Public Class NSDSystemTableWrite
     Implements IDisposable
 
 #Region "列挙体の定義"
 
 
     ''' <summary>印字等に設定する必須入力のスタイル</summary>
-    Public Enum CYRIBEX_NecessaryInput_Style
+    Public Enum NSD_NecessaryInput_Style
 ''' <summary>
 ''' Values come from declaration order: Style_OFF = 0, Style_ON = 1, Style_FixON = 2, Style_FixOFF =
 ''' 3. Inserting or reordering members changes the number behind every later name.
@@ -21,7 +21,7 @@ Style_FixOFF
     ''' <summary>
     ''' Manifest_Table：産業廃棄物管理票（Ａ票）の中間処理が必要パターンの情報を設定するときのテキストボックス番号定数
     ''' </summary>
-    Public Enum CYRIBEX_Manifest_IndustrialWaste_A_Transshipment_Info_TextIndex
+    Public Enum NSD_Manifest_IndustrialWaste_A_Transshipment_Info_TextIndex
 ''' <summary>
 ''' Values come from declaration order, starting at 0, and Chk_ members take numbers in the same
 ''' sequence as Txt_ members. Inserting a line mid-list shifts the index of every field below it.
@@ -184,7 +184,7 @@ Txt_CollationCheck_Date_E
     End Enum
 
     ''' <summary>Manifest_Table：産業廃棄物管理票の情報を設定するときのテキストボックス番号定数</summary>
-    Public Enum CYRIBEX_Manifest_Wastes_Info_TextIndex
+    Public Enum NSD_Manifest_Wastes_Info_TextIndex
 ''' <summary>
 ''' The 48 members take 0 to 47 by declaration order. New fields belong above StartIndex, and
 ''' MaxIndex has to be raised to match.
@@ -266,7 +266,7 @@ Txt_Receipt_MonthDay
     End Enum
 
     ''' <summary>Manifest_Table：建設系廃棄物管理票の情報を設定するときのテキストボックス番号定数</summary>
-    Public Enum CYRIBEX_Manifest_ClericalWastes_Info_TextIndex
+    Public Enum NSD_Manifest_ClericalWastes_Info_TextIndex
 ''' <summary>
 ''' The 44 members take 0 to 43 by position, with no check boxes in the sequence.
 ''' </summary>
@@ -337,7 +337,7 @@ Txt_SealOfApproval_MonthDay
     End Enum
 
     ''' <summary>PBInfo_Table：業種情報関係の入力要素カウント定数</summary>
-    Public Enum CYRIBEX_PBInfo_TextIndex
+    Public Enum NSD_PBInfo_TextIndex
 ''' <summary>
 ''' The 19 members take 0 to 18 by position.
 ''' </summary>
@@ -375,7 +375,7 @@ Txt_DataInputLastDay
     End Enum
 
     ''' <summary>Nisugata_Table：荷姿の情報を設定するときのテキストボックス番号定数</summary>
-    Public Enum CYRIBEX_Nisugata_TextIndex
+    Public Enum NSD_Nisugata_TextIndex
 ''' <summary>
 ''' The seven members take 0 to 6 by position.
 ''' </summary>
@@ -397,7 +397,7 @@ Txt_DataInputLastDay
     End Enum
 
     ''' <summary>PB_Table：数量入力項目にて利用する単位の番号、単位記号、単位名称の定数</summary>
-    Public Enum CYRIBEX_Unit_TextIndex
+    Public Enum NSD_Unit_TextIndex
 ''' <summary>
 ''' The seven members take 0 to 6 by position.
 ''' </summary>
@@ -419,7 +419,7 @@ Txt_DataInputLastDay
     End Enum
 
     ''' <summary>運搬車両を設定するときのテキストボックス番号定数</summary>
-    Public Enum CYRIBEX_Syaryou_TextIndex
+    Public Enum NSD_Syaryou_TextIndex
 ''' <summary>
 ''' The eight members take 0 to 7 by position.
 ''' </summary>
@@ -442,7 +442,7 @@ Txt_DataInputLastDay
     End Enum
 
     ''' <summary>有害物質を設定するときのテキストボックス番号定数</summary>
-    Public Enum CYRIBEX_ToxicSubstance_TextIndex
+    Public Enum NSD_ToxicSubstance_TextIndex
 ''' <summary>
 ''' The seven members take 0 to 6 by position.
 ''' </summary>
@@ -464,7 +464,7 @@ Txt_DataInputLastDay
     End Enum
 
     ''' <summary>担当者の情報を設定するときのテキストボックス番号定数</summary>
-    Public Enum CYRIBEX_Tantousya_TextIndex
+    Public Enum NSD_Tantousya_TextIndex
 ''' <summary>
 ''' Every member here carries an explicit value. Inserting a field mid-list means renumbering every
 ''' later line by hand, because duplicate values compile without error.
@@ -494,7 +494,7 @@ Txt_DataInputLastDay = 8
 #Region "CYRIBEX_PG_Manifest_IndustrialWaste_A_Nonstop_Info（産業廃棄物管理票（Ａ票）の不定値 情報 の項目）_Table用統括タググループ名定数"
 
     ''' <summary>PG_Manifest_IndustrialWaste_A_Nonstop_Info：産業廃棄物管理票（Ａ票）（中間時点・推奨）の情報の項目グループ名定数</summary>
-    Private Enum CYRIBEX_PG_Manifest_IndustrialWaste_A_Nonstop_Info_GroupNo
+    Private Enum NSD_PG_Manifest_IndustrialWaste_A_Nonstop_Info_GroupNo
         ''' <summary>Txt_GrantTantousya_LinkNo 交付担当者 グループ番号</summary>
         Group_GrantTantousya = 1
         ''' <summary>Txt_Entrepreneur_LinkNo 排出事業者 グループ番号</summary>
@@ -544,8 +544,8 @@ Txt_DataInputLastDay = 8
 
 #Region "CYRIBEX_PG_Manifest_IndustrialWaste_A_Nonstop_Info_Skip（産業廃棄物管理票（Ａ票）の不定値 情報 の項目）_Table用統括タググループ名定数"
 
-    ''' <summary>CYRIBEX_PG_Manifest_IndustrialWaste_A_Nonstop_Info：産業廃棄物管理票（Ａ票）（中間時点・推奨）の情報の詰めタググループ名定数</summary>
-    Private Enum CYRIBEX_PG_Manifest_IndustrialWaste_A_Nonstop_Info_Skip_GroupNo
+    ''' <summary>NSD_PG_Manifest_IndustrialWaste_A_Nonstop_Info：産業廃棄物管理票（Ａ票）（中間時点・推奨）の情報の詰めタググループ名定数</summary>
+    Private Enum NSD_PG_Manifest_IndustrialWaste_A_Nonstop_Info_Skip_GroupNo
         ''' <summary>申請... 交付タググループ番号 番号グループ番号</summary>
         Group_Grant = 1
         ''' <summary>排出事業者タググループ番号</summary>
@@ -586,7 +586,7 @@ Txt_DataInputLastDay = 8
 #Region "CYRIBEX_PG_Manifest_IndustrialWaste_A_Transshipment_Info（中間処理が必要品の情報の項目）_Table用統括タググループ名定数"
 
     ''' <summary>PG_Manifest_IndustrialWaste_A_Transshipment_Info：産業廃棄物管理票（Ａ票）（中間処理→最終処分前提）の情報の項目グループ名定数</summary>
-    Private Enum CYRIBEX_PG_Manifest_IndustrialWaste_A_Transshipment_Info_GroupNo
+    Private Enum NSD_PG_Manifest_IndustrialWaste_A_Transshipment_Info_GroupNo
         ''' <summary>
         ''' Only the first number is assigned; the rest count up by position. The trailing '= n
         ''' notes are comments, not values, so inserting a member mid-list renumbers every group
@@ -637,9 +637,9 @@ Txt_DataInputLastDay = 8
 
 #Region "CYRIBEX_PG_Manifest_IndustrialWaste_A_Transshipment_Info_Skip（中間処理が必要品の情報の項目）_Table用統括タググループ名定数"
     ''' <summary>
-    ''' CYRIBEX_PG_Manifest_IndustrialWaste_A_Transshipment_Info_Skip：産業廃棄物管理票（Ａ票）（中間処理→最終処分前提）の情報の詰めタググループ名定数
+    ''' NSD_PG_Manifest_IndustrialWaste_A_Transshipment_Info_Skip：産業廃棄物管理票（Ａ票）（中間処理→最終処分前提）の情報の詰めタググループ名定数
     ''' </summary>
-    Private Enum CYRIBEX_PG_Manifest_IndustrialWaste_A_Transshipment_Info_Skip_GroupNo
+    Private Enum NSD_PG_Manifest_IndustrialWaste_A_Transshipment_Info_Skip_GroupNo
         ''' <summary>
         ''' Numbering starts at 1 and the rest follow by position; the commented '= n values match
         ''' only while no member is inserted or moved.
@@ -673,10 +673,10 @@ Txt_DataInputLastDay = 8
 #End Region
 #Region "CYRIBEX_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info（建設業係る廃棄物の規格情報の項目）_Table用統括タググループ名定数"
     ''' <summary>
-    ''' CYRIBEX_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info
+    ''' NSD_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info
     ''' : 20170423
     ''' </summary>
-    Private Enum CYRIBEX_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info_GroupNo
+    Private Enum NSD_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info_GroupNo
         ''' <summary>
         ''' Only Group_GrantTantousya is assigned (1). Every later number, up to Group_Bikou = 23,
         ''' comes from declaration order, not from the trailing comments.
@@ -709,10 +709,10 @@ Txt_DataInputLastDay = 8
 
 #Region "CYRIBEX_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info_Skip（建設業係る廃棄物の規格情報の項目）_Table用統括タググループ名定数"
     ''' <summary>
-    ''' CYRIBEX_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info_Skip
+    ''' NSD_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info_Skip
     ''' : 20170427
     ''' </summary>
-    Private Enum CYRIBEX_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info_Skip_GroupNo
+    Private Enum NSD_PG_Manifest_IndustrialWaste_Construction_Relation_Waste_Data_Info_Skip_GroupNo
         ''' <summary>
         ''' Numbering starts at 1 and runs to 26 by position. Inserting a line renumbers all later
         ''' groups, and the trailing '= n comments would no longer match.
@@ -751,7 +751,7 @@ Txt_DataInputLastDay = 8
 #Region "CYRIBEX_PG_Manifest_Wastes_Info（廃棄物管理票の情報の項目）_Table用統括タググループ名定数"
 
     ''' <summary>PG_Manifest_Wastes_Info：廃棄物管理票の情報の項目グループ名定数</summary>
-    Private Enum CYRIBEX_PG_Manifest_Wastes_Info_GroupNo
+    Private Enum NSD_PG_Manifest_Wastes_Info_GroupNo
         ''' <summary>Txt_DischargeEntrepreneur_LinkNo 排出事業者 グループ番号</summary>
         Group_DischargeEntrepreneur = 1
         ''' <summary>Txt_DischargeEntrepreneur_Place_DENo 排出事業者の場所 グループ番号</summary>
@@ -769,7 +769,7 @@ Txt_DataInputLastDay = 8
 
 #Region "CYRIBEX_PG_Manifest_Wastes_Info_Skip（廃棄物の情報の項目）_Table用統括タググループ名定数"
     ''' <summary>PG_Manifest_Wastes_Info_Skip：廃棄物管理票の情報の詰めタググループ名定数</summary>
-    Private Enum CYRIBEX_PG_Manifest_Wastes_Info_Skip_GroupNo
+    Private Enum NSD_PG_Manifest_Wastes_Info_Skip_GroupNo
         ''' <summary>
         ''' Only Group_Create is assigned (1); the following five members take 2 to 6 by position.
         ''' </summary>
@@ -785,7 +785,7 @@ Txt_DataInputLastDay = 8
 #Region "CYRIBEX_PG_Manifest_ClericalWastes_Info（書式改正鑑みの要素タググループ名定数）_Table用統括タググループ名定数"
 
     ''' <summary>PG_Manifest_ClericalWastes_Info：書式改正鑑みの要素情報の項目グループ名定数</summary>
-    Private Enum CYRIBEX_PG_Manifest_ClericalWastes_Info_GroupNo
+    Private Enum NSD_PG_Manifest_ClericalWastes_Info_GroupNo
         ''' <summary>Txt_DischargeEntrepreneur_LinkNo 排出事業者 グループ番号</summary>
         Group_DischargeEntrepreneur = 1
         ''' <summary>Txt_DischargeEntrepreneur_Place_PBNo 排出事業者の場所 グループ番号</summary>
@@ -802,7 +802,7 @@ Txt_DataInputLastDay = 8
     End Enum
 
     ''' <summary>PG_Manifest_ClericalWastes_Info_Skip：建設系廃棄物の詰めタググループ名定数</summary>
-    Private Enum CYRIBEX_PG_Manifest_ClericalWastes_Info_Skip_GroupNo
+    Private Enum NSD_PG_Manifest_ClericalWastes_Info_Skip_GroupNo
         ''' <summary>作成タググループ番号</summary>
         Group_Create = 1
         ''' <summary>排出事業者タググループ番号</summary>
@@ -821,7 +821,7 @@ Txt_DataInputLastDay = 8
 
 #Region "CYRIBEX_PG_PBInfo"
     ''' <summary>業者情報テーブル（PBInfo）</summary>
-    Private Enum CYRIBEX_PG_PBInfo_GroupNo
+    Private Enum NSD_PG_PBInfo_GroupNo
         ''' <summary>
         ''' Group numbers start at 1 here, as in the other GroupNo enums.
         ''' </summary>

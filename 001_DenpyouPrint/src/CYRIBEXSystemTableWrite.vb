@@ -1,10 +1,10 @@
 Option Explicit On
 
 
-Imports CYRIBEX.CommonModule.Pub
+Imports NSD.CommonModule.Pub
 
 
-Partial Public Class CYRIBEXSystemTableWrite
+Partial Public Class NSDSystemTableWrite
     Implements IDisposable
 
 #Region "		【 画面項目取得系 】"
@@ -12,7 +12,7 @@ Partial Public Class CYRIBEXSystemTableWrite
 
     '	関数名		： GetFieldName_PBInfo
     '	作成日		： 2020.12.05
-    Private Function GetFieldName_PBInfo(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As CYRIBEX_PG_TableFieldInfo) As String
+    Private Function GetFieldName_PBInfo(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As NSD_PG_TableFieldInfo) As String
         ' Fills ClsRef_Info with the label, IME mode, input kind and limits for one field position
         ' of this table and returns the field's internal name. The return starts as Nothing, and a
         ' position no case matches leaves it Nothing.
@@ -28,7 +28,7 @@ Partial Public Class CYRIBEXSystemTableWrite
                 ' This is set before the Select, so every position reports Kind_TextBox, including
                 ' unmatched ones and the combo-box fields. Combo behaviour comes from
                 ' Int_Specially_InputStyle instead.
-                .Int_ControlKind = CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' This table and the staff table set Int_SkipGroupNo to 1. The vehicle, packaging,
                 ' waste, toxic-substance and disposal tables leave it untouched.
                 .Int_SkipGroupNo = 1
@@ -41,10 +41,10 @@ Partial Public Class CYRIBEXSystemTableWrite
                         ' stays equal to the name that module defines. The memo, use-kind and
                         ' update-date cases below do the same.
                         GetFieldName_PBInfo = Mdl_Common.StrPub_Field_Name_No
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
                         .Str_Name = "事業所№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
                         ' This table limits its code number to 10 characters. The other tables'
                         ' code-number cases set no limit here.
                         .Int_MaxInputCount = 10
@@ -53,53 +53,53 @@ Partial Public Class CYRIBEXSystemTableWrite
                         GetFieldName_PBInfo = "Str_Name"
                         .Str_Name = "名称"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_NAME
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_NAME
                     Case 2
                         GetFieldName_PBInfo = "Str_PersonalName"
                         .Str_Name = "名前"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_NAME
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_NAME
                     Case 3
                         GetFieldName_PBInfo = "Str_KanaName"
                         .Str_Name = "フリガナ"
                         ' The reading uses half-width katakana here, while the staff table's
                         ' reading field uses ImeMode.On.
                         .Txt_IMEMode = ImeMode.KatakanaHalf
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_NAME
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_NAME
                     Case 4
                         GetFieldName_PBInfo = "Str_ZipCode"
                         .Str_Name = "郵便番号"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ZipCode
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_ZIPCODE
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ZipCode
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_ZIPCODE
                     Case 5
                         GetFieldName_PBInfo = "Str_Address_1"
                         .Str_Name = "住所(上段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_ADDRESS
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_ADDRESS
                     Case 6
                         GetFieldName_PBInfo = "Str_Address_2"
                         .Str_Name = "住所(下段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_ADDRESS
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_ADDRESS
                     Case 7
                         GetFieldName_PBInfo = "Str_Tel_1"
                         .Str_Name = "電話番号"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.TelNo
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_TEL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.TelNo
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_TEL
                     Case 8
                         GetFieldName_PBInfo = "Str_Tel_2"
                         .Str_Name = "FAX番号"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.TelNo
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_TEL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.TelNo
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_TEL
                     Case 9
                         GetFieldName_PBInfo = "Str_Tel_3"
                         .Str_Name = "電話番号2"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.TelNo
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_TEL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.TelNo
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_TEL
                     Case 13
                         GetFieldName_PBInfo = "Str_Bunrui1"
                         .Str_Name = "分類"
@@ -109,17 +109,17 @@ Partial Public Class CYRIBEXSystemTableWrite
                         GetFieldName_PBInfo = "Str_URL"
                         .Str_Name = "ホームページアドレス"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_URL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_URL
                     Case 15
                         GetFieldName_PBInfo = "Str_EMail"
                         .Str_Name = "E-Mailアドレス"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.EMailAddress
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_EMAIL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.EMailAddress
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_EMAIL
                     Case 16
                         GetFieldName_PBInfo = Mdl_Common.StrPub_Field_Name_Memo
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.[On]
                         ' Memo fields in every table here allow up to 2048 characters.
@@ -156,8 +156,8 @@ Partial Public Class CYRIBEXSystemTableWrite
                         ' The use-kind field turns the IME off here and in the staff table. The
                         ' other tables use NoControl for it.
                         .Txt_IMEMode = ImeMode.Off
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                         ' Entries are separated by "|", and each splits on ":". For example,
                         ' "1:停止中:30" has the parts 1, 停止中 and 30. The same three-entry list is
                         ' repeated in every table, so a change here has to be copied to each.
@@ -166,7 +166,7 @@ Partial Public Class CYRIBEXSystemTableWrite
                         GetFieldName_PBInfo = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
                     ' Case Else sets nothing, so an unknown position still gets the text-box kind
                     ' and skip group set above.
                     Case Else
@@ -191,7 +191,7 @@ Partial Public Class CYRIBEXSystemTableWrite
 
     '	関数名		： GetFieldName_Tantousya
     '	作成日		： 2020.12.05
-    Private Function GetFieldName_Tantousya(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As CYRIBEX_PG_TableFieldInfo) As String
+    Private Function GetFieldName_Tantousya(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As NSD_PG_TableFieldInfo) As String
         ' Fills ClsRef_Info for one field position of the staff table, positions 0 to 8, and
         ' returns the internal name. An unmatched position returns Nothing.
         GetFieldName_Tantousya = Nothing
@@ -199,7 +199,7 @@ Partial Public Class CYRIBEXSystemTableWrite
         Try
 
             With ClsRef_Info
-                .Int_ControlKind = CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' The staff table shares Int_SkipGroupNo 1 with the office table.
                 .Int_SkipGroupNo = 1
                 Select Case IntVal_FieldNo
@@ -207,59 +207,59 @@ Partial Public Class CYRIBEXSystemTableWrite
                         GetFieldName_Tantousya = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "担当者№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
                         ' Unlike the office table, no Int_MaxInputCount is set for this code
                         ' number.
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
 
                     Case 1
                         GetFieldName_Tantousya = "Str_Syozoku"
                         .Str_Name = "所属"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2
                         GetFieldName_Tantousya = "Str_PersonalName"
                         .Str_Name = "名前"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_NAME
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_NAME
                     Case 3
                         GetFieldName_Tantousya = "Str_KanaName"
                         .Str_Name = "フリガナ"
                         ' The staff reading field uses ImeMode.On with ALL input, not the
                         ' half-width katakana mode of the office table.
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4
                         GetFieldName_Tantousya = "Str_Tel_1"
                         .Str_Name = "電話番号"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.TelNo
-                        .Int_InputStyle = CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_STYLE.INPUT_TEL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.TelNo
+                        .Int_InputStyle = NSDTextBox.NSD_TEXT_INPUT_STYLE.INPUT_TEL
                     Case 5
                         GetFieldName_Tantousya = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 6
                         GetFieldName_Tantousya = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 7
                         GetFieldName_Tantousya = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.Off
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                         .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
                     Case 8
                         GetFieldName_Tantousya = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
                     Case Else
 
                 End Select
@@ -279,7 +279,7 @@ Partial Public Class CYRIBEXSystemTableWrite
 
     '	関数名		： GetFieldName_Syaryou
     '	作成日		： 2020.12.05
-    Private Function GetFieldName_Syaryou(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As CYRIBEX_PG_TableFieldInfo) As String
+    Private Function GetFieldName_Syaryou(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As NSD_PG_TableFieldInfo) As String
         ' Fills ClsRef_Info for one field position of the vehicle table, positions 0 to 7, and
         ' returns the internal name. An unmatched position returns Nothing.
         GetFieldName_Syaryou = Nothing
@@ -289,14 +289,14 @@ Partial Public Class CYRIBEXSystemTableWrite
             With ClsRef_Info
                 ' Int_SkipGroupNo is not set for this table, so it keeps whatever value the passed
                 ' object already carries.
-                .Int_ControlKind = CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 Select Case IntVal_FieldNo
                     Case 0
                         GetFieldName_Syaryou = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "車両№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
 
                     Case 1
                         GetFieldName_Syaryou = "Str_SyaryouBangou"
@@ -304,18 +304,18 @@ Partial Public Class CYRIBEXSystemTableWrite
                         ' The registration number accepts any characters but leaves the IME
                         ' uncontrolled.
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2
                         GetFieldName_Syaryou = "Str_Syasyu"
                         .Str_Name = "車種"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3
                         GetFieldName_Syaryou = "Str_SyasyuNo"
                         .Str_Name = "車種№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                         ' These entries have two parts, value and label, while the use-kind lists
                         ' have three. Values run 0 to 5, for example "3:パッカー".
                         .Str_ComboBoxContents = "0:印刷なし|1:ダンプ|2:平ボデー|3:パッカー|4:コンテナ|5:その他"
@@ -323,13 +323,13 @@ Partial Public Class CYRIBEXSystemTableWrite
                         GetFieldName_Syaryou = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 5
                         GetFieldName_Syaryou = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 6
                         GetFieldName_Syaryou = Mdl_Common.StrPub_Field_Name_UseKind
@@ -337,15 +337,15 @@ Partial Public Class CYRIBEXSystemTableWrite
                         ' NoControl here, where the office and staff tables turn the IME off for
                         ' the same field.
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                         .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
 
                     Case 7
                         GetFieldName_Syaryou = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                     Case Else
 
@@ -365,7 +365,7 @@ Partial Public Class CYRIBEXSystemTableWrite
 
     '	関数名		： GetFieldName_Nisugata
     '	作成日		： 2020.12.05
-    Private Function GetFieldName_Nisugata(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As CYRIBEX_PG_TableFieldInfo) As String
+    Private Function GetFieldName_Nisugata(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As NSD_PG_TableFieldInfo) As String
         ' Fills ClsRef_Info for one field position of the packaging table, positions 0 to 6. The
         ' same layout is used by the waste, toxic-substance and disposal tables, so a change in
         ' one usually has to be repeated in all four.
@@ -374,51 +374,51 @@ Partial Public Class CYRIBEXSystemTableWrite
         Try
 
             With ClsRef_Info
-                .Int_ControlKind = CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' Int_SkipGroupNo is not set here.
                 Select Case IntVal_FieldNo
                     Case 0
                         GetFieldName_Nisugata = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "荷姿№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
 
                     Case 1
                         GetFieldName_Nisugata = "Str_Contents1"
                         .Str_Name = "内容(上段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2
                         GetFieldName_Nisugata = "Str_Contents2"
                         .Str_Name = "内容(下段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3
                         GetFieldName_Nisugata = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4
                         GetFieldName_Nisugata = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 5
                         GetFieldName_Nisugata = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                         .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
 
                     Case 6
                         GetFieldName_Nisugata = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                     Case Else
 
@@ -438,7 +438,7 @@ Partial Public Class CYRIBEXSystemTableWrite
 
     '	関数名		： GetFieldName_HaikibutuName
     '	作成日		： 2020.12.05
-    Private Function GetFieldName_HaikibutuName(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As CYRIBEX_PG_TableFieldInfo) As String
+    Private Function GetFieldName_HaikibutuName(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As NSD_PG_TableFieldInfo) As String
         ' Fills ClsRef_Info for one field position of the waste table, positions 0 to 6, with the
         ' same layout as the packaging table.
         GetFieldName_HaikibutuName = Nothing
@@ -446,7 +446,7 @@ Partial Public Class CYRIBEXSystemTableWrite
         Try
 
             With ClsRef_Info
-                .Int_ControlKind = CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' Int_SkipGroupNo is not set here.
                 Select Case IntVal_FieldNo
                     Case 0
@@ -454,44 +454,44 @@ Partial Public Class CYRIBEXSystemTableWrite
                         GetFieldName_HaikibutuName = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "廃棄物№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
 
                     Case 1
                         GetFieldName_HaikibutuName = "Str_Contents1"
                         .Str_Name = "内容(上段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2
                         GetFieldName_HaikibutuName = "Str_Contents2"
                         .Str_Name = "内容(下段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3
                         GetFieldName_HaikibutuName = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4
                         GetFieldName_HaikibutuName = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 5
                         GetFieldName_HaikibutuName = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                         .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
 
                     Case 6
                         GetFieldName_HaikibutuName = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                     Case Else
 
@@ -511,7 +511,7 @@ Partial Public Class CYRIBEXSystemTableWrite
 
     '	関数名		： GetFieldName_ToxicSubstance
     '	作成日		： 2020.12.26
-    Private Function GetFieldName_ToxicSubstance(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As CYRIBEX_PG_TableFieldInfo) As String
+    Private Function GetFieldName_ToxicSubstance(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As NSD_PG_TableFieldInfo) As String
         ' Fills ClsRef_Info for one field position of the toxic-substance table, positions 0 to 6,
         ' with the same layout as the packaging table.
         GetFieldName_ToxicSubstance = Nothing
@@ -519,7 +519,7 @@ Partial Public Class CYRIBEXSystemTableWrite
         Try
 
             With ClsRef_Info
-                .Int_ControlKind = CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' Int_SkipGroupNo is not set here.
                 Select Case IntVal_FieldNo
                     Case 0
@@ -527,44 +527,44 @@ Partial Public Class CYRIBEXSystemTableWrite
                         GetFieldName_ToxicSubstance = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "有害物質№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
 
                     Case 1
                         GetFieldName_ToxicSubstance = "Str_Contents1"
                         .Str_Name = "内容(上段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2
                         GetFieldName_ToxicSubstance = "Str_Contents2"
                         .Str_Name = "内容(下段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3
                         GetFieldName_ToxicSubstance = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4
                         GetFieldName_ToxicSubstance = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 5
                         GetFieldName_ToxicSubstance = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                         .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
 
                     Case 6
                         GetFieldName_ToxicSubstance = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                     Case Else
 
@@ -584,7 +584,7 @@ Partial Public Class CYRIBEXSystemTableWrite
 
     '	関数名		： GetFieldName_DisposalMethod
     '	作成日		： 2020.12.26
-    Private Function GetFieldName_DisposalMethod(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As CYRIBEX_PG_TableFieldInfo) As String
+    Private Function GetFieldName_DisposalMethod(ByVal IntVal_FieldNo As Integer, ByRef ClsRef_Info As NSD_PG_TableFieldInfo) As String
         ' Fills ClsRef_Info for one field position of the disposal-method table, positions 0 to 6,
         ' with the same layout as the packaging table.
         GetFieldName_DisposalMethod = Nothing
@@ -592,7 +592,7 @@ Partial Public Class CYRIBEXSystemTableWrite
         Try
 
             With ClsRef_Info
-                .Int_ControlKind = CYRIBEX_INPUT_CONTROL_KIND.Kind_TextBox
+                .Int_ControlKind = NSD_INPUT_CONTROL_KIND.Kind_TextBox
                 ' Int_SkipGroupNo is not set here.
                 Select Case IntVal_FieldNo
                     Case 0
@@ -600,44 +600,44 @@ Partial Public Class CYRIBEXSystemTableWrite
                         GetFieldName_DisposalMethod = Mdl_Common.StrPub_Field_Name_No
                         .Str_Name = "処分方法№"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_CodeNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_CodeNo
 
                     Case 1
                         GetFieldName_DisposalMethod = "Str_Contents1"
                         .Str_Name = "内容(上段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 2
                         GetFieldName_DisposalMethod = "Str_Contents2"
                         .Str_Name = "内容(下段)"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 3
                         GetFieldName_DisposalMethod = "Str_Bunrui1"
                         .Str_Name = "分類"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
                     Case 4
                         GetFieldName_DisposalMethod = Mdl_Common.StrPub_Field_Name_Memo
                         .Str_Name = "メモ"
                         .Txt_IMEMode = ImeMode.[On]
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.ALL
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_Memo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.ALL
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_Memo
                         .Int_MaxInputCount = 2048
                     Case 5
                         GetFieldName_DisposalMethod = Mdl_Common.StrPub_Field_Name_UseKind
                         .Str_Name = "使用種類"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.Number
-                        .Int_Specially_InputStyle = CYRIBEX_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.Number
+                        .Int_Specially_InputStyle = NSD_INPUT_SPECIALLY_STYLE.Style_SetComboBoxValue
                         .Str_ComboBoxContents = "0:使用中:10|1:停止中:30|2:削除:90"
 
                     Case 6
                         GetFieldName_DisposalMethod = Mdl_Common.StrPub_Field_Name_DataInputLastDay
                         .Str_Name = "更新日"
                         .Txt_IMEMode = ImeMode.NoControl
-                        .Txt_InputString = CYRIBEXTextBox.INPUT_STRING.DateNo
+                        .Txt_InputString = NSDTextBox.INPUT_STRING.DateNo
 
                     Case Else
 

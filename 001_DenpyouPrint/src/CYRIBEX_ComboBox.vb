@@ -5,7 +5,7 @@ Option Strict On
 ''' An item for a combo box carrying a name, parallel number and text arrays, and image data.
 ''' ToString returns Name, so a ComboBox without a DisplayMember shows the name.
 ''' </summary>
-Public Class CYRIBEX_ComboBox
+Public Class NSD_ComboBox
     Implements IDisposable ' 破棄のパターンを実装する
 
     Private StrCls_Name As String = Nothing
@@ -17,7 +17,7 @@ Public Class CYRIBEX_ComboBox
     Private IntCls_ImageIndexNo As Integer = -1
 
     ''' <summary>コンストラクタ</summary>
-    ''' <param name="ByVal_Name">CYRIBEX_CategoryNameCodeの値</param>
+    ''' <param name="ByVal_Name">NSD_CategoryNameCodeの値</param>
     ''' <param name="ByVal_No">Categoryを識別するためのCodeNo=表示順に検索する時に使用</param>
     ''' <param name="ByVal_Data">表示文字列</param>
     ''' <remarks>20150908</remarks>

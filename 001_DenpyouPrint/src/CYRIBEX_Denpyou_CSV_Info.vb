@@ -1,14 +1,14 @@
 Option Explicit On
 Option Strict On
 
-Imports DenpyouPrint.CYRIBEX_Denpyou_CSV_Info
+Imports DenpyouPrint.NSD_Denpyou_CSV_Info
 Imports System.Xml.Serialization
 
 ''' <summary>
 ''' NSD伝票CSVファイルにおける情報を格納
 ''' </summary>
 ''' <remarks></remarks>
-Public Class CYRIBEX_Denpyou_CSV_Info
+Public Class NSD_Denpyou_CSV_Info
 
     Implements ICloneable
 
@@ -21,7 +21,7 @@ Public Class CYRIBEX_Denpyou_CSV_Info
     ''' </summary>
     ''' <remarks></remarks>
     <XmlRoot("CYRIBEX_CSV_I_FI")> _
-    Public Class CYRIBEX_CSV_FileInfo
+    Public Class NSD_CSV_FileInfo
         Implements ICloneable
 
         ''' <summary>
@@ -39,26 +39,26 @@ Public Class CYRIBEX_Denpyou_CSV_Info
         ''' Int_Delimiters is never written to XML. After loading, it holds STYLE_COMMA whatever
         ''' Str_Delimiters says, so it has to be set again from the loaded string.
         ''' </summary>
-        <XmlIgnore> Public Int_Delimiters As CYRIBEX_D_CSV_DELIMITERS_STYLE = CYRIBEX_D_CSV_DELIMITERS_STYLE.STYLE_COMMA
+        <XmlIgnore> Public Int_Delimiters As NSD_D_CSV_DELIMITERS_STYLE = NSD_D_CSV_DELIMITERS_STYLE.STYLE_COMMA
         ''' <summary>
         ''' A value of 0 means no title rows.
         ''' </summary>
         <XmlElement("C02")> Public Int_TitleRowCount As Integer = 0 'タイトル列数
-        <XmlElement("C03")> Public Int_DataStructure As CYRIBEX_D_CSV_FILE_DATA_STRUCTURE_STYLE = CYRIBEX_D_CSV_FILE_DATA_STRUCTURE_STYLE.STYLE_OneLineOneData
+        <XmlElement("C03")> Public Int_DataStructure As NSD_D_CSV_FILE_DATA_STRUCTURE_STYLE = NSD_D_CSV_FILE_DATA_STRUCTURE_STYLE.STYLE_OneLineOneData
         ''' <summary>
         ''' All four arrays start as Nothing, so readers must handle Nothing as well as an empty
         ''' array.
         ''' </summary>
-        <XmlElement("C04")> Public Cls_DenpyouData_SelectedItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing
-        <XmlElement("C05")> Public Cls_DenpyouData_SelectedHeaderItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing
-        <XmlElement("C06")> Public Cls_DenpyouData_SelectedMeisaiItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing
-        <XmlElement("C07")> Public Cls_DenpyouData_SelectedFutterItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing
-        <XmlElement("C08")> Public Cls_DataChangeInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DataChangeInfo
+        <XmlElement("C04")> Public Cls_DenpyouData_SelectedItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
+        <XmlElement("C05")> Public Cls_DenpyouData_SelectedHeaderItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
+        <XmlElement("C06")> Public Cls_DenpyouData_SelectedMeisaiItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
+        <XmlElement("C07")> Public Cls_DenpyouData_SelectedFutterItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
+        <XmlElement("C08")> Public Cls_DataChangeInfo As NSD_DenpyoDataInfo.NSD_DDI_DataChangeInfo
     End Class
 
     ''' <summary>区切り文字の種類を</summary>
     ''' <remarks></remarks>
-    Public Enum CYRIBEX_D_CSV_DELIMITERS_STYLE As Integer
+    Public Enum NSD_D_CSV_DELIMITERS_STYLE As Integer
         STYLE_COMMA = 0         '半角コンマで区切る
         STYLE_TAB               'タブで区切る
         STYLE_COLON             '半角コロンで区切る
@@ -71,7 +71,7 @@ Public Class CYRIBEX_Denpyou_CSV_Info
     ''' <summary>伝票データの出力データ構成の種類を管理するクラス</summary>
     ''' <remarks></remarks>
     <XmlType("E_CYRIBEX_DCI_CFDSS")> _
-    Public Enum CYRIBEX_D_CSV_FILE_DATA_STRUCTURE_STYLE As Integer
+    Public Enum NSD_D_CSV_FILE_DATA_STRUCTURE_STYLE As Integer
         ''' <summary>
         ''' Saved files hold these XmlEnum strings. Members can be renamed safely, but changing a
         ''' string stops older files from loading.
@@ -88,7 +88,7 @@ Public Class CYRIBEX_Denpyou_CSV_Info
     ''' <summary>標準データファイル生成を行うかどうか</summary>
     ''' <remarks></remarks>
     <XmlType("E_CYRIBEX_DCI_CFSS")> _
-    Public Enum CYRIBEX_D_CSV_FILE_STD_STYLE As Integer
+    Public Enum NSD_D_CSV_FILE_STD_STYLE As Integer
         <XmlEnum("0")>
         Style_Setting_Columns = 0
 

@@ -1,13 +1,13 @@
 Imports System
 Imports System.Xml.Serialization
 
-Partial Public Class CYRIBEXClass
+Partial Public Class NSDClass
     ''' <summary>
     ''' フォントを扱うクラス
     ''' </summary>
     ''' <remarks></remarks>
     <XmlRoot("N_FontI")>
-    Public Class CYRIBEX_FontInfo
+    Public Class NSD_FontInfo
         Implements IDisposable
 
         ''' <summary>
@@ -21,7 +21,7 @@ Partial Public Class CYRIBEXClass
         ''' </summary>
         ''' <remarks></remarks>
         <XmlRoot("NFI_NTFI")>
-        Public Class CYRIBEXFontInfo
+        Public Class NSDFontInfo
             Implements System.ICloneable
 
             ''' <summary>
@@ -78,7 +78,7 @@ Partial Public Class CYRIBEXClass
             ''' </summary>
             ''' <remarks></remarks>
             <XmlElement("FontColor")>
-            Public File_FontColor As CYRIBEX_ColorInfo.FileColor
+            Public File_FontColor As NSD_ColorInfo.FileColor
 
             ''' <summary>
             ''' XmlSerializer needs a public parameterless constructor.
@@ -163,7 +163,7 @@ Partial Public Class CYRIBEXClass
         ''' <param name="ClsVal_FontInfo2">比較するフォント情報</param>
         ''' <returns>True = ClsVal_FontInfoとFontが同じ</returns>
         ''' <remarks></remarks>
-        Public Function IsEqualFont(ByVal ClsVal_FontInfo1 As CYRIBEXFontInfo, ByVal ClsVal_FontInfo2 As CYRIBEXFontInfo) As Boolean
+        Public Function IsEqualFont(ByVal ClsVal_FontInfo1 As NSDFontInfo, ByVal ClsVal_FontInfo2 As NSDFontInfo) As Boolean
             ' This compares the in-memory FontColor, not File_FontColor. Color equality also
             ' compares the name, so Color.Black and Color.FromArgb(255, 0, 0, 0) count as
             ' different. If either argument is Nothing, the exception is caught and the result is
@@ -194,7 +194,7 @@ Partial Public Class CYRIBEXClass
         ''' <param name="ClsVal_FontInfo2">Windowsフォント情報</param>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public Function IsEqualFont(ByVal ClsVal_FontInfo1 As CYRIBEXFontInfo, ByVal ClsVal_FontInfo2 As System.Drawing.Font) As Boolean
+        Public Function IsEqualFont(ByVal ClsVal_FontInfo1 As NSDFontInfo, ByVal ClsVal_FontInfo2 As System.Drawing.Font) As Boolean
             ' Exactly one Nothing gives False, and two Nothing arguments throw at the first
             ' comparison and also give False. Colour is not compared, as a Font carries none.
             ' Font.Size is in the font's own unit, so a pixel-based font with the same number can
@@ -225,7 +225,7 @@ Partial Public Class CYRIBEXClass
         ''' <param name="ClsVal_FontInfo">フォント情報</param>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public Function GetFont(ByVal ClsVal_FontInfo As CYRIBEXFontInfo) As System.Drawing.Font
+        Public Function GetFont(ByVal ClsVal_FontInfo As NSDFontInfo) As System.Drawing.Font
             ' Returns Nothing on failure, for example for a Nothing argument, a size of zero or
             ' less, or a style the family lacks. The caller owns the returned font and disposes
             ' it. Colour is not part of a Font and is not applied.
@@ -256,7 +256,7 @@ Partial Public Class CYRIBEXClass
     ''' </summary>
     ''' <remarks></remarks>
     <XmlRoot("N_ColorI")>
-    Public Class CYRIBEX_ColorInfo
+    Public Class NSD_ColorInfo
 
         ''' <summary>
         ''' 色(保存用)

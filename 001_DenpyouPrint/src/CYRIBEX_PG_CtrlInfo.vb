@@ -5,18 +5,18 @@ Option Strict On
 ''' プログラムコントロール時に利用する共通クラス
 ''' </summary>
 ''' <remarks></remarks>
-Public Class CYRIBEX_PG_CtrlInfo
+Public Class NSD_PG_CtrlInfo
     ''' <summary>
     ''' テキストボックスクリック時にリスト表示するリストに対する情報を格納するクラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_PG_HelpList_UseKindInfo
+    Public Class NSD_PG_HelpList_UseKindInfo
         Public Name As String = Nothing                                             'リストアイテム
         ''' <summary>
         ''' Entries built without a usage flag count as USE_OK.
         ''' </summary>
-        Public Int_UseKind As CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND = _
-            CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND.USE_OK                                    '使用判断種別
+        Public Int_UseKind As NSDDataFile.NSD_DATA_USE_KIND = _
+            NSDDataFile.NSD_DATA_USE_KIND.USE_OK                                    '使用判断種別
 
         ''' <summary>
         ''' 使用可否コンストラクタ
@@ -24,7 +24,7 @@ Public Class CYRIBEX_PG_CtrlInfo
         ''' <param name="StrVal_Name"></param>
         ''' <param name="IntVal_UseKind"></param>
         ''' <remarks></remarks>
-        Public Sub New(StrVal_Name As String, IntVal_UseKind As CYRIBEXDataFile.CYRIBEX_DATA_USE_KIND)
+        Public Sub New(StrVal_Name As String, IntVal_UseKind As NSDDataFile.NSD_DATA_USE_KIND)
             Try
                 Name = StrVal_Name
                 Int_UseKind = IntVal_UseKind
@@ -45,15 +45,15 @@ Public Class CYRIBEX_PG_CtrlInfo
     ''' データ種別を格納
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_PG_Denpyou_DataKindInfo
+    Public Class NSD_PG_Denpyou_DataKindInfo
         Public Name As String = Nothing
-        Public Int_DataKind As CYRIBEX_DENPYOU_DATA_KIND = CYRIBEX_DENPYOU_DATA_KIND.KIND_ALL
+        Public Int_DataKind As NSD_DENPYOU_DATA_KIND = NSD_DENPYOU_DATA_KIND.KIND_ALL
 
         ''' <summary>
         ''' データの種類
         ''' </summary>
         ''' <remarks></remarks>
-        Public Enum CYRIBEX_DENPYOU_DATA_KIND As Integer
+        Public Enum NSD_DENPYOU_DATA_KIND As Integer
             ''' <summary>すべてのデータ</summary>
             ''' <remarks></remarks>
             KIND_ALL = 0
@@ -74,7 +74,7 @@ Public Class CYRIBEX_PG_CtrlInfo
         ''' <param name="StrVal_Name"></param>
         ''' <param name="IntVal_DataKind"></param>
         ''' <remarks></remarks>
-        Public Sub New(StrVal_Name As String, IntVal_DataKind As CYRIBEX_DENPYOU_DATA_KIND)
+        Public Sub New(StrVal_Name As String, IntVal_DataKind As NSD_DENPYOU_DATA_KIND)
             Try
                 Name = StrVal_Name
                 Int_DataKind = IntVal_DataKind
@@ -92,9 +92,9 @@ Public Class CYRIBEX_PG_CtrlInfo
     ''' テキストボックスの結合状態を表すクラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_PG_Text_LinkInfo
+    Public Class NSD_PG_Text_LinkInfo
         'Tixtbox結合表記
-        Public IntCls_LinkTableNo As CYRIBEXSystemTable.TableNo = CYRIBEXSystemTable.TableNo.Tbl_ServerKanri
+        Public IntCls_LinkTableNo As NSDSystemTable.TableNo = NSDSystemTable.TableNo.Tbl_ServerKanri
         Public IntCls_LinkFieldNo As Integer = 0
         Public StrCls_LinkFieldName As String = Nothing
         ''' <summary>
@@ -118,7 +118,7 @@ Public Class CYRIBEX_PG_CtrlInfo
         ''' <param name="IntVal_TableNo">リンクするテーブル生成番号</param>
         ''' <param name="IntVal_FieldNo">リンクするテーブルのフィールドNo</param>
         ''' <remarks></remarks>
-        Public Sub New(ByVal IntVal_TableNo As CYRIBEXSystemTable.TableNo, _
+        Public Sub New(ByVal IntVal_TableNo As NSDSystemTable.TableNo, _
                        ByVal IntVal_FieldNo As Integer)
             ' Any exception is swallowed, so construction never fails.
             Try
@@ -140,7 +140,7 @@ Public Class CYRIBEX_PG_CtrlInfo
         ''' <param name="IntVal_TableNo">リンクするテーブル生成番号</param>
         ''' <param name="IntVal_FieldNo">リンクするテーブルのフィールドNo</param>
         ''' <remarks></remarks>
-        Public Sub New(ByVal IntVal_TableNo As CYRIBEXSystemTable.TableNo, _
+        Public Sub New(ByVal IntVal_TableNo As NSDSystemTable.TableNo, _
                        ByVal IntVal_FieldNo As Integer, _
                        ByVal BlnVal_AutoSearch As Boolean)
             Try
@@ -161,12 +161,12 @@ Public Class CYRIBEX_PG_CtrlInfo
     ''' 処理を行う際の画面再描画処理用,処理を行う画面に表示している画面情報を格納するクラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_PG_OtherFormRunInfo
+    Public Class NSD_PG_OtherFormRunInfo
         Implements IDisposable
         ''' <summary>
         ''' Holds Tbl_ServerKanri until a constructor gives a table number.
         ''' </summary>
-        Public Int_Form_TableNo As CYRIBEXSystemTable.TableNo = CYRIBEXSystemTable.TableNo.Tbl_ServerKanri
+        Public Int_Form_TableNo As NSDSystemTable.TableNo = NSDSystemTable.TableNo.Tbl_ServerKanri
         Public Cls_Button As Button = Nothing
 
         ''' <summary>
@@ -181,7 +181,7 @@ Public Class CYRIBEX_PG_CtrlInfo
         ''' <param name="IntVal_Form_TableNo">開かれたフォームのテーブル番号</param>
         ''' <param name="ClsRef_Button">開かれたボタン</param>
         ''' <remarks></remarks>
-        Public Sub New(ByVal IntVal_Form_TableNo As CYRIBEXSystemTable.TableNo, _
+        Public Sub New(ByVal IntVal_Form_TableNo As NSDSystemTable.TableNo, _
                        ByRef ClsRef_Button As Button)
             Try
                 Int_Form_TableNo = IntVal_Form_TableNo
@@ -210,11 +210,11 @@ Public Class CYRIBEX_PG_CtrlInfo
     ''' プログラムが利用するフォーム情報格納クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_PG_OtherFormInfo
+    Public Class NSD_PG_OtherFormInfo
         ''' <summary>
         ''' Holds Tbl_ServerKanri and no form until set by the caller.
         ''' </summary>
-        Public Int_Form_TableNo As CYRIBEXSystemTable.TableNo = CYRIBEXSystemTable.TableNo.Tbl_ServerKanri
+        Public Int_Form_TableNo As NSDSystemTable.TableNo = NSDSystemTable.TableNo.Tbl_ServerKanri
         Public Cls_Form As Form = Nothing
     End Class
 
@@ -222,12 +222,12 @@ Public Class CYRIBEX_PG_CtrlInfo
     ''' 書込みボタンがクリックされた場合に格納されているデータの情報格納クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_PG_WriteButtonInfo
+    Public Class NSD_PG_WriteButtonInfo
         ''' <summary>
         ''' Holds Tbl_ServerKanri and no text box until set by the caller.
         ''' </summary>
-        Public Int_TableNo As CYRIBEXSystemTable.TableNo = CYRIBEXSystemTable.TableNo.Tbl_ServerKanri
-        Public Cls_TextBox As CYRIBEXTextBox = Nothing
+        Public Int_TableNo As NSDSystemTable.TableNo = NSDSystemTable.TableNo.Tbl_ServerKanri
+        Public Cls_TextBox As NSDTextBox = Nothing
     End Class
 
 End Class

@@ -11,14 +11,14 @@ Imports System.Xml.Serialization
 ''' code page number in D04 is stored.
 ''' </summary>
 <XmlRoot("CYRIBEX_D_RD_I")> _
-Public Class CYRIBEX_Denpyo_ReadData_Info
+Public Class NSD_Denpyo_ReadData_Info
     Implements ICloneable
 
 #Region "定数定義"
 
     ''' <summary>読み込みデータの形式</summary>
     <XmlType("E_CYRIBEX_D_RF_S")>
-    Public Enum CYRIBEX_Denpyo_ReadFile_Style
+    Public Enum NSD_Denpyo_ReadFile_Style
         ''' <summary>CSV形式</summary>
         <XmlEnum("0")>
         Style_Csv
@@ -38,11 +38,11 @@ Public Class CYRIBEX_Denpyo_ReadData_Info
 
     ''' <summary>伝票の形式</summary>
     <XmlElement("D02")>
-    Public IntCls_DenpyouStyle As CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND = CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND.D_Unknown
+    Public IntCls_DenpyouStyle As NSD_DenpyoDataInfo.NSD_DENPYOU_KIND = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Unknown
 
     ''' <summary>データファイルの形式</summary>
     <XmlElement("D03")>
-    Public Int_ReadFileStyle As CYRIBEX_Denpyo_ReadFile_Style = CYRIBEX_Denpyo_ReadFile_Style.Style_Csv
+    Public Int_ReadFileStyle As NSD_Denpyo_ReadFile_Style = NSD_Denpyo_ReadFile_Style.Style_Csv
 
     ''' <summary>csvファイルのエンコードコード</summary>
     <XmlIgnore>
@@ -54,7 +54,7 @@ Public Class CYRIBEX_Denpyo_ReadData_Info
 
     ''' <summary>設定読み込みargsCSV情報</summary>
     <XmlElement("D05")>
-    Public Cls_Csv_Info As CYRIBEX_Denpyou_CSV_Info.CYRIBEX_CSV_FileInfo
+    Public Cls_Csv_Info As NSD_Denpyou_CSV_Info.NSD_CSV_FileInfo
 #End Region
 
 #Region "クラス関数"
@@ -73,7 +73,7 @@ End Class
 ''' <summary> 伝票に設定するデータファイル情報クラス </summary>
 ''' <remarks>2020/06/03</remarks>
 <XmlRoot("CYRIBEX_D_RDF_Info")>
-Public Class CYRIBEX_Denpyou_ReadDataFile_Info : Implements ICloneable
+Public Class NSD_Denpyou_ReadDataFile_Info : Implements ICloneable
     ''' <summary>データレイアウトファイルのパス</summary>
     <XmlElement("I01")>
     Public StrCls_DataLayoutFilePath As String = Nothing

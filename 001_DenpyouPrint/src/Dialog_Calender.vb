@@ -12,13 +12,13 @@ Public Class Dialog_Calender
     End Sub
 
 #Region "プロパティ"
-    Private Cls_MonthCalendar As CYRIBEXCalendar.CYRIBEXCalendar.CYRIBEXMonthCalendar
-    Public Property Month_Calender() As CYRIBEXCalendar.CYRIBEXCalendar.CYRIBEXMonthCalendar
+    Private Cls_MonthCalendar As NSDCalendar.NSDCalendar.NSDMonthCalendar
+    Public Property Month_Calender() As NSDCalendar.NSDCalendar.NSDMonthCalendar
         Get
             '参照渡し渡し
             Return Cls_MonthCalendar
         End Get
-        Set(ByVal value As CYRIBEXCalendar.CYRIBEXCalendar.CYRIBEXMonthCalendar)
+        Set(ByVal value As NSDCalendar.NSDCalendar.NSDMonthCalendar)
             Cls_MonthCalendar = value
         End Set
     End Property
@@ -31,7 +31,7 @@ Public Class Dialog_Calender
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         If Cls_MonthCalendar Is Nothing Then
             'もしフォームのコントロール上で使用した場合
-            Cls_MonthCalendar = New CYRIBEXCalendar.CYRIBEXCalendar.CYRIBEXMonthCalendar
+            Cls_MonthCalendar = New NSDCalendar.NSDCalendar.NSDMonthCalendar
 
             'イベント作成
             AddHandler Cls_MonthCalendar.Event_DoubleClick, AddressOf MonthCalendar_DoubleClick
@@ -69,7 +69,7 @@ Public Class Dialog_Calender
             ' Covers the property having been set to Nothing before the dialog was shown.
             If Cls_MonthCalendar Is Nothing Then
                 'もしフォームのコントロール上で使用した場合
-                Cls_MonthCalendar = New CYRIBEXCalendar.CYRIBEXCalendar.CYRIBEXMonthCalendar
+                Cls_MonthCalendar = New NSDCalendar.NSDCalendar.NSDMonthCalendar
 
                 'イベント作成
                 AddHandler Cls_MonthCalendar.Event_DoubleClick, AddressOf MonthCalendar_DoubleClick

@@ -63,35 +63,35 @@ Public Class Dialog_PrintCheck
     ''' Values run in the same order as RB_01 to RB_04; SelectNo maps each checked button to one of
     ''' them.
     ''' </summary>
-    Public Enum CYRIBEX_PrintCheck_Select_Value
+    Public Enum NSD_PrintCheck_Select_Value
         Select_Print = 0 '印刷
         Select_BeforePrint = 1 'まえを印刷
         Select_AllPrint = 2 '全て印刷
         Select_PrintStop = 3 '印刷やめる
     End Enum
-    Private IntCls_SelectNo As CYRIBEX_PrintCheck_Select_Value = CYRIBEX_PrintCheck_Select_Value.Select_Print
+    Private IntCls_SelectNo As NSD_PrintCheck_Select_Value = NSD_PrintCheck_Select_Value.Select_Print
 
-    Public Property SelectNo() As CYRIBEX_PrintCheck_Select_Value
+    Public Property SelectNo() As NSD_PrintCheck_Select_Value
         Get
             ' The getter always recomputes from the radio buttons, so the checked button, not an
             ' earlier Set, decides the result. If none of RB_01 to RB_03 is checked, the answer is
             ' Select_PrintStop.
             If CType(Me.RB_01, System.Windows.Forms.RadioButton).Checked Then
                 '1枚目のみ
-                Me.IntCls_SelectNo = CYRIBEX_PrintCheck_Select_Value.Select_Print
+                Me.IntCls_SelectNo = NSD_PrintCheck_Select_Value.Select_Print
             ElseIf CType(Me.RB_02, System.Windows.Forms.RadioButton).Checked Then
                 'もう一度
-                Me.IntCls_SelectNo = CYRIBEX_PrintCheck_Select_Value.Select_BeforePrint
+                Me.IntCls_SelectNo = NSD_PrintCheck_Select_Value.Select_BeforePrint
             ElseIf CType(Me.RB_03, System.Windows.Forms.RadioButton).Checked Then
                 '全て印刷
-                Me.IntCls_SelectNo = CYRIBEX_PrintCheck_Select_Value.Select_AllPrint
+                Me.IntCls_SelectNo = NSD_PrintCheck_Select_Value.Select_AllPrint
             Else
                 '印刷やめる
-                Me.IntCls_SelectNo = CYRIBEX_PrintCheck_Select_Value.Select_PrintStop
+                Me.IntCls_SelectNo = NSD_PrintCheck_Select_Value.Select_PrintStop
             End If
             Return Me.IntCls_SelectNo
         End Get
-        Set(ByVal value As CYRIBEX_PrintCheck_Select_Value)
+        Set(ByVal value As NSD_PrintCheck_Select_Value)
             Me.IntCls_SelectNo = value
         End Set
     End Property

@@ -5,9 +5,9 @@
 Public Class Dialog_PrnCoord_Detail
 
     ''' <summary> 設定あるいは設定したい項目の内容</summary>
-    Private Cls_ItemInfo As CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo = Nothing
+    Private Cls_ItemInfo As NSDPrinterPrintInfo.NSDPPI_ItemInfo = Nothing
     ''' <summary> 初期状態の項目内容</summary>
-    Private Cls_InitItemInfo As CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo = Nothing
+    Private Cls_InitItemInfo As NSDPrinterPrintInfo.NSDPPI_ItemInfo = Nothing
     ''' <summary>項目名</summary>
     Private StrCls_ItemName As String = Nothing
     ''' <summary>初期表示している内容であるか</summary>
@@ -21,25 +21,25 @@ Public Class Dialog_PrnCoord_Detail
             'OKで画面を閉じる場合に値を専用のシンボルへ退避する処理を記述
 
             Select Case Cls_ItemInfo.Int_ItemStyle
-                Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data
+                Case NSDClass.NSD_PrintOutItem_Style.Style_Data
 
                     If RB_Horizontal01.Checked Then
                         'スタイルを変更
-                        Cls_ItemInfo.Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                        Cls_ItemInfo.Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                     Else
                         'スタイルを変更
-                        Cls_ItemInfo.Int_HorizontalSettingStyle = CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                        Cls_ItemInfo.Int_HorizontalSettingStyle = NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                     End If
 
                     '印刷範囲
                     Cls_ItemInfo.Sng_Print_Width_Count = CSng(NUD_Width.Value)
 
                     If RB_Width01.Checked Then
-                        Cls_ItemInfo.Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                        Cls_ItemInfo.Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Left
                     ElseIf RB_Width02.Checked Then
-                        Cls_ItemInfo.Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Center
+                        Cls_ItemInfo.Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Center
                     Else
-                        Cls_ItemInfo.Int_Print_Width_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                        Cls_ItemInfo.Int_Print_Width_Align = NSDClass.NSD_HorizontalAlignment.Right
                     End If
 
                     '作成データに変更する
@@ -47,10 +47,10 @@ Public Class Dialog_PrnCoord_Detail
                     Cls_ItemInfo.Int_Print_FixCount = CInt(NUD_InputCount.Value)
 
                     If RB_Input01.Checked Then
-                        Cls_ItemInfo.Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                        Cls_ItemInfo.Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Left
                     Else
                         ' Fixed-count alignment offers only left and right.
-                        Cls_ItemInfo.Int_Print_FixCount_Align = CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                        Cls_ItemInfo.Int_Print_FixCount_Align = NSDClass.NSD_HorizontalAlignment.Right
                     End If
 
                     '字間
@@ -60,11 +60,11 @@ Public Class Dialog_PrnCoord_Detail
                     '上下揃い
 
                     If RB_Row01.Checked Then
-                        Cls_ItemInfo.Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Top
+                        Cls_ItemInfo.Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Top
                     ElseIf RB_Row02.Checked Then
-                        Cls_ItemInfo.Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Center
+                        Cls_ItemInfo.Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Center
                     Else
-                        Cls_ItemInfo.Int_Print_Row_Align = CYRIBEXClass.CYRIBEX_VerticalAlignment.Bottom
+                        Cls_ItemInfo.Int_Print_Row_Align = NSDClass.NSD_VerticalAlignment.Bottom
                     End If
 
                     ' Restoring the defaults also restores the position, not only the size and
@@ -76,11 +76,11 @@ Public Class Dialog_PrnCoord_Detail
                     End If
                 ' Circles and check marks reuse the text fields. Width count holds the horizontal
                 ' size, row count holds the vertical size, and width space holds the line width.
-                Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle, CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                Case NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle, NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                     Cls_ItemInfo.Sng_Print_Width_Count = CSng(NUD_C_Width.Value)
                     Cls_ItemInfo.Sng_Print_Row_Count = CSng(NUD_C_Height.Value)
                     Cls_ItemInfo.Sng_Print_Width_Space = CSng(NUD_LineWidth.Value)
-                Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                Case NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                     ' The item order filled in SetControlValue defines this index. Nothing
                     ' selected gives -1.
                     Cls_ItemInfo.Int_ItemSubStyle = Cmb_X_Style.SelectedIndex
@@ -102,11 +102,11 @@ Public Class Dialog_PrnCoord_Detail
     ''' <summary>
     ''' 印刷項目情報
     ''' </summary>
-    Public Property ItemInfo As CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo
+    Public Property ItemInfo As NSDPrinterPrintInfo.NSDPPI_ItemInfo
         Get
             Return Cls_ItemInfo
         End Get
-        Set(ByVal value As CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo)
+        Set(ByVal value As NSDPrinterPrintInfo.NSDPPI_ItemInfo)
             ' OK writes into this object in place, so the caller must set it before the dialog is
             ' shown.
             Cls_ItemInfo = value
@@ -116,11 +116,11 @@ Public Class Dialog_PrnCoord_Detail
     ''' <summary>
     ''' 初期表示項目内容
     ''' </summary>
-    Public Property InitItemInfo As CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo
+    Public Property InitItemInfo As NSDPrinterPrintInfo.NSDPPI_ItemInfo
         Get
             Return Cls_InitItemInfo
         End Get
-        Set(ByVal value As CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo)
+        Set(ByVal value As NSDPrinterPrintInfo.NSDPPI_ItemInfo)
             ' This must be set before Restore is used. OK also reads its X and Y after a restore.
             Cls_InitItemInfo = value
         End Set
@@ -156,7 +156,7 @@ Public Class Dialog_PrnCoord_Detail
             SetControlValue(Cls_ItemInfo)
             '第二：項目内容（スタイル）によりコントロールの表示・非表示を設定
             Select Case Cls_ItemInfo.Int_ItemStyle
-                Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data
+                Case NSDClass.NSD_PrintOutItem_Style.Style_Data
                     With GB_Cricle
                         .Visible = False
                         .Enabled = False
@@ -168,12 +168,12 @@ Public Class Dialog_PrnCoord_Detail
                     ' This height fits both the horizontal and the vertical groups. The mark
                     ' styles shrink the form to one group.
                     Me.Height = 504
-                Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle, CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                Case NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle, NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                     With GB_Cricle
                         Select Case Cls_ItemInfo.Int_ItemStyle
-                            Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle
+                            Case NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle
                                 .Text = "円の設定"
-                            Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                            Case NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                                 .Text = "チェックマークの設定"
                         End Select
                         ' The designer places this group outside the client area, so it is moved
@@ -194,7 +194,7 @@ Public Class Dialog_PrnCoord_Detail
                         .Enabled = False
                     End With
                     Me.Height = 213
-                Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                Case NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                     With GB_X
                         .Top = GB_W.Top
                         .Left = GB_W.Left
@@ -220,18 +220,18 @@ Public Class Dialog_PrnCoord_Detail
 
     End Sub
 
-    Private Sub SetControlValue(ClsVal_InitItemInfo As CYRIBEXPrinterPrintInfo.NSDPPI_ItemInfo)
+    Private Sub SetControlValue(ClsVal_InitItemInfo As NSDPrinterPrintInfo.NSDPPI_ItemInfo)
         Try
             'コントロール値の設定を行う
             With ClsVal_InitItemInfo
                 ' An unlisted style fills no controls.
                 Select Case .Int_ItemStyle
-                    Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_Data
+                    Case NSDClass.NSD_PrintOutItem_Style.Style_Data
                         Select Case .Int_HorizontalSettingStyle
-                            Case CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_Width
+                            Case NSDClass.NSD_Print_Horizontal_Setting_Style.Style_Width
                                 'スタイル
                                 RB_Horizontal01.Checked = True
-                            Case CYRIBEXClass.CYRIBEX_Print_Horizontal_Setting_Style.Style_FixInputCount
+                            Case NSDClass.NSD_Print_Horizontal_Setting_Style.Style_FixInputCount
                                 'スタイル値
                                 RB_Horizontal02.Checked = True
                         End Select
@@ -240,11 +240,11 @@ Public Class Dialog_PrnCoord_Detail
                         '文字列幅設定
 
                         Select Case .Int_Print_Width_Align
-                            Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                            Case NSDClass.NSD_HorizontalAlignment.Left
                                 RB_Width01.Checked = True
-                            Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Case NSDClass.NSD_HorizontalAlignment.Right
                                 RB_Width03.Checked = True
-                            Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Center
+                            Case NSDClass.NSD_HorizontalAlignment.Center
                                 RB_Width02.Checked = True
                         End Select
                         ' Setting Value or Checked to the value it already has raises no event, so
@@ -256,9 +256,9 @@ Public Class Dialog_PrnCoord_Detail
                         '固定数幅設定
 
                         Select Case .Int_Print_FixCount_Align
-                            Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Left
+                            Case NSDClass.NSD_HorizontalAlignment.Left
                                 RB_Input01.Checked = True
-                            Case CYRIBEXClass.CYRIBEX_HorizontalAlignment.Right
+                            Case NSDClass.NSD_HorizontalAlignment.Right
                                 RB_Input02.Checked = True
                             ' Center or an unknown value falls back to left, because fixed count
                             ' has no center button.
@@ -277,22 +277,22 @@ Public Class Dialog_PrnCoord_Detail
                         '上下揃い設定
 
                         Select Case .Int_Print_Row_Align
-                            Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Top
+                            Case NSDClass.NSD_VerticalAlignment.Top
                                 RB_Row01.Checked = True
-                            Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Bottom
+                            Case NSDClass.NSD_VerticalAlignment.Bottom
                                 RB_Row03.Checked = True
-                            Case CYRIBEXClass.CYRIBEX_VerticalAlignment.Center
+                            Case NSDClass.NSD_VerticalAlignment.Center
                                 RB_Row02.Checked = True
                         End Select
                         NUD_Row_ValueChanged_Sub()
-                    Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCircle, CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintCheckMark
+                    Case NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle, NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                         '横幅
                         NUD_C_Width.Value = .Sng_Print_Width_Count
                         '高さ
                         NUD_C_Height.Value = .Sng_Print_Row_Count
                         '線の幅
                         NUD_LineWidth.Value = .Sng_Print_Width_Space
-                    Case CYRIBEXClass.CYRIBEX_PrintOutItem_Style.Style_PrintX_Mark
+                    Case NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                         With Cmb_X_Style
                             'スタイル設定
                             .Items.Clear()
@@ -472,7 +472,7 @@ Public Class Dialog_PrnCoord_Detail
 
             ' The comparison parses as (result = Yes) = False, so any answer other than Yes leaves
             ' the controls unchanged.
-            If Mdl_Msg.CYRIBEXMsgBox("設定内容を標準に戻します。" & vbCrLf & "よろしいですか？", MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, Nothing) = DialogResult.Yes = False Then
+            If Mdl_Msg.NSDMsgBox("設定内容を標準に戻します。" & vbCrLf & "よろしいですか？", MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, Nothing) = DialogResult.Yes = False Then
                 Exit Sub
             End If
             '標準に戻しフラグをセット

@@ -1,4 +1,4 @@
-Imports CYRIBEXClass.CYRIBEX_PrinterInfo
+Imports NSDClass.NSD_PrinterInfo
 
 Public Class Dialog_SetPrinter
 
@@ -16,7 +16,7 @@ Public Class Dialog_SetPrinter
     ''' Holds one resolution entry for Cmb_Resolutions. No DisplayMember is set on that combo, so
     ''' ToString supplies the displayed text.
     ''' </summary>
-    Public Class CYRIBEX_PrinterResolution
+    Public Class NSD_PrinterResolution
         Public Kind As System.Drawing.Printing.PrinterResolutionKind = Printing.PrinterResolutionKind.Draft
         Public X As Integer = 0
         Public Y As Integer = 0
@@ -33,19 +33,19 @@ Public Class Dialog_SetPrinter
     Private StrCls_DenpyouName As String = Nothing
 
     ''' <summary>印刷するための調整情報</summary>
-    Private Cls_CYRIBEXPrinterPrintLayoutInfoList As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo() = Nothing
+    Private Cls_NSDPrinterPrintLayoutInfoList As NSDPrinterPrintInfo.NSD_P_LayoutInfo() = Nothing
 
     ''' <summary>印刷するための初期調整情報</summary>
-    Private Cls_InitPrinterPrintLayoutInfo As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo = Nothing
+    Private Cls_InitPrinterPrintLayoutInfo As NSDPrinterPrintInfo.NSD_P_LayoutInfo = Nothing
 
     ''' <summary>印刷するための設定情報</summary>
-    Private Cls_CYRIBEXPrinterSettingInfoList As CYRIBEXPrinterInfo.SettingInfo() = Nothing
+    Private Cls_NSDPrinterSettingInfoList As NSDPrinterInfo.SettingInfo() = Nothing
 
     ''' <summary>選択された設定情報</summary>
-    Private Cls_SelectPrinterSettingInfoList As CYRIBEXPrinterInfo.SettingInfo = Nothing
+    Private Cls_SelectPrinterSettingInfoList As NSDPrinterInfo.SettingInfo = Nothing
 
     ''' <summary>実行情報 "PrinterInfo.vb"</summary>
-    Private Cls_CYRIBEXRunInfo As CYRIBEXPrinterInfo.RunInfo = Nothing
+    Private Cls_NSDRunInfo As NSDPrinterInfo.RunInfo = Nothing
 
     ''' <summary>選択されたパターン番号</summary>
     Private IntCls_PatternNo As Integer = 0
@@ -89,14 +89,14 @@ Public Class Dialog_SetPrinter
     Private IntCls_Event_PrintPage As System.Drawing.Printing.PrintPageEventHandler = Nothing
 
     ''' <summary>プレビューイベント "印刷用設定時に使用します"</summary>
-    Private Shared IntCls_Event_PrintPreviewShow As CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEXPrintPreviewShow = Nothing
+    Private Shared IntCls_Event_PrintPreviewShow As NSDClass.NSD_PrinterInfo.NSDPrintPreviewShow = Nothing
 
     ''' <summary>プレビューイベント "印刷用設定時に使用します"</summary>
     ''' <remarks>
     ''' 　※注意　このコントロールが印刷時に本当にイベント発生へキャストして欲しい場合、
     ''' 　　　　　このコントロールへ表示するフォームの宣言時で[WithEvents]宣言しないとイベント発生へキャストしない
     ''' </remarks>
-    Public Shared Event Event_PrintPreviewShow As CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEXPrintPreviewShow
+    Public Shared Event Event_PrintPreviewShow As NSDClass.NSD_PrinterInfo.NSDPrintPreviewShow
 
 #End Region
 
@@ -104,7 +104,7 @@ Public Class Dialog_SetPrinter
 
     ''' <summary>伝票の種類</summary>
     ''' <remarks>伝票入力からの既定値を取得するのに利用します</remarks>
-    Private Int_Kind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND
+    Private Int_Kind As NSD_DenpyoDataInfo.NSD_DENPYOU_KIND
 
 #End Region
 
@@ -117,7 +117,7 @@ Public Class Dialog_SetPrinter
             ' failure is swallowed, and the dialog still returns OK.
             SetInputData(Cls_SelectPrinterSettingInfoList)
 
-            Cls_CYRIBEXPrinterSettingInfoList(Cmb_Pattern.SelectedIndex) = CType(Cls_SelectPrinterSettingInfoList.Clone, CYRIBEXPrinterInfo.SettingInfo)
+            Cls_NSDPrinterSettingInfoList(Cmb_Pattern.SelectedIndex) = CType(Cls_SelectPrinterSettingInfoList.Clone, NSDPrinterInfo.SettingInfo)
 
         Catch ex As Exception
 
@@ -144,32 +144,32 @@ Public Class Dialog_SetPrinter
     End Property
 
     ''' <summary>印刷するためのプリンター印刷調整情報 "PrinterInfo.vb"</summary>
-    Public Property PrintLayoutInfoList As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo()
+    Public Property PrintLayoutInfoList As NSDPrinterPrintInfo.NSD_P_LayoutInfo()
         Get
-            Return Cls_CYRIBEXPrinterPrintLayoutInfoList
+            Return Cls_NSDPrinterPrintLayoutInfoList
         End Get
-        Set(ByVal value As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo())
-            Cls_CYRIBEXPrinterPrintLayoutInfoList = value
+        Set(ByVal value As NSDPrinterPrintInfo.NSD_P_LayoutInfo())
+            Cls_NSDPrinterPrintLayoutInfoList = value
         End Set
     End Property
 
     ''' <summary>印刷するための初期調整情報 "PrinterInfo.vb"</summary>
-    Public Property InitPrintLayOutInfo As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo
+    Public Property InitPrintLayOutInfo As NSDPrinterPrintInfo.NSD_P_LayoutInfo
         Get
             Return Cls_InitPrinterPrintLayoutInfo
         End Get
-        Set(ByVal value As CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+        Set(ByVal value As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
             Cls_InitPrinterPrintLayoutInfo = value
         End Set
     End Property
 
     ''' <summary>印刷するための設定情報 "PrinterInfo.vb"</summary>
-    Public Property PrintSettingInfoList As CYRIBEXPrinterInfo.SettingInfo()
+    Public Property PrintSettingInfoList As NSDPrinterInfo.SettingInfo()
         Get
-            Return Cls_CYRIBEXPrinterSettingInfoList
+            Return Cls_NSDPrinterSettingInfoList
         End Get
-        Set(ByVal value As CYRIBEXPrinterInfo.SettingInfo())
-            Cls_CYRIBEXPrinterSettingInfoList = value
+        Set(ByVal value As NSDPrinterInfo.SettingInfo())
+            Cls_NSDPrinterSettingInfoList = value
         End Set
     End Property
 
@@ -209,32 +209,32 @@ Public Class Dialog_SetPrinter
     ''' 　※注意　このコントロールが印刷時に本当にイベント発生へキャストして欲しい場合、
     ''' 　　　　　このコントロールへ表示するフォームの宣言時で[WithEvents]宣言しないとイベント発生へキャストしない
     ''' </remarks>
-    Public Property Event_P_PrintPreviewShow As CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEXPrintPreviewShow
+    Public Property Event_P_PrintPreviewShow As NSDClass.NSD_PrinterInfo.NSDPrintPreviewShow
         Get
             Return IntCls_Event_PrintPreviewShow
         End Get
-        Set(ByVal value As CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEXPrintPreviewShow)
+        Set(ByVal value As NSDClass.NSD_PrinterInfo.NSDPrintPreviewShow)
             IntCls_Event_PrintPreviewShow = value
         End Set
     End Property
 
     ''' <summary>実行情報 "PrinterInfo.vb"</summary>
-    Public Property RunInfo As CYRIBEXPrinterInfo.RunInfo
+    Public Property RunInfo As NSDPrinterInfo.RunInfo
         Get
-            Return Cls_CYRIBEXRunInfo
+            Return Cls_NSDRunInfo
         End Get
-        Set(ByVal value As CYRIBEXPrinterInfo.RunInfo)
-            Cls_CYRIBEXRunInfo = value
+        Set(ByVal value As NSDPrinterInfo.RunInfo)
+            Cls_NSDRunInfo = value
         End Set
     End Property
 
     ''' <summary>伝票の種類</summary>
     ''' <remarks>伝票入力からの既定値を取得するのに利用します</remarks>
-    Public Property DenpyouKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND
+    Public Property DenpyouKind As NSD_DenpyoDataInfo.NSD_DENPYOU_KIND
         Get
             Return Int_Kind
         End Get
-        Set(ByVal value As CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND)
+        Set(ByVal value As NSD_DenpyoDataInfo.NSD_DENPYOU_KIND)
             Int_Kind = value
         End Set
     End Property
@@ -255,7 +255,7 @@ Public Class Dialog_SetPrinter
 
             ' Without layout information the layout button is hidden and disabled, since
             ' Btn_LayOut_Click clones this list.
-            If (Me.Cls_CYRIBEXPrinterPrintLayoutInfoList Is Nothing) OrElse (Me.Cls_CYRIBEXPrinterPrintLayoutInfoList.Length = 0) Then
+            If (Me.Cls_NSDPrinterPrintLayoutInfoList Is Nothing) OrElse (Me.Cls_NSDPrinterPrintLayoutInfoList.Length = 0) Then
                 With Me.Btn_LayOut
                     .Visible = False
                     .Enabled = False
@@ -279,12 +279,12 @@ Public Class Dialog_SetPrinter
                 Next
             End With
 
-            If (Me.Cls_CYRIBEXPrinterSettingInfoList IsNot Nothing) Then
+            If (Me.Cls_NSDPrinterSettingInfoList IsNot Nothing) Then
                 With Me.Cmb_Pattern
                     .Items.Clear()
 
-                    For IntLoop = 0 To Me.Cls_CYRIBEXPrinterSettingInfoList.Length - 1
-                        .Items.Add(Me.Cls_CYRIBEXPrinterSettingInfoList(IntLoop).Str_Name)
+                    For IntLoop = 0 To Me.Cls_NSDPrinterSettingInfoList.Length - 1
+                        .Items.Add(Me.Cls_NSDPrinterSettingInfoList(IntLoop).Str_Name)
                     Next
 
                     ' This raises SelectedIndexChanged, which loads the pattern into the controls.
@@ -298,8 +298,8 @@ Public Class Dialog_SetPrinter
                 End If
             End If
 
-            If (Me.Cls_CYRIBEXRunInfo IsNot Nothing) Then
-                With Me.Cls_CYRIBEXRunInfo
+            If (Me.Cls_NSDRunInfo IsNot Nothing) Then
+                With Me.Cls_NSDRunInfo
                     Me.StrCls_Create_PaperName = .Str_DenpyouPaperName
 
                     Me.SngCls_Create_PaperHeight = .Sng_PaperSize_Inch_Height
@@ -330,31 +330,31 @@ Public Class Dialog_SetPrinter
             ' dialog, not only this one.
             RemoveHandler_PrintPreviewShow()
 
-            If (Me.Cls_CYRIBEXPrinterPrintLayoutInfoList IsNot Nothing) Then
-                For IntLoop = 0 To Me.Cls_CYRIBEXPrinterPrintLayoutInfoList.Length - 1
+            If (Me.Cls_NSDPrinterPrintLayoutInfoList IsNot Nothing) Then
+                For IntLoop = 0 To Me.Cls_NSDPrinterPrintLayoutInfoList.Length - 1
                     ' The arrays cleared here are the same instances the caller passed in through
                     ' PrintSettingInfoList and PrintLayoutInfoList, so their entries become
                     ' Nothing on the caller's side too. Read those properties back before the form
                     ' is disposed.
-                    Me.Cls_CYRIBEXPrinterPrintLayoutInfoList(IntLoop) = Nothing
+                    Me.Cls_NSDPrinterPrintLayoutInfoList(IntLoop) = Nothing
                 Next
 
-                Me.Cls_CYRIBEXPrinterPrintLayoutInfoList = Nothing
+                Me.Cls_NSDPrinterPrintLayoutInfoList = Nothing
             End If
 
-            If (Me.Cls_CYRIBEXPrinterSettingInfoList IsNot Nothing) Then
-                For IntLoop = 0 To Me.Cls_CYRIBEXPrinterSettingInfoList.Length - 1
-                    Me.Cls_CYRIBEXPrinterSettingInfoList(IntLoop) = Nothing
+            If (Me.Cls_NSDPrinterSettingInfoList IsNot Nothing) Then
+                For IntLoop = 0 To Me.Cls_NSDPrinterSettingInfoList.Length - 1
+                    Me.Cls_NSDPrinterSettingInfoList(IntLoop) = Nothing
                 Next
-                Me.Cls_CYRIBEXPrinterSettingInfoList = Nothing
+                Me.Cls_NSDPrinterSettingInfoList = Nothing
             End If
 
             If (Me.Cls_SelectPrinterSettingInfoList IsNot Nothing) Then
                 Me.Cls_SelectPrinterSettingInfoList = Nothing
             End If
 
-            If Me.Cls_CYRIBEXRunInfo IsNot Nothing Then
-                Me.Cls_CYRIBEXRunInfo = Nothing
+            If Me.Cls_NSDRunInfo IsNot Nothing Then
+                Me.Cls_NSDRunInfo = Nothing
             End If
 
             If (Me.Cls_PD IsNot Nothing) Then
@@ -407,9 +407,9 @@ Public Class Dialog_SetPrinter
             Me.Cls_SelectPrinterSettingInfoList = Nothing
             ' This is a reference to the list entry, not a copy, so SetInputData writes straight
             ' into the stored pattern.
-            Me.Cls_SelectPrinterSettingInfoList = Me.Cls_CYRIBEXPrinterSettingInfoList(IntSelectedIndex)
+            Me.Cls_SelectPrinterSettingInfoList = Me.Cls_NSDPrinterSettingInfoList(IntSelectedIndex)
 
-            With Me.Cls_CYRIBEXPrinterSettingInfoList(IntSelectedIndex)
+            With Me.Cls_NSDPrinterSettingInfoList(IntSelectedIndex)
                 Me.BlnCls_SetPrinterOnOff = False
 
                 If String.IsNullOrEmpty(.Str_PrinterName) Then
@@ -441,7 +441,7 @@ Public Class Dialog_SetPrinter
     ''' 入力データの保存
     ''' </summary>
     ''' <param name="ClsRef_SI"></param>
-    Private Sub SetInputData(ByRef ClsRef_SI As CYRIBEXPrinterInfo.SettingInfo)
+    Private Sub SetInputData(ByRef ClsRef_SI As NSDPrinterInfo.SettingInfo)
         Try
             'イベント相互干渉
             Dim ObjPaperSource As System.Drawing.Printing.PaperSource
@@ -470,9 +470,9 @@ Public Class Dialog_SetPrinter
                 If Me.RB_Landscape01.Checked Then
                     ' Anything other than RB_Landscape01 being checked, including neither radio
                     ' checked, is saved as horizontal.
-                    .Int_PaperLandscape = CYRIBEXPrinterInfo.CYRIBEX_PG_PaperLandscape.Paper_Vertical
+                    .Int_PaperLandscape = NSDPrinterInfo.NSD_PG_PaperLandscape.Paper_Vertical
                 Else
-                    .Int_PaperLandscape = CYRIBEXPrinterInfo.CYRIBEX_PG_PaperLandscape.Paper_Horizontal
+                    .Int_PaperLandscape = NSDPrinterInfo.NSD_PG_PaperLandscape.Paper_Horizontal
                 End If
 
                 .Bln_PrinterResolutions = Me.Chk_Resolutions.Checked
@@ -640,7 +640,7 @@ Public Class Dialog_SetPrinter
                 Me.GB_Landscape.Enabled = True
                 ' The radio is set before the checkbox, so the stored orientation shows even while
                 ' the radios are disabled.
-                If Me.Cls_SelectPrinterSettingInfoList.Int_PaperLandscape = CYRIBEXPrinterInfo.CYRIBEX_PG_PaperLandscape.Paper_Vertical Then
+                If Me.Cls_SelectPrinterSettingInfoList.Int_PaperLandscape = NSDPrinterInfo.NSD_PG_PaperLandscape.Paper_Vertical Then
                     Me.RB_Landscape01.Checked = True
                 Else
                     Me.RB_Landscape02.Checked = True
@@ -734,7 +734,7 @@ Public Class Dialog_SetPrinter
     End Sub
     Private Sub SetPrinterResolutionsComboBox()
         Dim ObjRe As System.Drawing.Printing.PrinterResolution
-        Dim RetCYRIBEXRe As CYRIBEX_PrinterResolution
+        Dim RetNSDRe As NSD_PrinterResolution
         Dim IntCurdlg As Integer
         Dim IntIndex As Integer
 
@@ -778,46 +778,46 @@ Public Class Dialog_SetPrinter
 
                 IntIndex = 0
                 For Each ObjRe In Me.Cls_PD.PrinterSettings.PrinterResolutions
-                    RetCYRIBEXRe = New CYRIBEX_PrinterResolution
+                    RetNSDRe = New NSD_PrinterResolution
                     With ObjRe
-                        RetCYRIBEXRe.Kind = .Kind
-                        RetCYRIBEXRe.X = .X
-                        RetCYRIBEXRe.Y = .Y
+                        RetNSDRe.Kind = .Kind
+                        RetNSDRe.X = .X
+                        RetNSDRe.Y = .Y
                         Select Case .Kind
                             Case Printing.PrinterResolutionKind.High
                                 '高解像度
                                 If DblFinePaperSizes = 1 Then
-                                    RetCYRIBEXRe.Name = "高解像度"
+                                    RetNSDRe.Name = "高解像度"
                                 Else
-                                    RetCYRIBEXRe.Name = "高解像度 (" & .X.ToString & ")"
+                                    RetNSDRe.Name = "高解像度 (" & .X.ToString & ")"
                                 End If
                             Case Printing.PrinterResolutionKind.Medium
                                 '中解像度
                                 If DblDefaultPaperSizes = 1 Then
-                                    RetCYRIBEXRe.Name = "中解像度"
+                                    RetNSDRe.Name = "中解像度"
                                 Else
-                                    RetCYRIBEXRe.Name = "中解像度 (" & .X.ToString & ")"
+                                    RetNSDRe.Name = "中解像度 (" & .X.ToString & ")"
                                 End If
                             Case Printing.PrinterResolutionKind.Low
                                 '低解像度
                                 If DblLowPaperSizes = 1 Then
-                                    RetCYRIBEXRe.Name = "低解像度"
+                                    RetNSDRe.Name = "低解像度"
                                 Else
-                                    RetCYRIBEXRe.Name = "低解像度 (" & .X.ToString & ")"
+                                    RetNSDRe.Name = "低解像度 (" & .X.ToString & ")"
                                 End If
                             Case Printing.PrinterResolutionKind.Draft
                                 'ドラフト品質解像度
                                 If DblDraftPaperSizes = 1 Then
-                                    RetCYRIBEXRe.Name = "ドラフト品質解像度"
+                                    RetNSDRe.Name = "ドラフト品質解像度"
                                 Else
-                                    RetCYRIBEXRe.Name = "ドラフト品質解像度 (" & .X.ToString & ")"
+                                    RetNSDRe.Name = "ドラフト品質解像度 (" & .X.ToString & ")"
                                 End If
                             Case Printing.PrinterResolutionKind.Custom
                                 'カスタム解像度
-                                RetCYRIBEXRe.Name = "カスタム解像度 (" & .X.ToString & ")"
+                                RetNSDRe.Name = "カスタム解像度 (" & .X.ToString & ")"
                         End Select
                     End With
-                    .Items.Add(RetCYRIBEXRe)
+                    .Items.Add(RetNSDRe)
 
                     ' The default resolution is matched on Kind and X only; Y is ignored.
                     If ObjRe.Kind = Me.Cls_PD.DefaultPageSettings.PrinterResolution.Kind AndAlso _
@@ -995,14 +995,14 @@ Public Class Dialog_SetPrinter
                 ' state through Chk_PaperKind.
                 If .SelectedIndex = -1 Then
                     '　「プリンター名(N): combobox」内で選択されていること
-                    CYRIBEXMsgBox("プリンターが指定されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
+                    NSDMsgBox("プリンターが指定されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
                     Exit Sub
                 End If
             End With
 
             Using ObjDlg As New Dialog_SelectPaperSize
                 With ObjDlg
-                    .SelectNo = Dialog_SelectPaperSize.CYRIBEX_D_SPS_Style.Style_MaxWidth
+                    .SelectNo = Dialog_SelectPaperSize.NSD_D_SPS_Style.Style_MaxWidth
                     .SelectStartValue = SngCls_SelectStartValue
                     .SelectEndValue = SngCls_SelectEndValue
                     .SelectValue = SngCls_Create_PaperWidth
@@ -1017,7 +1017,7 @@ Public Class Dialog_SetPrinter
 
                         StrPrinterName = Me.Cmb_PrinterName.SelectedItem.ToString
                         '定型用紙追加
-                        Using ObjCYRIBEXPrinterSetting As New PrinterSetting
+                        Using ObjNSDPrinterSetting As New PrinterSetting
 
                             With Me.Cmb_PaperKind
                                 ObjFormInfo1 = New PrinterSetting.FORM_INFO_1
@@ -1028,9 +1028,9 @@ Public Class Dialog_SetPrinter
                                 ' Style_SelectWidth a non-zero value switches IsOkPaperSize to an
                                 ' exact width match.
                                 Select Case ObjDlg.SelectNo
-                                    Case Dialog_SelectPaperSize.CYRIBEX_D_SPS_Style.Style_MaxWidth
+                                    Case Dialog_SelectPaperSize.NSD_D_SPS_Style.Style_MaxWidth
                                         '幅最大 "プリンター用紙を選択して幅最大を検索するのでここでは何もしない"
-                                    Case Dialog_SelectPaperSize.CYRIBEX_D_SPS_Style.Style_SelectWidth
+                                    Case Dialog_SelectPaperSize.NSD_D_SPS_Style.Style_SelectWidth
                                         '幅選択
                                         DblSelectPaperWidth = ObjDlg.SelectValue
                                 End Select
@@ -1050,13 +1050,13 @@ Public Class Dialog_SetPrinter
                                     '検索 同選択用紙が取得できた
                                     For Lng_DlgLoopCounter = 0 To .Items.Count - 1
                                         '用紙のサイズを取得します。
-                                        If ObjCYRIBEXPrinterSetting.GetForm(StrPrinterName, CType(.Items(Lng_DlgLoopCounter), System.Drawing.Printing.PaperSize).PaperName, ObjFormInfo1) Then
-                                            If IsOkPaperSize(ObjFormInfo1, ObjCYRIBEXPrinterSetting, Str_DlgErrMsg, DblSelectPaperWidth) Then
+                                        If ObjNSDPrinterSetting.GetForm(StrPrinterName, CType(.Items(Lng_DlgLoopCounter), System.Drawing.Printing.PaperSize).PaperName, ObjFormInfo1) Then
+                                            If IsOkPaperSize(ObjFormInfo1, ObjNSDPrinterSetting, Str_DlgErrMsg, DblSelectPaperWidth) Then
                                                 ' Style_MaxWidth scans every entry and keeps the
                                                 ' widest form that passes. Style_SelectWidth takes
                                                 ' the first form that passes.
                                                 Select Case ObjDlg.SelectNo
-                                                    Case Dialog_SelectPaperSize.CYRIBEX_D_SPS_Style.Style_MaxWidth
+                                                    Case Dialog_SelectPaperSize.NSD_D_SPS_Style.Style_MaxWidth
                                                         '幅最大
                                                         If Sng_DlgPaperWidth < CType(ObjFormInfo1.Size.cx, Single) Then
                                                             '領域の幅よりサイズが大きい場合
@@ -1064,7 +1064,7 @@ Public Class Dialog_SetPrinter
                                                             Lng_GetSelectPaperSizeIndex = Lng_DlgLoopCounter
                                                         End If
 
-                                                    Case Dialog_SelectPaperSize.CYRIBEX_D_SPS_Style.Style_SelectWidth
+                                                    Case Dialog_SelectPaperSize.NSD_D_SPS_Style.Style_SelectWidth
                                                         '幅選択
                                                         Sng_DlgPaperWidth = CType(ObjFormInfo1.Size.cx, Single)
                                                         Lng_GetSelectPaperSizeIndex = Lng_DlgLoopCounter
@@ -1084,11 +1084,11 @@ Public Class Dialog_SetPrinter
 
                                         Sng_DlgPaperHight = 0
                                         'これは、アプリケーションで定義された定型用紙を検索しています。
-                                        If ObjCYRIBEXPrinterSetting.GetFormsList(.SelectedItem.ToString, _FORM_INFO_1, PrinterSetting.FORM.FORM_USER) Then
+                                        If ObjNSDPrinterSetting.GetFormsList(.SelectedItem.ToString, _FORM_INFO_1, PrinterSetting.FORM.FORM_USER) Then
                                             If _FORM_INFO_1 IsNot Nothing Then
                                                 For Lng_DlgLoopSearch = 0 To _FORM_INFO_1.Length - 1
                                                     '指定している用紙が有るか確認します
-                                                    If IsOkPaperSize(_FORM_INFO_1(Lng_DlgLoopSearch), ObjCYRIBEXPrinterSetting, Str_DlgErrMsg, DblSelectPaperWidth) Then
+                                                    If IsOkPaperSize(_FORM_INFO_1(Lng_DlgLoopSearch), ObjNSDPrinterSetting, Str_DlgErrMsg, DblSelectPaperWidth) Then
                                                         ' There is no Exit For, so when several user forms
                                                         ' pass, the last one found is used.
                                                         Lng_DlgPaperAddIndex = Lng_DlgLoopSearch
@@ -1112,7 +1112,7 @@ Public Class Dialog_SetPrinter
                                                     Sng_DlgAddPaperHight = 0
 
                                                     '-------------------------------------------------------------------------
-                                                    If ObjCYRIBEXPrinterSetting.GetMaxPaperSize(StrPrinterName, False, _
+                                                    If ObjNSDPrinterSetting.GetMaxPaperSize(StrPrinterName, False, _
                                                                                             Sng_DlgAddPaperWidth, _
                                                                                             Sng_DlgAddPaperHight) Then
 
@@ -1121,9 +1121,9 @@ Public Class Dialog_SetPrinter
                                                         SizeL.cy = CInt(SngCls_Create_PaperHeight)
 
                                                         Select Case ObjDlg.SelectNo
-                                                            Case Dialog_SelectPaperSize.CYRIBEX_D_SPS_Style.Style_MaxWidth
+                                                            Case Dialog_SelectPaperSize.NSD_D_SPS_Style.Style_MaxWidth
                                                                 SizeL.cx = CInt(Sng_DlgAddPaperWidth)
-                                                            Case Dialog_SelectPaperSize.CYRIBEX_D_SPS_Style.Style_SelectWidth
+                                                            Case Dialog_SelectPaperSize.NSD_D_SPS_Style.Style_SelectWidth
                                                                 SizeL.cx = CInt(SngCls_Create_PaperWidth)
                                                         End Select
 
@@ -1153,7 +1153,7 @@ Public Class Dialog_SetPrinter
                                                         Loop While BlnBackupSame
 
                                                         '追加する用紙名はプリンターの用紙一覧にないです
-                                                        If ObjCYRIBEXPrinterSetting.AddForm(StrPrinterName, StrBackupPaperName, SizeL, RecTL) Then
+                                                        If ObjNSDPrinterSetting.AddForm(StrPrinterName, StrBackupPaperName, SizeL, RecTL) Then
                                                             Bln_DlgLoopPaperAdd = True
                                                         End If
                                                     End If
@@ -1169,7 +1169,7 @@ Public Class Dialog_SetPrinter
                                 If Lng_GetSelectPaperSizeIndex <> -1 Then
                                     .SelectedIndex = Lng_GetSelectPaperSizeIndex
                                 Else
-                                    If CYRIBEXMsgBox("用紙が設定できません。" & vbCrLf & _
+                                    If NSDMsgBox("用紙が設定できません。" & vbCrLf & _
                                                  "用紙の指定を外します。" & vbCrLf & _
                                                  "よろしいですか？", MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, Nothing _
                                                  ) = Windows.Forms.DialogResult.Yes Then
@@ -1178,7 +1178,7 @@ Public Class Dialog_SetPrinter
                                         Me.Chk_PaperKind.Checked = False
                                         Chk_PaperKind_CheckedChanged_Sub()
                                     Else
-                                        CYRIBEXMsgBox("用紙が設定できません。" & vbCrLf & _
+                                        NSDMsgBox("用紙が設定できません。" & vbCrLf & _
                                                   "用紙を手動で作成し、用紙に設定してください。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
                                     End If
                                 End If
@@ -1270,19 +1270,19 @@ Public Class Dialog_SetPrinter
                     .PatternNoLock = True
                     ' Array.Clone is shallow, so the editor shares the layout entries with this
                     ' dialog.
-                    .PrintLayOutInfoList = Me.Cls_CYRIBEXPrinterPrintLayoutInfoList.Clone
+                    .PrintLayOutInfoList = Me.Cls_NSDPrinterPrintLayoutInfoList.Clone
                     .InitPrintLayOutInfo = Me.InitPrintLayOutInfo.Clone
 
                     ' The pattern is backed up, filled from the controls for the layout editor,
                     ' and restored after the editor closes, whatever its result. Unsaved printer
                     ' changes therefore reach the editor but are not kept in the list by this
                     ' button.
-                    Dim DialogSave_PrinterSettingInfo As New CYRIBEXPrinterInfo.SettingInfo
-                    DialogSave_PrinterSettingInfo = Me.Cls_CYRIBEXPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex).Clone
+                    Dim DialogSave_PrinterSettingInfo As New NSDPrinterInfo.SettingInfo
+                    DialogSave_PrinterSettingInfo = Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex).Clone
 
-                    Me.SetInputData(Me.Cls_CYRIBEXPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex))
+                    Me.SetInputData(Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex))
 
-                    .PrintSettingInfo = CType(Me.Cls_CYRIBEXPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex).Clone, CYRIBEXPrinterInfo.SettingInfo)
+                    .PrintSettingInfo = CType(Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex).Clone, NSDPrinterInfo.SettingInfo)
                     .RunInfo = Me.RunInfo
 
                     .Event_P_PrintPreviewShow = Me.IntCls_Event_PrintPreviewShow
@@ -1290,16 +1290,16 @@ Public Class Dialog_SetPrinter
                     If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                         ' The layout file is written as soon as the editor returns OK, independent
                         ' of whether this dialog later ends with OK or Cancel.
-                        Me.Cls_CYRIBEXPrinterPrintLayoutInfoList = .PrintLayOutInfoList.Clone
+                        Me.Cls_NSDPrinterPrintLayoutInfoList = .PrintLayOutInfoList.Clone
 
-                        Dim PrinterInfo As CYRIBEXPrinterInfo
-                        PrinterInfo = New CYRIBEXPrinterInfo
+                        Dim PrinterInfo As NSDPrinterInfo
+                        PrinterInfo = New NSDPrinterInfo
                         'あえて全パターン無効にする
-                        PrinterInfo.WriteInfo_PrinterLayOut(Me.StrCls_InformationFolder, -1, Me.Cls_CYRIBEXPrinterPrintLayoutInfoList)
+                        PrinterInfo.WriteInfo_PrinterLayOut(Me.StrCls_InformationFolder, -1, Me.Cls_NSDPrinterPrintLayoutInfoList)
                         PrinterInfo = Nothing
                     End If
 
-                    Me.Cls_CYRIBEXPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex) = CType(DialogSave_PrinterSettingInfo.Clone, CYRIBEXPrinterInfo.SettingInfo)
+                    Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex) = CType(DialogSave_PrinterSettingInfo.Clone, NSDPrinterInfo.SettingInfo)
 
                 End With
             End Using
@@ -1311,7 +1311,7 @@ Public Class Dialog_SetPrinter
 
     Private Sub Btn_PrinterProperty_Click(sender As Object, e As EventArgs) Handles Btn_PrinterProperty.Click
         Try
-            Using opt As New CYRIBEXPrinterSetting
+            Using opt As New NSDPrinterSetting
                 Dim StrPrinterName As String = Nothing
 
                 With Me.Cmb_PrinterName

@@ -1,13 +1,13 @@
 Imports System.Data.OleDb
-Imports CYRIBEX_DataFileInfo = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_DataFileInfo
-Imports CYRIBEX_SQL_ORDER = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_DataFileInfo.CYRIBEX_SQL_ORDER
-Imports CYRIBEX_SQL_WHERE = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_DataFileInfo.CYRIBEX_SQL_WHERE
-Imports CYRIBEX_SQL_WHERE_DATA = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_DataFileInfo.CYRIBEX_SQL_WHERE_DATA
-Imports CYRIBEX_SEARCH_INFO = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_DataFileInfo.CYRIBEX_SEARCH_INFO
-Imports CYRIBEX_DENPYOU_NO_STYLE = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE
-Imports CYRIBEX_BUMON_NO_STYLE = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_BUMON_NO_STYLE
-Imports CYRIBEX_TANTOU_NO_STYLE = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_TANTOU_NO_STYLE
-Imports CYRIBEX_GYOUSHA_NO_STYLE = DenpyouPrint.CYRIBEXDataFile.CYRIBEX_GYOUSHA_NO_STYLE
+Imports NSD_DataFileInfo = DenpyouPrint.NSDDataFile.NSD_DataFileInfo
+Imports NSD_SQL_ORDER = DenpyouPrint.NSDDataFile.NSD_DataFileInfo.NSD_SQL_ORDER
+Imports NSD_SQL_WHERE = DenpyouPrint.NSDDataFile.NSD_DataFileInfo.NSD_SQL_WHERE
+Imports NSD_SQL_WHERE_DATA = DenpyouPrint.NSDDataFile.NSD_DataFileInfo.NSD_SQL_WHERE_DATA
+Imports NSD_SEARCH_INFO = DenpyouPrint.NSDDataFile.NSD_DataFileInfo.NSD_SEARCH_INFO
+Imports NSD_DENPYOU_NO_STYLE = DenpyouPrint.NSDDataFile.NSD_DENPYOU_NO_STYLE
+Imports NSD_BUMON_NO_STYLE = DenpyouPrint.NSDDataFile.NSD_BUMON_NO_STYLE
+Imports NSD_TANTOU_NO_STYLE = DenpyouPrint.NSDDataFile.NSD_TANTOU_NO_STYLE
+Imports NSD_GYOUSHA_NO_STYLE = DenpyouPrint.NSDDataFile.NSD_GYOUSHA_NO_STYLE
 
 Partial Module Mdl_SystemMain
     ''' <summary>
@@ -15,11 +15,11 @@ Partial Module Mdl_SystemMain
     ''' </summary>
     ''' <remarks>2015/08/28</remarks>
     Public Function SetAutoNoCount(
-        ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo,
-        ByVal IntVal_TableNo As CYRIBEXSystemTable.TableNo,
+        ByVal ClsVal_FileInfo As NSD_DataFileInfo,
+        ByVal IntVal_TableNo As NSDSystemTable.TableNo,
         ByVal IntVal_SearchInfoNo As Integer,
-        ByVal ClsVal_DenpyouNoInfo As CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info,
-        ByRef ClsRef_TextBox() As CYRIBEXTextBox) As Boolean
+        ByVal ClsVal_DenpyouNoInfo As NSDSystemTable.NSDDenpyouNo_Info,
+        ByRef ClsRef_TextBox() As NSDTextBox) As Boolean
         ' Pads the number already typed into the auto-numbered field to its configured length.
         ' Returns False only when an exception leaves the outer Try. Errors inside the date
         ' handling are swallowed and still give True. ClsRef_TextBox must run parallel to the
@@ -56,14 +56,14 @@ Partial Module Mdl_SystemMain
                             '自動採番項目が既に入力されているとき
                             StrWk_NowData = StrWk_NowData.Trim
                             Select Case IntVal_TableNo
-                                Case CYRIBEXSystemTable.TableNo.Tbl_Denpyou
+                                Case NSDSystemTable.TableNo.Tbl_Denpyou
                                     '伝票の時
-                                    Dim CLS_DenpyouNo_Info_Work As CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info = Nothing
+                                    Dim CLS_DenpyouNo_Info_Work As NSDSystemTable.NSDDenpyouNo_Info = Nothing
                                     ' Without caller-supplied settings, the slip number style is
                                     ' read afresh on every call.
                                     If ClsVal_DenpyouNoInfo Is Nothing = True Then
                                         If CLS_DenpyouNo_Info_Work Is Nothing = True Then
-                                            CLS_DenpyouNo_Info_Work = New CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info
+                                            CLS_DenpyouNo_Info_Work = New NSDSystemTable.NSDDenpyouNo_Info
                                         End If
                                         ReadDenpyouNoInfo(CLS_DenpyouNo_Info_Work)
                                     Else
@@ -71,9 +71,9 @@ Partial Module Mdl_SystemMain
                                     End If
                                     Dim IntWk_DenkyoNoLen As Integer = 0
 
-                                    Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_MASK
+                                    Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_MASK
 
-                                        Case CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_NO
+                                        Case NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_NO
                                             IntWk_DenkyoNoLen = 8
                                             ' A value at or above the length is left unchanged,
                                             ' and PadLeft never shortens, so nothing is cut.
@@ -109,10 +109,10 @@ Partial Module Mdl_SystemMain
                                                 End If
                                             End If
 
-                                            Dim DteClass_DateEdit As CYRIBEXDate = Nothing
+                                            Dim DteClass_DateEdit As NSDDate = Nothing
                                             Try
 
-                                                DteClass_DateEdit = New CYRIBEXDate
+                                                DteClass_DateEdit = New NSDDate
                                                 ' Only the low 16 bits of the style choose the
                                                 ' layout here.
                                                 Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And CInt(&HFFFFUI)
@@ -183,13 +183,13 @@ Partial Module Mdl_SystemMain
                                                         ' If the style matches neither Year6 nor Year7, both
                                                         ' lengths stay 0. The test below is then always true
                                                         ' and the text is left unchanged.
-                                                        Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_MASK
+                                                        Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_MASK
 
-                                                            Case CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_Year6
+                                                            Case NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_Year6
                                                                 IntWk_NoLen = 6
                                                                 IntWk_DenkyoNoLen = 8
 
-                                                            Case CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_Year7
+                                                            Case NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_Year7
                                                                 IntWk_NoLen = 7
                                                                 IntWk_DenkyoNoLen = 9
 
@@ -263,10 +263,10 @@ Partial Module Mdl_SystemMain
     ''' </summary>
     ''' <remarks>2015/08/28</remarks>
     Public Function SetAutoNoCount(
-        ByVal ClsVal_FileInfo As CYRIBEX_DataFileInfo,
-        ByVal IntVal_TableNo As CYRIBEXSystemTable.TableNo,
+        ByVal ClsVal_FileInfo As NSD_DataFileInfo,
+        ByVal IntVal_TableNo As NSDSystemTable.TableNo,
         ByVal IntVal_SearchInfoNo As Integer,
-        ByVal ClsVal_DenpyouNoInfo As CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info,
+        ByVal ClsVal_DenpyouNoInfo As NSDSystemTable.NSDDenpyouNo_Info,
         ByRef ClsRef_TextBox As TextBox) As Boolean
         ' Same padding as the array overload, but for a single box. This one box is tested and
         ' written whenever any field name matches, so it must belong to the auto-numbered field.
@@ -299,12 +299,12 @@ Partial Module Mdl_SystemMain
                             '自動採番項目が既に入力されているとき
                             StrWk_NowData = StrWk_NowData.Trim
                             Select Case IntVal_TableNo
-                                Case CYRIBEXSystemTable.TableNo.Tbl_Denpyou
+                                Case NSDSystemTable.TableNo.Tbl_Denpyou
                                     '伝票の時
-                                    Dim CLS_DenpyouNo_Info_Work As CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info = Nothing
+                                    Dim CLS_DenpyouNo_Info_Work As NSDSystemTable.NSDDenpyouNo_Info = Nothing
                                     If ClsVal_DenpyouNoInfo Is Nothing = True Then
                                         If CLS_DenpyouNo_Info_Work Is Nothing = True Then
-                                            CLS_DenpyouNo_Info_Work = New CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info
+                                            CLS_DenpyouNo_Info_Work = New NSDSystemTable.NSDDenpyouNo_Info
                                         End If
                                         ReadDenpyouNoInfo(CLS_DenpyouNo_Info_Work)
                                     Else
@@ -312,9 +312,9 @@ Partial Module Mdl_SystemMain
                                     End If
                                     Dim IntWk_DenkyoNoLen As Integer = 0
 
-                                    Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_MASK
+                                    Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_MASK
 
-                                        Case CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_NO
+                                        Case NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_NO
                                             IntWk_DenkyoNoLen = 8
                                             If StrWk_NowData.Length >= IntWk_DenkyoNoLen = True Then
                                                 ' A value already at the length is kept, and the
@@ -341,10 +341,10 @@ Partial Module Mdl_SystemMain
                                                 End If
                                             End If
 
-                                            Dim DteClass_DateEdit As CYRIBEXDate = Nothing
+                                            Dim DteClass_DateEdit As NSDDate = Nothing
                                             Try
 
-                                                DteClass_DateEdit = New CYRIBEXDate
+                                                DteClass_DateEdit = New NSDDate
                                                 Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And CInt(&HFFFFUI)
 
                                                     Case 2, 4
@@ -399,13 +399,13 @@ Partial Module Mdl_SystemMain
                                                         Dim IntWk_NoLen As Integer = 0
                                                         ' An unmatched style leaves both lengths at 0, so
                                                         ' the text stays unchanged.
-                                                        Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_MASK
+                                                        Select Case CLS_DenpyouNo_Info_Work.Int_DenpyoNoStyle And NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_MASK
 
-                                                            Case CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_Year6
+                                                            Case NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_Year6
                                                                 IntWk_NoLen = 6
                                                                 IntWk_DenkyoNoLen = 8
 
-                                                            Case CYRIBEXDataFile.CYRIBEX_DENPYOU_NO_STYLE.STYLE_Year7
+                                                            Case NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_Year7
                                                                 IntWk_NoLen = 7
                                                                 IntWk_DenkyoNoLen = 9
 

@@ -22,7 +22,7 @@ Partial Module Mdl_SystemMain
 
         Try
 
-            Using My_File As New CYRIBEXLibrary.CYRIBEXFile
+            Using My_File As New NSDLibrary.NSDFile
 
                 'プログラムのパスを取得
                 StrTmpPathName = My_File.GetMyPath
@@ -63,7 +63,7 @@ Partial Module Mdl_SystemMain
         Dim StrTmpPathName As String = Nothing
 
         Try
-            Using My_File As New CYRIBEXLibrary.CYRIBEXFile
+            Using My_File As New NSDLibrary.NSDFile
 
                 'プログラムのパスを取得
                 StrTmpPathName = My_File.GetMyPath
@@ -113,7 +113,7 @@ Partial Module Mdl_SystemMain
                 StrTmp_FillName &= StrPub_SystemIniFileName
 
 
-                Using MyFile As New CYRIBEXLibrary.CYRIBEXFile
+                Using MyFile As New NSDLibrary.NSDFile
 
                     '指定されたファイルは存在するか？
                     BlnTmp_Ret = MyFile.IsFile(StrTmp_FillName)
@@ -157,7 +157,7 @@ Partial Module Mdl_SystemMain
                 StrTmp_FillName = StrTmp_FillName & "V3_" & StrMdl_DenpyouNoInfoFileName
 
 
-                Using MyFile As New CYRIBEXLibrary.CYRIBEXFile
+                Using MyFile As New NSDLibrary.NSDFile
 
                     '指定されたファイルは存在するか？
                     BlnTmp_Ret = MyFile.IsFile(StrTmp_FillName)
@@ -179,7 +179,7 @@ Partial Module Mdl_SystemMain
     ''' </summary>
     ''' <param name="ClsRef_DenpyouNoInfo">伝票№記憶情報クラス</param>
     ''' <remarks></remarks>
-    Public Sub ReadDenpyouNoInfo(ByRef ClsRef_DenpyouNoInfo As CYRIBEXLibrary.CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info)
+    Public Sub ReadDenpyouNoInfo(ByRef ClsRef_DenpyouNoInfo As NSDLibrary.NSDSystemTable.NSDDenpyouNo_Info)
 
         Try
 
@@ -208,7 +208,7 @@ Partial Module Mdl_SystemMain
                         Do
 
                             BlnTmp_RetryFlag = False
-                            Dim My_XmlSr As New XmlSerializer(GetType(CYRIBEXLibrary.CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info))
+                            Dim My_XmlSr As New XmlSerializer(GetType(NSDLibrary.NSDSystemTable.NSDDenpyouNo_Info))
 
                             Try
 
@@ -219,7 +219,7 @@ Partial Module Mdl_SystemMain
                                     'ファイルが空でない場合、処理をする
                                     If My_FileSm.Length <> 0 Then
 
-                                        ClsRef_DenpyouNoInfo = CType(My_XmlSr.Deserialize(My_FileSm), CYRIBEXLibrary.CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info)
+                                        ClsRef_DenpyouNoInfo = CType(My_XmlSr.Deserialize(My_FileSm), NSDLibrary.NSDSystemTable.NSDDenpyouNo_Info)
 
                                     End If
 
@@ -265,7 +265,7 @@ Partial Module Mdl_SystemMain
     ''' </summary>
     ''' <param name="ClsVal_DenpyouNoInfo">伝票№記憶情報クラス</param>
     ''' <remarks></remarks>
-    Public Sub WriteDenpyouNoInfo(ByVal ClsVal_DenpyouNoInfo As CYRIBEXLibrary.CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info)
+    Public Sub WriteDenpyouNoInfo(ByVal ClsVal_DenpyouNoInfo As NSDLibrary.NSDSystemTable.NSDDenpyouNo_Info)
 
         Try
 
@@ -298,7 +298,7 @@ Partial Module Mdl_SystemMain
             Do
 
                 BlnTmp_RetryFlag = False
-                Dim My_XmlSr As New XmlSerializer(GetType(CYRIBEXLibrary.CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info))
+                Dim My_XmlSr As New XmlSerializer(GetType(NSDLibrary.NSDSystemTable.NSDDenpyouNo_Info))
 
                 Try
 

@@ -1,4 +1,4 @@
-Imports CYRIBEXClass
+Imports NSDClass
 
 Partial Module Mdl_SystemMain
 
@@ -9,7 +9,7 @@ Partial Module Mdl_SystemMain
     ''' and automatic totals for the manifest slip. BlnVal_AbridgedEdition selects the short form.
     ''' BlnVal_PrintPatternConvert stops setup after the layouts and settings are read.
     ''' </summary>
-    Public Sub Init_ManifestWastes(ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo,
+    Public Sub Init_ManifestWastes(ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo,
                                    ByVal StrVal_ImageFileName() As String,
                                    Optional ByVal BlnVal_AbridgedEdition As Boolean = False,
                                    Optional ByVal BlnVal_PrintPatternConvert As Boolean = False)
@@ -37,7 +37,7 @@ Partial Module Mdl_SystemMain
 
             'マスタ情報
             If ClsPub_ManifestWastes Is Nothing Then
-                ClsPub_ManifestWastes = New CYRIBEXManifest.CYRIBEXManifest_Wastes
+                ClsPub_ManifestWastes = New NSDManifest.NSDManifest_Wastes
             End If
             ' The folder is stored on ClsRef_DKind before Init_DenpyouKind runs.
             ClsRef_DKind.Str_DenpyoReadStructureInfoInformationFolder =
@@ -47,17 +47,17 @@ Partial Module Mdl_SystemMain
 
             '伝票情報クラス
             If ClsPub_ManifestWastes_Data Is Nothing Then
-                ClsPub_ManifestWastes_Data = New CYRIBEXManifest.CYRIBEXManifest_Wastes.Wastes_Data
+                ClsPub_ManifestWastes_Data = New NSDManifest.NSDManifest_Wastes.Wastes_Data
             End If
 
             'マスタ情報クラス
             If ClsPub_ManifestWastes_DataInfo Is Nothing Then
-                ClsPub_ManifestWastes_DataInfo = New CYRIBEXSystemTable.CYRIBEXTbl_Manifest_Wastes_Info
+                ClsPub_ManifestWastes_DataInfo = New NSDSystemTable.NSDTbl_Manifest_Wastes_Info
             End If
 
             'プリンタ設定
             If ClsRef_DKind.Cls_PPI_InitData Is Nothing Then
-                ClsRef_DKind.Cls_PPI_InitData = New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo
+                ClsRef_DKind.Cls_PPI_InitData = New NSDPrinterPrintInfo.NSD_P_LayoutInfo
             End If
             ' This runs before ClsPub_Denpyou_PRunInfo(IntIndex) is read below.
             Call Init_DenpyouPRunInfo(IntIndex)
@@ -67,30 +67,30 @@ Partial Module Mdl_SystemMain
             ReDim Preserve ClsRef_DKind.Cls_PPI_List(10)
             ReDim Preserve ClsRef_DKind.Cls_Printer_SettingInfoList(10)
 
-            Dim Cls_CYRIBEX_Manifest_Wastes As New CYRIBEXManifest.CYRIBEXManifest_Wastes
+            Dim Cls_NSD_Manifest_Wastes As New NSDManifest.NSDManifest_Wastes
             ClsRef_DKind.Str_PrinterInformationFolder =
-                Cls_CYRIBEX_Manifest_Wastes.PrinterInformationFolder
+                Cls_NSD_Manifest_Wastes.PrinterInformationFolder
 
-            Dim Cls_CYRIBEXPrinterInfo = New CYRIBEXPrinterInfo
+            Dim Cls_NSDPrinterInfo = New NSDPrinterInfo
 
-            Using ClsMdl_PrintLayoutStdInfo = New CYRIBEX_PrinterInfo.CYRIBEX_PrinterLayoutStdInfo
+            Using ClsMdl_PrintLayoutStdInfo = New NSD_PrinterInfo.NSD_PrinterLayoutStdInfo
                 '標準フォーマット　一般廃棄物管理票（マニフェスト）
-                Call Cls_CYRIBEX_Manifest_Wastes.Init_ManifestWastes_Item(ClsRef_DKind.Cls_PPI_InitData)
+                Call Cls_NSD_Manifest_Wastes.Init_ManifestWastes_Item(ClsRef_DKind.Cls_PPI_InitData)
                 For IntCnt = 0 To ClsRef_DKind.Cls_PPI_List.Length - 1
-                    Call Cls_CYRIBEX_Manifest_Wastes.Init_ManifestWastes_Item(
+                    Call Cls_NSD_Manifest_Wastes.Init_ManifestWastes_Item(
                                     ClsRef_DKind.Cls_PPI_List(IntCnt))
 
-                    Call Cls_CYRIBEXPrinterInfo.ReadInfo_PrinterLayOut(Cls_CYRIBEX_Manifest_Wastes.PrinterInformationFolder, IntCnt,
+                    Call Cls_NSDPrinterInfo.ReadInfo_PrinterLayOut(Cls_NSD_Manifest_Wastes.PrinterInformationFolder, IntCnt,
                         ClsRef_DKind.Cls_PPI_List,
                         ClsRef_DKind.Cls_PPI_InitData,
-                        Mdl_CYRIBEXSystemCommonInformation.BlnPub_ResetStarting,
+                        Mdl_NSDSystemCommonInformation.BlnPub_ResetStarting,
                         BlnVal_PrintPatternConvert)
 
-                    ClsRef_DKind.Cls_Printer_SettingInfoList(IntCnt) = New CYRIBEXPrinterInfo.SettingInfo
-                    Call Cls_CYRIBEXPrinterInfo.ReadInfo_PrinterSetting(
-                                        Cls_CYRIBEX_Manifest_Wastes.PrinterInformationFolder, IntCnt,
+                    ClsRef_DKind.Cls_Printer_SettingInfoList(IntCnt) = New NSDPrinterInfo.SettingInfo
+                    Call Cls_NSDPrinterInfo.ReadInfo_PrinterSetting(
+                                        Cls_NSD_Manifest_Wastes.PrinterInformationFolder, IntCnt,
                                         ClsRef_DKind.Cls_Printer_SettingInfoList,
-                                        Mdl_CYRIBEXSystemCommonInformation.BlnPub_ResetStarting)
+                                        Mdl_NSDSystemCommonInformation.BlnPub_ResetStarting)
 
                     ' The standard pattern name is assigned after both reads, so it is the name
                     ' that remains on the layout and the setting.
@@ -98,7 +98,7 @@ Partial Module Mdl_SystemMain
                     ClsRef_DKind.Cls_Printer_SettingInfoList(IntCnt).Str_Name = ClsMdl_PrintLayoutStdInfo.GetStdPattenName(IntCnt)
                 Next
             End Using
-            Cls_CYRIBEXPrinterInfo = Nothing
+            Cls_NSDPrinterInfo = Nothing
 
             ' Conversion mode needs only the layouts and settings read above. Paper size, images,
             ' CSV setup and totals are skipped, and Cls_RunInfo is not assigned.
@@ -156,19 +156,19 @@ Partial Module Mdl_SystemMain
             ' Pass 0 prepares the initial data and pass 1 the data. Both passes get the same CSV
             ' setup and the same totals.
             For IntCnt = 0 To 1
-                Dim ClsM_DataInfo As CYRIBEX_Denpyo_ReadData_Info = Nothing
+                Dim ClsM_DataInfo As NSD_Denpyo_ReadData_Info = Nothing
                 Select Case IntCnt
                     Case 0
                         '★初期データ
                         If ClsRef_DKind.Cls_Read_InitFileInfo Is Nothing = True Then
-                            ClsRef_DKind.Cls_Read_InitFileInfo = New CYRIBEX_Denpyo_ReadData_Info
+                            ClsRef_DKind.Cls_Read_InitFileInfo = New NSD_Denpyo_ReadData_Info
 
                         End If
                         ClsM_DataInfo = ClsRef_DKind.Cls_Read_InitFileInfo
                     Case 1
                         '★データ
                         If ClsRef_DKind.Cls_Read_FileInfo Is Nothing Then
-                            ClsRef_DKind.Cls_Read_FileInfo = New CYRIBEX_Denpyo_ReadData_Info
+                            ClsRef_DKind.Cls_Read_FileInfo = New NSD_Denpyo_ReadData_Info
                         End If
                         ClsM_DataInfo = ClsRef_DKind.Cls_Read_FileInfo
                 End Select
@@ -176,8 +176,8 @@ Partial Module Mdl_SystemMain
                 '★CSV情報　初期化
                 If ClsPub_SystemTableWrite Is Nothing = False Then
                     Call Init_CSVInfo(ClsM_DataInfo, IntIndex,
-                            ClsPub_SystemTableWrite.GetTableFieldMaxCount(CYRIBEXSystemTable.TableNo.Tbl_Denpyou, 1,
-                            CYRIBEXSystemTableWrite.CYRIBEX_MAX_INDEX_STYLE.Style_All
+                            ClsPub_SystemTableWrite.GetTableFieldMaxCount(NSDSystemTable.TableNo.Tbl_Denpyou, 1,
+                            NSDSystemTableWrite.NSD_MAX_INDEX_STYLE.Style_All
                             ))
                 End If
 
@@ -187,12 +187,12 @@ Partial Module Mdl_SystemMain
                         '★初期データ
                     Case 1
                         '★データ
-                        Dim ClsM_DenpyoDataInfo = New CYRIBEX_DenpyoDataInfo
+                        Dim ClsM_DenpyoDataInfo = New NSD_DenpyoDataInfo
                         ' Only the short form reads its data structure here. The full form keeps
                         ' what the CSV setup left.
                         If BlnVal_AbridgedEdition = True Then
-                            Call ClsM_DenpyoDataInfo.ReadInfo_DenpyouReadData(Cls_CYRIBEX_Manifest_Wastes.DenpyoReadStructureInfoInformationFolder, ClsM_DataInfo,
-                                Mdl_CYRIBEXSystemCommonInformation.BlnPub_ResetStarting, False)
+                            Call ClsM_DenpyoDataInfo.ReadInfo_DenpyouReadData(Cls_NSD_Manifest_Wastes.DenpyoReadStructureInfoInformationFolder, ClsM_DataInfo,
+                                Mdl_NSDSystemCommonInformation.BlnPub_ResetStarting, False)
                         End If
                         ClsRef_DKind.Cls_Read_FileInfo = ClsM_DataInfo
                         ClsM_DenpyoDataInfo = Nothing
@@ -241,7 +241,7 @@ Partial Module Mdl_SystemMain
                     ' Missing items are created so that every index can take totals settings.
                     For IntCnt2 = 0 To ClsM_DataInfo.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList.Length - 1
                         If ClsM_DataInfo.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntCnt2) Is Nothing = True Then
-                            ClsM_DataInfo.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntCnt2) = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item
+                            ClsM_DataInfo.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntCnt2) = New NSD_DenpyoDataInfo.NSD_DDI_DCI_Item
 
                         End If
                         With ClsM_DataInfo.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntCnt2)
@@ -263,7 +263,7 @@ Partial Module Mdl_SystemMain
                                 For IntCnt_W = 0 To .Int_AutoCalcItemIndex.Length - 1
                                     .Int_AutoCalcItemIndex(IntCnt_W) = AL(IntCnt_W)
                                     If IntCnt_W <> .Int_AutoCalcItemIndex.Length - 1 Then
-                                        .Int_AutoCalcItemFormulaNo(IntCnt_W) = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_FormulaNo.Formula_Plus
+                                        .Int_AutoCalcItemFormulaNo(IntCnt_W) = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_FormulaNo.Formula_Plus
                                     End If
                                 Next
 
@@ -304,234 +304,234 @@ Partial Module Mdl_SystemMain
                     ' stay Nothing.
                     ReDim ClsRef_DKind.Cls_DenpyouData_ItemInfo(44)
 
-                    Dim Ary_CYRIBEX_InputState_Index As CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index = 0
+                    Dim Ary_NSD_InputState_Index As NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index = 0
                     ' Each slot counts the items placed so far with that CtrlStyle, and an item
                     ' takes the count from before its own increment. CtrlStyle is never changed
                     ' from 0 here, so only slot 0 advances.
                     Dim SizeStyle(4) As Object
-                    Dim CtrlStyle As CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE = 0
+                    Dim CtrlStyle As NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE = 0
                     Dim SampleName As String = Nothing
                     Dim SampleData As String = Nothing
                     Do
-                        Select Case Ary_CYRIBEX_InputState_Index
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_Create_YMD
+                        Select Case Ary_NSD_InputState_Index
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Create_YMD
                                 '伝票作成 年月日
                                 SampleName = "伝票作成 年月日"
                                 SampleData = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_Create_YMD_Hour
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Create_YMD_Hour
                                 SampleName = "伝票作成 時"
                                 SampleData = "\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_Create_PrintNo
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Create_PrintNo
                                 '発行番号
                                 SampleName = "発行番号"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_ZipCode
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_ZipCode
                                 '排出事業者 郵便番号
                                 SampleName = "排出事業者 郵便番号"
                                 SampleData = "999-999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_Address
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_Address
                                 '排出事業者 住所
                                 SampleName = "排出事業者 住所"
                                 SampleData = "*-- 排出事業者 住所 \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_EntrepreneurName
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_EntrepreneurName
                                 '排出事業者 事業者名
                                 SampleName = "排出事業者 事業者名"
                                 SampleData = "*-- 排出事業者 事業者名 \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_TypeOfIndustry
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_TypeOfIndustry
                                 '排出事業者 (業種)
                                 SampleName = "排出事業者 (業種)"
                                 SampleData = "*-- 排出事業者 (業種) \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_TellNo
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_TellNo
                                 '排出事業者 電話番号
                                 SampleName = "排出事業者 電話番号"
                                 SampleData = "999-999-999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceNumber
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceNumber
                                 '排出事業者 排出場所番号
                                 SampleName = "排出事業者 排出場所番号"
                                 SampleData = "012345\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceAddress1
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceAddress1
                                 '排出事業者 排出場所住所(上段)
                                 SampleName = "排出事業者 排出場所住所(上段)"
                                 SampleData = "*-- 排出事業者 排出場所住所(上段) \NO --*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceAddress2
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceAddress2
                                 '排出事業者 排出場所住所(下段)
                                 SampleName = "排出事業者 排出場所住所(下段)"
                                 SampleData = "*-- 排出事業者 排出場所住所(下段) \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceName1
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceName1
                                 '排出事業者 排出場所名称(上段)
                                 SampleName = "排出事業者 排出場所名称(上段)"
                                 SampleData = "*-- 排出事業者 排出場所名称(上段) \NO --*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceName2
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceName2
                                 '排出事業者 排出場所名称(下段)
                                 SampleName = "排出事業者 排出場所名称(下段)"
                                 SampleData = "*-- 排出事業者 排出場所名称(下段) \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_Checkmaker_Affiliation
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Checkmaker_Affiliation
                                 '伝票作成者 所属
                                 SampleName = "伝票作成者 所属"
                                 SampleData = "*-- 伝票作成者 所属 \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_Checkmaker_Name
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Checkmaker_Name
                                 '伝票作成者 氏名
                                 SampleName = "伝票作成者 氏名"
                                 SampleData = "*-- 伝票作成者 氏名 \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_Checkmaker_TellNo
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Checkmaker_TellNo
                                 '伝票作成者 電話番号
                                 SampleName = "伝票作成者 電話番号"
                                 SampleData = "999-999-999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_SealOfApproval_Month
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_SealOfApproval_Month
                                 '検印 月
                                 SampleName = "検印 月"
                                 SampleData = "\CHK1-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_SealOfApproval_Day
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_SealOfApproval_Day
                                 '検印 日
                                 SampleName = "検印 日"
                                 SampleData = "\CHK1-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_Total
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_Total
                                 '全体量
                                 SampleName = "全体量"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_KitchenWaste
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_KitchenWaste
                                 '厨芥
                                 SampleName = "厨芥"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_Wastepaper
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_Wastepaper
                                 '紙くず
                                 SampleName = "紙くず"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_TreeWaste
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_TreeWaste
                                 '木くず
                                 SampleName = "木くず"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_FiberWaste
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_FiberWaste
                                 '繊維くず
                                 SampleName = "繊維くず"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_IncinerationResidualAsh
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_IncinerationResidualAsh
                                 '焼却残灰
                                 SampleName = "焼却残灰"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_RoadParkGarbage_Quantity
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_RoadParkGarbage_Quantity
                                 '道路公園ごみ
                                 SampleName = "道路公園ごみ"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_SisaFusa
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_SisaFusa
                                 'しさ、ふさ
                                 SampleName = "しさ、ふさ"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_08_Name
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_08_Name
                                 '08の名称
                                 SampleName = "08の名称"
                                 SampleData = "名称08 \NO"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_08_Value
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_08_Value
                                 '08の値
                                 SampleName = "08の値"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_09_Name
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_09_Name
                                 '09の名称
                                 SampleName = "09の名称"
                                 SampleData = "名称09 \NO"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_09_Value
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_09_Value
                                 '09の値
                                 SampleName = "09の値"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_10_Name
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_10_Name
                                 '10の名称
                                 SampleName = "10の名称"
                                 SampleData = "名称10 \NO"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_KindQuantity_10_Value
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_10_Value
                                 '10の値
                                 SampleName = "10の値"
                                 SampleData = "99999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Number
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Number
                                 '収集・運搬業者 持込み事業者登録番号
                                 SampleName = "収集・運搬業者 持込み事業者登録番号"
                                 SampleData = "999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Driver
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Driver
                                 '収集・運搬業者 運転者名
                                 SampleName = "収集・運搬業者 運転者名"
                                 SampleData = "*-- 運転者名 \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarNo
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarNo
                                 '収集・運搬業者 車両番号
                                 SampleName = "収集・運搬業者 車両番号"
                                 SampleData = "*-- 車両番号 \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_No
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_No
                                 '収集・運搬業者 業者番号
                                 SampleName = "収集・運搬業者 業者番号"
                                 SampleData = "999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_ZipCode
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_ZipCode
                                 '収集・運搬業者 郵便番号
                                 SampleName = "収集・運搬業者 郵便番号"
                                 SampleData = "999-999\CHK0-9"
 
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Address
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Address
                                 '収集・運搬業者 住所
                                 SampleName = "収集・運搬業者 住所"
                                 SampleData = "*-- 収集・運搬業者 住所 \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Name
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Name
                                 '収集・運搬業者 業者名
                                 SampleName = "収集・運搬業者 業者名"
                                 SampleData = "*-- 収集・運搬業者 業者名 \NO --*"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_TellNo
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_TellNo
                                 '収集・運搬業者 電話番号
                                 SampleName = "収集・運搬業者 電話番号"
                                 SampleData = "999-999-999\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Storage
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Storage
                                 '収集・運搬業者 積替・保管
                                 SampleName = "収集・運搬業者 積替・保管"
                                 SampleData = "\CHK0-2"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarStyle
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarStyle
                                 '収集・運搬業者 車種
                                 SampleName = "収集・運搬業者 車種"
                                 SampleData = "\CHK0-5"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarQuantity
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarQuantity
                                 '収集・運搬業者 車両重量
                                 SampleName = "収集・運搬業者 車両重量"
                                 SampleData = "9\CHK0-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_Receipt_Month
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Receipt_Month
                                 '受領印 月
                                 SampleName = "受領印 月"
                                 SampleData = "\CHK1-9"
 
-                            Case CYRIBEXManifest.CYRIBEXManifest_Wastes.CYRIBEX_Wastes_Data_InputState_Index.Txt_Receipt_Day
+                            Case NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Receipt_Day
                                 '受領印 日
                                 SampleName = "受領印 日"
                                 SampleData = "\CHK1-9"
@@ -544,18 +544,18 @@ Partial Module Mdl_SystemMain
 
                         End Select
                         ' The slot index and the ID are both the enum value.
-                        ClsRef_DKind.Cls_DenpyouData_ItemInfo(Ary_CYRIBEX_InputState_Index) =
-                            New CYRIBEX_DenpyoDataInfo.ItemInfo
-                        With ClsRef_DKind.Cls_DenpyouData_ItemInfo(Ary_CYRIBEX_InputState_Index)
+                        ClsRef_DKind.Cls_DenpyouData_ItemInfo(Ary_NSD_InputState_Index) =
+                            New NSD_DenpyoDataInfo.ItemInfo
+                        With ClsRef_DKind.Cls_DenpyouData_ItemInfo(Ary_NSD_InputState_Index)
                             .Name = SampleName
                             .SampleData = SampleData
-                            .ID = Ary_CYRIBEX_InputState_Index
+                            .ID = Ary_NSD_InputState_Index
                             .CtrlStyle = CtrlStyle
                             .CtrlIndex = SizeStyle(CtrlStyle)
                             SizeStyle(CtrlStyle) += 1
                         End With
 
-                        Ary_CYRIBEX_InputState_Index += 1
+                        Ary_NSD_InputState_Index += 1
                     Loop
                 End If
             End If

@@ -1,21 +1,21 @@
 Option Explicit On
 
 Imports DenpyouPrint.Mdl_Common
-Imports DenpyouPrint.Mdl_CYRIBEXSystemCommonInformation
-Imports DenpyouPrint.CYRIBEXManifest
-Imports DenpyouPrint.CYRIBEXPrinterInfo
-Imports DenpyouPrint.CYRIBEXPrinterPrintInfo
-Imports DenpyouPrint.CYRIBEXClass
-Imports DenpyouPrint.CYRIBEX_DenpyoDataInfo
-Imports DenpyouPrint.CYRIBEXSystemTable
-Imports DenpyouPrint.CYRIBEXSystemTableWrite
+Imports DenpyouPrint.Mdl_NSDSystemCommonInformation
+Imports DenpyouPrint.NSDManifest
+Imports DenpyouPrint.NSDPrinterInfo
+Imports DenpyouPrint.NSDPrinterPrintInfo
+Imports DenpyouPrint.NSDClass
+Imports DenpyouPrint.NSD_DenpyoDataInfo
+Imports DenpyouPrint.NSDSystemTable
+Imports DenpyouPrint.NSDSystemTableWrite
 
 Partial Module Mdl_SystemMain
 
     ''' <summary>
     ''' 産業廃棄物管理票(A2票) 初期化 
     ''' </summary>
-    Public Sub Init_ManifestIndustrialWaste_A_Nonstop(ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo _
+    Public Sub Init_ManifestIndustrialWaste_A_Nonstop(ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo _
                                                  , ByVal StrVal_ImageFileName() As String _
                                                  , Optional ByVal BlnVal_AbridgedEdition As Boolean = False _
                                                  , Optional ByVal BlnVal_PrintPatternConvert As Boolean = False)
@@ -37,7 +37,7 @@ Partial Module Mdl_SystemMain
             ' The shared module-level objects are created only on first use. Later calls reuse
             ' them, so data already in them survives a repeated initialisation.
             If (ClsPub_ManifestIndustrialWaste_A_Nonstop Is Nothing) Then
-                ClsPub_ManifestIndustrialWaste_A_Nonstop = New CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_A_Nonstop
+                ClsPub_ManifestIndustrialWaste_A_Nonstop = New NSDManifest.NSDManifest_IndustrialWaste_A_Nonstop
             End If
             ' The folder must be set before Init_DenpyouKind runs, because it is passed in through
             ' ClsRef_DKind.
@@ -49,17 +49,17 @@ Partial Module Mdl_SystemMain
             Call Init_DenpyouKind(ClsRef_DKind)
 
             If (ClsPub_ManifestIndustrialWaste_A_Nonstop_Data Is Nothing) Then
-                ClsPub_ManifestIndustrialWaste_A_Nonstop_Data = New CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_A_Nonstop.IndustrialWaste_A_Nonstop_Data
+                ClsPub_ManifestIndustrialWaste_A_Nonstop_Data = New NSDManifest.NSDManifest_IndustrialWaste_A_Nonstop.IndustrialWaste_A_Nonstop_Data
             End If
 
             If (ClsPub_ManifestIndustrialWaste_A_Nonstop_DataInfo Is Nothing) Then
-                ClsPub_ManifestIndustrialWaste_A_Nonstop_DataInfo = New CYRIBEXTbl_DManifest_IndustrialWaste_A_Nonstop_Info
+                ClsPub_ManifestIndustrialWaste_A_Nonstop_DataInfo = New NSDTbl_DManifest_IndustrialWaste_A_Nonstop_Info
             End If
 
             ' Cls_PPI_InitData must exist before the standard items are loaded into it. It is also
             ' passed to every per-pattern read in the loop below.
             If (ClsRef_DKind.Cls_PPI_InitData Is Nothing) Then
-                ClsRef_DKind.Cls_PPI_InitData = New CYRIBEX_P_LayoutInfo
+                ClsRef_DKind.Cls_PPI_InitData = New NSD_P_LayoutInfo
             End If
 
             ' This must run before the With block that indexes ClsPub_Denpyou_PRunInfo by the same
@@ -75,16 +75,16 @@ Partial Module Mdl_SystemMain
             ReDim Preserve ClsRef_DKind.Cls_Printer_SettingInfoList(10)
 
             '標準情報格納フォルダのプリンタ情報を読み込む
-            Dim StdPDir As New CYRIBEXManifest_IndustrialWaste_A_Nonstop
+            Dim StdPDir As New NSDManifest_IndustrialWaste_A_Nonstop
             ' The folder comes from a fresh manifest object. That object is also used below for
             ' the standard item setup and the read-structure folder.
             ClsRef_DKind.Str_PrinterInformationFolder = StdPDir.PrinterInformationFolder
 
             ' One reader object serves all 11 patterns and is released after the loop.
-            Dim PInfo As New CYRIBEXPrinterInfo '初期設定ファイル内の全プリンタ情報読込用
+            Dim PInfo As New NSDPrinterInfo '初期設定ファイル内の全プリンタ情報読込用
             ' WKPSI only supplies the standard pattern names, and it is disposed when the Using
             ' block ends.
-            Using WKPSI As New CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEX_PrinterLayoutStdInfo
+            Using WKPSI As New NSDClass.NSD_PrinterInfo.NSD_PrinterLayoutStdInfo
                 '印刷情報
                 StdPDir.Init_ManifestIndustrialWaste_A_Nonstop_Data_Item(ClsRef_DKind.Cls_PPI_InitData)
 
@@ -99,7 +99,7 @@ Partial Module Mdl_SystemMain
                     Call PInfo.ReadInfo_PrinterLayOut(StdPDir.PrinterInformationFolder, IntLoopCnt, ClsRef_DKind.Cls_PPI_List, ClsRef_DKind.Cls_PPI_InitData, BlnPub_ResetStarting, BlnVal_PrintPatternConvert)
                     ' A new SettingInfo replaces the slot on every call, so settings from an
                     ' earlier initialisation are not carried over before the file is read.
-                    ClsRef_DKind.Cls_Printer_SettingInfoList(IntLoopCnt) = New CYRIBEXPrinterInfo.SettingInfo
+                    ClsRef_DKind.Cls_Printer_SettingInfoList(IntLoopCnt) = New NSDPrinterInfo.SettingInfo
                     Call PInfo.ReadInfo_PrinterSetting(StdPDir.PrinterInformationFolder, IntLoopCnt, ClsRef_DKind.Cls_Printer_SettingInfoList, BlnPub_ResetStarting)
 
                     '名称を保存しておく
@@ -168,16 +168,16 @@ Partial Module Mdl_SystemMain
 
                 ' This is reset on every pass so that pass 1 never works on the template object
                 ' left over from pass 0.
-                Dim ClsWK_Denpyo_ReadData_Info As CYRIBEX_Denpyo_ReadData_Info = Nothing
+                Dim ClsWK_Denpyo_ReadData_Info As NSD_Denpyo_ReadData_Info = Nothing
                 Select Case IntLoopCnt
                     Case 0          '定型
                         If (ClsRef_DKind.Cls_Read_InitFileInfo Is Nothing) Then
-                            ClsRef_DKind.Cls_Read_InitFileInfo = New CYRIBEX_Denpyo_ReadData_Info
+                            ClsRef_DKind.Cls_Read_InitFileInfo = New NSD_Denpyo_ReadData_Info
                         End If
                         ClsWK_Denpyo_ReadData_Info = ClsRef_DKind.Cls_Read_InitFileInfo
                     Case 1          '実データ
                         If (ClsRef_DKind.Cls_Read_FileInfo Is Nothing) Then
-                            ClsRef_DKind.Cls_Read_FileInfo = New CYRIBEX_Denpyo_ReadData_Info
+                            ClsRef_DKind.Cls_Read_FileInfo = New NSD_Denpyo_ReadData_Info
                         End If
                         ClsWK_Denpyo_ReadData_Info = ClsRef_DKind.Cls_Read_FileInfo
                 End Select
@@ -188,7 +188,7 @@ Partial Module Mdl_SystemMain
                 If (ClsPub_SystemTableWrite IsNot Nothing) Then
                     Call Init_CSVInfo(ClsWK_Denpyo_ReadData_Info _
                                                             , IntVal_D_Style _
-                                                            , ClsPub_SystemTableWrite.GetTableFieldMaxCount(TableNo.Tbl_Denpyou, 2, CYRIBEX_MAX_INDEX_STYLE.Style_All))
+                                                            , ClsPub_SystemTableWrite.GetTableFieldMaxCount(TableNo.Tbl_Denpyou, 2, NSD_MAX_INDEX_STYLE.Style_All))
                 End If
 
                 Select Case IntLoopCnt
@@ -199,7 +199,7 @@ Partial Module Mdl_SystemMain
 
                         'ここでデータの定型化
                         'ファイル情報の取得
-                        Dim DenpyoDataInfo As New CYRIBEX_DenpyoDataInfo
+                        Dim DenpyoDataInfo As New NSD_DenpyoDataInfo
                         ' Only the simplified mode reads the stored read-structure data. In the
                         ' full mode the actual-data info keeps only what Init_CSVInfo put there.
                         If (BlnVal_AbridgedEdition = True) Then     '簡易設定の場合はデータ読込
@@ -221,7 +221,7 @@ Partial Module Mdl_SystemMain
                         ' a check, so if either is Nothing the code throws and the empty Catch
                         ' ends the setup.
                         If (ClsWK_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(intLoopCnt2) Is Nothing) Then
-                            ClsWK_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(intLoopCnt2) = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item
+                            ClsWK_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(intLoopCnt2) = New NSD_DenpyoDataInfo.NSD_DDI_DCI_Item
                         End If
                         With ClsWK_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(intLoopCnt2)
                             ' The value array is resized to match the index array, one value per
@@ -248,9 +248,9 @@ Partial Module Mdl_SystemMain
                     ReDim ClsRef_DKind.Cls_DenpyouData_ItemInfo(120)
 
                     '帳票に項目の設定をする
-                    Dim IntItemIndex As CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index = CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_YMD           '設定する項目位置
+                    Dim IntItemIndex As NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index = NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_YMD           '設定する項目位置
                     Dim StrItemName As String = Nothing             '設定する項目名称
-                    Dim CtrlStyle As CYRIBEX_D_DDI_ITEM_CTRL_STYLE = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_TextBox
+                    Dim CtrlStyle As NSD_D_DDI_ITEM_CTRL_STYLE = NSD_D_DDI_ITEM_CTRL_STYLE.Style_TextBox
                     Dim StrSampleData As String = Nothing           '設定するサンプルデータ
                     ' This holds one running counter per control style, indexed by the style's
                     ' integer value (0 to 4). Every entry starts as Nothing, which converts to 0,
@@ -260,419 +260,419 @@ Partial Module Mdl_SystemMain
 new_cyokkou:
                     ' The style is reset to text box on every pass, so a check box from the
                     ' previous item does not carry over. Only the check box cases change it.
-                    CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_TextBox '入力対象
+                    CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_TextBox '入力対象
                     Select Case IntItemIndex
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_YMD
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_YMD
                             StrItemName = "交付年月日"
                             StrSampleData = "9999/99/99"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_No
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_No
                             StrItemName = "交付番号"
                             StrSampleData = "9999999999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_ReferenceNo
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_ReferenceNo
                             StrItemName = "整理番号"
                             StrSampleData = "9999999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_Tantousya
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Grant_Tantousya
                             StrItemName = "交付担当者"
                             StrSampleData = "*- 交付担当者 \NO -*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_Name
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_Name
                             StrItemName = "事業者 氏名又は名称"
                             StrSampleData = "*- 事業者 名称 \NO -*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_ZipCode
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_ZipCode
                             StrItemName = "事業者 郵便番号"
                             StrSampleData = "999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_TelNo
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_TelNo
                             StrItemName = "事業者 電話番号"
                             StrSampleData = "999-999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_Address1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_Address1
                             StrItemName = "事業者 住所(上段)"
                             StrSampleData = "*-- 事業者 住所(上段) \NO --*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_Address2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Entrepreneur_Address2
                             StrItemName = "事業者 住所(下段)"
                             StrSampleData = "*-- 事業者 住所(下段) \NO --*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_Name
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_Name
                             StrItemName = "事業場 名称"
                             StrSampleData = "*- 事業場 名称 \NO -*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_ZipCode
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_ZipCode
                             StrItemName = "事業場 郵便番号"
                             StrSampleData = "999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_TelNo
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_TelNo
                             StrItemName = "事業場 電話番号"
                             StrSampleData = "999-999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_Address1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_Address1
                             StrItemName = "事業場 住所(上段)"
                             StrSampleData = "*-- 事業場 住所(上段) \NO --*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_Address2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_Office_Address2
                             StrItemName = "事業場 住所(下段)"
                             StrSampleData = "*-- 事業場 住所(下段) \NO --*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind_ALL_1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind_ALL_1
                             StrItemName = "産業廃棄物 種類(普通の産業廃棄物)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0100
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0100
                             StrItemName = "産業廃棄物 0100 燃えがら"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0200
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0200
                             StrItemName = "産業廃棄物 0200 汚泥"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0300
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0300
                             StrItemName = "産業廃棄物 0300 廃油"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0400
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0400
                             StrItemName = "産業廃棄物 0400 廃酸"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0500
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0500
                             StrItemName = "産業廃棄物 0500 廃アルカリ"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0600
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0600
                             StrItemName = "産業廃棄物 0600 廃プラスチック類"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0700
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0700
                             StrItemName = "産業廃棄物 0700 紙くず"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0800
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0800
                             StrItemName = "産業廃棄物 0800 木くず"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0900
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_0900
                             StrItemName = "産業廃棄物 0900 繊維くず"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1000
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1000
                             StrItemName = "産業廃棄物 1000 動植物性残さ"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1100
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1100
                             StrItemName = "産業廃棄物 1100 ゴムくず"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1200
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1200
                             StrItemName = "産業廃棄物 1200 金属くず"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1300
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1300
                             StrItemName = "産業廃棄物 1300 ガラス・コンクリート・陶磁器くず"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1400
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1400
                             StrItemName = "産業廃棄物 1400 鉱さい"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1500
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1500
                             StrItemName = "産業廃棄物 1500 がれき類"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1600
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1600
                             StrItemName = "産業廃棄物 1600 家畜のふん尿"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1700
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1700
                             StrItemName = "産業廃棄物 1700 家畜の死体"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1800
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1800
                             StrItemName = "産業廃棄物 1800 ばいじん"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1900
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_1900
                             StrItemName = "産業廃棄物 1900 13号廃棄物"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_4000
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_4000
                             StrItemName = "産業廃棄物 4000 動物系固形不要物"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_Space1
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_Space1
                             StrItemName = "産業廃棄物 追加項目1"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind1_Space1_Name
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind1_Space1_Name
                             StrItemName = "産業廃棄物 追加項目1の名称"
                             StrSampleData = "*-項目1-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_Space2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind1_Space2
                             StrItemName = "産業廃棄物 追加項目2"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind1_Space2_Name
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind1_Space2_Name
                             StrItemName = "産業廃棄物 追加項目2の名称"
                             StrSampleData = "*-項目2-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind_ALL_2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind_ALL_2
                             StrItemName = "産業廃棄物 種類(特別管理産業廃棄物)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7000
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7000
                             StrItemName = "産業廃棄物 7000 引火性廃油"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7010
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7010
                             StrItemName = "産業廃棄物 7010 引火性廃油(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7100
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7100
                             StrItemName = "産業廃棄物 7100 強酸"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7110
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7110
                             StrItemName = "産業廃棄物 7110 強酸(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7200
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7200
                             StrItemName = "産業廃棄物 7200 強アルカリ"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7210
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7210
                             StrItemName = "産業廃棄物 7210 強アルカリ(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7300
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7300
                             StrItemName = "産業廃棄物 7300 感染性廃棄物"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7410
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7410
                             StrItemName = "産業廃棄物 7410 PCB等"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7421
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7421
                             StrItemName = "産業廃棄物 7421 廃石綿等"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7422
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7422
                             StrItemName = "産業廃棄物 7422 指定下水汚泥"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7423
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7423
                             StrItemName = "産業廃棄物 7423 鉱さい(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7424
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7424
                             StrItemName = "産業廃棄物 7424 燃えがら(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7425
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7425
                             StrItemName = "産業廃棄物 7425 廃油(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7426
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7426
                             StrItemName = "産業廃棄物 7426 汚泥(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7427
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7427
                             StrItemName = "産業廃棄物 7427 廃酸(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7428
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7428
                             StrItemName = "産業廃棄物 7428 廃アルカリ(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7429
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7429
                             StrItemName = "産業廃棄物 7429 ばいじん(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7430
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_7430
                             StrItemName = "産業廃棄物 7430 13号廃棄物(有害)"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_Space1
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_Space1
                             StrItemName = "産業廃棄物 特別管理産業廃棄物の追加項目1"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind2_Space1_Name
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind2_Space1_Name
                             StrItemName = "産業廃棄物 特別管理産業廃棄物の追加項目1の名称"
                             StrSampleData = "*-項目1-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_Space2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_Space2
                             StrItemName = "産業廃棄物 特別管理産業廃棄物の追加項目2"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind2_Space2_Name
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind2_Space2_Name
                             StrItemName = "産業廃棄物 特別管理産業廃棄物の追加項目2の名称"
                             StrSampleData = "*-項目2-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_Space3
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_Space3
                             StrItemName = "産業廃棄物 特別管理産業廃棄物の追加項目3"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind2_Space3_Name
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind2_Space3_Name
                             StrItemName = "産業廃棄物 特別管理産業廃棄物の追加項目3の名称"
                             StrSampleData = "*-項目3-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_Space4
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IndustrialWaste_Kind2_Space4
                             StrItemName = "産業廃棄物 特別管理産業廃棄物の追加項目4"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind2_Space4_Name
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Kind2_Space4_Name
                             StrItemName = "産業廃棄物 特別管理産業廃棄物の追加項目4の名称"
                             StrSampleData = "*-項目4-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Suu1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Suu1
                             StrItemName = "産業廃棄物 数量(及び単位) (上段)"
                             StrSampleData = "99999999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Suu2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Suu2
                             StrItemName = "産業廃棄物 数量(及び単位) (下段)"
                             StrSampleData = "1\NO トン"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Nusigata1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Nusigata1
                             StrItemName = "産業廃棄物 荷姿(上段)"
                             StrSampleData = "*-荷姿(上段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Nusigata2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Nusigata2
                             StrItemName = "産業廃棄物 荷姿(下段)"
                             StrSampleData = "*-荷姿(下段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_SangyouHaikibutu_Name
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_SangyouHaikibutu_Name
                             StrItemName = "産業廃棄物 産業廃棄物の名称"
                             StrSampleData = "*-産業廃棄物の名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_YuugaiBussitu1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_YuugaiBussitu1
                             StrItemName = "産業廃棄物 有害物質等(上段)"
                             StrSampleData = "*-有害物質等(上段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_YuugaiBussitu2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_YuugaiBussitu2
                             StrItemName = "産業廃棄物 有害物質等(下段)"
                             StrSampleData = "*-有害物質等(下段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_SyobunHouhou1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_SyobunHouhou1
                             StrItemName = "産業廃棄物 処分方法(上段)"
                             StrSampleData = "*-処分方法(上段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_SyobunHouhou2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_SyobunHouhou2
                             StrItemName = "産業廃棄物 処分方法(下段)"
                             StrSampleData = "*-処分方法(下段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Bikou1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Bikou1
                             StrItemName = "産業廃棄物 備考・通信欄 1"
                             StrSampleData = "*-備考・通信欄(上段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Bikou2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Bikou2
                             StrItemName = "産業廃棄物 備考・通信欄 2"
                             StrSampleData = "*-備考・通信欄(中段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Bikou3
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IndustrialWaste_Bikou3
                             StrItemName = "産業廃棄物 備考・通信欄 3"
                             StrSampleData = "*-備考・通信欄(下段)-\NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IntermediateTreatmentIndustrialWaste_Check1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IntermediateTreatmentIndustrialWaste_Check1
                             StrItemName = "中間処理産業廃棄物 帳簿記載のとおり"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IntermediateTreatmentIndustrialWaste_Check2
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_IntermediateTreatmentIndustrialWaste_Check2
                             StrItemName = "中間処理産業廃棄物 当欄記載のとおり"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IntermediateTreatmentIndustrialWaste_Name1
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IntermediateTreatmentIndustrialWaste_Name1
                             StrItemName = "中間処理産業廃棄物 管理票交付者"
                             StrSampleData = "*-管理票交付者 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IntermediateTreatmentIndustrialWaste_Name2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_IntermediateTreatmentIndustrialWaste_Name2
                             StrItemName = "中間処理産業廃棄物 管理票の交付番号"
                             StrSampleData = "999999999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_PlaceFinalDisposal_Check1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_PlaceFinalDisposal_Check1
                             StrItemName = "最終処分の場所 委託契約書記載のとおり"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_PlaceFinalDisposal_Check2
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Chk_PlaceFinalDisposal_Check2
                             StrItemName = "最終処分の場所 当欄記載のとおり"
                             StrSampleData = "\CHK0-1"
-                            CtrlStyle = CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceFinalDisposal_Name
+                            CtrlStyle = NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceFinalDisposal_Name
                             StrItemName = "最終処分の場所 名称"
                             StrSampleData = "*-名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceFinalDisposal_Address
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceFinalDisposal_Address
                             StrItemName = "最終処分の場所 所在地"
                             StrSampleData = "*-所在地 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceFinalDisposal_Tel
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceFinalDisposal_Tel
                             StrItemName = "最終処分の場所 電話番号"
                             StrSampleData = "999-999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Name
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Name
                             StrItemName = "運搬受託者 氏名又は名称"
                             StrSampleData = "*-名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_ZipCode
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_ZipCode
                             StrItemName = "運搬受託者 郵便番号"
                             StrSampleData = "999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Tel
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Tel
                             StrItemName = "運搬受託者 電話番号"
                             StrSampleData = "999-999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Address1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Address1
                             StrItemName = "運搬受託者 住所(上段)"
                             StrSampleData = "*-住所(上段) \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Address2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Address2
                             StrItemName = "運搬受託者 住所(下段)"
                             StrSampleData = "*-住所(下段) \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_Name
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_Name
                             StrItemName = "運搬先の事業場(処分事業場) 名称"
                             StrSampleData = "*-名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_ZipCode
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_ZipCode
                             StrItemName = "運搬先の事業場(処分事業場) 郵便番号"
                             StrSampleData = "999-9999"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_Tel
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_Tel
                             StrItemName = "運搬先の事業場(処分事業場) 電話番号"
                             StrSampleData = "999-999-9999"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_Address1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_Address1
                             StrItemName = "運搬先の事業場(処分事業場) 所在地(上段)"
                             StrSampleData = "*-所在地(上段) \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_Address2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_ConveyanceTrustee_Office_Address2
                             StrItemName = "運搬先の事業場(処分事業場) 所在地(下段)"
                             StrSampleData = "*-所在地(下段) \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Name
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Name
                             StrItemName = "処分受託者 氏名又は名称"
                             StrSampleData = "*-名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_ZipCode
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_ZipCode
                             StrItemName = "処分受託者 郵便番号"
                             StrSampleData = "999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Tel
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Tel
                             StrItemName = "処分受託者 電話番号"
                             StrSampleData = "999-999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Address1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Address1
                             StrItemName = "処分受託者 住所(上段)"
                             StrSampleData = "*-住所(上段) \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Address2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Address2
                             StrItemName = "処分受託者 住所(下段)"
                             StrSampleData = "*-住所(下段) \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_Name
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_Name
                             StrItemName = "積替え又は保管 名称"
                             StrSampleData = "*-名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_ZipCode
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_ZipCode
                             StrItemName = "積替え又は保管 郵便番号"
                             StrSampleData = "999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_Tel
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_Tel
                             StrItemName = "積替え又は保管 電話番号"
                             StrSampleData = "999-999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_Address1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_Address1
                             StrItemName = "積替え又は保管 所在地(上段)"
                             StrSampleData = "*-所在地(上段) \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_Address2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_DisposalTrustee_Transshipment_Address2
                             StrItemName = "積替え又は保管 所在地(下段)"
                             StrSampleData = "*-所在地(下段) \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_TrustOfConveyance_Name1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_TrustOfConveyance_Name1
                             StrItemName = "運搬の受託 受託者の名称"
                             StrSampleData = "*-名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_TrustOfConveyance_Name2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_TrustOfConveyance_Name2
                             StrItemName = "運搬の受託 運搬担当者の氏名"
                             StrSampleData = "*-氏名 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_TrustOfConveyance_Date_YMD
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_TrustOfConveyance_Date_YMD
                             StrItemName = "運搬の受託 運搬終了年月日"
                             StrSampleData = "9999/99/99"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_TrustOfConveyance_Suu
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_TrustOfConveyance_Suu
                             StrItemName = "運搬の受託 有価物拾集量"
                             StrSampleData = "999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CommissionOfDisposal_Name1
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CommissionOfDisposal_Name1
                             StrItemName = "処分の委託 受託者の名称"
                             StrSampleData = "*-名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CommissionOfDisposal_Name2
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CommissionOfDisposal_Name2
                             StrItemName = "処分の委託 処分担当者の氏名"
                             StrSampleData = "*-氏名 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CommissionOfDisposal_Date1_YMD
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CommissionOfDisposal_Date1_YMD
                             StrItemName = "処分の委託 処分終了年月日"
                             StrSampleData = "9999/99/99"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CommissionOfDisposal_Date2_YMD
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CommissionOfDisposal_Date2_YMD
                             StrItemName = "処分の委託 最終処分終了年月日"
                             StrSampleData = "9999/99/99"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceWhichPerformedFinalDisposal_Name
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceWhichPerformedFinalDisposal_Name
                             StrItemName = "最終処分を行った場所 名称"
                             StrSampleData = "*-名称 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceWhichPerformedFinalDisposal_Address
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceWhichPerformedFinalDisposal_Address
                             StrItemName = "最終処分を行った場所 住所"
                             StrSampleData = "*-住所 \NO-*"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceWhichPerformedFinalDisposal_Tel
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_PlaceWhichPerformedFinalDisposal_Tel
                             StrItemName = "最終処分を行った場所 電話番号"
                             StrSampleData = "999-999-999\CHK0-9"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CollationCheck_Date_B_YMD
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CollationCheck_Date_B_YMD
                             StrItemName = "照合確認 B2票(年月日)"
                             StrSampleData = "9999/99/99"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CollationCheck_Date_D_YMD
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CollationCheck_Date_D_YMD
                             StrItemName = "照合確認 D 票(年月日)"
                             StrSampleData = "9999/99/99"
-                        Case CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CollationCheck_Date_E_YMD
+                        Case NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index.Txt_CollationCheck_Date_E_YMD
                             StrItemName = "照合確認 E 票(年月日)"
                             StrSampleData = "9999/99/99"
                         ' The first enum value with no case ends the loop. This includes the value
@@ -700,7 +700,7 @@ new_cyokkou:
                     End With
                     ' Converting the integer back to the enum works even past the last defined
                     ' member. In that case no case matches and the loop ends through Case Else.
-                    IntItemIndex = CType(CInt(IntItemIndex) + 1, CYRIBEXManifest_IndustrialWaste_A_Nonstop.CYRIBEXManifest_IndustrialWaste_A_Nonstop_Data_Move_Index)
+                    IntItemIndex = CType(CInt(IntItemIndex) + 1, NSDManifest_IndustrialWaste_A_Nonstop.NSDManifest_IndustrialWaste_A_Nonstop_Data_Move_Index)
                     ' This returns to the top to set up the next item. Only Case Else or an
                     ' exception leaves the loop.
                     GoTo new_cyokkou

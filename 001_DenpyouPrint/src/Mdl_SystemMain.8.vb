@@ -10,7 +10,7 @@ Partial Module Mdl_SystemMain
     ''' every printable item once. ClsRef_DKind is filled in place, and the shared objects are
     ''' created only on the first call.
     ''' </summary>
-    Public Sub Init_ManifestIndustrialWaste_Construction_Relation_Waste(ByRef ClsRef_DKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo, _
+    Public Sub Init_ManifestIndustrialWaste_Construction_Relation_Waste(ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo, _
                                                                         ByVal StrVal_ImageFileName() As String, _
                                                                         Optional ByVal BlnVal_AbridgedEdition As Boolean = False, _
                                                                         Optional BlnVal_PrintPatternConvert As Boolean = False)
@@ -22,8 +22,8 @@ Partial Module Mdl_SystemMain
             Dim ResultList As ArrayList
 
 
-            Dim ClsLocal_Manifest As CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste
-            Dim ClsLocal_PrinterInfo As CYRIBEXPrinterInfo
+            Dim ClsLocal_Manifest As NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste
+            Dim ClsLocal_PrinterInfo As NSDPrinterInfo
 
             '           ※伝票の種類別設定情報クラスの初期化
             '----------------------------------------------------------------------------------------------------
@@ -42,7 +42,7 @@ Partial Module Mdl_SystemMain
 
             ' Created on the first call only; later calls reuse the same shared instance.
             If ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste Is Nothing Then
-                ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste = New CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste()
+                ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste = New NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste()
             End If
 
             ' Set before Init_DenpyouKind runs, so that call already has this slip's structure
@@ -53,18 +53,18 @@ Partial Module Mdl_SystemMain
 
             ' Created on the first call only, like the shared manifest above.
             If ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_Data Is Nothing Then
-                ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_Data = New CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.IndustrialWaste_Construction_Relation_Waste_Data()
+                ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_Data = New NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.IndustrialWaste_Construction_Relation_Waste_Data()
             End If
 
             ' Created on the first call only, like the shared manifest above.
             If ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_DataInfo Is Nothing Then
-                ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_DataInfo = New CYRIBEXSystemTable.CYRIBEXTbl_IndustrialWaste_Construction_Relation_Waste_Data_Info()
+                ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_DataInfo = New NSDSystemTable.NSDTbl_IndustrialWaste_Construction_Relation_Waste_Data_Info()
             End If
 
             ' Kept if already present, so an earlier initial layout is reused and only its item
             ' table is set again below.
             If ClsRef_DKind.Cls_PPI_InitData Is Nothing Then
-                ClsRef_DKind.Cls_PPI_InitData = New CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo()
+                ClsRef_DKind.Cls_PPI_InitData = New NSDPrinterPrintInfo.NSD_P_LayoutInfo()
             End If
 
             ' Called with the same style number that the With block further down uses to index
@@ -79,16 +79,16 @@ Partial Module Mdl_SystemMain
             ReDim Preserve ClsRef_DKind.Cls_Printer_SettingInfoList(10)
             ''▲2014/10/24
 
-            ClsLocal_Manifest = New CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste()
+            ClsLocal_Manifest = New NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste()
             ' A fresh manifest instance, separate from the shared one, supplies the printer folder
             ' and fills each layout's item table.
             ClsRef_DKind.Str_PrinterInformationFolder = ClsLocal_Manifest.PrinterInformationFolder
 
-            ClsLocal_PrinterInfo = New CYRIBEXPrinterInfo()
+            ClsLocal_PrinterInfo = New NSDPrinterInfo()
 
             ' The standard-info object is needed only for the pattern names and is disposed when
             ' the loop ends.
-            Using ClsLocal_StdInfo As CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEX_PrinterLayoutStdInfo = New CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEX_PrinterLayoutStdInfo()
+            Using ClsLocal_StdInfo As NSDClass.NSD_PrinterInfo.NSD_PrinterLayoutStdInfo = New NSDClass.NSD_PrinterInfo.NSD_PrinterLayoutStdInfo()
 
                 ' The initial layout gets the slip's item table before the per-pattern loop,
                 ' because every ReadInfo_PrinterLayOut call below receives it alongside the list.
@@ -113,7 +113,7 @@ Partial Module Mdl_SystemMain
 
                     ' Each setting slot is replaced by a new object on every call, so a setting
                     ' held from an earlier call is dropped before the read fills the slot again.
-                    ClsRef_DKind.Cls_Printer_SettingInfoList(IntLoop) = New CYRIBEXPrinterInfo.SettingInfo()
+                    ClsRef_DKind.Cls_Printer_SettingInfoList(IntLoop) = New NSDPrinterInfo.SettingInfo()
 
                     ClsLocal_PrinterInfo.ReadInfo_PrinterSetting(ClsLocal_Manifest.PrinterInformationFolder, _
                                                                  IntLoop, ClsRef_DKind.Cls_Printer_SettingInfoList, _
@@ -164,7 +164,7 @@ Partial Module Mdl_SystemMain
             ' Assigned after the With block has filled in the paper details for this style.
             ClsRef_DKind.Cls_RunInfo = ClsPub_Denpyou_PRunInfo(IntLocal_DStyleNo)
 
-            Dim DDI_Item As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item = Nothing
+            Dim DDI_Item As NSD_DenpyoDataInfo.NSD_DDI_DCI_Item = Nothing
 
             '           ※各帳票の伝票設定情報、支所情報を読み込む
             '----------------------------------------------------------------------------------------------------
@@ -174,7 +174,7 @@ Partial Module Mdl_SystemMain
                 ' Pass 0 works on the initial-value structure (Cls_Read_InitFileInfo) and pass 1
                 ' on the current one (Cls_Read_FileInfo). The quantity linking after the second
                 ' Select runs in both passes.
-                Dim ClsLocal_Read_Data_Info As CYRIBEX_Denpyo_ReadData_Info = Nothing
+                Dim ClsLocal_Read_Data_Info As NSD_Denpyo_ReadData_Info = Nothing
 
                 Select Case IntLoop
 
@@ -186,7 +186,7 @@ Partial Module Mdl_SystemMain
                         ' Created only when absent, so a structure held from an earlier call is
                         ' kept.
                         If ClsRef_DKind.Cls_Read_InitFileInfo Is Nothing Then
-                            ClsRef_DKind.Cls_Read_InitFileInfo = New CYRIBEX_Denpyo_ReadData_Info()
+                            ClsRef_DKind.Cls_Read_InitFileInfo = New NSD_Denpyo_ReadData_Info()
                         End If
                         ClsLocal_Read_Data_Info = ClsRef_DKind.Cls_Read_InitFileInfo
 
@@ -195,7 +195,7 @@ Partial Module Mdl_SystemMain
                         ' Created only when absent, so a structure held from an earlier call is
                         ' kept.
                         If ClsRef_DKind.Cls_Read_FileInfo Is Nothing Then
-                            ClsRef_DKind.Cls_Read_FileInfo = New CYRIBEX_Denpyo_ReadData_Info()
+                            ClsRef_DKind.Cls_Read_FileInfo = New NSD_Denpyo_ReadData_Info()
                         End If
                         ClsLocal_Read_Data_Info = ClsRef_DKind.Cls_Read_FileInfo
 
@@ -208,8 +208,8 @@ Partial Module Mdl_SystemMain
                     ' standard edition reads its item indexes from further down.
                     Call Init_CSVInfo(ClsLocal_Read_Data_Info, _
                                         IntLocal_DStyleNo, _
-                                        ClsPub_SystemTableWrite.GetTableFieldMaxCount(CYRIBEXSystemTable.TableNo.Tbl_Denpyou, 4, _
-                                        CYRIBEXSystemTableWrite.CYRIBEX_MAX_INDEX_STYLE.Style_All))
+                                        ClsPub_SystemTableWrite.GetTableFieldMaxCount(NSDSystemTable.TableNo.Tbl_Denpyou, 4, _
+                                        NSDSystemTableWrite.NSD_MAX_INDEX_STYLE.Style_All))
                 End If
 
                 ' Only pass 1 has extra work here; pass 0 goes straight to the linking step.
@@ -219,8 +219,8 @@ Partial Module Mdl_SystemMain
 
                     Case 1
 
-                        Dim ClsLocal_STDInfo As CYRIBEX_DenpyoDataInfo
-                        ClsLocal_STDInfo = New CYRIBEX_DenpyoDataInfo()
+                        Dim ClsLocal_STDInfo As NSD_DenpyoDataInfo
+                        ClsLocal_STDInfo = New NSD_DenpyoDataInfo()
 
                         '                       △ 略式の場合は標準の構造マスタを読み込み部分的に利用する
                         '--------------------------------------------------------------------------------
@@ -429,9 +429,9 @@ Partial Module Mdl_SystemMain
 
                     ' In the standard edition the item indexes come from the system table's
                     ' control index for page 4 instead of being fixed here.
-                    Dim IntTableNo As CYRIBEXSystemTable.TableNo = CYRIBEXSystemTable.TableNo.Tbl_Denpyou
+                    Dim IntTableNo As NSDSystemTable.TableNo = NSDSystemTable.TableNo.Tbl_Denpyou
                     Dim IntTableCtrlPage As Integer = 4
-                    Dim ClsLocal_IndexInfo As CYRIBEXSystemTableWrite.CYRIBEXTableItemIndexInfo
+                    Dim ClsLocal_IndexInfo As NSDSystemTableWrite.NSDTableItemIndexInfo
 
                     If Not ClsPub_SystemTableWrite Is Nothing Then
 
@@ -495,7 +495,7 @@ Partial Module Mdl_SystemMain
                     For IntLoop2 = 0 To ClsLocal_Read_Data_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList.Length - 1
                         ' Empty slots are filled so that every item can take the flags set below.
                         If ClsLocal_Read_Data_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntLoop2) Is Nothing Then
-                            ClsLocal_Read_Data_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntLoop2) = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item()
+                            ClsLocal_Read_Data_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntLoop2) = New NSD_DenpyoDataInfo.NSD_DDI_DCI_Item()
                         End If
 
                         With ClsLocal_Read_Data_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntLoop2)
@@ -528,7 +528,7 @@ Partial Module Mdl_SystemMain
                                     ' there are 27 plus signs, and the last slot keeps its default
                                     ' value.
                                     If IntLoop3 <> .Int_AutoCalcItemIndex.Length - 1 Then
-                                        .Int_AutoCalcItemFormulaNo(IntLoop3) = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_FormulaNo.Formula_Plus
+                                        .Int_AutoCalcItemFormulaNo(IntLoop3) = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_FormulaNo.Formula_Plus
                                     End If
                                 Next
                             Else
@@ -566,9 +566,9 @@ Partial Module Mdl_SystemMain
                 ' The item definitions are built only once. A later call finds the array filled
                 ' and leaves it unchanged.
                 If ClsRef_DKind.Cls_DenpyouData_ItemInfo Is Nothing OrElse ClsRef_DKind.Cls_DenpyouData_ItemInfo.Length = 0 Then
-                    Dim ItemIndex As CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index
+                    Dim ItemIndex As NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index
                     ' Definitions start at Txt_GrantYMD and advance one enum value at a time.
-                    ItemIndex = CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantYMD
+                    ItemIndex = NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantYMD
 
                     ' &HBC gives upper bound 188, that is 189 slots. The last enum value defined
                     ' below must not exceed 188.
@@ -579,8 +579,8 @@ Partial Module Mdl_SystemMain
                     Dim BlnTMP_SetItemInfo_ItemName As String = Nothing
 
 
-                    Dim CtrlStyle As CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE =
-                        CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_TextBox
+                    Dim CtrlStyle As NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE =
+                        NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_TextBox
 
                     ' Five counters, one for each control style value 0 to 4, number the controls
                     ' of each style separately. They start as Nothing, which CInt turns into 0.
@@ -593,642 +593,642 @@ Partial Module Mdl_SystemMain
                         ' Reset on every pass because only the check-box cases change the style.
                         ' Without this, a text item that follows a check box would keep the
                         ' check-box style.
-                        CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_TextBox
+                        CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_TextBox
 
                         Select Case ItemIndex
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantYMD  '   ※交付年月日
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantYMD  '   ※交付年月日
                                 BlnTMP_SetItemInfo_ItemName = "交付年月日"
                                 ' Sample texts are stored exactly as written, backslash markers
                                 ' included.
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantNo  '   ※交付番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantNo  '   ※交付番号
                                 BlnTMP_SetItemInfo_ItemName = "交付番号"
                                 BlnTMP_SetItemInfo_ItemSample = "9999999999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantSyozoku  '   ※交付担当者 所属
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantSyozoku  '   ※交付担当者 所属
                                 BlnTMP_SetItemInfo_ItemName = "交付担当者 所属"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 交付担当者 所属 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantTantousya  '   ※交付担当者 氏名
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantTantousya  '   ※交付担当者 氏名
                                 BlnTMP_SetItemInfo_ItemName = "交付担当者 氏名"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 交付担当者 氏名 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantReferenceNo  '   ※整理番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantReferenceNo  '   ※整理番号
                                 BlnTMP_SetItemInfo_ItemName = "整理番号"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 整理番号 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantPriorConsultation  '   ※事前協議　番号/年月日等
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_GrantPriorConsultation  '   ※事前協議　番号/年月日等
                                 BlnTMP_SetItemInfo_ItemName = "事前協議　番号/年月日等"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 事前協議　\NO/9999-99-99 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_Name  '   ※排出事業者 事業者
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_Name  '   ※排出事業者 事業者
                                 BlnTMP_SetItemInfo_ItemName = "排出事業者 事業者"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 排出事業者 事業者 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_ZipCode  '   ※排出事業者 郵便番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_ZipCode  '   ※排出事業者 郵便番号
                                 BlnTMP_SetItemInfo_ItemName = "排出事業者 郵便番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_Address  '   ※排出事業者 住所
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_Address  '   ※排出事業者 住所
                                 BlnTMP_SetItemInfo_ItemName = "排出事業者 住所"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 排出事業者 住所 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_Name2  '   ※排出事業者 氏名又は名称
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_Name2  '   ※排出事業者 氏名又は名称
                                 BlnTMP_SetItemInfo_ItemName = "排出事業者 氏名又は名称"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 排出事業者 氏名 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_TelNo  '   ※排出事業者 電話番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Entrepreneur_TelNo  '   ※排出事業者 電話番号
                                 BlnTMP_SetItemInfo_ItemName = "排出事業者 電話番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_Name  '   ※事業場(作業所)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_Name  '   ※事業場(作業所)
                                 BlnTMP_SetItemInfo_ItemName = "事業場(作業所)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 事業場(作業所) \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_ZipCode  '   ※事業場 郵便番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_ZipCode  '   ※事業場 郵便番号
                                 BlnTMP_SetItemInfo_ItemName = "事業場 郵便番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_Address  '   ※事業場 所在地
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_Address  '   ※事業場 所在地
                                 BlnTMP_SetItemInfo_ItemName = "事業場 所在地"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 事業場 所在地 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_Name2  '   ※事業場 氏名
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_Name2  '   ※事業場 氏名
                                 BlnTMP_SetItemInfo_ItemName = "事業場 氏名"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 事業場 氏名 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_TelNo  '   ※事業場 電話番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Office_TelNo  '   ※事業場 電話番号
                                 BlnTMP_SetItemInfo_ItemName = "事業場 電話番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_UnitNo  '   ※産業廃棄物の種類 単位
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_UnitNo  '   ※産業廃棄物の種類 単位
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 単位"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-4"
                             ' Each check box here is followed by its quantity field. The check box
                             ' sets CtrlStyle to check box, while the quantity field stays a text
                             ' box.
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_01  '   ※産業廃棄物の種類 01 コンクリートがら
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_01  '   ※産業廃棄物の種類 01 コンクリートがら
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 01 コンクリートがら"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_01_Suu  '   ※産業廃棄物の種類 01 コンクリートがら(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_01_Suu  '   ※産業廃棄物の種類 01 コンクリートがら(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 01 コンクリートがら(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_02  '   ※産業廃棄物の種類 02 アスコンがら
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_02  '   ※産業廃棄物の種類 02 アスコンがら
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 02 アスコンがら"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_02_Suu  '   ※産業廃棄物の種類 02 アスコンがら(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_02_Suu  '   ※産業廃棄物の種類 02 アスコンがら(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 02 アスコンがら(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_03  '   ※産業廃棄物の種類 03 その他がれき類
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_03  '   ※産業廃棄物の種類 03 その他がれき類
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 03 その他がれき類"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_03_Suu  '   ※産業廃棄物の種類 03 その他がれき類(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_03_Suu  '   ※産業廃棄物の種類 03 その他がれき類(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 03 その他がれき類(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_04  '   ※産業廃棄物の種類 04 ガラス・陶磁器くず
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_04  '   ※産業廃棄物の種類 04 ガラス・陶磁器くず
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 04 ガラス・陶磁器くず"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_04_Suu  '   ※産業廃棄物の種類 04 ガラス・陶磁器くず(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_04_Suu  '   ※産業廃棄物の種類 04 ガラス・陶磁器くず(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 04 ガラス・陶磁器くず(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_05  '   ※産業廃棄物の種類 05 廃プラスチック類
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_05  '   ※産業廃棄物の種類 05 廃プラスチック類
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 05 廃プラスチック類"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_05_Suu  '   ※産業廃棄物の種類 05 廃プラスチック類(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_05_Suu  '   ※産業廃棄物の種類 05 廃プラスチック類(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 05 廃プラスチック類(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_06  '   ※産業廃棄物の種類 06 金属くず
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_06  '   ※産業廃棄物の種類 06 金属くず
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 06 金属くず"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_06_Suu  '   ※産業廃棄物の種類 06 金属くず(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_06_Suu  '   ※産業廃棄物の種類 06 金属くず(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 06 金属くず(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_07  '   ※産業廃棄物の種類 07 混合(安定型のみ)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_07  '   ※産業廃棄物の種類 07 混合(安定型のみ)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 07 混合(安定型のみ)"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_07_Suu  '   ※産業廃棄物の種類 07 混合(安定型のみ)(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_07_Suu  '   ※産業廃棄物の種類 07 混合(安定型のみ)(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 07 混合(安定型のみ)(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_08  '   ※産業廃棄物の種類 08 石綿含有産業廃棄物
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_08  '   ※産業廃棄物の種類 08 石綿含有産業廃棄物
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 08 石綿含有産業廃棄物"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_08_Suu  '   ※産業廃棄物の種類 08 石綿含有産業廃棄物(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_08_Suu  '   ※産業廃棄物の種類 08 石綿含有産業廃棄物(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 08 石綿含有産業廃棄物(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_09  '   ※産業廃棄物の種類 09 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_09  '   ※産業廃棄物の種類 09 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 09 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
                             ' The added-item entries come in threes: a check box, a name field and
                             ' a quantity field. Only the check box changes CtrlStyle.
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_09_Name  '   ※産業廃棄物の種類 09 追加項目(名前)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_09_Name  '   ※産業廃棄物の種類 09 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 09 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "09 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_09_Suu  '   ※産業廃棄物の種類 09 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_09_Suu  '   ※産業廃棄物の種類 09 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 09 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_10  '   ※産業廃棄物の種類 10 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_10  '   ※産業廃棄物の種類 10 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 10 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_10_Name  '   ※産業廃棄物の種類 10 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_10_Name  '   ※産業廃棄物の種類 10 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 10 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "10 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_10_Suu  '   ※産業廃棄物の種類 10 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_10_Suu  '   ※産業廃棄物の種類 10 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 10 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_11  '   ※産業廃棄物の種類 11 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_11  '   ※産業廃棄物の種類 11 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 11 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_11_Name  '   ※産業廃棄物の種類 11 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_11_Name  '   ※産業廃棄物の種類 11 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 11 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "11 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_11_Suu  '   ※産業廃棄物の種類 11 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_11_Suu  '   ※産業廃棄物の種類 11 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 11 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_12  '   ※産業廃棄物の種類 12 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_StableType_12  '   ※産業廃棄物の種類 12 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 12 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_12_Name  '   ※産業廃棄物の種類 12 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_12_Name  '   ※産業廃棄物の種類 12 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 12 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "12 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_12_Suu  '   ※産業廃棄物の種類 12 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_StableType_12_Suu  '   ※産業廃棄物の種類 12 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 12 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_11  '   ※産業廃棄物の種類 11 建設汚泥
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_11  '   ※産業廃棄物の種類 11 建設汚泥
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 11 建設汚泥"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_11_Suu  '   ※産業廃棄物の種類 11 建設汚泥(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_11_Suu  '   ※産業廃棄物の種類 11 建設汚泥(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 11 建設汚泥(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_12  '   ※産業廃棄物の種類 12 紙くず
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_12  '   ※産業廃棄物の種類 12 紙くず
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 12 紙くず"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_12_Suu  '   ※産業廃棄物の種類 12 紙くず(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_12_Suu  '   ※産業廃棄物の種類 12 紙くず(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 12 紙くず(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_13  '   ※産業廃棄物の種類 13 木くず
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_13  '   ※産業廃棄物の種類 13 木くず
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 13 木くず"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_13_Suu  '   ※産業廃棄物の種類 13 木くず(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_13_Suu  '   ※産業廃棄物の種類 13 木くず(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 13 木くず(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_14  '   ※産業廃棄物の種類 14 繊維くず
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_14  '   ※産業廃棄物の種類 14 繊維くず
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 14 繊維くず"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_14_Suu  '   ※産業廃棄物の種類 14 繊維くず(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_14_Suu  '   ※産業廃棄物の種類 14 繊維くず(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 14 繊維くず(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_15  '   ※産業廃棄物の種類 15 廃石膏ボード
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_15  '   ※産業廃棄物の種類 15 廃石膏ボード
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 15 廃石膏ボード"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_15_Suu  '   ※産業廃棄物の種類 15 廃石膏ボード(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_15_Suu  '   ※産業廃棄物の種類 15 廃石膏ボード(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 15 廃石膏ボード(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_16  '   ※産業廃棄物の種類 16 混合(管理型含む)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_16  '   ※産業廃棄物の種類 16 混合(管理型含む)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 16 混合(管理型含む)"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_16_Suu  '   ※産業廃棄物の種類 16 混合(管理型含む)(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_16_Suu  '   ※産業廃棄物の種類 16 混合(管理型含む)(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 16 混合(管理型含む)(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_17  '   ※産業廃棄物の種類 17 石綿含有産業廃棄物
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_17  '   ※産業廃棄物の種類 17 石綿含有産業廃棄物
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 17 石綿含有産業廃棄物"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_17_Suu  '   ※産業廃棄物の種類 17 石綿含有産業廃棄物(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_17_Suu  '   ※産業廃棄物の種類 17 石綿含有産業廃棄物(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 17 石綿含有産業廃棄物(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_18  '   ※産業廃棄物の種類 18 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_18  '   ※産業廃棄物の種類 18 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 18 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_18_Name  '   ※産業廃棄物の種類 18 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_18_Name  '   ※産業廃棄物の種類 18 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 18 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "18 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_18_Suu  '   ※産業廃棄物の種類 18 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_18_Suu  '   ※産業廃棄物の種類 18 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 18 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_19  '   ※産業廃棄物の種類 19 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_19  '   ※産業廃棄物の種類 19 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 19 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_19_Name  '   ※産業廃棄物の種類 19 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_19_Name  '   ※産業廃棄物の種類 19 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 19 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "19 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_19_Suu  '   ※産業廃棄物の種類 19 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_19_Suu  '   ※産業廃棄物の種類 19 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 19 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_20  '   ※産業廃棄物の種類 20 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagedType_20  '   ※産業廃棄物の種類 20 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 20 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_20_Name  '   ※産業廃棄物の種類 20 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_20_Name  '   ※産業廃棄物の種類 20 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 20 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "20 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_20_Suu  '   ※産業廃棄物の種類 20 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_20_Suu  '   ※産業廃棄物の種類 20 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 20 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
                             ' The total sits among the managed types, but it is a plain text field
                             ' with the same sample as the single quantities.
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_Total_Suu  '   ※産業廃棄物の種類 総重量又は総容量
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagedType_Total_Suu  '   ※産業廃棄物の種類 総重量又は総容量
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 総重量又は総容量"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_21  '   ※産業廃棄物の種類 21 廃石綿等
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_21  '   ※産業廃棄物の種類 21 廃石綿等
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 21 廃石綿等"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_21_Suu  '   ※産業廃棄物の種類 21 廃石綿等(数量)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_21_Suu  '   ※産業廃棄物の種類 21 廃石綿等(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 21 廃石綿等(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_22  '   ※産業廃棄物の種類 22 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_22  '   ※産業廃棄物の種類 22 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 22 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_22_Name  '   ※産業廃棄物の種類 22 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_22_Name  '   ※産業廃棄物の種類 22 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 22 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "22 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_22_Suu  '   ※産業廃棄物の種類 22 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_22_Suu  '   ※産業廃棄物の種類 22 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 22 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_23  '   ※産業廃棄物の種類 23 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_23  '   ※産業廃棄物の種類 23 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 23 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_23_Name  '   ※産業廃棄物の種類 23 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_23_Name  '   ※産業廃棄物の種類 23 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 23 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "23 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_23_Suu  '   ※産業廃棄物の種類 23 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_23_Suu  '   ※産業廃棄物の種類 23 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 23 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_24  '   ※産業廃棄物の種類 24 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_24  '   ※産業廃棄物の種類 24 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 24 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_24_Name  '   ※産業廃棄物の種類 24 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_24_Name  '   ※産業廃棄物の種類 24 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 24 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "24 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_24_Suu  '   ※産業廃棄物の種類 24 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_24_Suu  '   ※産業廃棄物の種類 24 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 24 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_25  '   ※産業廃棄物の種類 25 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_25  '   ※産業廃棄物の種類 25 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 25 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_25_Name  '   ※産業廃棄物の種類 25 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_25_Name  '   ※産業廃棄物の種類 25 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 25 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "25 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_25_Suu  '   ※産業廃棄物の種類 25 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_25_Suu  '   ※産業廃棄物の種類 25 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 25 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_26  '   ※産業廃棄物の種類 26 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_ManagesSpecially_26  '   ※産業廃棄物の種類 26 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 26 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_26_Name  '   ※産業廃棄物の種類 26 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_26_Name  '   ※産業廃棄物の種類 26 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 26 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "26 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_26_Suu  '   ※産業廃棄物の種類 26 追加項目(数量)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_ManagesSpecially_26_Suu  '   ※産業廃棄物の種類 26 追加項目(数量)
                                 BlnTMP_SetItemInfo_ItemName = "産業廃棄物の種類 26 追加項目(数量)"
                                 BlnTMP_SetItemInfo_ItemSample = "999\CHK0-9"
                             ' Shape and packing entries are check boxes, and only the added
                             ' entries carry a name field.
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_1  '   ※形状 1 固形型
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_1  '   ※形状 1 固形型
                                 BlnTMP_SetItemInfo_ItemName = "形状 1 固形型"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_2  '   ※形状 2 泥　状
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_2  '   ※形状 2 泥　状
                                 BlnTMP_SetItemInfo_ItemName = "形状 2 泥　状"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_3  '   ※形状 3 液　状
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_3  '   ※形状 3 液　状
                                 BlnTMP_SetItemInfo_ItemName = "形状 3 液　状"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_4  '   ※形状 4 追加項目
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_4  '   ※形状 4 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "形状 4 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Form_4_Name  '   ※形状 4 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Form_4_Name  '   ※形状 4 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "形状 4 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "4 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_5  '   ※形状 5 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_5  '   ※形状 5 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "形状 5 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Form_5_Name  '   ※形状 5 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Form_5_Name  '   ※形状 5 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "形状 5 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "5 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_6  '   ※形状 6 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_6  '   ※形状 6 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "形状 6 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Form_6_Name  '   ※形状 6 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Form_6_Name  '   ※形状 6 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "形状 6 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "6 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_7  '   ※形状 7 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Form_7  '   ※形状 7 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "形状 7 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Form_7_Name  '   ※形状 7 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Form_7_Name  '   ※形状 7 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "形状 7 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "7 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_1  '   ※荷姿 1 バラ
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_1  '   ※荷姿 1 バラ
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 1 バラ"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_2  '   ※荷姿 2 コンテナ
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_2  '   ※荷姿 2 コンテナ
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 2 コンテナ"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_3  '   ※荷姿 3 ドラム缶
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_3  '   ※荷姿 3 ドラム缶
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 3 ドラム缶"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_4  '   ※荷姿 4 袋
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_4  '   ※荷姿 4 袋
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 4 袋"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_5  '   ※荷姿 5 追加項目
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_5  '   ※荷姿 5 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 5 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Nisugata_5_Name  '   ※荷姿 5 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Nisugata_5_Name  '   ※荷姿 5 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 5 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "5 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_6  '   ※荷姿 6 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_6  '   ※荷姿 6 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 6 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Nisugata_6_Name  '   ※荷姿 6 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Nisugata_6_Name  '   ※荷姿 6 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 6 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "6 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_7  '   ※荷姿 7 追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_IndustrialWaste_Nisugata_7  '   ※荷姿 7 追加項目
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 7 追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Nisugata_7_Name  '   ※荷姿 7 追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IndustrialWaste_Nisugata_7_Name  '   ※荷姿 7 追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "荷姿 7 追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "7 名前"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IntermediateTreatmentIndustrialWaste_Name  '   ※中間処理産業廃棄物 管理票交付者　及び　管理票の交付番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IntermediateTreatmentIndustrialWaste_Name  '   ※中間処理産業廃棄物 管理票交付者　及び　管理票の交付番号
                                 BlnTMP_SetItemInfo_ItemName = "中間処理産業廃棄物 管理票交付者　及び　管理票の交付番号"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 管理票交付者　及び　管理票の交付番号 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IntermediateTreatmentIndustrialWaste_No  '   ※中間処理産業廃棄物 記載種類
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_IntermediateTreatmentIndustrialWaste_No  '   ※中間処理産業廃棄物 記載種類
                                 BlnTMP_SetItemInfo_ItemName = "中間処理産業廃棄物 記載種類"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-2"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_PlaceFinalDisposal_Name  '   ※最終処分(埋立処分、再生等)の場所(予定)　所在地/名称
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_PlaceFinalDisposal_Name  '   ※最終処分(埋立処分、再生等)の場所(予定)　所在地/名称
                                 BlnTMP_SetItemInfo_ItemName = "最終処分(埋立処分、再生等)の場所(予定)　所在地/名称"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 所在地/名称 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_PlaceFinalDisposal_No  '   ※最終処分(埋立処分、再生等)の場所(予定)　記載種類
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_PlaceFinalDisposal_No  '   ※最終処分(埋立処分、再生等)の場所(予定)　記載種類
                                 BlnTMP_SetItemInfo_ItemName = "最終処分(埋立処分、再生等)の場所(予定)　記載種類"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-2"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_ZipCode  '   ※運搬受託者(収集運搬業者)(1) 郵便番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_ZipCode  '   ※運搬受託者(収集運搬業者)(1) 郵便番号
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(1) 郵便番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Address  '   ※運搬受託者(収集運搬業者)(1) 住所
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Address  '   ※運搬受託者(収集運搬業者)(1) 住所
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(1) 住所"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 運搬受託者 住所 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Name  '   ※運搬受託者(収集運搬業者)(1) 氏名又は名称
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Name  '   ※運搬受託者(収集運搬業者)(1) 氏名又は名称
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(1) 氏名又は名称"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 運搬受託者 名称 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Tel  '   ※運搬受託者(収集運搬業者)(1) 電話番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Tel  '   ※運搬受託者(収集運搬業者)(1) 電話番号
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(1) 電話番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_No  '   ※運搬受託者(収集運搬業者)(1) 積替え・保管
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_No  '   ※運搬受託者(収集運搬業者)(1) 積替え・保管
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(1) 積替え・保管"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-2"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_CarNo  '   ※運搬受託者(収集運搬業者)(1) 収集運搬車両番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_CarNo  '   ※運搬受託者(収集運搬業者)(1) 収集運搬車両番号
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(1) 収集運搬車両番号"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 車両番号\NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_CarKind  '   ※運搬受託者(収集運搬業者)(1) 車種
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_CarKind  '   ※運搬受託者(収集運搬業者)(1) 車種
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(1) 車種"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 車種\NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Name1  '   ※運搬の受託(1) 会社名(上段)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Name1  '   ※運搬の受託(1) 会社名(上段)
                                 BlnTMP_SetItemInfo_ItemName = "運搬の受託(1) 会社名(上段)"
                                 BlnTMP_SetItemInfo_ItemSample = "会社名\NO(上段)"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Name2  '   ※運搬の受託(1) 会社名(下段)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Name2  '   ※運搬の受託(1) 会社名(下段)
                                 BlnTMP_SetItemInfo_ItemName = "運搬の受託(1) 会社名(下段)"
                                 BlnTMP_SetItemInfo_ItemSample = "会社名\NO(下段)"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Day  '   ※運搬の受託(1) 運搬終了年月日
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_1_Day  '   ※運搬の受託(1) 運搬終了年月日
                                 BlnTMP_SetItemInfo_ItemName = "運搬の受託(1) 運搬終了年月日"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_ZipCode  '   ※運搬受託者(収集運搬業者)(2) 郵便番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_ZipCode  '   ※運搬受託者(収集運搬業者)(2) 郵便番号
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(2) 郵便番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Address  '   ※運搬受託者(収集運搬業者)(2) 住所
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Address  '   ※運搬受託者(収集運搬業者)(2) 住所
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(2) 住所"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 運搬受託者 住所 \NO-*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Name  '   ※運搬受託者(収集運搬業者)(2) 氏名又は名称
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Name  '   ※運搬受託者(収集運搬業者)(2) 氏名又は名称
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(2) 氏名又は名称"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 運搬受託者 名称 \NO-*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Tel  '   ※運搬受託者(収集運搬業者)(2) 電話番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Tel  '   ※運搬受託者(収集運搬業者)(2) 電話番号
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(2) 電話番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_No  '   ※運搬受託者(収集運搬業者)(2) 積替え・保管
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_No  '   ※運搬受託者(収集運搬業者)(2) 積替え・保管
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(2) 積替え・保管"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-2"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_CarNo  '   ※運搬受託者(収集運搬業者)(2) 収集運搬車両番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_CarNo  '   ※運搬受託者(収集運搬業者)(2) 収集運搬車両番号
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(2) 収集運搬車両番号"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 車両番号\NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_CarKind  '   ※運搬受託者(収集運搬業者)(2) 車種
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_CarKind  '   ※運搬受託者(収集運搬業者)(2) 車種
                                 BlnTMP_SetItemInfo_ItemName = "運搬受託者(収集運搬業者)(2) 車種"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 車種\NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Name1  '   ※運搬の受託(2) 会社名(上段)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Name1  '   ※運搬の受託(2) 会社名(上段)
                                 BlnTMP_SetItemInfo_ItemName = "運搬の受託(2) 会社名(上段)"
                                 BlnTMP_SetItemInfo_ItemSample = "会社名\NO(上段)"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Name2  '   ※運搬の受託(2) 会社名(下段)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Name2  '   ※運搬の受託(2) 会社名(下段)
                                 BlnTMP_SetItemInfo_ItemName = "運搬の受託(2) 会社名(下段)"
                                 BlnTMP_SetItemInfo_ItemSample = "会社名\NO(下段)"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Day  '   ※運搬の受託(2) 運搬終了年月日
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_2_Day  '   ※運搬の受託(2) 運搬終了年月日
                                 BlnTMP_SetItemInfo_ItemName = "運搬の受託(2) 運搬終了年月日"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_ZipCode  '   ※運搬先の事業場 郵便番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_ZipCode  '   ※運搬先の事業場 郵便番号
                                 BlnTMP_SetItemInfo_ItemName = "運搬先の事業場 郵便番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_Address  '   ※運搬先の事業場 所在地
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_Address  '   ※運搬先の事業場 所在地
                                 BlnTMP_SetItemInfo_ItemName = "運搬先の事業場 所在地"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 所在地\NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_Name  '   ※運搬先の事業場 名称
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_Name  '   ※運搬先の事業場 名称
                                 BlnTMP_SetItemInfo_ItemName = "運搬先の事業場 名称"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 名称\NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_Tel  '   ※運搬先の事業場 電話番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_Tel  '   ※運搬先の事業場 電話番号
                                 BlnTMP_SetItemInfo_ItemName = "運搬先の事業場 電話番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999-999\CHK0-9"
                             ' The treatment and final-disposal choices are check boxes; the added
                             ' treatments 4 to 8 each have a name field after their check box.
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_1  '   ※中間処理 1.脱水
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_1  '   ※中間処理 1.脱水
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 1.脱水"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_2  '   ※中間処理 2.焼却
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_2  '   ※中間処理 2.焼却
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 2.焼却"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_3  '   ※中間処理 3.破砕
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_3  '   ※中間処理 3.破砕
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 3.破砕"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_4  '   ※中間処理 4.追加項目
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_4  '   ※中間処理 4.追加項目
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 4.追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_4_Name  '   ※中間処理 4.追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_4_Name  '   ※中間処理 4.追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 4.追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "名④"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_5  '   ※中間処理 5.追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_5  '   ※中間処理 5.追加項目
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 5.追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_5_Name  '   ※中間処理 5.追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_5_Name  '   ※中間処理 5.追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 5.追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "名⑤"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_6  '   ※中間処理 6.追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_6  '   ※中間処理 6.追加項目
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 6.追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_6_Name  '   ※中間処理 6.追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_6_Name  '   ※中間処理 6.追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 6.追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "名⑥"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_7  '   ※中間処理 7.追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_7  '   ※中間処理 7.追加項目
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 7.追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_7_Name  '   ※中間処理 7.追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_7_Name  '   ※中間処理 7.追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 7.追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "名⑦"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_8  '   ※中間処理 8.追加項目
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_IntermediateTreatment_8  '   ※中間処理 8.追加項目
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 8.追加項目"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_8_Name  '   ※中間処理 8.追加項目(名前)
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_IntermediateTreatment_8_Name  '   ※中間処理 8.追加項目(名前)
                                 BlnTMP_SetItemInfo_ItemName = "中間処理 8.追加項目(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "名⑧"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_FinalDisposal_1  '   ※最終処分 1.安定型
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_FinalDisposal_1  '   ※最終処分 1.安定型
                                 BlnTMP_SetItemInfo_ItemName = "最終処分 1.安定型"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_FinalDisposal_2  '   ※最終処分 2.管理型
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_FinalDisposal_2  '   ※最終処分 2.管理型
                                 BlnTMP_SetItemInfo_ItemName = "最終処分 2.管理型"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_FinalDisposal_3  '   ※最終処分 3.遮断型
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Chk_ConveyanceTrustee_Office_FinalDisposal_3  '   ※最終処分 3.遮断型
                                 BlnTMP_SetItemInfo_ItemName = "最終処分 3.遮断型"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-1"
-                                CtrlStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_DisposalTrustee_ZipCode  '   ※処分受託者 郵便番号
+                                CtrlStyle = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_CheckBox
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_DisposalTrustee_ZipCode  '   ※処分受託者 郵便番号
                                 BlnTMP_SetItemInfo_ItemName = "処分受託者 郵便番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_DisposalTrustee_Address  '   ※処分受託者 住所
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_DisposalTrustee_Address  '   ※処分受託者 住所
                                 BlnTMP_SetItemInfo_ItemName = "処分受託者 住所"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 処分受託者 住所 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_DisposalTrustee_Name  '   ※処分受託者 氏名又は名称
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_DisposalTrustee_Name  '   ※処分受託者 氏名又は名称
                                 BlnTMP_SetItemInfo_ItemName = "処分受託者 氏名又は名称"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 処分受託者 名称 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_DisposalTrustee_Tel  '   ※処分受託者 電話番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_DisposalTrustee_Tel  '   ※処分受託者 電話番号
                                 BlnTMP_SetItemInfo_ItemName = "処分受託者 電話番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_ZipCode  '   ※積替え又は保管 郵便番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_ZipCode  '   ※積替え又は保管 郵便番号
                                 BlnTMP_SetItemInfo_ItemName = "積替え又は保管 郵便番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_Address  '   ※積替え又は保管 所在地
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_Address  '   ※積替え又は保管 所在地
                                 BlnTMP_SetItemInfo_ItemName = "積替え又は保管 所在地"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 積替え 所在地 \NO -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_Tel  '   ※積替え又は保管 電話番号
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_Tel  '   ※積替え又は保管 電話番号
                                 BlnTMP_SetItemInfo_ItemName = "積替え又は保管 電話番号"
                                 BlnTMP_SetItemInfo_ItemSample = "999-999-999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_No  '   ※積替え又は保管 有価物拾集
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_No  '   ※積替え又は保管 有価物拾集
                                 BlnTMP_SetItemInfo_ItemName = "積替え又は保管 有価物拾集"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-2"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_Suu  '   ※積替え又は保管 実績数量
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_Suu  '   ※積替え又は保管 実績数量
                                 BlnTMP_SetItemInfo_ItemName = "積替え又は保管 実績数量"
                                 BlnTMP_SetItemInfo_ItemSample = "9999\CHK0-9"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_UnitNo  '   ※積替え又は保管 単位
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Transshipment_UnitNo  '   ※積替え又は保管 単位
                                 BlnTMP_SetItemInfo_ItemName = "積替え又は保管 単位"
                                 BlnTMP_SetItemInfo_ItemSample = "\CHK0-2"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_1_Name1  '   ※処分の委託(受領) 会社名(上段)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_1_Name1  '   ※処分の委託(受領) 会社名(上段)
                                 BlnTMP_SetItemInfo_ItemName = "処分の委託(受領) 会社名(上段)"
                                 BlnTMP_SetItemInfo_ItemSample = "会社名\NO(上段)"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_1_Name2  '   ※処分の委託(受領) 会社名(下段)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_1_Name2  '   ※処分の委託(受領) 会社名(下段)
                                 BlnTMP_SetItemInfo_ItemName = "処分の委託(受領) 会社名(下段)"
                                 BlnTMP_SetItemInfo_ItemSample = "会社名\NO(下段)"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_1_Date  '   ※処分の委託(受領) 受領日
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_1_Date  '   ※処分の委託(受領) 受領日
                                 BlnTMP_SetItemInfo_ItemName = "処分の委託(受領) 受領日"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_2_Name1  '   ※処分の委託(処分) 会社名(上段)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_2_Name1  '   ※処分の委託(処分) 会社名(上段)
                                 BlnTMP_SetItemInfo_ItemName = "処分の委託(処分) 会社名(上段)"
                                 BlnTMP_SetItemInfo_ItemSample = "会社名\NO(上段)"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_2_Name2  '   ※処分の委託(処分) 会社名(下段)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_2_Name2  '   ※処分の委託(処分) 会社名(下段)
                                 BlnTMP_SetItemInfo_ItemName = "処分の委託(処分) 会社名(下段)"
                                 BlnTMP_SetItemInfo_ItemSample = "会社名\NO(下段)"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_2_Date  '   ※処分の委託(処分) 受領日
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CommissionOfDisposal_2_Date  '   ※処分の委託(処分) 受領日
                                 BlnTMP_SetItemInfo_ItemName = "処分の委託(処分) 受領日"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_FinalDisposal_Day  '   ※最終処分終了日(埋立処分、再生等) 年月日
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_FinalDisposal_Day  '   ※最終処分終了日(埋立処分、再生等) 年月日
                                 BlnTMP_SetItemInfo_ItemName = "最終処分終了日(埋立処分、再生等) 年月日"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_FinalDisposal_Name  '   ※最終処分終了日(埋立処分、再生等) 確認者
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_FinalDisposal_Name  '   ※最終処分終了日(埋立処分、再生等) 確認者
                                 BlnTMP_SetItemInfo_ItemName = "最終処分終了日(埋立処分、再生等) 確認者"
                                 BlnTMP_SetItemInfo_ItemSample = "*-確認者\NO-*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_FinalDisposal_Address1  '   ※最終処分　所在地
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_FinalDisposal_Address1  '   ※最終処分　所在地
                                 BlnTMP_SetItemInfo_ItemName = "最終処分　所在地"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 最終処分　所在地 \NO-*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_FinalDisposal_Address2  '   ※最終処分　名称
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_ConveyanceTrustee_Office_FinalDisposal_Address2  '   ※最終処分　名称
                                 BlnTMP_SetItemInfo_ItemName = "最終処分　名称"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 最終処分　名称 \NO-*"
                             ' The ten note lines are separate text items, so each keeps its own
                             ' CtrlIndex in the text-box count.
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_1  '   ※追加記載事項　記載事項(1行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_1  '   ※追加記載事項　記載事項(1行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(1行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-1 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_2  '   ※追加記載事項　記載事項(2行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_2  '   ※追加記載事項　記載事項(2行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(2行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-2 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_3  '   ※追加記載事項　記載事項(3行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_3  '   ※追加記載事項　記載事項(3行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(3行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-3 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_4  '   ※追加記載事項　記載事項(4行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_4  '   ※追加記載事項　記載事項(4行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(4行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-4 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_5  '   ※追加記載事項　記載事項(5行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_5  '   ※追加記載事項　記載事項(5行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(5行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-5 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_6  '   ※追加記載事項　記載事項(6行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_6  '   ※追加記載事項　記載事項(6行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(6行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-6 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_7  '   ※追加記載事項　記載事項(7行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_7  '   ※追加記載事項　記載事項(7行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(7行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-7 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_8  '   ※追加記載事項　記載事項(8行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_8  '   ※追加記載事項　記載事項(8行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(8行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-8 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_9  '   ※追加記載事項　記載事項(9行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_9  '   ※追加記載事項　記載事項(9行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(9行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-9 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_10  '   ※追加記載事項　記載事項(10行目)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_Bikou_10  '   ※追加記載事項　記載事項(10行目)
                                 BlnTMP_SetItemInfo_ItemName = "追加記載事項　記載事項(10行目)"
                                 BlnTMP_SetItemInfo_ItemSample = "*- 記載事項\NO-10 -*"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_B1_Name  '   ※照合確認　B1票(名前)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_B1_Name  '   ※照合確認　B1票(名前)
                                 BlnTMP_SetItemInfo_ItemName = "照合確認　B1票(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "B1名前\NO"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_B1  '   ※照合確認　B1票(年月日)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_B1  '   ※照合確認　B1票(年月日)
                                 BlnTMP_SetItemInfo_ItemName = "照合確認　B1票(年月日)"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_B2_Name  '   ※照合確認　B2票(名前)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_B2_Name  '   ※照合確認　B2票(名前)
                                 BlnTMP_SetItemInfo_ItemName = "照合確認　B2票(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "B2名前\NO"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_B2  '   ※照合確認　B2票(年月日)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_B2  '   ※照合確認　B2票(年月日)
                                 BlnTMP_SetItemInfo_ItemName = "照合確認　B2票(年月日)"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_D_Name  '   ※照合確認　D票(名前)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_D_Name  '   ※照合確認　D票(名前)
                                 BlnTMP_SetItemInfo_ItemName = "照合確認　D票(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "D名前\NO"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_D  '   ※照合確認　D票(年月日)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_D  '   ※照合確認　D票(年月日)
                                 BlnTMP_SetItemInfo_ItemName = "照合確認　D票(年月日)"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_E_Name  '   ※照合確認　E票(名前)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_E_Name  '   ※照合確認　E票(名前)
                                 BlnTMP_SetItemInfo_ItemName = "照合確認　E票(名前)"
                                 BlnTMP_SetItemInfo_ItemSample = "E名前\NO"
-                            Case CYRIBEXManifest.CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste.CYRIBEX_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_E  '   ※照合確認　E票(年月日)
+                            Case NSDManifest.NSDManifest_IndustrialWaste_Construction_Relation_Waste.NSD_IndustrialWaste_Construction_Relation_Waste_Data_Move_Index.Txt_CollationCheck_Txt_E  '   ※照合確認　E票(年月日)
                                 BlnTMP_SetItemInfo_ItemName = "照合確認　E票(年月日)"
                                 BlnTMP_SetItemInfo_ItemSample = "9999/99/99"
                             ' Reached at the first value past the last defined item; the array
@@ -1239,7 +1239,7 @@ Partial Module Mdl_SystemMain
 
                         ' Stored at the slot equal to its enum value, so ID and array position
                         ' always match.
-                        ClsRef_DKind.Cls_DenpyouData_ItemInfo(ItemIndex) = New CYRIBEX_DenpyoDataInfo.ItemInfo()
+                        ClsRef_DKind.Cls_DenpyouData_ItemInfo(ItemIndex) = New NSD_DenpyoDataInfo.ItemInfo()
 
                         With ClsRef_DKind.Cls_DenpyouData_ItemInfo(ItemIndex)
                             .Name = BlnTMP_SetItemInfo_ItemName

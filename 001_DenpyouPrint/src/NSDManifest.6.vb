@@ -15,11 +15,6 @@ Partial Public Class NSDManifest
         Implements IDisposable
 
 
-        ''' <summary>
-        ''' This must hold an instance before the call. Every date goes through it first, so if it
-        ''' is Nothing the first call throws and no field is filled at all.
-        ''' </summary>
-        Private Cls_Manifest As NSDManifest
 
         ''' <summary>取得データを印刷情報にセットする</summary>
         ''' <param name="ClsVal_Data">セット元データ</param>

@@ -133,11 +133,6 @@ Partial Public Class NSDManifest
     Public Partial Class NSDManifest_Wastes
         Implements IDisposable
 
-        ''' <summary>
-        ''' SetReadDataToPrintData calls the date helpers on this instance, so it must be set
-        ''' before that call.
-        ''' </summary>
-        Private Cls_Manifest As NSDManifest
 
         ''' <summary>
         ''' 保持用データクラス

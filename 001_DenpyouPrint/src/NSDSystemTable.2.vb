@@ -1,11 +1,6 @@
 Partial Public Class NSDSystemTable
 #Region "有害物品情報クラス"
     Partial Class NSDWrite_ToxicSubstanceInfo
-        ''' <summary>
-        ''' Edit-screen fields for hazardous substances. The constructor fills this with seven
-        ''' entries, from № to the last input day.
-        ''' </summary>
-        Public Items() As NSDWrite_ItemName
 
         ''' <summary>
         ''' Builds the fixed field list once per instance. Rows are added only in Case order, 0 to

@@ -5,50 +5,16 @@ Partial Public Class NSDSystemTable : Implements IDisposable
     ''' <summary>出力データ情報に出力項目名を付与するクラス</summary>
     Partial Public Class NSDOut_ItemName
 
-        ''' <summary>出力時に表示してる実項目名称</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N000", Order:=0)>
-        Public OutName As String = Nothing
 
-        ''' <summary>出力処理時の内部処理名称</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N001", Order:=1)>
-        Public InsideName As String = Nothing
 
-        ''' <summary>デフォルトの出力幅(mm)</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N002", Order:=2)>
-        Public OutWidth As Integer = -1
 
-        ''' <summary>複数項目に同じデータを印字するときに使う区別用カラム番号</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N003", Order:=3)>
-        Public ColNo As Integer = -1
 
-        ''' <summary>印字項目表題項目(電票に書かれている囲い文字内容　例　[伝票番号:019980212-001]の場合は"伝票番号"の文字)</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N004", Order:=4)>
-        Public DispName As String = Nothing
 
-        ''' <summary>実行区分 DataUseTable_DBの値と同じ [1:内部項目][0:通常項目]</summary>
-        ''' <remarks>IntVal_File_RunStyleに指定した実行区分指定を行う</remarks>
-        <Xml.Serialization.XmlElement(ElementName:="N005", Order:=5)>
-        Public RunNo As NSD_OutItemRunStyle = NSD_OutItemRunStyle.Run_Normal
 
-        ''' <summary>単純な文字列であれば置き換えは可能で、複雑な場合はクラスに定義して処理を実行する必要がある</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N006", Order:=6)>
-        Public Format As String = Nothing
 
-        ''' <summary>単純な文字列であれば置き換えは可能で、複雑な場合はクラスに定義して処理を実行する必要がある</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N007", Order:=7)>
-        Public ExcelFormat As String = "@"
 
-        ''' <summary>値変換が必要な場合に使用するクラスの登録　通常は書式変換や選択後処理実行を行う場合に処理で使用される</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N008", Order:=8)>
-        Public ValueInfo As NSDOut_ItemName_ValueInfo = Nothing
 
-        ''' <summary>既定の出力有無設定</summary>
-        <Xml.Serialization.XmlElement(ElementName:="N009", Order:=9)>
-        Public DefaultOnOff As Boolean = True
 
-        ''' <summary>内部で使用　ToString()時の文字列選択動作を変更する</summary>
-        <Xml.Serialization.XmlIgnore>
-        Public IntCls_ToStringNo As Integer = 0
 
         ''' <summary>ToString時の出力文字列を選択</summary>
         Public Overrides Function ToString() As String

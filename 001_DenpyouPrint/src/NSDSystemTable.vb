@@ -470,7 +470,6 @@ Partial Public Class NSDSystemTable
     ''' 担当者用の基本検索項目情報
     ''' </summary>
     Partial Public Class NSDSearch_Tantousya
-        Public Item() As NSDSearch_ItemName
 
     End Class
 

@@ -27,33 +27,33 @@ Partial Public Class SFrm_PrnMain
     Friend WithEvents TSMI_PrintLayout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TSMI_SerPrinter As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RB_PrintStyle03 As System.Windows.Forms.RadioButton
-    Friend WithEvents GB_PrintCheck As CYRIBEXGroupBox.CYRIBEXGroupBox
+    Friend WithEvents GB_PrintCheck As NSDGroupBox.NSDGroupBox
     Friend WithEvents RB_Check1 As System.Windows.Forms.RadioButton
     Friend WithEvents RB_Check2 As System.Windows.Forms.RadioButton
 
     '//データファイルクラス
-    Private ClsPrv_FileInfo As CYRIBEXDataFile.CYRIBEX_DataFileInfo = Nothing
-    Private ClsPrv_SearchInfo As CYRIBEXDataFile.CYRIBEX_SEARCH_DATA_NAME_INFO = Nothing
+    Private ClsPrv_FileInfo As NSDDataFile.NSD_DataFileInfo = Nothing
+    Private ClsPrv_SearchInfo As NSDDataFile.NSD_SEARCH_DATA_NAME_INFO = Nothing
 
     ''' <summary>
     ''' Starts at -1. Used as an array or ArrayList index before a real value is set, it would
     ''' throw.
     ''' </summary>
     Private IntCls_TableNo As Integer = -1
-    Private Cls_CtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_OneTableCtrlInfo
+    Private Cls_CtrlInfo As NSD_DenpyoDataInfo.NSD_OneTableCtrlInfo
 
     '//区分入力テキスト
-    Private Cls_DataKindTextBox As CYRIBEXTextBox = Nothing
+    Private Cls_DataKindTextBox As NSDTextBox = Nothing
     Private BlnCls_DataKind As Boolean = False
 
     '//フォント倍率
     Private SngCls_FontRate() As Single = Nothing
 
     '//自動採番チェックボックス
-    Private Cls_AutoCheck As CYRIBEXCheckBox
+    Private Cls_AutoCheck As NSDCheckBox
 
     '税込・税別ラジオボタン格納コントロール配列
-    Private Cls_RadioButton() As CYRIBEXRadioButton
+    Private Cls_RadioButton() As NSDRadioButton
 
     '//ラベルのGot/LostFocus時カラー
     Private Cls_GotFocus_LabelColor As System.Drawing.Color = System.Drawing.ColorTranslator.FromOle(RGB(0, 0, 255))
@@ -82,10 +82,10 @@ Partial Public Class SFrm_PrnMain
     Private IntCls_DenpyouKind As Integer = 0
 
     '//伝票種類情報制御クラス
-    Private Cls_NowDenpyouKind As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo = Nothing
+    Private Cls_NowDenpyouKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Nothing
 
     '//検索情報格納クラス
-    Private Cls_SearchInfo As CYRIBEXDataFile.CYRIBEX_SEARCH_DATA_NAME_INFO = Nothing
+    Private Cls_SearchInfo As NSDDataFile.NSD_SEARCH_DATA_NAME_INFO = Nothing
 
     ''' <summary>
     ''' Like IntCls_TableNo, this starts at -1 and needs a real value before any indexed access.

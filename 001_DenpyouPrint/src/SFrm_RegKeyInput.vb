@@ -220,18 +220,18 @@ Friend Class SFrm_RegKeyInput
 						End With
 
 
-						Using nf As New CYRIBEXFile
+						Using nf As New NSDFile
 							For I As Integer = 0 To Cls_R_FileList.Count - 1
-								Dim ClsLoc_RInfo As CYRIBEX_R_LIST_INFO = CType(Cls_R_FileList(I), CYRIBEX_R_LIST_INFO)
+								Dim ClsLoc_RInfo As NSD_R_LIST_INFO = CType(Cls_R_FileList(I), NSD_R_LIST_INFO)
 
 								If nf.IsFile(ClsLoc_RInfo.StrCls_NAME_File) Then
-									Using MyInfo As New CYRIBEXInfoFile
+									Using MyInfo As New NSDInfoFile
 										MyInfo.Cryptography = True
-										Dim ClsLoc_PGInfo As New NSDPGName.CYRIBEX_PG_INFO
-										Dim Cls_ClsPub_PG_NAME_INFO As New NSDPGName.CYRIBEX_PG_Name_Info
+										Dim ClsLoc_PGInfo As New NSDPGName.NSD_PG_INFO
+										Dim Cls_ClsPub_PG_NAME_INFO As New NSDPGName.NSD_PG_Name_Info
 										Cmb_Select.DisplayMember = "Name"
 
-										If MyInfo.ReadInfoFile(ClsLoc_RInfo.StrCls_NAME_File, Cls_ClsPub_PG_NAME_INFO, GetType(NSDPGName.CYRIBEX_PG_Name_Info), Nothing) Then
+										If MyInfo.ReadInfoFile(ClsLoc_RInfo.StrCls_NAME_File, Cls_ClsPub_PG_NAME_INFO, GetType(NSDPGName.NSD_PG_Name_Info), Nothing) Then
 											With ClsLoc_PGInfo
 												If IsNumeric(Cls_ClsPub_PG_NAME_INFO.Str_UsedLicenseNo) Then
 													.Int32_UsedLicenseNo = CInt(Cls_ClsPub_PG_NAME_INFO.Str_UsedLicenseNo)
@@ -257,7 +257,7 @@ Friend Class SFrm_RegKeyInput
 											If String.IsNullOrEmpty(Str_Name) Then
 												Str_Name = ClsLoc_PGInfo.Str_PgName
 											End If
-											Dim Add_Info As New CYRIBEX_R_LIST_NAME_INFO(Str_Name, ClsLoc_PGInfo)
+											Dim Add_Info As New NSD_R_LIST_NAME_INFO(Str_Name, ClsLoc_PGInfo)
 											Cmb_Select.Items.Add(Add_Info)
 											BlnCls_AnyLicense = True
 										End If
@@ -407,7 +407,7 @@ Friend Class SFrm_RegKeyInput
 			StrLoc_RegKey = Replace(StrLoc_RegKey, vbLf, "")
 
 			If String.IsNullOrEmpty(StrLoc_RegKey) Then
-				CYRIBEXMsgBox("レジストリキーを入力してください。" & vbCrLf & "試用状態で使用する場合は＜キャンセル＞を選択します。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+				NSDMsgBox("レジストリキーを入力してください。" & vbCrLf & "試用状態で使用する場合は＜キャンセル＞を選択します。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
 				Exit Sub
 			End If
 			Ds4 = Now
@@ -416,9 +416,9 @@ Friend Class SFrm_RegKeyInput
 				Dim StrLoc_Txt As String = Txt_LicenseFile.Text
 				If String.IsNullOrEmpty(StrLoc_Txt) = False Then
 					If Chk_LicenseFile.Checked Then
-						Using nf As New CYRIBEXFile
+						Using nf As New NSDFile
 							If Not nf.IsFile(StrLoc_Txt) Then
-								CYRIBEXMsgBox("ライセンスファイルが見つかりません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+								NSDMsgBox("ライセンスファイルが見つかりません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
 							Else
 								If CreateLicenseFile(StrLoc_Txt, StrLoc_DataFile, StrLoc_NameFile) Then
 
@@ -428,14 +428,14 @@ Friend Class SFrm_RegKeyInput
 										Cls_R_FileList.Clear()
 									End If
 
-									Dim ClsLoc_RInfo As New CYRIBEX_R_LIST_INFO
+									Dim ClsLoc_RInfo As New NSD_R_LIST_INFO
 									With ClsLoc_RInfo
 										.StrCls_DAT_File = StrLoc_DataFile
 										.StrCls_NAME_File = StrLoc_NameFile
 									End With
 									Cls_R_FileList.Add(ClsLoc_RInfo)
 								Else
-									CYRIBEXMsgBox("ライセンスファイルを指定してください。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+									NSDMsgBox("ライセンスファイルを指定してください。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
 								End If
 							End If
 						End Using
@@ -478,7 +478,7 @@ Friend Class SFrm_RegKeyInput
 					Dim MyAllUser As String
 					MyAllUser = System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData)
 					Dim MyIniFilePath As String = Nothing
-					Using nf As New CYRIBEXFile
+					Using nf As New NSDFile
 						If String.IsNullOrEmpty(MyAllUser) Then
 							MyAllUser = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData)
 							If String.IsNullOrEmpty(MyAllUser) Then
@@ -503,7 +503,7 @@ Friend Class SFrm_RegKeyInput
 				End If
 			Else
 				If BlnCls_AddLicense Then
-					Using nf As New CYRIBEXFile
+					Using nf As New NSDFile
 						If nf.IsFile(StrLoc_DataFile) Then
 							nf.DeleteFile(StrLoc_DataFile)
 						End If
@@ -515,18 +515,18 @@ Friend Class SFrm_RegKeyInput
 				IntPub_RegKeyRetryCount = IntPub_RegKeyRetryCount + 1
 				If IntPub_RegKeyRetryMaxCount <= IntPub_RegKeyRetryCount Then
 					MyStr = "複数回、正しくないレジストリキーが入力されましたので、レジストリキー登録を中止します。"
-					CYRIBEXMsgBox(MyStr, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
+					NSDMsgBox(MyStr, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
 					Me.Close()
 				Else
 					If 6 <= IntPub_RegKeyRetryMaxCount Then
 						MyStr = "レジストリキーが違います。" & vbCrLf & _
 										"レジストリキーを確認して下さい。"
-						CYRIBEXMsgBox(MyStr, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
+						NSDMsgBox(MyStr, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
 						Me.Close()
 					Else
 						MyStr = "レジストリキーが違います。" & vbCrLf & _
 										"レジストリキーを確認して下さい。"
-						CYRIBEXMsgBox(MyStr, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
+						NSDMsgBox(MyStr, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
 
 					End If
 				End If
@@ -540,14 +540,14 @@ Friend Class SFrm_RegKeyInput
 	''' </summary>
 	Private Function CreateLicenseFile(ByVal StrVal_FileName As String, ByRef StrRef_DataFile As String, ByRef StrRef_NameFile As String) As Boolean
 		CreateLicenseFile = False
-		Dim ClsLoc_CyribexInfoFile As CYRIBEXInfoFile = Nothing
-		Dim CyribexInFoFileHeaderMaker As CYRIBEXInfoFile.CDataHeaderMake = Nothing
-		Dim CyribexInfoFlleCyribexCangeCodeTable As CYRIBEXInfoFile.CYRIBEX_ChangeCodeTable = Nothing
-		Dim ClsLoc_CyribexFile As CYRIBEXFile = Nothing
+		Dim ClsLoc_CyribexInfoFile As NSDInfoFile = Nothing
+		Dim CyribexInFoFileHeaderMaker As NSDInfoFile.CDataHeaderMake = Nothing
+		Dim CyribexInfoFlleCyribexCangeCodeTable As NSDInfoFile.NSD_ChangeCodeTable = Nothing
+		Dim ClsLoc_CyribexFile As NSDFile = Nothing
 		Try
-			ClsLoc_CyribexInfoFile = New CYRIBEXInfoFile
-			CyribexInFoFileHeaderMaker = New CYRIBEXInfoFile.CDataHeaderMake
-			ClsLoc_CyribexFile = New CYRIBEXFile
+			ClsLoc_CyribexInfoFile = New NSDInfoFile
+			CyribexInFoFileHeaderMaker = New NSDInfoFile.CDataHeaderMake
+			ClsLoc_CyribexFile = New NSDFile
 			Dim Arybyte() As Byte = Nothing
 
 			Using myFileStream As New FileStream(StrVal_FileName, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
@@ -612,7 +612,7 @@ Friend Class SFrm_RegKeyInput
 						End If
 
 						If CyribexInfoFlleCyribexCangeCodeTable Is Nothing Then
-							CyribexInfoFlleCyribexCangeCodeTable = New CYRIBEXInfoFile.CYRIBEX_ChangeCodeTable
+							CyribexInfoFlleCyribexCangeCodeTable = New NSDInfoFile.NSD_ChangeCodeTable
 						End If
 
 						Dim Loc_Code As Byte() = CyribexInfoFlleCyribexCangeCodeTable.GetCode(WorkSeek)
@@ -729,22 +729,22 @@ CreateLicenseFile_Exit:
 		Try
 			'"お客様の氏名もしくは会社名"をチェック
 			If "" = Trim(Txt2.Text) Then
-				CYRIBEXMsgBox("お客様の氏名もしくは会社名を入力してください。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1, Nothing)
+				NSDMsgBox("お客様の氏名もしくは会社名を入力してください。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1, Nothing)
 				Txt2.Focus()
 				Exit Sub
 			End If
 			'"お客様の氏名もしくは会社名"をチェック
-			If System.Windows.Forms.DialogResult.No = CYRIBEXMsgBox("お客様の氏名もしくは会社名は、「" & Txt2.Text & "」でよろしいですか。", MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2, Nothing) Then
+			If System.Windows.Forms.DialogResult.No = NSDMsgBox("お客様の氏名もしくは会社名は、「" & Txt2.Text & "」でよろしいですか。", MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2, Nothing) Then
 				Txt2.Focus()
 				Exit Sub
 			End If
 			If Not Fnc_IsNameOk() Then
-				CYRIBEXMsgBox("入力しているお客様の氏名もしくは会社名は使用できません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
+				NSDMsgBox("入力しているお客様の氏名もしくは会社名は使用できません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
 				Txt2.Focus()
 				Exit Sub
 			End If
 			If BlnMdl_Flase Then
-				CYRIBEXMsgBox("入力しているお客様の氏名もしくは会社名は使用できません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
+				NSDMsgBox("入力しているお客様の氏名もしくは会社名は使用できません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
 				Txt2.Focus()
 				Exit Sub
 			End If
@@ -787,18 +787,18 @@ CreateLicenseFile_Exit:
 				StrMdl_Mymsg = "ご利用ありがとうございます。" & vbCrLf & _
 								"ご不明な点、ご要望がございましたら" & vbCrLf & _
 								"メールで support@vendor.example までご連絡ください。"
-				CYRIBEXMsgBox(StrMdl_Mymsg, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1, Nothing)
+				NSDMsgBox(StrMdl_Mymsg, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1, Nothing)
 				DatePub_OkProgramDate = DatePub_RegkeyDate
 				BlnPub_SampleProgram = True
 				Me.Close()
 			Else
 				If IntPub_RegKeyRetryMaxCount <= IntPub_RegKeyRetryCount Then
-					CYRIBEXMsgBox("複数回、正しくない登録キーが入力されましたので、登録を中止します", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1, Nothing)
+					NSDMsgBox("複数回、正しくない登録キーが入力されましたので、登録を中止します", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1, Nothing)
 					Me.Close()
 				Else
 					If False = Flg Then
 						IntPub_RegKeyRetryCount = IntPub_RegKeyRetryCount + 1
-						CYRIBEXMsgBox("登録コードが違います。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, Nothing)
+						NSDMsgBox("登録コードが違います。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, Nothing)
 					End If
 				End If
 			End If
@@ -872,9 +872,9 @@ CreateLicenseFile_Exit:
 		Try
 			If BlnCls_AnyLicense = True Then
 				With Cmb_Select
-					Dim Info As CYRIBEX_R_LIST_NAME_INFO = CType(.SelectedItem, CYRIBEX_R_LIST_NAME_INFO)
+					Dim Info As NSD_R_LIST_NAME_INFO = CType(.SelectedItem, NSD_R_LIST_NAME_INFO)
 
-					Dim GetPgInfo As NSDPGName.CYRIBEX_PG_INFO = Info.PGInfo
+					Dim GetPgInfo As NSDPGName.NSD_PG_INFO = Info.PGInfo
 					With ClsPub_PG_RUN_INFO
 						.Int32_UsedLicenseNo = GetPgInfo.Int32_UsedLicenseNo
 						.Int32_Priority01 = GetPgInfo.Int32_Priority01
@@ -893,11 +893,11 @@ CreateLicenseFile_Exit:
 	''' <summary>
 	''' 一つのレジストリキーの情報
 	''' </summary>
-	Public Class CYRIBEX_R_LIST_NAME_INFO
+	Public Class NSD_R_LIST_NAME_INFO
 		''' <summary>
 		''' コンストラクタ
 		''' </summary>
-		Public Sub New(ByVal StrVal_Name As String, ByVal ClsVal_PGInfo As NSDPGName.CYRIBEX_PG_INFO)
+		Public Sub New(ByVal StrVal_Name As String, ByVal ClsVal_PGInfo As NSDPGName.NSD_PG_INFO)
 			Try
 				Str_Name = StrVal_Name
 				Cls_PG_INFO = ClsVal_PGInfo
@@ -908,11 +908,11 @@ CreateLicenseFile_Exit:
 		''' <summary>
 		''' PGInfo を返す処理
 		''' </summary>
-		Public Property PGInfo() As NSDPGName.CYRIBEX_PG_INFO
+		Public Property PGInfo() As NSDPGName.NSD_PG_INFO
 			Get
 				Return Cls_PG_INFO
 			End Get
-			Set(ByVal Value As NSDPGName.CYRIBEX_PG_INFO)
+			Set(ByVal Value As NSDPGName.NSD_PG_INFO)
 				Cls_PG_INFO = Value
 			End Set
 		End Property
@@ -930,7 +930,7 @@ CreateLicenseFile_Exit:
 			Return Str_Name
 		End Function
 		Private Str_Name As String
-		Private Cls_PG_INFO As NSDPGName.CYRIBEX_PG_INFO
+		Private Cls_PG_INFO As NSDPGName.NSD_PG_INFO
 	End Class
 
 #End Region

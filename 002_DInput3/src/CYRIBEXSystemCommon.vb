@@ -1,7 +1,7 @@
 Option Explicit On
 Option Strict On
 Imports System.Data.SqlClient
-Public Class CYRIBEXSystemCommon
+Public Class NSDSystemCommon
     Public SystemName As String = Nothing
     ''' <summary>
     ''' Version parts are strings, and every field stays Nothing until assigned.

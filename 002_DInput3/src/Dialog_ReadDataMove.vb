@@ -6,7 +6,7 @@ Public Class Dialog_ReadDataMove
         Try
 
             If String.IsNullOrEmpty(Txt_MoveFolder.Text) Then
-                CYRIBEXMsgBox("移動先フォルダが不明です。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                NSDMsgBox("移動先フォルダが不明です。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 Exit Sub
             End If
 
@@ -19,7 +19,7 @@ Public Class Dialog_ReadDataMove
             End If
 
             If CB_YMDFolder.Checked Then
-                Dim ClsP_Date As New CYRIBEXDate
+                Dim ClsP_Date As New NSDDate
                 Dim DtP_Now As Date = Now()
                 ' The result is the base folder, then a year-month folder, then a full-date folder
                 ' inside it, both taken from the same instant.
@@ -47,7 +47,7 @@ Public Class Dialog_ReadDataMove
                                 ' folder, so the same-folder test assumes every file comes from
                                 ' one source folder.
                                 If ClsP_FileInfo.DirectoryName.ToUpper = ClsP_DirectoryInfo.FullName.ToUpper Then
-                                    CYRIBEXMsgBox("移動元と移動先が同じです。" + vbCrLf + "移動を中止します。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                                    NSDMsgBox("移動元と移動先が同じです。" + vbCrLf + "移動を中止します。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                                     Exit Sub
                                 End If
 
@@ -82,9 +82,9 @@ Public Class Dialog_ReadDataMove
 
                     Erase StrCls_FileList
                     StrCls_FileList = StrP_FileList
-                    CYRIBEXMsgBox("ファイルを移動しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                    NSDMsgBox("ファイルを移動しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 Else
-                    CYRIBEXMsgBox("移動するファイルがありません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                    NSDMsgBox("移動するファイルがありません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                     Exit Sub
                 End If
             End With

@@ -7,13 +7,13 @@ Public Class Dialog_SettingFileDetail
             ' A name of only spaces is rejected. The first test keeps Trim from running on
             ' Nothing.
             If (String.IsNullOrEmpty(Txt_Set_01.Text) OrElse String.IsNullOrEmpty(Txt_Set_01.Text.Trim)) Then
-                Mdl_Msg.CYRIBEXMsgBox("設定名が入力されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                Mdl_Msg.NSDMsgBox("設定名が入力されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 Exit Sub
             End If
             ' Only the name and the layout file are required. The data file and move folder may be
             ' left empty.
             If (String.IsNullOrEmpty(Txt_Set_02.Text) OrElse String.IsNullOrEmpty(Txt_Set_02.Text.Trim)) Then
-                Mdl_Msg.CYRIBEXMsgBox("設定名ファイル名が入力されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                Mdl_Msg.NSDMsgBox("設定名ファイル名が入力されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 Exit Sub
             End If
 
@@ -23,7 +23,7 @@ Public Class Dialog_SettingFileDetail
             Cls_SettingFile.Str_SettingInfoFileName = Txt_Set_02.Text
             ' The combo index is cast straight to the read-style enum, so the item order added in
             ' Load (one file, select several, auto-select) must match the enum values 0, 1 and 2.
-            Cls_SettingFile.Int_DataFileStyle = CType(Cmb_DataSelectStyle.SelectedIndex, CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo.CYRIBEX_DENPYOU_READ_DATA_FILE_STYLE)
+            Cls_SettingFile.Int_DataFileStyle = CType(Cmb_DataSelectStyle.SelectedIndex, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE)
             Cls_SettingFile.Str_DataFileName = Txt_Set_03.Text
             Cls_SettingFile.Str_MoveFolderName = Txt_Set_04.Text
             ' This stores the list position, 0 to 10, or -1 when nothing is selected.
@@ -41,7 +41,7 @@ Public Class Dialog_SettingFileDetail
         Me.Close()
     End Sub
 
-    ' '' 20130301 CYRIBEX ダイアログの種類（追加か編集か）
+    ' '' 20130301 NSD ダイアログの種類（追加か編集か）
     Private BlnCls_AddOrEdit As Boolean = False
     Public Property AddOrEdit() As Boolean
         Get
@@ -52,13 +52,13 @@ Public Class Dialog_SettingFileDetail
         End Set
     End Property
 
-    ' '' 20130305 CYRIBEX 現在の編集している設定ファイル情報
-    Private Cls_SettingFile As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo = Nothing
-    Public Property SettingFile() As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo
+    ' '' 20130305 NSD 現在の編集している設定ファイル情報
+    Private Cls_SettingFile As NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo = Nothing
+    Public Property SettingFile() As NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo
         Get
             Return Cls_SettingFile
         End Get
-        Set(ByVal value As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo)
+        Set(ByVal value As NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
             Cls_SettingFile = value
         End Set
     End Property
@@ -67,7 +67,7 @@ Public Class Dialog_SettingFileDetail
     Private Cls_Txt() As TextBox = Nothing
     ' '' 20130225 Cmb_DataSelectStyle AddHandlerで使われる処理（クラスレベル変数特殊変数追加）
     Private IntCls_Cmb_AutoSelectNo As Integer
-    ' '' 20130225 CYRIBEX 初期化処理
+    ' '' 20130225 NSD 初期化処理
     Private Sub Dialog_SettingFileDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             With Cmb_DataSelectStyle
@@ -110,7 +110,7 @@ Public Class Dialog_SettingFileDetail
                 AddHandler Cls_Txt(L_intCntI).DragEnter, AddressOf TextBox_DragEnter
             Next L_intCntI
 
-            Using L_Cls_Layout As New CYRIBEXClass.CYRIBEX_PrinterInfo.CYRIBEX_PrinterLayoutStdInfo
+            Using L_Cls_Layout As New NSDClass.NSD_PrinterInfo.NSD_PrinterLayoutStdInfo
                 With Cmb_Pattern
                     .Items.Clear()
                     ' Eleven standard patterns, 0 through 10, are loaded. The stored pattern
@@ -134,16 +134,16 @@ Public Class Dialog_SettingFileDetail
             If (Cls_SettingFile Is Nothing) Then
                 ' When no entry was passed in, OK fills a fresh default object, which the caller
                 ' then reads from SettingFile.
-                Cls_SettingFile = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo
+                Cls_SettingFile = New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo
             End If
 
-            ' '' 20130305 CYRIBEX 現在の設定値を反映
+            ' '' 20130305 NSD 現在の設定値を反映
             Txt_Set_01.Text = Cls_SettingFile.Str_Name
             Txt_Set_02.Text = Cls_SettingFile.Str_SettingInfoFileName
             Select Case Cls_SettingFile.Int_DataFileStyle
-                Case CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo.CYRIBEX_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_OneFile, _
-                     CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo.CYRIBEX_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Select_AnyFile, _
-                     CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo.CYRIBEX_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Auto_AnyFile
+                Case NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_OneFile, _
+                     NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Select_AnyFile, _
+                     NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Auto_AnyFile
                     Cmb_DataSelectStyle.SelectedIndex = CInt(Cls_SettingFile.Int_DataFileStyle)
                 Case Else
                     ' '' 不正な値
@@ -190,7 +190,7 @@ Public Class Dialog_SettingFileDetail
         End Try
     End Sub
 
-    ' '' 20130301 CYRIBEX 参照ボタンの押下ハンドラー
+    ' '' 20130301 NSD 参照ボタンの押下ハンドラー
     Private Sub ReferenceButton_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
 
@@ -198,7 +198,7 @@ Public Class Dialog_SettingFileDetail
             Select Case L_Btn.Tag
 
                 Case 0
-                    ' '' 20130301 CYRIBEX データレイアウトファイル（NDLF）用の処理
+                    ' '' 20130301 NSD データレイアウトファイル（NDLF）用の処理
 
                     Using L_Dlg As New OpenFileDialog()
 
@@ -220,7 +220,7 @@ Public Class Dialog_SettingFileDetail
 
 
                 Case 1
-                    ' '' 20130301 CYRIBEX 既定データファイル用の処理
+                    ' '' 20130301 NSD 既定データファイル用の処理
                     Select Case Cmb_DataSelectStyle.SelectedIndex
 
                         Case 0
@@ -262,7 +262,7 @@ Public Class Dialog_SettingFileDetail
 
 
                 Case 2
-                    ' '' 20130301 CYRIBEX データファイル移動時のフォルダ用の処理
+                    ' '' 20130301 NSD データファイル移動時のフォルダ用の処理
                     Using L_Dlg As New FolderBrowserDialog()
                         With L_Dlg
                             .Description = "読込データの移動フォルダを選択してください。"
@@ -286,7 +286,7 @@ Public Class Dialog_SettingFileDetail
 
 
 #Region "DragDrop"
-    ' '' 20130301 CYRIBEX 文字列のドラッグ＆ドロップ
+    ' '' 20130301 NSD 文字列のドラッグ＆ドロップ
     Private Sub TextBox_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs)
         Try
             Dim L_str_FileName As String = Nothing
@@ -315,7 +315,7 @@ Public Class Dialog_SettingFileDetail
         End Try
     End Sub
 
-    ' '' 20130301 CYRIBEX 文字列のドラッグ＆ドロップ
+    ' '' 20130301 NSD 文字列のドラッグ＆ドロップ
     Private Sub TextBox_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs)
         Try
 
@@ -357,7 +357,7 @@ Public Class Dialog_SettingFileDetail
     End Sub
 #End Region
 
-    ' '' 20130305 CYRIBEX データレイアウトファイルがドロップやファイル選択により設定された時に、名称を設定する。
+    ' '' 20130305 NSD データレイアウトファイルがドロップやファイル選択により設定された時に、名称を設定する。
     Private Sub CheckAndSetName()
         Try
             ' The name is filled only when it is completely empty, so text of only spaces is kept.
@@ -379,7 +379,7 @@ Public Class Dialog_SettingFileDetail
         End Try
     End Sub
 
-    ' '' 20130305 CYRIBEX データの取得方法（フォルダを検索しファイルを選択する）に関しての処理
+    ' '' 20130305 NSD データの取得方法（フォルダを検索しファイルを選択する）に関しての処理
     Private Sub Cmb_DataSelectStyle_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_DataSelectStyle.SelectedIndexChanged
         Try
             Dim L_Cmb As ComboBox = CType(sender, ComboBox)
@@ -391,7 +391,7 @@ Public Class Dialog_SettingFileDetail
         End Try
     End Sub
 
-    ' '' 20130305 CYRIBEX 詳細設定ボタンをクリックしたときの処理
+    ' '' 20130305 NSD 詳細設定ボタンをクリックしたときの処理
     Private Sub Btn_DataStyle_Click _
     ( _
         ByVal sender As System.Object, _
@@ -404,13 +404,13 @@ Public Class Dialog_SettingFileDetail
                     ' The sub-dialog edits a clone, so Cancel there leaves this entry untouched.
                     ' DataFolder is the folder text as currently typed, which has not been saved
                     ' yet.
-                    .SettingFile = CType(Me.SettingFile.Clone, CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo)
+                    .SettingFile = CType(Me.SettingFile.Clone, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
                     .DataFolder = Me.Txt_Set_03.Text
                     If .ShowDialog = Windows.Forms.DialogResult.OK Then
                         ' This replaces the held object with a copy. Later edits, including those
                         ' OK makes, land on this copy and not on the object the caller passed in,
                         ' so the caller must read the result back through SettingFile.
-                        Me.SettingFile = CType(.SettingFile.Clone, CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo)
+                        Me.SettingFile = CType(.SettingFile.Clone, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
                     End If
                 End With
             End Using

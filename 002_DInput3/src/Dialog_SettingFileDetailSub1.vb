@@ -1,6 +1,6 @@
 Public Class Dialog_SettingFileDetailSub1
-    Private Cls_DS_RFNI As New CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSetting_ReadFileNameInfo
-    Private Cls_SettingFile As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo = Nothing
+    Private Cls_DS_RFNI As New NSD_DenpyoDataInfo.NSD_DenpyouSetting_ReadFileNameInfo
+    Private Cls_SettingFile As NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo = Nothing
     Private SngCls_MaxNameWidth As Single = 0
     Private SngCls_MaxNameWidth2 As Single = 0
     Private StrCls_DataFolder As String = Nothing
@@ -43,11 +43,11 @@ Public Class Dialog_SettingFileDetailSub1
     ''' <summary>
     ''' ファイル名指定に用いるクラス
     ''' </summary>
-    Public Property SettingFile() As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo
+    Public Property SettingFile() As NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo
         Get
             Return Cls_SettingFile
         End Get
-        Set(ByVal value As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo)
+        Set(ByVal value As NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
             Cls_SettingFile = value
         End Set
     End Property
@@ -67,7 +67,7 @@ Public Class Dialog_SettingFileDetailSub1
             ' Without a caller-supplied object, OK writes into this new one, and the caller reads
             ' it back through SettingFile.
             If Cls_SettingFile Is Nothing Then
-                Cls_SettingFile = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo
+                Cls_SettingFile = New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo
             End If
 
             ' The widths must be measured before any item is drawn, because DrawItem places the
@@ -81,7 +81,7 @@ Public Class Dialog_SettingFileDetailSub1
                 Dim i As Integer
                 'アイテムの名称＋書式の文字数を求める
                 For i = 0 To Cls_DS_RFNI.ItemList.Count - 1
-                    With CType(Cls_DS_RFNI.ItemList.Item(i), CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSetting_ReadFileNameInfo.CYRIBEX_DenpyouSetting_ReadFileNameInfo_Item)
+                    With CType(Cls_DS_RFNI.ItemList.Item(i), NSD_DenpyoDataInfo.NSD_DenpyouSetting_ReadFileNameInfo.NSD_DenpyouSetting_ReadFileNameInfo_Item)
                         Using g As System.Drawing.Graphics = Cmb_Date01.CreateGraphics()
                             Dim ItemSize As System.Drawing.SizeF = g.MeasureString(.Name & " ", Cmb_Date01.Font)
                             If SngCls_MaxNameWidth < ItemSize.Width Then
@@ -173,10 +173,10 @@ Public Class Dialog_SettingFileDetailSub1
         Try
             With CType(sender, System.Windows.Forms.ComboBox)
 
-                Dim m_item As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSetting_ReadFileNameInfo.CYRIBEX_DenpyouSetting_ReadFileNameInfo_Item
+                Dim m_item As NSD_DenpyoDataInfo.NSD_DenpyouSetting_ReadFileNameInfo.NSD_DenpyouSetting_ReadFileNameInfo_Item
 
                 'アイテムを取り出す
-                m_item = CType(.Items.Item(e.Index), CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSetting_ReadFileNameInfo.CYRIBEX_DenpyouSetting_ReadFileNameInfo_Item)
+                m_item = CType(.Items.Item(e.Index), NSD_DenpyoDataInfo.NSD_DenpyouSetting_ReadFileNameInfo.NSD_DenpyouSetting_ReadFileNameInfo_Item)
 
                 'Penオブジェクトを作成
                 Using m_pen As New System.Drawing.Pen(Color.Gray)
@@ -231,10 +231,10 @@ Public Class Dialog_SettingFileDetailSub1
         Try
             ' This local shadows the field, so the check uses the current control values without
             ' touching the settings being edited.
-            Dim Cls_SettingFile As New CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo
+            Dim Cls_SettingFile As New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo
             With Cls_SettingFile
                 .Str_DataFileName = DataFolder
-                .Int_DataFileStyle = CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo.CYRIBEX_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Auto_AnyFile
+                .Int_DataFileStyle = NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Auto_AnyFile
 
                 .Str_ReadFileInfo_Fix_Value = Txt_FixValue.Text
                 .Int_ReadFileInfo_Fix_StartNo = Convert.ToInt32(NUD_FixStartNo.Value)
@@ -256,7 +256,7 @@ Public Class Dialog_SettingFileDetailSub1
 
                 ' Only Nothing counts as no match. An empty array still opens the list dialog.
                 If files Is Nothing Then
-                    CYRIBEXMsgBox("対象となるファイルは存在しません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                    NSDMsgBox("対象となるファイルは存在しません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 Else
                     'ファイル一覧を表示
                     Using form1 As New Dialog_ReadFileList

@@ -2,8 +2,8 @@ Public Class Dialog_SettingReadDataConditions
 
     ' 親フォームがセットしてくれる変数達
     Private StrCls_ItemName As String = Nothing                                     ' 項目名
-    Private Cls_DenpyouData_ItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing   ' 伝票Cls保管しているITEM_INFO配列
-    Private Cls_Item_Conditions As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions = Nothing     ' 条件クラス
+    Private Cls_DenpyouData_ItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing   ' 伝票Cls保管しているITEM_INFO配列
+    Private Cls_Item_Conditions As NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions = Nothing     ' 条件クラス
 
 
     ''' <summary>
@@ -20,20 +20,20 @@ Public Class Dialog_SettingReadDataConditions
             '入力チェック
             If String.IsNullOrEmpty(Txt_Condition.Text.Trim) AndAlso _
                 String.IsNullOrEmpty(Txt_ChangeValue.Text.Trim) Then
-                Call Mdl_Msg.CYRIBEXMsgBox("条件値、変更値が入力されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                Call Mdl_Msg.NSDMsgBox("条件値、変更値が入力されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 return
             ElseIf Cmb_Calc.SelectedIndex = -1
-                Call Mdl_Msg.CYRIBEXMsgBox("条件式が選択されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                Call Mdl_Msg.NSDMsgBox("条件式が選択されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 return
             ElseIf Cmb_ChangeItem.SelectedIndex = -1
-                Call Mdl_Msg.CYRIBEXMsgBox("変更先が選択されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                Call Mdl_Msg.NSDMsgBox("変更先が選択されていません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 return
 
             End If
             '-------------------------------------------
 
             'クラスをつくる
-            If Cls_Item_Conditions Is Nothing Then Cls_Item_Conditions = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions
+            If Cls_Item_Conditions Is Nothing Then Cls_Item_Conditions = New NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions
             With Cls_Item_Conditions
 
                 'クラスに値をセット
@@ -43,15 +43,15 @@ Public Class Dialog_SettingReadDataConditions
                         ' These index values must follow the order the items are added in Load: 0
                         ' is equal, 1 is not equal.
                         Case 0
-                            .Int_FormulaNo = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_FORMULA_NO.NO_Equal      '等しい
+                            .Int_FormulaNo = NSD_DenpyoDataInfo.NSD_D_DDI_FORMULA_NO.NO_Equal      '等しい
                         Case 1
-                            .Int_FormulaNo = CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_FORMULA_NO.NO_NotEqual   '等しくない
+                            .Int_FormulaNo = NSD_DenpyoDataInfo.NSD_D_DDI_FORMULA_NO.NO_NotEqual   '等しくない
                     End Select
                 'v変更No(INDEX)
                 With Cmb_ChangeItem
                     ' This stores the position in the DenpyouDataItemInfo array given at Load, not
                     ' the item name.
-                    Cls_Item_Conditions.Int_Change_No = CType(.Items(.SelectedIndex), CYRIBEX_PG_CMB_CHANGE_INFO).Index
+                    Cls_Item_Conditions.Int_Change_No = CType(.Items(.SelectedIndex), NSD_PG_CMB_CHANGE_INFO).Index
                 End With
                 .Str_ChangeValue = Txt_ChangeValue.Text
                 '-----------------
@@ -100,8 +100,8 @@ Public Class Dialog_SettingReadDataConditions
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Property DenpyouDataItemInfo As CYRIBEX_DenpyoDataInfo.ItemInfo()
-        Set(value As CYRIBEX_DenpyoDataInfo.ItemInfo())
+    Public Property DenpyouDataItemInfo As NSD_DenpyoDataInfo.ItemInfo()
+        Set(value As NSD_DenpyoDataInfo.ItemInfo())
             Cls_DenpyouData_ItemInfo = value
         End Set
         Get
@@ -115,8 +115,8 @@ Public Class Dialog_SettingReadDataConditions
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Property ItemConditions As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions
-        Set(value As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions)
+    Public Property ItemConditions As NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions
+        Set(value As NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions)
             Cls_Item_Conditions = value
         End Set
         Get
@@ -141,14 +141,14 @@ Public Class Dialog_SettingReadDataConditions
 
             With Cmb_ChangeItem
                 .Items.Clear()
-                ' The combo shows the Name property of each CYRIBEX_PG_CMB_CHANGE_INFO entry.
+                ' The combo shows the Name property of each NSD_PG_CMB_CHANGE_INFO entry.
                 .DisplayMember = "Name"
                 '項目配列を回していれていく
                 If Not Cls_DenpyouData_ItemInfo Is Nothing Then
                     ' There is one entry per array element, in order, so combo index and stored
                     ' Index are equal. For example, element 2 is entry 2 with Index 2.
                     For lp As Integer = 0 To Cls_DenpyouData_ItemInfo.Length - 1
-                        .Items.Add(New CYRIBEX_PG_CMB_CHANGE_INFO(Cls_DenpyouData_ItemInfo(lp).Name, lp))
+                        .Items.Add(New NSD_PG_CMB_CHANGE_INFO(Cls_DenpyouData_ItemInfo(lp).Name, lp))
                     Next
                 End If
             End With
@@ -165,9 +165,9 @@ Public Class Dialog_SettingReadDataConditions
 
                 '条件式
                 Select Case Cls_Item_Conditions.Int_FormulaNo
-                    Case CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_FORMULA_NO.NO_Equal      '等しい
+                    Case NSD_DenpyoDataInfo.NSD_D_DDI_FORMULA_NO.NO_Equal      '等しい
                         Cmb_Calc.SelectedIndex = 0
-                    Case CYRIBEX_DenpyoDataInfo.CYRIBEX_D_DDI_FORMULA_NO.NO_NotEqual   '等しくない
+                    Case NSD_DenpyoDataInfo.NSD_D_DDI_FORMULA_NO.NO_NotEqual   '等しくない
                         Cmb_Calc.SelectedIndex = 1
                 End Select
 
@@ -177,7 +177,7 @@ Public Class Dialog_SettingReadDataConditions
                     For lp As Integer = 0 To .Items.Count - 1
                         ' If no entry matches the stored number, the combo stays unselected and OK
                         ' refuses until a target is picked.
-                        If CType(.Items(lp), CYRIBEX_PG_CMB_CHANGE_INFO).Index = Cls_Item_Conditions.Int_Change_No Then
+                        If CType(.Items(lp), NSD_PG_CMB_CHANGE_INFO).Index = Cls_Item_Conditions.Int_Change_No Then
                             .SelectedIndex = lp
                             Exit For
                         End If
@@ -218,7 +218,7 @@ Public Class Dialog_SettingReadDataConditions
     ''' 変更先コンボ専用クラス
     ''' </summary>
     ''' <remarks></remarks>
-    Public Class CYRIBEX_PG_CMB_CHANGE_INFO
+    Public Class NSD_PG_CMB_CHANGE_INFO
 
         ''' <summary>
         ''' This is an entry of the target combo: the display name and its position in the item

@@ -1,11 +1,11 @@
-Imports CYRIBEX_DenpyoDataInfo
+Imports NSD_DenpyoDataInfo
 
 Public Class Dialog_SettingReadDataConditionsList
     ''' <summary>
     ''' Each member's position must match the order the columns are added in Load, because Columns()
     ''' is indexed by that position.
     ''' </summary>
-    Private Enum CYRIBEXColumnsNo
+    Private Enum NSDColumnsNo
         Columns_No
         Columns_Value
         Columns_Calc
@@ -43,16 +43,16 @@ Public Class Dialog_SettingReadDataConditionsList
         End Set
     End Property
 
-    Private Cls_Item_Condition_List As CYRIBEX_DDI_DCI_Item_Conditions() = Nothing
+    Private Cls_Item_Condition_List As NSD_DDI_DCI_Item_Conditions() = Nothing
     ''' <summary>
     ''' Holds the condition list that is edited. Add and Delete replace the array instance, so
     ''' callers must read this property back after the dialog closes.
     ''' </summary>
-    Public Property ItemConditionList As CYRIBEX_DDI_DCI_Item_Conditions()
+    Public Property ItemConditionList As NSD_DDI_DCI_Item_Conditions()
         Get
             Return Cls_Item_Condition_List
         End Get
-        Set(value As CYRIBEX_DDI_DCI_Item_Conditions())
+        Set(value As NSD_DDI_DCI_Item_Conditions())
             Cls_Item_Condition_List = value
         End Set
     End Property
@@ -65,7 +65,7 @@ Public Class Dialog_SettingReadDataConditionsList
             Me.Text += "[" & StrCls_ItemName & "]"
 
             With LV_Conditions
-                ' Keep this order in line with CYRIBEXColumnsNo; the width settings below and the
+                ' Keep this order in line with NSDColumnsNo; the width settings below and the
                 ' delete message read columns by enum value.
                 .Columns.Add("№")
                 .Columns.Add("条件値")
@@ -73,11 +73,11 @@ Public Class Dialog_SettingReadDataConditionsList
                 .Columns.Add("変更先")
                 .Columns.Add("変更値")
 
-                .Columns(CYRIBEXColumnsNo.Columns_No).Width = 30                   ' No
-                .Columns(CYRIBEXColumnsNo.Columns_Value).Width = 100               ' 条件値
-                .Columns(CYRIBEXColumnsNo.Columns_Calc).Width = 60                 ' 条件式
-                .Columns(CYRIBEXColumnsNo.Columns_ChangeNo).Width = 150            ' 変更先
-                .Columns(CYRIBEXColumnsNo.Columns_ChangeValue).Width = 100         ' 変更値
+                .Columns(NSDColumnsNo.Columns_No).Width = 30                   ' No
+                .Columns(NSDColumnsNo.Columns_Value).Width = 100               ' 条件値
+                .Columns(NSDColumnsNo.Columns_Calc).Width = 60                 ' 条件式
+                .Columns(NSDColumnsNo.Columns_ChangeNo).Width = 150            ' 変更先
+                .Columns(NSDColumnsNo.Columns_ChangeValue).Width = 100         ' 変更値
 
             End With
 
@@ -141,7 +141,7 @@ Public Class Dialog_SettingReadDataConditionsList
                         ' index 2.
                         ReDim Preserve Cls_Item_Condition_List(Int_Cnt)
 
-                        Cls_Item_Condition_List(Int_Cnt) = DirectCast(.ItemConditions.Clone, CYRIBEX_DDI_DCI_Item_Conditions)
+                        Cls_Item_Condition_List(Int_Cnt) = DirectCast(.ItemConditions.Clone, NSD_DDI_DCI_Item_Conditions)
 
                         SetLV_ConditionInfo()
 
@@ -178,12 +178,12 @@ Public Class Dialog_SettingReadDataConditionsList
 
                     ' The selected row's index is the array index, because rows are rebuilt in
                     ' array order.
-                    .ItemConditions = DirectCast(Cls_Item_Condition_List(LV_Conditions.SelectedItems.Item(0).Index).Clone, CYRIBEX_DDI_DCI_Item_Conditions)
+                    .ItemConditions = DirectCast(Cls_Item_Condition_List(LV_Conditions.SelectedItems.Item(0).Index).Clone, NSD_DDI_DCI_Item_Conditions)
 
                     If .ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
 
                         ' The stored condition is replaced only when the edit dialog returns OK.
-                        Cls_Item_Condition_List(LV_Conditions.SelectedItems.Item(0).Index) = DirectCast(.ItemConditions.Clone, CYRIBEX_DDI_DCI_Item_Conditions)
+                        Cls_Item_Condition_List(LV_Conditions.SelectedItems.Item(0).Index) = DirectCast(.ItemConditions.Clone, NSD_DDI_DCI_Item_Conditions)
 
                         SetLV_ConditionInfo()
 
@@ -204,10 +204,10 @@ Public Class Dialog_SettingReadDataConditionsList
 
             With LV_Conditions.SelectedItems.Item(0)
 
-                Str_Msg = "№" & .SubItems.Item(CYRIBEXColumnsNo.Columns_No).Text & " を削除します。" & vbCrLf
+                Str_Msg = "№" & .SubItems.Item(NSDColumnsNo.Columns_No).Text & " を削除します。" & vbCrLf
                 Str_Msg += "よろしいですか？"
 
-                If CYRIBEXMsgBox(Str_Msg, MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing) = System.Windows.Forms.DialogResult.Yes Then
+                If NSDMsgBox(Str_Msg, MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing) = System.Windows.Forms.DialogResult.Yes Then
                     Dim Int_Item_Index As Integer = -1
 
                     ' Deleting the last remaining condition sets the list back to Nothing, and
@@ -220,7 +220,7 @@ Public Class Dialog_SettingReadDataConditionsList
                         ' the last row is deleted, the loop does not run.
                         For to_Int_Temp_Select_Index As Integer = .Index To LV_Conditions.Items.Count - 2
                             Cls_Item_Condition_List(to_Int_Temp_Select_Index) = Nothing
-                            Cls_Item_Condition_List(to_Int_Temp_Select_Index) = DirectCast(Cls_Item_Condition_List(to_Int_Temp_Select_Index + 1).Clone, CYRIBEX_DDI_DCI_Item_Conditions)
+                            Cls_Item_Condition_List(to_Int_Temp_Select_Index) = DirectCast(Cls_Item_Condition_List(to_Int_Temp_Select_Index + 1).Clone, NSD_DDI_DCI_Item_Conditions)
                         Next
 
                         ' Drops the now-duplicated last slot. With 3 conditions, the array shrinks
@@ -293,9 +293,9 @@ Public Class Dialog_SettingReadDataConditionsList
 
                             ' 条件式
                             Select Case .Int_FormulaNo
-                                Case CYRIBEX_D_DDI_FORMULA_NO.NO_Equal
+                                Case NSD_D_DDI_FORMULA_NO.NO_Equal
                                     Str_Data = "同じ(=)"
-                                Case CYRIBEX_D_DDI_FORMULA_NO.NO_NotEqual
+                                Case NSD_D_DDI_FORMULA_NO.NO_NotEqual
                                     Str_Data = "違う(<>)"
 
                             End Select

@@ -3,14 +3,14 @@
 ''' </summary>
 Public Class Dialog_SettingReadDataDetails
 
-    Private Cls_Denpyo_ReadData_Info As CYRIBEX_Denpyo_ReadData_Info = Nothing
+    Private Cls_Denpyo_ReadData_Info As NSD_Denpyo_ReadData_Info = Nothing
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
 
         Try
 
             With Cmb_CsvEncode
-                Dim C_Select As CYRIBEXClass.CYRIBEX_EncodeInfo = .SelectedItem
+                Dim C_Select As NSDClass.NSD_EncodeInfo = .SelectedItem
                 ' Cloned so the setting does not share the list item's encoding; with nothing
                 ' selected this throws and the setting stays unchanged.
                 Cls_Denpyo_ReadData_Info.Cls_Encode = C_Select.Encode.Clone()
@@ -32,11 +32,11 @@ Public Class Dialog_SettingReadDataDetails
     End Sub
 
     '--------------------------------------------------------------------------------------------------------
-    Public Property ReadDataInfo() As CYRIBEX_Denpyo_ReadData_Info
+    Public Property ReadDataInfo() As NSD_Denpyo_ReadData_Info
         Get
             Return Cls_Denpyo_ReadData_Info
         End Get
-        Set(ByVal value As CYRIBEX_Denpyo_ReadData_Info)
+        Set(ByVal value As NSD_Denpyo_ReadData_Info)
             Cls_Denpyo_ReadData_Info = value
         End Set
     End Property
@@ -55,7 +55,7 @@ Public Class Dialog_SettingReadDataDetails
 
                 For Each Enc_Info As System.Text.EncodingInfo In System.Text.Encoding.GetEncodings()
                     Dim Enc As System.Text.Encoding = Enc_Info.GetEncoding
-                    Dim C_Info As New CYRIBEXClass.CYRIBEX_EncodeInfo(Enc.EncodingName, Enc)
+                    Dim C_Info As New NSDClass.NSD_EncodeInfo(Enc.EncodingName, Enc)
                     .Items.Add(C_Info)
                     ' Starts at -1, so it holds the index of the item just added.
                     Select_Index_C += 1

@@ -9,7 +9,7 @@ Public Class Dialog_SettingReadDataStyle
 
 #Region "列拡張プロパティ(DGV2)"
     '* 列拡張プロパティ(DGV2)
-    Private Enum CYRIBEXColumnsNo_2
+    Private Enum NSDColumnsNo_2
         ''' <summary>
         ''' These values are both the column order of DGV_2 and the cell order built in
         ''' Set_ReadChangeData.
@@ -22,7 +22,7 @@ Public Class Dialog_SettingReadDataStyle
 #End Region '列拡張プロパティ(DGV2)
 
     ''' <summary>
-    ''' These are indexed by CYRIBEX_D_CSV_FILE_STD_STYLE, and only the selected panel is visible
+    ''' These are indexed by NSD_D_CSV_FILE_STD_STYLE, and only the selected panel is visible
     ''' and enabled.
     ''' </summary>
     Private Cls_P_Std() As Panel                        '標準切り替えコントロールクラス格納変数
@@ -33,15 +33,15 @@ Public Class Dialog_SettingReadDataStyle
     ''' This is the settings object the caller passed in, or a clone after Btn_FDetail_Click. OK
     ''' writes its results here.
     ''' </summary>
-    Private Cls_Denpyo_ReadData_Info As CYRIBEX_Denpyo_ReadData_Info = Nothing      '読込情報クラス格納域
+    Private Cls_Denpyo_ReadData_Info As NSD_Denpyo_ReadData_Info = Nothing      '読込情報クラス格納域
     ''' <summary>
     ''' These are the defaults used by Btn_ReturnStd_Click to restore the change settings tab.
     ''' </summary>
-    Private Cls_Denpyo_ReadData_InitInfo As CYRIBEX_Denpyo_ReadData_Info = Nothing  '読込情報クラス格納域(初期状態)
+    Private Cls_Denpyo_ReadData_InitInfo As NSD_Denpyo_ReadData_Info = Nothing  '読込情報クラス格納域(初期状態)
     ''' <summary>
     ''' This is the working copy edited through DGV_2 and copied into the settings on OK.
     ''' </summary>
-    Private Cls_DDI_ChangeInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DataChangeInfo = Nothing
+    Private Cls_DDI_ChangeInfo As NSD_DenpyoDataInfo.NSD_DDI_DataChangeInfo = Nothing
 
     ''' <summary>
     ''' This is the file name preselected when importing a data layout file.
@@ -49,9 +49,9 @@ Public Class Dialog_SettingReadDataStyle
     Private StrCls_DenpyoReadDataLayoutFileName As String = Nothing                 '永続クラスのファイル名を格納する変数
 
     '* コントロールへの設定情報を取り込む際や取り込んだ際の「データレイアウト情報」を格納するクラス変数
-    Private Cls_DenpyouData_ItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing
+    Private Cls_DenpyouData_ItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
     '* 「データレイアウト情報」に選択されている項目を格納するクラス変数
-    Private Cls_DenpyouData_SelectedItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing
+    Private Cls_DenpyouData_SelectedItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
 
     '* 読込項番号格納用変数(行番目:読込列番号 値:読み込む伝票データの項目項番号)
     Private IntCls_SelectedIndex() As Integer = Nothing
@@ -100,7 +100,7 @@ Public Class Dialog_SettingReadDataStyle
         Try
             '* 読込情報クラス　編集処理
             Select Case Cmb_StdFile.SelectedIndex
-                Case CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile)
+                Case CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile)
                     '* 既存のCSVファイルで設定
                     '* 読込情報クラス　編集処理(既存のCSVファイルで設定)
                     '*　表示をクリアし、選択項目を設定する
@@ -124,7 +124,7 @@ Public Class Dialog_SettingReadDataStyle
                         If IntT_DCount <> -1 Then
                             ' VB array bounds are upper indices, so IntT_DCount is the last column
                             ' index and the array holds IntT_DCount+1 items.
-                            Cls_DenpyouData_SelectedItemInfo = New CYRIBEX_DenpyoDataInfo.ItemInfo(IntT_DCount) {}
+                            Cls_DenpyouData_SelectedItemInfo = New NSD_DenpyoDataInfo.ItemInfo(IntT_DCount) {}
 
                             Dim BlnT_Flg As Boolean = False         '存在フラグ
                             For IntI_Loop1 As Integer = 0 To IntT_DCount
@@ -141,7 +141,7 @@ Public Class Dialog_SettingReadDataStyle
                                     End If
                                 Next
                                 If BlnT_Flg = False Then
-                                    Cls_DenpyouData_SelectedItemInfo(IntI_Loop1) = New CYRIBEX_DenpyoDataInfo.ItemInfo
+                                    Cls_DenpyouData_SelectedItemInfo(IntI_Loop1) = New NSD_DenpyoDataInfo.ItemInfo
                                     Cls_DenpyouData_SelectedItemInfo(IntI_Loop1).Name = StrCls_DummyName
                                 End If
 
@@ -151,14 +151,14 @@ Public Class Dialog_SettingReadDataStyle
 
                     End With
 
-                Case CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
+                Case CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
                     '* CSVファイルの列指定
                     '* 読込情報クラス　編集処理(CSVファイルの列指定)
                     '*　表示をクリアし、選択項目を設定する
                     If DGV_1.Columns.Count = 0 Then
                         Call DenpyouData_SelectedItemInfo_Disposed()
                     Else
-                        Dim ClsT_ItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing
+                        Dim ClsT_ItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
                         Dim IntT_DisplayIndex As Integer = 0
 
                         With DGV_1
@@ -172,8 +172,8 @@ Public Class Dialog_SettingReadDataStyle
                             For IntI_Loop As Integer = 0 To .ColumnCount - 1
                                 IntT_Index = .Columns.Item(IntI_Loop).DisplayIndex
 
-                                ClsT_ItemInfo(IntT_Index) = New CYRIBEX_DenpyoDataInfo.ItemInfo
-                                ClsT_ItemInfo(IntT_Index) = DirectCast(.Columns.Item(IntI_Loop).Tag, CYRIBEX_DenpyoDataInfo.ItemInfo)
+                                ClsT_ItemInfo(IntT_Index) = New NSD_DenpyoDataInfo.ItemInfo
+                                ClsT_ItemInfo(IntT_Index) = DirectCast(.Columns.Item(IntI_Loop).Tag, NSD_DenpyoDataInfo.ItemInfo)
                             Next
 
                         End With
@@ -181,7 +181,7 @@ Public Class Dialog_SettingReadDataStyle
                         Call DenpyouData_SelectedItemInfo_Disposed()
                         ' This is a shallow copy, and the items remain the ones held in the column
                         ' Tags.
-                        Cls_DenpyouData_SelectedItemInfo = CType(ClsT_ItemInfo.Clone, CYRIBEX_DenpyoDataInfo.ItemInfo())
+                        Cls_DenpyouData_SelectedItemInfo = CType(ClsT_ItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
                     End If
             End Select
 
@@ -192,7 +192,7 @@ Public Class Dialog_SettingReadDataStyle
             For IntI_Loop As Integer = 0 To Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList.Length - 1
                 ' Items are cloned back so the caller's object shares no item with the working
                 ' copy. The loop bound assumes both lists have the length set at load.
-                Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntI_Loop) = CType(Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop).Clone, CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item)
+                Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntI_Loop) = CType(Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop).Clone, NSD_DenpyoDataInfo.NSD_DDI_DCI_Item)
             Next
 
             '* 読込み項目選択情報
@@ -201,7 +201,7 @@ Public Class Dialog_SettingReadDataStyle
             Else
                 ' This is a shallow copy, so the caller receives the same ItemInfo objects.
                 Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo = _
-                    DirectCast(Cls_DenpyouData_SelectedItemInfo.Clone, CYRIBEX_DenpyoDataInfo.ItemInfo())
+                    DirectCast(Cls_DenpyouData_SelectedItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
             End If
 
         Catch ex As Exception
@@ -242,13 +242,13 @@ Public Class Dialog_SettingReadDataStyle
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Property ReadDataInfo() As CYRIBEX_Denpyo_ReadData_Info
+    Public Property ReadDataInfo() As NSD_Denpyo_ReadData_Info
         Get
             ReadDataInfo = Cls_Denpyo_ReadData_Info
         End Get
-        Set(ByVal value As CYRIBEX_Denpyo_ReadData_Info)
+        Set(ByVal value As NSD_Denpyo_ReadData_Info)
             If Cls_Denpyo_ReadData_Info Is Nothing Then
-                Cls_Denpyo_ReadData_Info = New CYRIBEX_Denpyo_ReadData_Info()
+                Cls_Denpyo_ReadData_Info = New NSD_Denpyo_ReadData_Info()
             End If
             ' This keeps the caller's object itself. OK_Button_Click writes the title row count,
             ' change settings and selected items into it.
@@ -262,13 +262,13 @@ Public Class Dialog_SettingReadDataStyle
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Property ReadDataInitInfo() As CYRIBEX_Denpyo_ReadData_Info
+    Public Property ReadDataInitInfo() As NSD_Denpyo_ReadData_Info
         Get
             ReadDataInitInfo = Cls_Denpyo_ReadData_InitInfo
         End Get
-        Set(ByVal value As CYRIBEX_Denpyo_ReadData_Info)
+        Set(ByVal value As NSD_Denpyo_ReadData_Info)
             If Cls_Denpyo_ReadData_InitInfo Is Nothing Then
-                Cls_Denpyo_ReadData_InitInfo = New CYRIBEX_Denpyo_ReadData_Info()
+                Cls_Denpyo_ReadData_InitInfo = New NSD_Denpyo_ReadData_Info()
             End If
             Cls_Denpyo_ReadData_InitInfo = value
         End Set
@@ -280,11 +280,11 @@ Public Class Dialog_SettingReadDataStyle
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Property DenpyouDataItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo()
+    Public Property DenpyouDataItemInfo() As NSD_DenpyoDataInfo.ItemInfo()
         Get
             DenpyouDataItemInfo = Cls_DenpyouData_ItemInfo
         End Get
-        Set(ByVal value As CYRIBEX_DenpyoDataInfo.ItemInfo())
+        Set(ByVal value As NSD_DenpyoDataInfo.ItemInfo())
             Cls_DenpyouData_ItemInfo = value
         End Set
     End Property
@@ -328,8 +328,8 @@ Public Class Dialog_SettingReadDataStyle
             '* 標準クラスの設定
             '* 標準切り替えコントロールクラス格納変数
             ReDim Cls_P_Std(1)
-            Cls_P_Std(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile) = Me.P_Std01
-            Cls_P_Std(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Setting_Columns) = Me.P_Std02
+            Cls_P_Std(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile) = Me.P_Std01
+            Cls_P_Std(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Setting_Columns) = Me.P_Std02
 
             '* 切り替えコントロール類の位置を全部同じに揃える
             For IntI_Loop1 As Integer = 1 To Cls_P_Std.Length - 1
@@ -346,9 +346,9 @@ Public Class Dialog_SettingReadDataStyle
                     Select Case IntI_Loop1
                         ' Items are added in enum order, so the combo SelectedIndex equals the
                         ' enum value used everywhere else.
-                        Case CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
+                        Case CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
                             .Items.Add("CSVファイルの列指定")
-                        Case CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile)
+                        Case CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile)
                             .Items.Add("既存のCSVファイルで設定")
                     End Select
                 Next
@@ -364,7 +364,7 @@ Public Class Dialog_SettingReadDataStyle
             ' Cls_Csv_Info must exist before SetReadState_OneLineOneData reads the title row count
             ' from it.
             If Me.Cls_Denpyo_ReadData_Info Is Nothing = False AndAlso Me.Cls_Denpyo_ReadData_Info.Cls_Csv_Info Is Nothing Then
-                Me.Cls_Denpyo_ReadData_Info.Cls_Csv_Info = New CYRIBEX_Denpyou_CSV_Info.CYRIBEX_CSV_FileInfo
+                Me.Cls_Denpyo_ReadData_Info.Cls_Csv_Info = New NSD_Denpyou_CSV_Info.NSD_CSV_FileInfo
             End If
 
             ' ReadDataInfo must be set before the dialog is shown. Otherwise this throws, and the
@@ -379,19 +379,19 @@ Public Class Dialog_SettingReadDataStyle
             ' Cls_DDI_ChangeInfo is built only for the one-line-one-data structure. For other
             ' structures it keeps its previous value.
             Select Case Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Int_DataStructure
-                Case CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_DATA_STRUCTURE_STYLE.STYLE_OneLineOneData
+                Case NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_DATA_STRUCTURE_STYLE.STYLE_OneLineOneData
                     Call SetReadState_OneLineOneData()
 
                     '* 読込み変更情報情報クラスへの設定
                     If Cls_DDI_ChangeInfo Is Nothing Then
-                        Cls_DDI_ChangeInfo = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DataChangeInfo
+                        Cls_DDI_ChangeInfo = New NSD_DenpyoDataInfo.NSD_DDI_DataChangeInfo
                     End If
                     ' This is a working copy cloned item by item. DGV_2 edits change only this
                     ' copy until OK copies it back.
                     ReDim Cls_DDI_ChangeInfo.Cls_ItemList(Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList.Length - 1)
                     For IntI_Loop1 As Integer = 0 To Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList.Length - 1
-                        Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop1) = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item
-                        Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop1) = CType(Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntI_Loop1).Clone, CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item)
+                        Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop1) = New NSD_DenpyoDataInfo.NSD_DDI_DCI_Item
+                        Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop1) = CType(Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntI_Loop1).Clone, NSD_DenpyoDataInfo.NSD_DDI_DCI_Item)
                     Next
 
             End Select
@@ -421,7 +421,7 @@ Public Class Dialog_SettingReadDataStyle
                 NUD_TitleRowCount.Value = CInt(Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Int_TitleRowCount)
                 If Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo Is Nothing = False Then
                     Call DenpyouData_SelectedItemInfo_Disposed()
-                    Cls_DenpyouData_SelectedItemInfo = CType(Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo.Clone, CYRIBEX_DenpyoDataInfo.ItemInfo())
+                    Cls_DenpyouData_SelectedItemInfo = CType(Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
                 End If
             End If
             '* 読み込む伝票データの項目クラスが設定されている場合は表示する
@@ -429,7 +429,7 @@ Public Class Dialog_SettingReadDataStyle
                 ' The handler is also called directly, because setting SelectedIndex to its
                 ' current value raises no event. It must run before the columns are filled, since
                 ' it clears DGV_1.
-                Cmb_StdFile.SelectedIndex = CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
+                Cmb_StdFile.SelectedIndex = CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
                 Call Cmb_StdFile_SelectedIndexChanged_Sub()
 
                 With DGV_1
@@ -483,7 +483,7 @@ Public Class Dialog_SettingReadDataStyle
     ''' 読込ファイル[既存のデータレイアウト情報・CSVファイルで設定]時の状態を設定する
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub Set_ReadChangeData(ByVal ClsVal_DDI_ChangeInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DataChangeInfo)
+    Private Sub Set_ReadChangeData(ByVal ClsVal_DDI_ChangeInfo As NSD_DenpyoDataInfo.NSD_DDI_DataChangeInfo)
         ' This rebuilds DGV_2 from the given change settings, with one row per data item.
         Try
             '* 「読込データ変更設定」クラスの初期化（コントロール情報）
@@ -538,14 +538,14 @@ Public Class Dialog_SettingReadDataStyle
                     With ClsVal_DDI_ChangeInfo.Cls_ItemList(IntI_Loop1)
                         '* 固定項目
                         DGVr1.Cells.Add(New DataGridViewTextBoxCell)
-                        DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_FixValue)).Value = .Str_FixValue
-                        DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_FixValue)).Style.WrapMode = DataGridViewTriState.True
+                        DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_FixValue)).Value = .Str_FixValue
+                        DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_FixValue)).Style.WrapMode = DataGridViewTriState.True
 
                         '* 自動計算項目
                         If .Int_AutoCalcItemIndex Is Nothing = False Then
                             '* 計算できない項目も存在する
                             DGVr1.Cells.Add(New DataGridViewComboBoxCell)
-                            With DirectCast(DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_AutoCalc)), DataGridViewComboBoxCell)
+                            With DirectCast(DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_AutoCalc)), DataGridViewComboBoxCell)
                                 .DataSource = Cls_AutoCalc_ItemData
                                 .ValueMember = "Value"
                                 .DisplayMember = "Display"
@@ -553,32 +553,32 @@ Public Class Dialog_SettingReadDataStyle
 
                             ' The stored Boolean is matched against the "Value" column of the
                             ' shared DataTable.
-                            DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_AutoCalc)).Value = .Bln_AutoCalc
+                            DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_AutoCalc)).Value = .Bln_AutoCalc
                         Else
                             DGVr1.Cells.Add(New DataGridViewTextBoxCell)
-                            DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_AutoCalc)).ReadOnly = True
-                            DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_AutoCalc)).Style.BackColor = System.Drawing.Color.LightGray
+                            DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_AutoCalc)).ReadOnly = True
+                            DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_AutoCalc)).Style.BackColor = System.Drawing.Color.LightGray
                         End If
 
                         '* 「条件設定」は条件を指定できるようにする 
                         If .Bln_SetConditions = True Then
                             DGVr1.Cells.Add(New DataGridViewButtonCell)
                             '* 空白以上の情報を持つ場合はフォントを変更する
-                            With DirectCast(DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_Conditions)), DataGridViewButtonCell)
+                            With DirectCast(DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_Conditions)), DataGridViewButtonCell)
                                 .Value = "詳細"
                             End With
 
                             ' IntT_LoopCount always equals IntI_Loop1 here. Bold marks a row whose
                             ' Cls_Conditions is not Nothing.
                             If ClsVal_DDI_ChangeInfo.Cls_ItemList(IntT_LoopCount).Cls_Conditions Is Nothing Then
-                                DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_Conditions)).Style = Cls_DefaultCellStyle
+                                DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style = Cls_DefaultCellStyle
                             Else
-                                DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_Conditions)).Style = Cls_ChangeFontStyle
+                                DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style = Cls_ChangeFontStyle
                             End If
                         Else
                             DGVr1.Cells.Add(New DataGridViewTextBoxCell)
-                            DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_Conditions)).ReadOnly = True
-                            DGVr1.Cells(CInt(CYRIBEXColumnsNo_2.Columns_Conditions)).Style.BackColor = System.Drawing.Color.LightGray
+                            DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).ReadOnly = True
+                            DGVr1.Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style.BackColor = System.Drawing.Color.LightGray
                         End If
 
                     End With
@@ -728,17 +728,17 @@ Public Class Dialog_SettingReadDataStyle
         ' This loads the chosen CSV into DGV_1, with a selector row on top and the file's lines
         ' below it.
         Try
-            Using ClsT_CYRIBEXCsv As New CYRIBEXCsv
+            Using ClsT_NSDCsv As New NSDCsv
                 ' A clone of the stored encoding is used, so the reader does not share it with the
                 ' settings object.
-                ClsT_CYRIBEXCsv.Encode = CType(Cls_Denpyo_ReadData_Info.Cls_Encode.Clone, System.Text.Encoding)
-                ClsT_CYRIBEXCsv.DataRead_Init(Me.Txt_CsvFile.Text, Me.Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Str_Delimiters)
+                ClsT_NSDCsv.Encode = CType(Cls_Denpyo_ReadData_Info.Cls_Encode.Clone, System.Text.Encoding)
+                ClsT_NSDCsv.DataRead_Init(Me.Txt_CsvFile.Text, Me.Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Str_Delimiters)
 
                 Dim StrT_Data() As String = Nothing
-                Call ClsT_CYRIBEXCsv.DataRead_OnwLine(StrT_Data)
+                Call ClsT_NSDCsv.DataRead_OnwLine(StrT_Data)
                 ' No readable first line means the grid and mode are left untouched.
                 If StrT_Data Is Nothing Then
-                    Call Mdl_Msg.CYRIBEXMsgBox("データが読み込めません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                    Call Mdl_Msg.NSDMsgBox("データが読み込めません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
 
                 Else
                     '* 読み込みに成功したらチェンジ
@@ -762,7 +762,7 @@ Public Class Dialog_SettingReadDataStyle
                         ' The blank ItemInfo is added first so that combo index 0 always means "no
                         ' item", with every real item shifted by one.
                         Dim DCCBCc1 As New DataGridViewComboBoxCell
-                        Dim DCCBCi1 As New CYRIBEX_DenpyoDataInfo.ItemInfo
+                        Dim DCCBCi1 As New NSD_DenpyoDataInfo.ItemInfo
                         DCCBCc1.Items.Add(DCCBCi1)
 
                         IntCls_SelectedIndex(0) = -1
@@ -801,7 +801,7 @@ Public Class Dialog_SettingReadDataStyle
 
                     Do
                         Dim StrT_Data3() As String = Nothing
-                        If ClsT_CYRIBEXCsv.DataRead_OnwLine(StrT_Data3) = False Then Exit Do
+                        If ClsT_NSDCsv.DataRead_OnwLine(StrT_Data3) = False Then Exit Do
                         ' Lines longer than the first line are cut to its width. Shorter lines
                         ' leave the remaining cells empty.
                         Dim IntT_Loop As Integer = StrT_Data3.Length
@@ -842,7 +842,7 @@ Public Class Dialog_SettingReadDataStyle
         ' This shows the panel for the selected mode and then refreshes the column buttons.
         Try
             '* 選択順に応じた設定を表示する
-            For IntI_Loop As CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE = 0 To Cls_P_Std.Length - 1
+            For IntI_Loop As NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE = 0 To Cls_P_Std.Length - 1
                 Dim bln As Boolean
 
                 If Me.Cmb_StdFile.SelectedIndex = CInt(IntI_Loop) Then
@@ -858,12 +858,12 @@ Public Class Dialog_SettingReadDataStyle
                 ' therefore passes through both cases, and DGV_1 is reset to an empty grid with no
                 ' columns whichever mode is chosen.
                 Select Case IntI_Loop
-                    Case CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile
+                    Case NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile
                         If Cls_Denpyo_ReadData_Info.Cls_Csv_Info Is Nothing Then
-                            Cls_Denpyo_ReadData_Info.Cls_Csv_Info = New CYRIBEX_Denpyou_CSV_Info.CYRIBEX_CSV_FileInfo
+                            Cls_Denpyo_ReadData_Info.Cls_Csv_Info = New NSD_Denpyou_CSV_Info.NSD_CSV_FileInfo
                         End If
 
-                    Case CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Setting_Columns
+                    Case NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Setting_Columns
                         With Me.DGV_1
                             .SelectionMode = DataGridViewSelectionMode.CellSelect
                             .RowCount = 10
@@ -969,7 +969,7 @@ Public Class Dialog_SettingReadDataStyle
     Private Sub DGV_1_SelectionChanged_Sub()
         Try
             Select Case Cmb_StdFile.SelectedIndex
-                Case CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
+                Case CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
                     '* CSVファイルの列指定
                     With Me.DGV_1
                         If .SelectedColumns Is Nothing OrElse .SelectedColumns.Count = 0 Then
@@ -1009,7 +1009,7 @@ Public Class Dialog_SettingReadDataStyle
 
                     End With
 
-                Case CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile)
+                Case CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile)
                     '* 既存のCSVファイルで設定
                 Case Else
             End Select
@@ -1027,7 +1027,7 @@ Public Class Dialog_SettingReadDataStyle
     ''' <param name="IntVal_Loop3"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function GetSampleDataValue(ByVal ClsItem As CYRIBEX_DenpyoDataInfo.ItemInfo, _
+    Private Function GetSampleDataValue(ByVal ClsItem As NSD_DenpyoDataInfo.ItemInfo, _
                                         ByVal IntVal_Loop1 As Integer, _
                                         ByVal IntVal_Loop2 As Integer, _
                                         ByVal IntVal_Loop3 As Integer _
@@ -1088,12 +1088,12 @@ Public Class Dialog_SettingReadDataStyle
             ' Only the fixed value is saved here. Auto-calc is saved by the combo handler, and
             ' conditions by the button click.
             Select Case e.ColumnIndex
-                Case CInt(CYRIBEXColumnsNo_2.Columns_FixValue)
+                Case CInt(NSDColumnsNo_2.Columns_FixValue)
                     '* 固定値
                     Cls_DDI_ChangeInfo.Cls_ItemList(e.RowIndex).Str_FixValue = _
                     CStr(DirectCast(sender, DataGridView).Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
 
-                Case CInt(CYRIBEXColumnsNo_2.Columns_Conditions)
+                Case CInt(NSDColumnsNo_2.Columns_Conditions)
                     '* 条件設定
                     '* ここには来ない筈
 
@@ -1108,8 +1108,8 @@ Public Class Dialog_SettingReadDataStyle
     ''' <param name="ClsVal_SourceList"></param>
     ''' <param name="ClsRef_DestinationList"></param>
     ''' <remarks></remarks>
-    Private Sub CloneConditionsList(ByVal ClsVal_SourceList As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions(), _
-                                    ByRef ClsRef_DestinationList As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions())
+    Private Sub CloneConditionsList(ByVal ClsVal_SourceList As NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions(), _
+                                    ByRef ClsRef_DestinationList As NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions())
         Try
             ' A Nothing source gives a Nothing destination, meaning no conditions. An empty source
             ' gives an empty array that is not Nothing, and it still shows bold.
@@ -1117,14 +1117,14 @@ Public Class Dialog_SettingReadDataStyle
                 ClsRef_DestinationList = Nothing
             Else
                 Dim IntT_Max As Integer = ClsVal_SourceList.Length - 1
-                Dim ClsT_Conditions() As CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions
+                Dim ClsT_Conditions() As NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions
                 ReDim ClsT_Conditions(IntT_Max)
 
                 For IntI_Loop As Integer = 0 To IntT_Max
-                    ClsT_Conditions(IntI_Loop) = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions
+                    ClsT_Conditions(IntI_Loop) = New NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions
                     ' Each element is cloned, so the conditions dialog and this form never share
                     ' condition objects.
-                    ClsT_Conditions(IntI_Loop) = DirectCast(ClsVal_SourceList(IntI_Loop).Clone, CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item_Conditions)
+                    ClsT_Conditions(IntI_Loop) = DirectCast(ClsVal_SourceList(IntI_Loop).Clone, NSD_DenpyoDataInfo.NSD_DDI_DCI_Item_Conditions)
                 Next
                 ClsRef_DestinationList = ClsT_Conditions
 
@@ -1193,12 +1193,12 @@ Public Class Dialog_SettingReadDataStyle
     Private Sub DGV_2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV_2.CellContentClick
         Try
             Select Case e.ColumnIndex
-                Case CInt(CYRIBEXColumnsNo_2.Columns_Conditions)
+                Case CInt(NSDColumnsNo_2.Columns_Conditions)
                     '* 条件設定
                     Using Diag_Setting As New Dialog_SettingReadDataConditionsList
                         With Diag_Setting
                             .ItemName = CStr(Me.DGV_2.Rows(e.RowIndex).HeaderCell.Value)
-                            .DenpyouDataItemInfo = CType(Me.DenpyouDataItemInfo.Clone, CYRIBEX_DenpyoDataInfo.ItemInfo())
+                            .DenpyouDataItemInfo = CType(Me.DenpyouDataItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
                             ' The dialog edits a copy, and the copy is written back only on OK.
                             Call CloneConditionsList(Cls_DDI_ChangeInfo.Cls_ItemList(e.RowIndex).Cls_Conditions, .ItemConditionList)
 
@@ -1209,10 +1209,10 @@ Public Class Dialog_SettingReadDataStyle
                                 ' in Set_ReadChangeData.
                                 If .ItemConditionList Is Nothing Then
                                     '* リストが無い場合は指定なしなのでフォントを戻す
-                                    Me.DGV_2.Rows(CInt(e.RowIndex)).Cells(CInt(CYRIBEXColumnsNo_2.Columns_Conditions)).Style = Cls_DefaultCellStyle
+                                    Me.DGV_2.Rows(CInt(e.RowIndex)).Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style = Cls_DefaultCellStyle
                                 Else
                                     '* リストが存在する場合はフォントを変更する
-                                    Me.DGV_2.Rows(CInt(e.RowIndex)).Cells(CInt(CYRIBEXColumnsNo_2.Columns_Conditions)).Style = Cls_ChangeFontStyle
+                                    Me.DGV_2.Rows(CInt(e.RowIndex)).Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style = Cls_ChangeFontStyle
                                 End If
                             End If
                         End With
@@ -1228,12 +1228,12 @@ Public Class Dialog_SettingReadDataStyle
                 With Dialog
                     ' The details dialog works on a clone, so Cancel leaves this form's settings
                     ' unchanged.
-                    .ReadDataInfo = CType(Me.ReadDataInfo.Clone, CYRIBEX_Denpyo_ReadData_Info)
+                    .ReadDataInfo = CType(Me.ReadDataInfo.Clone, NSD_Denpyo_ReadData_Info)
                     If .ShowDialog = Windows.Forms.DialogResult.OK Then
                         ' This replaces the reference with a clone. From here on, the caller must
                         ' read ReadDataInfo to see the result, because the object it passed in is
                         ' no longer the one updated.
-                        Me.ReadDataInfo = CType(.ReadDataInfo.Clone, CYRIBEX_Denpyo_ReadData_Info)
+                        Me.ReadDataInfo = CType(.ReadDataInfo.Clone, NSD_Denpyo_ReadData_Info)
                     End If
                 End With
             End Using
@@ -1276,7 +1276,7 @@ Public Class Dialog_SettingReadDataStyle
                 If .SelectedColumns Is Nothing = False AndAlso .SelectedColumns.Count = 1 Then
                     Call Btn_AddCol_Click_Sub(.SelectedColumns.Item(0).DisplayIndex)
                 Else
-                    Call Mdl_Msg.CYRIBEXMsgBox("挿入する列を指定してください。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                    Call Mdl_Msg.NSDMsgBox("挿入する列を指定してください。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 End If
             End With
 
@@ -1291,7 +1291,7 @@ Public Class Dialog_SettingReadDataStyle
             Using Diag_JIC As New Dialog_SelectItem
                 With Diag_JIC
                     .DummyName = Me.StrCls_DummyName
-                    .DenpyouDataItemInfo = DirectCast(Me.DenpyouDataItemInfo.Clone, CYRIBEX_DenpyoDataInfo.ItemInfo())
+                    .DenpyouDataItemInfo = DirectCast(Me.DenpyouDataItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
                     ' The dialog receives the current array itself, and the result is taken from
                     ' its returned array.
                     .SelectDenpyouDataItemInfo = Cls_DenpyouData_SelectedItemInfo
@@ -1307,7 +1307,7 @@ Public Class Dialog_SettingReadDataStyle
                     If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                         '* データレイアウト情報を格納するクラス変数のクリア
                         Call DenpyouData_SelectedItemInfo_Disposed()
-                        Cls_DenpyouData_SelectedItemInfo = CType(.SelectDenpyouDataItemInfo.Clone, CYRIBEX_DenpyoDataInfo.ItemInfo())
+                        Cls_DenpyouData_SelectedItemInfo = CType(.SelectDenpyouDataItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
                         With DGV_1
                             .SelectionMode = DataGridViewSelectionMode.CellSelect
 
@@ -1378,7 +1378,7 @@ Public Class Dialog_SettingReadDataStyle
                         StrT_Msg = "選択している" + .SelectedColumns.Count.ToString + "列を削除します。"
                     End If
 
-                    If Mdl_Msg.CYRIBEXMsgBox(StrT_Msg + vbCrLf + _
+                    If Mdl_Msg.NSDMsgBox(StrT_Msg + vbCrLf + _
                                          "よろしいですか？", _
                                          MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing _
                                         ) = System.Windows.Forms.DialogResult.Yes Then
@@ -1394,7 +1394,7 @@ Public Class Dialog_SettingReadDataStyle
                             Call DenpyouData_SelectedItemInfo_Disposed()
                         Else
                             '* 選択されていない列情報の仮作成
-                            Dim ClsT_ItemInfo() As CYRIBEX_DenpyoDataInfo.ItemInfo = Nothing
+                            Dim ClsT_ItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
                             Dim IntT_Count As Integer = 0
                             '* 削除される列クラス一時格納配列
                             Dim StrT_DelColumns() As String = Nothing
@@ -1415,15 +1415,15 @@ Public Class Dialog_SettingReadDataStyle
                                     ' of the columns left after removal, so item i still matches
                                     ' column i.
                                     ReDim Preserve ClsT_ItemInfo(IntT_Count)
-                                    ClsT_ItemInfo(IntT_Count) = New CYRIBEX_DenpyoDataInfo.ItemInfo
-                                    ClsT_ItemInfo(IntT_Count) = DirectCast(.Columns(IntI_Loop).Tag, CYRIBEX_DenpyoDataInfo.ItemInfo)
+                                    ClsT_ItemInfo(IntT_Count) = New NSD_DenpyoDataInfo.ItemInfo
+                                    ClsT_ItemInfo(IntT_Count) = DirectCast(.Columns(IntI_Loop).Tag, NSD_DenpyoDataInfo.ItemInfo)
                                     IntT_Count += 1
                                 End If
                             Next
 
                             '* データレイアウト情報を格納するクラス変数のクリア
                             Call DenpyouData_SelectedItemInfo_Disposed()
-                            Cls_DenpyouData_SelectedItemInfo = CType(ClsT_ItemInfo.Clone, CYRIBEX_DenpyoDataInfo.ItemInfo())
+                            Cls_DenpyouData_SelectedItemInfo = CType(ClsT_ItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
 
                             For IntI_Loop As Integer = 0 To StrT_DelColumns.Length - 1
                                 .Columns.Remove(StrT_DelColumns(IntI_Loop))
@@ -1449,7 +1449,7 @@ Public Class Dialog_SettingReadDataStyle
         '全列を削除
         Try
             With Me.DGV_1
-                If Mdl_Msg.CYRIBEXMsgBox("全列を削除します。" + vbCrLf + _
+                If Mdl_Msg.NSDMsgBox("全列を削除します。" + vbCrLf + _
                                          "よろしいですか？", _
                                          MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing _
                                         ) = System.Windows.Forms.DialogResult.Yes Then
@@ -1479,7 +1479,7 @@ Public Class Dialog_SettingReadDataStyle
         ' This writes the current layout and its sample rows as a CSV on the desktop, then opens
         ' it.
         Try
-            If Mdl_Msg.CYRIBEXMsgBox("サンプルファイルを作成します。" + vbCrLf + _
+            If Mdl_Msg.NSDMsgBox("サンプルファイルを作成します。" + vbCrLf + _
                                         "よろしいですか？", _
                                         MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing _
                                       ) = System.Windows.Forms.DialogResult.No Then Exit Sub
@@ -1499,7 +1499,7 @@ Public Class Dialog_SettingReadDataStyle
                 If IntT_Count = 0 Then
                     FiT_Info = New System.IO.FileInfo(StrT_Path + "." + StrT_Extension)
                     If FiT_Info.Exists = True Then
-                        If Mdl_Msg.CYRIBEXMsgBox("「" + FiT_Info.FullName + "」 が存在します。" + vbCrLf + _
+                        If Mdl_Msg.NSDMsgBox("「" + FiT_Info.FullName + "」 が存在します。" + vbCrLf + _
                                              "上書きします。" + vbCrLf + _
                                              "よろしいですか？", _
                                              MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing _
@@ -1526,7 +1526,7 @@ Public Class Dialog_SettingReadDataStyle
                 FiT_Info = Nothing
             Loop
 
-            Using ClsT_Csv As New CYRIBEXCsv
+            Using ClsT_Csv As New NSDCsv
                 ClsT_Csv.NumericAddQuote = True
                 ClsT_Csv.BeforeZeroNumericAddQuote = True
 
@@ -1565,7 +1565,7 @@ Public Class Dialog_SettingReadDataStyle
                 'データ行
                 Dim DtT_DateTime As DateTime = Now
 
-                Dim ClsT_CYRIBEXDate As New CYRIBEXDate
+                Dim ClsT_NSDDate As New NSDDate
                 For IntI_Loop As Integer = 0 To Me.DGV_1.RowCount - 1
                     With Me.DGV_1.Rows(IntI_Loop)
                         Dim IntT_DataValue As Integer = 0
@@ -1590,7 +1590,7 @@ Public Class Dialog_SettingReadDataStyle
 
                             If BlnT_JikanFlg = True Then
                                 '* 営業日付の日付設定
-                                StrT_Data3(IntT_DI) = ClsT_CYRIBEXDate.DateFormat( _
+                                StrT_Data3(IntT_DI) = ClsT_NSDDate.DateFormat( _
                                                         DateAdd(DateInterval.Day, _
                                                                 CDbl(IntT_DataValue - 1 + IntI_Loop), _
                                                                 DtT_DateTime), _
@@ -1605,7 +1605,7 @@ Public Class Dialog_SettingReadDataStyle
                     ClsT_Csv.WriteData(Nothing, StrT_Data3, Nothing, 0)
                 Next
 
-                ClsT_CYRIBEXDate = Nothing
+                ClsT_NSDDate = Nothing
 
                 ClsT_Csv.CsvFileClose()
 
@@ -1627,12 +1627,12 @@ Public Class Dialog_SettingReadDataStyle
                     Dim Cls_SelectColumn As New System.Collections.ArrayList()
 
                     For Each DGVC As DataGridViewColumn In .SelectedColumns
-                        Cls_SelectColumn.Add(New CYRIBEXSort.Item_Int32Sort(DGVC.DisplayIndex, DGVC))
+                        Cls_SelectColumn.Add(New NSDSort.Item_Int32Sort(DGVC.DisplayIndex, DGVC))
                     Next
 
                     Dim BlnT_Flg As Boolean = True
                     For IntI_Loop As Integer = 0 To Cls_SelectColumn.Count - 1
-                        With DirectCast(Cls_SelectColumn.Item(IntI_Loop), CYRIBEXSort.Item_Int32Sort)
+                        With DirectCast(Cls_SelectColumn.Item(IntI_Loop), NSDSort.Item_Int32Sort)
                             With DirectCast(.Data, DataGridViewColumn)
                                 .DisplayIndex -= 1
                                 ' Once a moved column reaches DisplayIndex 0, the left button is
@@ -1664,7 +1664,7 @@ Public Class Dialog_SettingReadDataStyle
                     Dim Cls_SelectColumn As New System.Collections.ArrayList()
 
                     For Each DGVC As DataGridViewColumn In .SelectedColumns
-                        Cls_SelectColumn.Add(New CYRIBEXSort.Item_Int32Sort(DGVC.DisplayIndex, DGVC))
+                        Cls_SelectColumn.Add(New NSDSort.Item_Int32Sort(DGVC.DisplayIndex, DGVC))
                     Next
 
                     '* 列を動かす
@@ -1672,7 +1672,7 @@ Public Class Dialog_SettingReadDataStyle
                     ' Columns are moved from the end of the list back to the start.
                     For IntI_Loop As Integer = Cls_SelectColumn.Count - 1 To 0 Step -1
 
-                        With DirectCast(Cls_SelectColumn.Item(IntI_Loop), CYRIBEXSort.Item_Int32Sort)
+                        With DirectCast(Cls_SelectColumn.Item(IntI_Loop), NSDSort.Item_Int32Sort)
                             With DirectCast(.Data, DataGridViewColumn)
                                 .DisplayIndex += 1
                                 If .DisplayIndex = Me.DGV_1.Columns.Count - 1 Then
@@ -1697,7 +1697,7 @@ Public Class Dialog_SettingReadDataStyle
     Private Sub Btn_StdChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_StdChange.Click
         Try
             '* 変更すると格納したデータが消去されることを警告する
-            If Mdl_Msg.CYRIBEXMsgBox("設定基準を変更する場合、編集中の読み込み位置は初期化されます。" + vbCrLf + _
+            If Mdl_Msg.NSDMsgBox("設定基準を変更する場合、編集中の読み込み位置は初期化されます。" + vbCrLf + _
                                  "よろしいですか？", _
                                  MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing _
                                 ) = System.Windows.Forms.DialogResult.Yes Then
@@ -1765,10 +1765,10 @@ Public Class Dialog_SettingReadDataStyle
             ' This applies the title row count to an existing CSV shown in DGV_1. It has no effect
             ' in column layout mode.
             Select Case Cmb_StdFile.SelectedIndex
-                Case CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
+                Case CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Setting_Columns)
                     Exit Sub
 
-                Case CInt(CYRIBEX_Denpyou_CSV_Info.CYRIBEX_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile)
+                Case CInt(NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile)
                     If DGV_1.RowCount > 1 Then  '読込データ有り
                         ' Only up to the first 10 file rows need handling, because the title row
                         ' count cannot exceed the NumericUpDown maximum of 10.
@@ -1820,16 +1820,16 @@ Public Class Dialog_SettingReadDataStyle
                     .FileName = Me.StrCls_DenpyoReadDataLayoutFileName
 
                     If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                        Dim ClsT_Di2_ReadDataInfo As CYRIBEX_Denpyo_ReadData_Info = Nothing
+                        Dim ClsT_Di2_ReadDataInfo As NSD_Denpyo_ReadData_Info = Nothing
 
-                        With New CYRIBEX_DenpyoDataInfo
+                        With New NSD_DenpyoDataInfo
                             .ReadInfo_DenpyouReadData(OFD.FileName, ClsT_Di2_ReadDataInfo, False, True)
                         End With
 
                         ' The import stops when the layout file's slip style differs from the one
                         ' being edited.
                         If ClsT_Di2_ReadDataInfo.IntCls_DenpyouStyle <> Me.Cls_Denpyo_ReadData_Info.IntCls_DenpyouStyle Then
-                            Call Mdl_Msg.CYRIBEXMsgBox("データレイアウトファイルの伝票種類が設定中の伝票種類と異なります。" & vbCrLf & _
+                            Call Mdl_Msg.NSDMsgBox("データレイアウトファイルの伝票種類が設定中の伝票種類と異なります。" & vbCrLf & _
                                                    "データレイアウトファイル情報の取込に失敗しました。", _
                                                    MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                             Exit Sub
@@ -1844,7 +1844,7 @@ Public Class Dialog_SettingReadDataStyle
                                 ' The blank entry is skipped because its name is empty.
                                 With DirectCast(Me.DGV_1.Rows(0).Cells(0), DataGridViewComboBoxCell)
                                     For IntI_Loop1 As Integer = 0 To .Items.Count - 1
-                                        With DirectCast(.Items(IntI_Loop1), CYRIBEX_DenpyoDataInfo.ItemInfo)
+                                        With DirectCast(.Items(IntI_Loop1), NSD_DenpyoDataInfo.ItemInfo)
                                             If String.IsNullOrEmpty(.Name) = False Then
                                                 ClsT_CArr2.Add(.Name)
                                             End If
@@ -1892,7 +1892,7 @@ Public Class Dialog_SettingReadDataStyle
             Select Case Me.TabControl1.SelectedIndex
                 Case 0
                     '読込位置設定
-                    If Mdl_Msg.CYRIBEXMsgBox("読込位置設定を標準に戻します。" + vbCrLf + _
+                    If Mdl_Msg.NSDMsgBox("読込位置設定を標準に戻します。" + vbCrLf + _
                                    "よろしいですか？", _
                                    MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing _
                                   ) = System.Windows.Forms.DialogResult.Yes Then
@@ -1922,7 +1922,7 @@ Public Class Dialog_SettingReadDataStyle
 
                 Case 1
                     '読込データ変更設定
-                    If Mdl_Msg.CYRIBEXMsgBox("読込データ変更設定を標準に戻します。" + vbCrLf + _
+                    If Mdl_Msg.NSDMsgBox("読込データ変更設定を標準に戻します。" + vbCrLf + _
                                            "よろしいですか？", _
                                            MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing _
                                           ) = System.Windows.Forms.DialogResult.Yes Then
@@ -1932,7 +1932,7 @@ Public Class Dialog_SettingReadDataStyle
                             ' number of items.
                             Try
                                 Call CloneConditionsList(Cls_Denpyo_ReadData_InitInfo.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntI_Loop).Cls_Conditions, Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop).Cls_Conditions)
-                                Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop) = CType(Cls_Denpyo_ReadData_InitInfo.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntI_Loop).Clone, CYRIBEX_DenpyoDataInfo.CYRIBEX_DDI_DCI_Item)
+                                Cls_DDI_ChangeInfo.Cls_ItemList(IntI_Loop) = CType(Cls_Denpyo_ReadData_InitInfo.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(IntI_Loop).Clone, NSD_DenpyoDataInfo.NSD_DDI_DCI_Item)
                             Catch ex As Exception
 
                             End Try

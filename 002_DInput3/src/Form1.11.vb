@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
-Imports CYRIBEX_SystemCommonClass
-Imports CYRIBEX_SystemCommonClass.SystemCommon
+Imports NSD_SystemCommonClass
+Imports NSD_SystemCommonClass.SystemCommon
 Imports DInput3.SystemCommon
 
 Partial Public Class Form1
@@ -28,7 +28,7 @@ Partial Public Class Form1
         Try
             Dim BlnOnePageOK As Boolean
             Dim BlnIchiSech As Boolean
-            Dim ClsPCtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+            Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
 
             ClsPCtrlInfo = Nothing
             BlnOnePageOK = False
@@ -71,7 +71,7 @@ Partial Public Class Form1
         Try
             Dim BlnOnePageOK As Boolean
             Dim BlnIchiSech As Boolean
-            Dim ClsPCtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+            Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
 
             ClsPCtrlInfo = Nothing
             BlnOnePageOK = False
@@ -79,7 +79,7 @@ Partial Public Class Form1
             Me.PrintPage_Start(sender, e, ClsPCtrlInfo, BlnOnePageOK, BlnIchiSech)
 
 
-            Me.SetControlToBuff_CYRIBEXManifest_IndustrialWaste_A_Nonstop(ClsPub_ManifestIndustrialWaste_A_Nonstop_DataInfo)
+            Me.SetControlToBuff_NSDManifest_IndustrialWaste_A_Nonstop(ClsPub_ManifestIndustrialWaste_A_Nonstop_DataInfo)
             ClsPub_ManifestIndustrialWaste_A_Nonstop.SetReadDataToPrintData(ClsPub_ManifestIndustrialWaste_A_Nonstop_DataInfo, ClsPCtrlInfo.Cls_PPI, BlnIchiSech)
 
 
@@ -102,7 +102,7 @@ Partial Public Class Form1
         Try
             Dim BlnOnePageOK As Boolean
             Dim BlnIchiSech As Boolean
-            Dim ClsPCtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+            Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
 
             ClsPCtrlInfo = Nothing
             BlnOnePageOK = False
@@ -112,7 +112,7 @@ Partial Public Class Form1
 
             ' This handler passes ClsPub_ManifestIndustrialWaste_A_Nonstop2_Data. The record
             ' filled here must be the same one handed to SetReadDataToPrintData on the next line.
-            Me.SetControlToBuff_CYRIBEXManifest_IndustrialWaste_A_Nonstop2(ClsPub_ManifestIndustrialWaste_A_Nonstop2_Data)
+            Me.SetControlToBuff_NSDManifest_IndustrialWaste_A_Nonstop2(ClsPub_ManifestIndustrialWaste_A_Nonstop2_Data)
             ClsPub_ManifestIndustrialWaste_A_Nonstop2.SetReadDataToPrintData(ClsPub_ManifestIndustrialWaste_A_Nonstop2_Data, ClsPCtrlInfo.Cls_PPI, BlnIchiSech)
 
 
@@ -135,7 +135,7 @@ Partial Public Class Form1
         Try
             Dim BlnOnePageOK As Boolean
             Dim BlnIchiSech As Boolean
-            Dim ClsPCtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+            Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
 
             ClsPCtrlInfo = Nothing
             BlnOnePageOK = False
@@ -143,7 +143,7 @@ Partial Public Class Form1
             Me.PrintPage_Start(sender, e, ClsPCtrlInfo, BlnOnePageOK, BlnIchiSech)
 
 
-            Me.SetControlToBuff_CYRIBEXManifest_IndustrialWaste_A_Transshipment(ClsPub_ManifestIndustrialWaste_A_Transshipment_DataInfo)
+            Me.SetControlToBuff_NSDManifest_IndustrialWaste_A_Transshipment(ClsPub_ManifestIndustrialWaste_A_Transshipment_DataInfo)
             ClsPub_ManifestIndustrialWaste_A_Transshipment.SetReadDataToPrintData(ClsPub_ManifestIndustrialWaste_A_Transshipment_DataInfo, ClsPCtrlInfo.Cls_PPI, BlnIchiSech)
 
 
@@ -166,7 +166,7 @@ Partial Public Class Form1
         Try
             Dim BlnOnePageOK As Boolean
             Dim BlnIchiSech As Boolean
-            Dim ClsPCtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+            Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
 
             ClsPCtrlInfo = Nothing
             BlnOnePageOK = False
@@ -174,7 +174,7 @@ Partial Public Class Form1
             Me.PrintPage_Start(sender, e, ClsPCtrlInfo, BlnOnePageOK, BlnIchiSech)
 
 
-            Me.SetControlToBuff_CYRIBEXManifest_IndustrialWaste_Construction_Relation_Waste(ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_DataInfo)
+            Me.SetControlToBuff_NSDManifest_IndustrialWaste_Construction_Relation_Waste(ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_DataInfo)
             ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste.SetReadDataToPrintData(ClsPub_ManifestIndustrialWaste_Construction_Relation_Waste_DataInfo, ClsPCtrlInfo.Cls_PPI, BlnIchiSech)
 
 
@@ -197,7 +197,7 @@ Partial Public Class Form1
         Try
             Dim BlnOnePageOK As Boolean
             Dim BlnIchiSech As Boolean
-            Dim ClsPCtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+            Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
 
             ClsPCtrlInfo = Nothing
             BlnOnePageOK = False
@@ -234,23 +234,23 @@ Partial Public Class Form1
     '返り値        :  None
     '
     '***********************************************************************************
-    Private Sub SetControlToBuff_ManifestWastes(ByRef ClsRef_Wastes As CYRIBEXSystemTable.CYRIBEXTbl_Manifest_Wastes_Info)
+    Private Sub SetControlToBuff_ManifestWastes(ByRef ClsRef_Wastes As NSDSystemTable.NSDTbl_Manifest_Wastes_Info)
         ' The caller's culture is saved before the switch so the Finally can restore it on every
         ' exit, including a swallowed exception.
         Dim cultureInfo As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
 
-        Dim ClsPNSDCalcInfo As CYRIBEXClass.CYRIBEX_CalcInfo
+        Dim ClsPNSDCalcInfo As NSDClass.NSD_CalcInfo
 
         ' The thread runs under InvariantCulture inside this block, so any culture-sensitive
         ' conversion done by GetDateTime here does not follow the user's regional settings.
         Try
             'システムの日付を切り替える
             System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
-            ClsPNSDCalcInfo = New CYRIBEXClass.CYRIBEX_CalcInfo
-            Dim ClsPCtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+            ClsPNSDCalcInfo = New NSDClass.NSD_CalcInfo
+            Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
             '伝票対ごとの割り振り
             '年月日
-            ClsPCtrlInfo = CType(Cmb_DenpyouKind.Items(0), CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo)
+            ClsPCtrlInfo = CType(Cmb_DenpyouKind.Items(0), NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
             ' ByRef lets these assignments reach the caller's variable even when the record type
             ' is a structure. They run in order, so if one throws, earlier fields keep the new
             ' values and later ones keep their old values.
@@ -326,17 +326,17 @@ Partial Public Class Form1
     '返り値        :  None
     '
     '***********************************************************************************
-    Private Sub SetControlToBuff_CYRIBEXManifest_IndustrialWaste_A_Nonstop(ByRef ClsRef_IndustrialWaste_A_Nonstop As CYRIBEXSystemTable.CYRIBEXTbl_DManifest_IndustrialWaste_A_Nonstop_Info)
+    Private Sub SetControlToBuff_NSDManifest_IndustrialWaste_A_Nonstop(ByRef ClsRef_IndustrialWaste_A_Nonstop As NSDSystemTable.NSDTbl_DManifest_IndustrialWaste_A_Nonstop_Info)
         ' This saves and restores the culture in the same way as SetControlToBuff_ManifestWastes,
         ' so the Finally always puts the caller's culture back.
         Dim cultureInfo As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
         Try
             'システムの日付を切り替える
             System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
-            Dim ClsPCtrlInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+            Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
             '伝票対ごとの割り振り
             '年月日
-            ClsPCtrlInfo = CType(Cmb_DenpyouKind.Items(1), CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo)
+            ClsPCtrlInfo = CType(Cmb_DenpyouKind.Items(1), NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
             With ClsRef_IndustrialWaste_A_Nonstop
                 .Date_GrantDay = Me.GetDateTime(ClsPCtrlInfo.Cls_TextBox(0))
                 .Str_GrantNo = ClsPCtrlInfo.Cls_TextBox(1).SetTextBox.Text

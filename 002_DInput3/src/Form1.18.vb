@@ -2,9 +2,9 @@ Option Explicit On
 
 Imports System.IO
 Imports DllPrintPreview3
-Imports CYRIBEX_FileSystemControl
-Imports CYRIBEX_PG_DrawClass
-Imports CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo
+Imports NSD_FileSystemControl
+Imports NSD_PG_DrawClass
+Imports NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
 Imports DInput3.Mdl_SystemMain
 
 
@@ -43,7 +43,7 @@ Partial Public Class Form1
         ' edited lists are cloned back and both the layout and the printer settings are written to
         ' the slip's printer information folder.
         Try
-            Dim Cls_DenpyouKindInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo '伝票情報保持
+            Dim Cls_DenpyouKindInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo '伝票情報保持
 
             Cls_DenpyouKindInfo = Cls_NowDenpyouKind
 
@@ -55,23 +55,23 @@ Partial Public Class Form1
                     ' Only the two Nonstop manifest kinds set a default image index. Other kinds
                     ' keep the dialog's own default.
                     Select Case (Cls_DenpyouKindInfo.Int_Kind)
-                        Case CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop
+                        Case NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop
                             .DefalutImageIndex = 0
-                        Case CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop2
+                        Case NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop2
                             .DefalutImageIndex = 1
                     End Select
                     .RunInfo = Cls_DenpyouKindInfo.Cls_RunInfo
-                    .PrintLayOutInfoList = CType(Cls_DenpyouKindInfo.Cls_PPI_List.Clone(), CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo())
-                    .InitPrintLayOutInfo = CType(Cls_DenpyouKindInfo.Cls_PPI_InitData.Clone(), CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
-                    .PrintSettingInfoList = CType(Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList.Clone(), CYRIBEXPrinterInfo.SettingInfo())
+                    .PrintLayOutInfoList = CType(Cls_DenpyouKindInfo.Cls_PPI_List.Clone(), NSDPrinterPrintInfo.NSD_P_LayoutInfo())
+                    .InitPrintLayOutInfo = CType(Cls_DenpyouKindInfo.Cls_PPI_InitData.Clone(), NSDPrinterPrintInfo.NSD_P_LayoutInfo)
+                    .PrintSettingInfoList = CType(Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList.Clone(), NSDPrinterInfo.SettingInfo())
                     .Event_P_PrintPreviewShow = Cls_DenpyouKindInfo.Int_Instance_Event_PrintPreviewShow
 
 
                     If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        Cls_DenpyouKindInfo.Cls_PPI_List = CType(.PrintLayOutInfoList.Clone(), CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo())
-                        Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList = CType(.PrintSettingInfoList.Clone(), CYRIBEXPrinterInfo.SettingInfo())
+                        Cls_DenpyouKindInfo.Cls_PPI_List = CType(.PrintLayOutInfoList.Clone(), NSDPrinterPrintInfo.NSD_P_LayoutInfo())
+                        Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList = CType(.PrintSettingInfoList.Clone(), NSDPrinterInfo.SettingInfo())
                         '保存
-                        Dim ClsP As New CYRIBEXPrinterInfo
+                        Dim ClsP As New NSDPrinterInfo
                         ClsP.WriteInfo_PrinterLayOut(Cls_DenpyouKindInfo.Str_PrinterInformationFolder, -1, Cls_DenpyouKindInfo.Cls_PPI_List)
                         ClsP.WriteInfo_PrinterSetting(Cls_DenpyouKindInfo.Str_PrinterInformationFolder, -1, Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList)
                         ClsP = Nothing
@@ -110,7 +110,7 @@ Partial Public Class Form1
             ClsPub_DenpyouPrint.SetDenpyouName_PRunInfo(True)
         End If
         Try
-            Dim Cls_DenpyouKindInfo As CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouKindCtrlInfo '伝票情報保持
+            Dim Cls_DenpyouKindInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo '伝票情報保持
 
             Cls_DenpyouKindInfo = Cls_NowDenpyouKind
 
@@ -120,22 +120,22 @@ Partial Public Class Form1
                     .PatternNo = Cmb_PrintPattern.SelectedIndex
                     .DenpyouName = Cls_DenpyouKindInfo.Cls_RunInfo.Str_DenpyouPaperName
                     Select Case (Cls_DenpyouKindInfo.Int_Kind)
-                        Case CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop
-                        Case CYRIBEX_DenpyoDataInfo.CYRIBEX_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop2
+                        Case NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop
+                        Case NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop2
                     End Select
                     .RunInfo = Cls_DenpyouKindInfo.Cls_RunInfo
-                    .PrintSettingInfoList = CType(Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList.Clone(), CYRIBEXPrinterInfo.SettingInfo())
-                    .PrintLayoutInfoList = CType(Cls_DenpyouKindInfo.Cls_PPI_List.Clone(), CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo())
-                    .InitPrintLayOutInfo = CType(Cls_DenpyouKindInfo.Cls_PPI_InitData.Clone(), CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo)
+                    .PrintSettingInfoList = CType(Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList.Clone(), NSDPrinterInfo.SettingInfo())
+                    .PrintLayoutInfoList = CType(Cls_DenpyouKindInfo.Cls_PPI_List.Clone(), NSDPrinterPrintInfo.NSD_P_LayoutInfo())
+                    .InitPrintLayOutInfo = CType(Cls_DenpyouKindInfo.Cls_PPI_InitData.Clone(), NSDPrinterPrintInfo.NSD_P_LayoutInfo)
                     .Event_P_PrintPreviewShow = Cls_DenpyouKindInfo.Int_Instance_Event_PrintPreviewShow
 
                     ' Same OK handling as the print layout dialog: the results are cloned back,
                     ' then the layout and settings are saved together.
                     If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        Cls_DenpyouKindInfo.Cls_PPI_List = CType(.PrintLayoutInfoList.Clone(), CYRIBEXPrinterPrintInfo.CYRIBEX_P_LayoutInfo())
-                        Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList = CType(.PrintSettingInfoList.Clone(), CYRIBEXPrinterInfo.SettingInfo())
+                        Cls_DenpyouKindInfo.Cls_PPI_List = CType(.PrintLayoutInfoList.Clone(), NSDPrinterPrintInfo.NSD_P_LayoutInfo())
+                        Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList = CType(.PrintSettingInfoList.Clone(), NSDPrinterInfo.SettingInfo())
                         '保存
-                        Dim ClsP As New CYRIBEXPrinterInfo
+                        Dim ClsP As New NSDPrinterInfo
                         ClsP.WriteInfo_PrinterLayOut(Cls_DenpyouKindInfo.Str_PrinterInformationFolder, -1, Cls_DenpyouKindInfo.Cls_PPI_List)
                         ClsP.WriteInfo_PrinterSetting(Cls_DenpyouKindInfo.Str_PrinterInformationFolder, -1, Cls_DenpyouKindInfo.Cls_Printer_SettingInfoList)
                         ClsP = Nothing
@@ -172,7 +172,7 @@ Partial Public Class Form1
         Try
             Dim StrW_KanriPG_FullName As String
             StrW_KanriPG_FullName = Mdl_SystemMain.GetKanriPgPathName()
-            Using ClsW_File As New CYRIBEX_FileSystemControl.CYRIBEXFile
+            Using ClsW_File As New NSD_FileSystemControl.NSDFile
 
                 ' The admin program is launched only if the file exists. Launch errors are
                 ' swallowed.
@@ -226,7 +226,7 @@ Partial Public Class Form1
     '-----------------------------------------------
     Private Sub HPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HPToolStripMenuItem.Click
         Try
-            System.Diagnostics.Process.Start(Mdl_CYRIBEXSystemCommonInformation.StrPub_CYRIBEX_WebAddress)
+            System.Diagnostics.Process.Start(Mdl_NSDSystemCommonInformation.StrPub_NSD_WebAddress)
         Catch ex As Exception
 
         End Try
@@ -300,7 +300,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Index 0 of Cmb_SettingFile means no settings file, and index n maps to Cls_ItemList item
     ''' n-1. For example, SelectedIndex 3 loads item 2. Index 0 or -1 gets a fresh default
-    ''' CYRIBEX_DenpyouSettingFileInfo, so Cls_NowSettingInfo is never left Nothing after a
+    ''' NSD_DenpyouSettingFileInfo, so Cls_NowSettingInfo is never left Nothing after a
     ''' successful pass.
     ''' </summary>
     Private Sub Cmb_SettingFile_SelectedIndexChanged_Sub()
@@ -314,12 +314,12 @@ Partial Public Class Form1
                         Case Is > 0
                             ' A clone of the list entry is held, and its layout file is read
                             ' before the labels and print pattern below are applied.
-                            Cls_NowSettingInfo = CType(ClsPub_DenpyouSettingFileList.Cls_ItemList.Item(.SelectedIndex - 1).Clone(), CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo)
+                            Cls_NowSettingInfo = CType(ClsPub_DenpyouSettingFileList.Cls_ItemList.Item(.SelectedIndex - 1).Clone(), NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
                             Read_DataLayoutFile(Cls_NowSettingInfo.Str_SettingInfoFileName, True) 'データ読込
 
                         Case Else
                             Cls_NowSettingInfo = Nothing
-                            Cls_NowSettingInfo = New CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo
+                            Cls_NowSettingInfo = New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo
                     End Select
 
                     With Cls_NowSettingInfo
@@ -330,13 +330,13 @@ Partial Public Class Form1
                         ' listed leaves both strings Nothing, which empties the four captions. The
                         ' &R and &E markers are the shared access keys.
                         Select .Int_DataFileStyle
-                            Case CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo.CYRIBEX_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_OneFile
+                            Case NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_OneFile
                                 StrW_1 = "データ読込(&R)"
                                 StrW_2 = "読込印刷(&E)"
-                            Case CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo.CYRIBEX_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Select_AnyFile
+                            Case NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Select_AnyFile
                                 StrW_1 = "複数データ読込(&R)"
                                 StrW_2 = "複数読込印刷(&E)"
-                            Case CYRIBEX_DenpyoDataInfo.CYRIBEX_DenpyouSettingFileInfo.CYRIBEX_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Auto_AnyFile
+                            Case NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE.Style_Read_Auto_AnyFile
                                 StrW_1 = "複数データ自動読込(&R)"
                                 StrW_2 = "複数自動読込印刷(&E)"
                         End Select
@@ -388,7 +388,7 @@ Partial Public Class Form1
                 Dim BlnW_Set As Boolean = False
                 Dim BlnW_erro As Boolean = False
 
-                Using ClsFile As New CYRIBEXFile
+                Using ClsFile As New NSDFile
                     For IntCmd As Integer = 1 To Mdl_ProgramRegKeyCheck.StrPub_PgCommandLineValue.Length - 1
                         StrW_Value = Nothing
                         If String.IsNullOrEmpty(Mdl_ProgramRegKeyCheck.StrPub_PgCommandLineValue(IntCmd)) = False Then
@@ -457,7 +457,7 @@ Partial Public Class Form1
                     StrW_ErroMSG &= "/D:""データファイル"" "
                     StrW_ErroMSG &= "[/P:プリンター設定パターン番号(0～10)]"
 
-                    CYRIBEXMsgBox(StrW_ErroMSG, System.Windows.Forms.MessageBoxButtons.OK, Nothing, System.Windows.Forms.MessageBoxIcon.None, System.Windows.Forms.MessageBoxDefaultButton.Button1, Nothing)
+                    NSDMsgBox(StrW_ErroMSG, System.Windows.Forms.MessageBoxButtons.OK, Nothing, System.Windows.Forms.MessageBoxIcon.None, System.Windows.Forms.MessageBoxDefaultButton.Button1, Nothing)
                     BlnW_Retc = False
                 Else
                     ' ReDim with upper bound 2 gives three slots. Slot 2 holds the pattern as
@@ -685,15 +685,15 @@ Partial Public Class Form1
     '-----------------------------------------------
     Private Sub SetTabInitInfo(ByRef CtrlRef_Tab As TabControl)
 
-        ' Makes sure the Tag holds a CYRIBEX_PG_TagItemSize with one Bounds and SetBound slot per
+        ' Makes sure the Tag holds a NSD_PG_TagItemSize with one Bounds and SetBound slot per
         ' tab page. ReDim Preserve keeps the slots already measured. This must run before the
         ' first DrawItem and again after pages are added.
         Try
             If CtrlRef_Tab.Tag Is Nothing Then
-                CtrlRef_Tab.Tag = New CYRIBEX_PG_TagItemSize
+                CtrlRef_Tab.Tag = New NSD_PG_TagItemSize
             End If
 
-            With CType(CtrlRef_Tab.Tag, CYRIBEX_PG_TagItemSize)
+            With CType(CtrlRef_Tab.Tag, NSD_PG_TagItemSize)
                 ReDim Preserve .Bounds(CtrlRef_Tab.TabPages.Count() - 1)
                 ReDim Preserve .SetBound(CtrlRef_Tab.TabPages.Count() - 1)
             End With
@@ -734,7 +734,7 @@ Partial Public Class Form1
             'タブ選択なし
             If objTabControl.Tag IsNot Nothing Then
 
-                With CType(objTabControl.Tag, CYRIBEX_PG_TagItemSize)
+                With CType(objTabControl.Tag, NSD_PG_TagItemSize)
                     If .Int_TabWakuWidth <> -1 Then
                         IntW_TabWakuWidth = .Int_TabWakuWidth
                     End If
@@ -780,7 +780,7 @@ Partial Public Class Form1
 
                     If .Bln_SetOk Then
                         'すべての枠を設定出来ていればタブのヘッダの残っている領域を塗りつぶす
-                        Using NoTabBrush As Brush = New SolidBrush(CType(objTabControl.Parent, CYRIBEXGroupBox.CYRIBEXGroupBox).GBBackColor)
+                        Using NoTabBrush As Brush = New SolidBrush(CType(objTabControl.Parent, NSDGroupBox.NSDGroupBox).GBBackColor)
                             Dim rect As Rectangle = New Rectangle(.Int_AfterSpaceX, 0, .Int_AfterSpaceWidth, objTabControl.ItemSize.Height + 1)
                             e.Graphics.FillRectangle(NoTabBrush, rect)
                         End Using
@@ -853,7 +853,7 @@ Partial Public Class Form1
                     LeftBounds = 0
                 End If
                 Dim NoTabRect As Rectangle = New Rectangle(LeftBounds, 0, LeftWidth, e.Bounds.Y + IntW_TabWakuWidth)
-                Using brushName As Brush = New SolidBrush(CType(objTabControl.Parent, CYRIBEXGroupBox.CYRIBEXGroupBox).GBBackColor)
+                Using brushName As Brush = New SolidBrush(CType(objTabControl.Parent, NSDGroupBox.NSDGroupBox).GBBackColor)
                     e.Graphics.FillRectangle(brushName, NoTabRect)
                 End Using
             End If
@@ -863,7 +863,7 @@ Partial Public Class Form1
                 '一つ目の左側を塗りつぶす
                 If e.Bounds.X <> 0 Then
                     Dim NoTabRect As Rectangle = New Rectangle(0, 0, e.Bounds.X, e.Bounds.Height + IntW_TabWakuWidth + 1)
-                    Using brushName As Brush = New SolidBrush(CType(objTabControl.Parent, CYRIBEXGroupBox.CYRIBEXGroupBox).GBBackColor)
+                    Using brushName As Brush = New SolidBrush(CType(objTabControl.Parent, NSDGroupBox.NSDGroupBox).GBBackColor)
                         e.Graphics.FillRectangle(brushName, NoTabRect)
                     End Using
                 End If

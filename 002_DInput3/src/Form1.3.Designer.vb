@@ -308,7 +308,7 @@ Partial Class Form1
         Me.GB_Manifest_ClericalWastes.TabIndex = 25
         Me.GB_Manifest_ClericalWastes.TabStop = False
         Me.GB_Manifest_ClericalWastes.Text = "一般廃棄物管理票"
-        Me.GB_Manifest_ClericalWastes.TextBackStyle = CYRIBEXGroupBox.CYRIBEXGroupBox.CYRIBEXGroupBox_TextBackStyle.NotFill
+        Me.GB_Manifest_ClericalWastes.TextBackStyle = NSDGroupBox.NSDGroupBox.NSDGroupBox_TextBackStyle.NotFill
         '
         'GB_CW_CTIC
         '
@@ -361,7 +361,7 @@ Partial Class Form1
         Me.GB_CW_CTIC.TabIndex = 3
         Me.GB_CW_CTIC.TabStop = False
         Me.GB_CW_CTIC.Text = "収集・運搬業者"
-        Me.GB_CW_CTIC.TextBackStyle = CYRIBEXGroupBox.CYRIBEXGroupBox.CYRIBEXGroupBox_TextBackStyle.NotFill
+        Me.GB_CW_CTIC.TextBackStyle = NSDGroupBox.NSDGroupBox.NSDGroupBox_TextBackStyle.NotFill
         '
         'Txt_CW_CTIC_00
         '
@@ -708,7 +708,7 @@ Partial Class Form1
         Me.GB_CW_KindQuantity.TabIndex = 2
         Me.GB_CW_KindQuantity.TabStop = False
         Me.GB_CW_KindQuantity.Text = "事務系一般廃棄物種類・量（㎏）"
-        Me.GB_CW_KindQuantity.TextBackStyle = CYRIBEXGroupBox.CYRIBEXGroupBox.CYRIBEXGroupBox_TextBackStyle.NotFill
+        Me.GB_CW_KindQuantity.TextBackStyle = NSDGroupBox.NSDGroupBox.NSDGroupBox_TextBackStyle.NotFill
         '
         'GB_CW_Destination
         '
@@ -729,7 +729,7 @@ Partial Class Form1
         Me.GB_CW_Destination.TabIndex = 19
         Me.GB_CW_Destination.TabStop = False
         Me.GB_CW_Destination.Text = "搬入先"
-        Me.GB_CW_Destination.TextBackStyle = CYRIBEXGroupBox.CYRIBEXGroupBox.CYRIBEXGroupBox_TextBackStyle.NotFill
+        Me.GB_CW_Destination.TextBackStyle = NSDGroupBox.NSDGroupBox.NSDGroupBox_TextBackStyle.NotFill
         '
         'Cmb_CW_Destination
         '
@@ -817,7 +817,7 @@ Partial Class Form1
         Me.GB_CW_KQ_1.TabIndex = 0
         Me.GB_CW_KQ_1.TabStop = False
         Me.GB_CW_KQ_1.Text = "内　訳"
-        Me.GB_CW_KQ_1.TextBackStyle = CYRIBEXGroupBox.CYRIBEXGroupBox.CYRIBEXGroupBox_TextBackStyle.NotFill
+        Me.GB_CW_KQ_1.TextBackStyle = NSDGroupBox.NSDGroupBox.NSDGroupBox_TextBackStyle.NotFill
         '
         'Lbl_CW_KQ_K08
         '

@@ -32,7 +32,7 @@ Public Class SFrm_Main
             ' The confirmation is asked only when Bln_BeforeWriteMsg is on. Otherwise registration
             ' starts straight away.
             If (ClsPub_PgInfo.Cls_SystemInfo.Bln_BeforeWriteMsg = True) AndAlso _
-                (Mdl_Msg.CYRIBEXMsgBox("データ用フォルダを登録します。" & vbCrLf & _
+                (Mdl_Msg.NSDMsgBox("データ用フォルダを登録します。" & vbCrLf & _
                                    "よろしいですか？", MessageBoxButtons.YesNo, _
                                    Nothing, MessageBoxIcon.Question, _
                                    MessageBoxDefaultButton.Button1, Nothing) = Windows.Forms.DialogResult.No) Then
@@ -45,21 +45,21 @@ Public Class SFrm_Main
             Dim StrLoc_Folder As String
 
             If String.IsNullOrEmpty(StrPara_DataFolder) = True Then
-                Call Mdl_Msg.CYRIBEXMsgBox("データ用フォルダを入力してください。", _
+                Call Mdl_Msg.NSDMsgBox("データ用フォルダを入力してください。", _
                                        MessageBoxButtons.OK, _
                                        Nothing, MessageBoxIcon.Information, _
                                        MessageBoxDefaultButton.Button1, Nothing)
                 Exit Try
             ElseIf 200 < StrPara_DataFolder.Length Then
-                Call Mdl_Msg.CYRIBEXMsgBox("データ用フォルダの文字数は" & 200 & "文字以内で指定してください。", _
+                Call Mdl_Msg.NSDMsgBox("データ用フォルダの文字数は" & 200 & "文字以内で指定してください。", _
                                        MessageBoxButtons.OK, _
                                        Nothing, MessageBoxIcon.Error, _
                                        MessageBoxDefaultButton.Button1, Nothing)
                 Exit Try
             End If
 
-            Dim ClsLoc_DenpyouNo_Info As New CYRIBEXSystemTable.CYRIBEXDenpyouNo_Info
-            Dim ClsLoc_MngRecode As New CYRIBEXDataFile.CYRIBEX_DATA_ManagementRecodeInfo
+            Dim ClsLoc_DenpyouNo_Info As New NSDSystemTable.NSDDenpyouNo_Info
+            Dim ClsLoc_MngRecode As New NSDDataFile.NSD_DATA_ManagementRecodeInfo
 
             Dim BlnLoc_DenpyouNoWrite As Boolean = False
             ' A folder that already has DenpyouNo info is treated as existing data and gets a
@@ -74,24 +74,24 @@ Public Class SFrm_Main
                     ' The data file is opened here only if nothing opened it earlier. The
                     ' management record can't be read without it.
                     If ClsPub_DataFile Is Nothing Then
-                        If ClsPub_Table Is Nothing Then ClsPub_Table = New CYRIBEXSystemTable
+                        If ClsPub_Table Is Nothing Then ClsPub_Table = New NSDSystemTable
 
                         StrLoc_DataFolder = StrPara_DataFolder
                         StrLoc_Folder = GetSystemClientDataFolder()
                         Using ClsLoc_Init As New Cls_Main_Init
                             Call ClsLoc_Init.InitDataFileInfo(StrLoc_DataFolder, StrLoc_Folder, _
-                                                              Cls_Main_Init.CYRIBEX_Program_Style.PG_DataWrite)
+                                                              Cls_Main_Init.NSD_Program_Style.PG_DataWrite)
                         End Using
                     End If
 
-                    Call ClsPub_DataFile.ReadWrite_ManagementRecode(CYRIBEXDataFile.CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsLoc_MngRecode)
+                    Call ClsPub_DataFile.ReadWrite_ManagementRecode(NSDDataFile.NSD_FILE_READ_WRITE.FILE_READ, ClsLoc_MngRecode)
 
                     ' Data with a newer major version is refused. Older major data needs consent
                     ' because the version is rewritten at 570 to 575, and the old program can then
                     ' no longer use it. When the major versions are equal, no prompt is shown.
                     If ClsLoc_MngRecode.Int64_Version_Major > Mdl_SystemMain.IntPub64_DataVersion_Major Then
 
-                        Call Mdl_Msg.CYRIBEXMsgBox("データのバージョンが新しいために、登録できません。", _
+                        Call Mdl_Msg.NSDMsgBox("データのバージョンが新しいために、登録できません。", _
                                                 MessageBoxButtons.OK, _
                                                 Nothing, MessageBoxIcon.Error, _
                                                 MessageBoxDefaultButton.Button1, Nothing)
@@ -111,8 +111,8 @@ Public Class SFrm_Main
                         StrLoc_WriteMsg += vbCrLf
                         StrLoc_WriteMsg += "登録しますか？"
 
-                        If Mdl_Msg.CYRIBEXMsgBox(StrLoc_WriteMsg, MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, Nothing) = Windows.Forms.DialogResult.No Then
-                            Call Mdl_Msg.CYRIBEXMsgBox("登録を中止しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, Nothing)
+                        If Mdl_Msg.NSDMsgBox(StrLoc_WriteMsg, MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, Nothing) = Windows.Forms.DialogResult.No Then
+                            Call Mdl_Msg.NSDMsgBox("登録を中止しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, Nothing)
 
                             Exit Try
                         End If
@@ -123,7 +123,7 @@ Public Class SFrm_Main
                 Using ClsLoc_Dialog As New Dialog_DenpyouNo
                     With ClsLoc_Dialog
                         If .ShowDialog() = Windows.Forms.DialogResult.Cancel Then
-                            Call Mdl_Msg.CYRIBEXMsgBox("登録を中止しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, Nothing)
+                            Call Mdl_Msg.NSDMsgBox("登録を中止しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, Nothing)
 
                             Exit Try
                         End If
@@ -141,7 +141,7 @@ Public Class SFrm_Main
 
             ' The printer and client folders are kept before ReadProgramIni replaces
             ' ClsPub_PgInfo's settings. They are put back only if the ini left them empty.
-            Dim ClsLoc_SystemMain As New ClsSystemMain.CYRIBEXPgInfo
+            Dim ClsLoc_SystemMain As New ClsSystemMain.NSDPgInfo
 
             ClsLoc_SystemMain.Str_SystemPrinterInfoFolder = CStr(ClsPub_PgInfo.Str_SystemPrinterInfoFolder.Clone)
             ClsLoc_SystemMain.Str_SystemClientDataFolder = ClsPub_PgInfo.Str_SystemClientDataFolder
@@ -168,7 +168,7 @@ Public Class SFrm_Main
 
             ' The record is read again so that only the three version fields change before it is
             ' written back. In the new-folder branch this is the first read of the record.
-            Call ClsPub_DataFile.ReadWrite_ManagementRecode(CYRIBEXDataFile.CYRIBEX_FILE_READ_WRITE.FILE_READ, ClsLoc_MngRecode)
+            Call ClsPub_DataFile.ReadWrite_ManagementRecode(NSDDataFile.NSD_FILE_READ_WRITE.FILE_READ, ClsLoc_MngRecode)
 
             With ClsLoc_MngRecode
                 .Int64_Version_Major = IntPub64_DataVersion_Major
@@ -176,7 +176,7 @@ Public Class SFrm_Main
                 .Int64_Version_Build = IntPub64_DataVersion_Build
             End With
 
-            Call ClsPub_DataFile.ReadWrite_ManagementRecode(CYRIBEXDataFile.CYRIBEX_FILE_READ_WRITE.FILE_WRITE, ClsLoc_MngRecode)
+            Call ClsPub_DataFile.ReadWrite_ManagementRecode(NSDDataFile.NSD_FILE_READ_WRITE.FILE_WRITE, ClsLoc_MngRecode)
 
             If BlnLoc_DenpyouNoWrite = True Then
                 Call WriteDenpyouNoInfo(ClsLoc_DenpyouNo_Info)
@@ -185,12 +185,12 @@ Public Class SFrm_Main
             ' Any error while building the initial data ends only this inner block. Registration
             ' still goes on to the message below.
             Try
-                If ClsPub_Table Is Nothing Then ClsPub_Table = New CYRIBEXSystemTable
+                If ClsPub_Table Is Nothing Then ClsPub_Table = New NSDSystemTable
 
                 Using ClsLoc_Init As New Cls_Main_Init
                     Call ClsLoc_Init.InitDataFileInfo(ClsPub_PgInfo.Str_SystemDataFolder, _
                                                       ClsPub_PgInfo.Str_SystemClientDataFolder, _
-                                                      Cls_Main_Init.CYRIBEX_Program_Style.PG_DataWrite)
+                                                      Cls_Main_Init.NSD_Program_Style.PG_DataWrite)
                 End Using
 
                 ' Only the folder inputs are locked here. The Finally block unlocks them and hides
@@ -222,7 +222,7 @@ Public Class SFrm_Main
             End Try
 
 
-            Call CYRIBEXMsgBox("データ用フォルダを登録しました。", _
+            Call NSDMsgBox("データ用フォルダを登録しました。", _
                            MessageBoxButtons.OK, _
                            Nothing, MessageBoxIcon.Information, _
                            MessageBoxDefaultButton.Button1, Nothing)
@@ -234,13 +234,13 @@ Public Class SFrm_Main
                 .AutoCheck = True
             End With
 
-            If ClsPub_Table Is Nothing Then ClsPub_Table = New CYRIBEXSystemTable
+            If ClsPub_Table Is Nothing Then ClsPub_Table = New NSDSystemTable
 
             ' The data file info is rebuilt from the saved settings once the initial data exists.
             Using ClsLoc_Init As New Cls_Main_Init
                 Call ClsLoc_Init.InitDataFileInfo(ClsPub_PgInfo.Str_SystemDataFolder, _
                                                   ClsPub_PgInfo.Str_SystemClientDataFolder, _
-                                                  Cls_Main_Init.CYRIBEX_Program_Style.PG_DataWrite)
+                                                  Cls_Main_Init.NSD_Program_Style.PG_DataWrite)
             End Using
 
             BlnFnc_rtn = True
@@ -340,12 +340,12 @@ Public Class SFrm_Main
             Call Fnc_RegInputShow(DtLoc_ToDay, IntLoc_SerialNo, IntLoc_SerialNoDummy, False, False)
             SplashScreen1.SetInitMessage("IMAGE ON")
 
-            Pg_Initialize(Me, Cls_Main_Init.CYRIBEX_Program_Style.PG_DataWrite)
+            Pg_Initialize(Me, Cls_Main_Init.NSD_Program_Style.PG_DataWrite)
             ' BlnCls_Restart is set before Close, so FormClosing skips the end confirmation during
             ' the restart.
             If SetDefaultPgInfo(SplashScreen1, ClsPub_PgInfo) = -2 Then
                 BlnCls_Restart = True
-                Call Mdl_Msg.CYRIBEXMsgBox("プログラムを再起動します。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                Call Mdl_Msg.NSDMsgBox("プログラムを再起動します。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 Call Me.Close()
                 Call System.Windows.Forms.Application.Restart()
                 Exit Try
@@ -353,7 +353,7 @@ Public Class SFrm_Main
 
             Me.Txt_DataFolder.Text = ClsPub_PgInfo.Str_SystemDataFolder
 
-            Dim ClsLoc_OKClient As NSDPGName.CYRIBEX_ANY_CLIENT.CYRIBEX_OK_CLIENT_STYLE = NSDPGName.CYRIBEX_ANY_CLIENT.CYRIBEX_OK_CLIENT_STYLE.STYLE_NoCheck
+            Dim ClsLoc_OKClient As NSDPGName.NSD_ANY_CLIENT.NSD_OK_CLIENT_STYLE = NSDPGName.NSD_ANY_CLIENT.NSD_OK_CLIENT_STYLE.STYLE_NoCheck
 
             Dim BlnLoc_DFolder As Boolean = False
 
@@ -363,8 +363,8 @@ Public Class SFrm_Main
                 BlnLoc_DFolder = False
             Else
                 Select Case ClsLoc_OKClient
-                    Case NSDPGName.CYRIBEX_ANY_CLIENT.CYRIBEX_OK_CLIENT_STYLE.STYLE_NoCheck
-                    Case NSDPGName.CYRIBEX_ANY_CLIENT.CYRIBEX_OK_CLIENT_STYLE.STYLE_NotUseClient
+                    Case NSDPGName.NSD_ANY_CLIENT.NSD_OK_CLIENT_STYLE.STYLE_NoCheck
+                    Case NSDPGName.NSD_ANY_CLIENT.NSD_OK_CLIENT_STYLE.STYLE_NotUseClient
                         Using ClsLoc_UsedClient As New Dialog_UsedClient
                             Call ClsLoc_UsedClient.ShowDialog()
 
@@ -372,14 +372,14 @@ Public Class SFrm_Main
                                 ' This is set before Restart for the same reason as at 729. End
                                 ' then stops the process.
                                 BlnCls_Restart = True
-                                Call Mdl_Msg.CYRIBEXMsgBox("プログラムを再起動します。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                                Call Mdl_Msg.NSDMsgBox("プログラムを再起動します。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                                 Call System.Windows.Forms.Application.Restart()
                                 End
                             Else
                                 BlnLoc_DFolder = False
                             End If
                         End Using
-                    Case NSDPGName.CYRIBEX_ANY_CLIENT.CYRIBEX_OK_CLIENT_STYLE.STYLE_OkClient
+                    Case NSDPGName.NSD_ANY_CLIENT.NSD_OK_CLIENT_STYLE.STYLE_OkClient
                         BlnLoc_DFolder = True
                 End Select
             End If
@@ -404,12 +404,12 @@ Public Class SFrm_Main
                 ' Settings and data file info are loaded only for an accepted folder.
                 Call SetInitDataFolder()
 
-                If ClsPub_Table Is Nothing Then ClsPub_Table = New CYRIBEXSystemTable
+                If ClsPub_Table Is Nothing Then ClsPub_Table = New NSDSystemTable
 
                 Using ClsLoc_Init As New Cls_Main_Init
                     Call ClsLoc_Init.InitDataFileInfo(ClsPub_PgInfo.Str_SystemDataFolder, _
                                                       ClsPub_PgInfo.Str_SystemClientDataFolder, _
-                                                      Cls_Main_Init.CYRIBEX_Program_Style.PG_DataWrite)
+                                                      Cls_Main_Init.NSD_Program_Style.PG_DataWrite)
                 End Using
 
                 Call ReadDenpyouStyleInfo(ClsPub_DenpyouStyleInfo)
@@ -423,7 +423,7 @@ Public Class SFrm_Main
             ' which may write the ini during load.
             Me.Chk_RootFolder_MyComputer.Checked = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Bln_RootFolder_MyComputer
 
-            Using ClsLoc_StateInfo As New CYRIBEXClass.CYRIBEX_ControlStateInfo
+            Using ClsLoc_StateInfo As New NSDClass.NSD_ControlStateInfo
                 ' The initial state must be captured before the display-size style is applied to
                 ' it.
                 Call ClsLoc_StateInfo.GetInitState(Me)
@@ -431,8 +431,8 @@ Public Class SFrm_Main
                 SngPub_DispSizeRate = ClsLoc_StateInfo.GetStateRate(ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize)
             End Using
 
-            Using ClsLoc_Pos As New CYRIBEXClass.CYRIBEX_WindowsStartPosition
-                Call ClsLoc_Pos.SetPosition(Me, CYRIBEXClass.CYRIBEX_WindowsStartPosition.CYRIBEX_FORM_START_POSITION.POSITION_CENTER)
+            Using ClsLoc_Pos As New NSDClass.NSD_WindowsStartPosition
+                Call ClsLoc_Pos.SetPosition(Me, NSDClass.NSD_WindowsStartPosition.NSD_FORM_START_POSITION.POSITION_CENTER)
             End Using
         Catch ex As Exception
 
@@ -469,7 +469,7 @@ Public Class SFrm_Main
                 If BlnCls_Restart = True Then
 
                 Else
-                    If Mdl_Msg.CYRIBEXMsgBox("プログラムを終了します。" & vbCrLf & _
+                    If Mdl_Msg.NSDMsgBox("プログラムを終了します。" & vbCrLf & _
                                "よろしいですか？", MessageBoxButtons.YesNo, _
                                Nothing, MessageBoxIcon.Question, _
                                MessageBoxDefaultButton.Button1, Nothing) = Windows.Forms.DialogResult.No Then e.Cancel = True
@@ -651,7 +651,7 @@ Public Class SFrm_Main
     Private Sub HPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HPToolStripMenuItem.Click
         Try
 
-            System.Diagnostics.Process.Start(StrPub_CYRIBEX_WebAddress)
+            System.Diagnostics.Process.Start(StrPub_NSD_WebAddress)
         Catch ex As Exception
 
         End Try
@@ -661,7 +661,7 @@ Public Class SFrm_Main
         Try
             ' The upgrade dialog opens only when BlnPub_SampleProgram is True.
             If BlnPub_SampleProgram = False Then
-                Call Mdl_Msg.CYRIBEXMsgBox("試用状態では、ライセンスのアップグレードは行えません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+                Call Mdl_Msg.NSDMsgBox("試用状態では、ライセンスのアップグレードは行えません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
                 Exit Try
             End If
 
@@ -744,7 +744,7 @@ Public Class SFrm_Main
     End Sub
 
     Private Sub Chk_RootFolder_MyComputer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_RootFolder_MyComputer.CheckedChanged
-        Dim ClsLoc_OKClientStyle As NSDPGName.CYRIBEX_ANY_CLIENT.CYRIBEX_OK_CLIENT_STYLE = NSDPGName.CYRIBEX_ANY_CLIENT.CYRIBEX_OK_CLIENT_STYLE.STYLE_NoCheck
+        Dim ClsLoc_OKClientStyle As NSDPGName.NSD_ANY_CLIENT.NSD_OK_CLIENT_STYLE = NSDPGName.NSD_ANY_CLIENT.NSD_OK_CLIENT_STYLE.STYLE_NoCheck
 
         ' The setting always changes in memory. It is saved to the ini only while the data folder
         ' check passes.

@@ -4,7 +4,7 @@ Option Explicit On
 ''' <summary>
 ''' Fields start as Nothing until assigned; version numbers are kept as strings.
 ''' </summary>
-Public Class CYRIBEXSystemCommon
+Public Class NSDSystemCommon
 	
 	'システム名
 	Public SystemName As String = Nothing

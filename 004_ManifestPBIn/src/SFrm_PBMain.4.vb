@@ -1,9 +1,9 @@
 Option Explicit On
 
-Imports CYRIBEXClass
-Imports CYRIBEXDataFile
+Imports NSDClass
+Imports NSDDataFile
 Imports NSDDBCommandControl
-Imports CYRIBEXSystemTable
+Imports NSDSystemTable
 
 Partial Public Class SFrm_PBMain
     Inherits System.Windows.Forms.Form
@@ -33,7 +33,7 @@ Partial Public Class SFrm_PBMain
         Try
 
             '各種定数宣言
-            Dim ClsLib_SampleData As New CYRIBEXSystemTable.CYRIBEXTbl_PBInfo
+            Dim ClsLib_SampleData As New NSDSystemTable.NSDTbl_PBInfo
             Dim StrInput_PrefName As String = Nothing
             Dim StrInput_PrefKana As String = Nothing
             Dim StrInput_CityName As String = Nothing
@@ -421,7 +421,7 @@ Partial Public Class SFrm_PBMain
 
 
             '登録終了のメッセージを表示する
-            Call Mdl_Msg.CYRIBEXMsgBox("登録しました。", System.Windows.Forms.MessageBoxButtons.OK, Nothing, _
+            Call Mdl_Msg.NSDMsgBox("登録しました。", System.Windows.Forms.MessageBoxButtons.OK, Nothing, _
              System.Windows.Forms.MessageBoxIcon.Information, System.Windows.Forms.MessageBoxDefaultButton.Button1, Nothing)
 
         Catch ex As Exception
@@ -466,7 +466,7 @@ Partial Public Class SFrm_PBMain
                             '登録済データを呼び込んでいる場合
                             '（上記 TextBoxCheck処理で、入力データがクリアされる件を対処）
                             '呼込みデータ内容で新規データにしますか？
-                            If Mdl_Msg.CYRIBEXMsgBox("読込データの内容を新規データにしますか？", System.Windows.Forms.MessageBoxButtons.YesNo, Nothing, _
+                            If Mdl_Msg.NSDMsgBox("読込データの内容を新規データにしますか？", System.Windows.Forms.MessageBoxButtons.YesNo, Nothing, _
                              System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button1, Nothing) = System.Windows.Forms.DialogResult.Yes Then
                                 'このモードで、Noコントロールだけクリアにする
                                 '   Noは、キー項目なので！！
@@ -491,7 +491,7 @@ Partial Public Class SFrm_PBMain
                     '他のコントロールクリア
                     If BlnVal_AllClear = True Then
                         'データバッファクリア
-                        Call SetCtrlToDataBuffer(CYRIBEX_PG_SetCtrlBuffStyle.CONTROL_CLEAR_BUFF, Nothing)
+                        Call SetCtrlToDataBuffer(NSD_PG_SetCtrlBuffStyle.CONTROL_CLEAR_BUFF, Nothing)
                     End If
 
                     '検索キー情報クリア
@@ -507,7 +507,7 @@ Partial Public Class SFrm_PBMain
                         .Value = 0
 
                         'データ数クリア
-                        Call SetLbl_MaxDataCount(Mdl_Common.ClsPub_DataFile.GetDataCount(Cls_FileInfo, CYRIBEX_DATA_USE_KIND.USE_OK))
+                        Call SetLbl_MaxDataCount(Mdl_Common.ClsPub_DataFile.GetDataCount(Cls_FileInfo, NSD_DATA_USE_KIND.USE_OK))
                     End With 'NUD_DispData
 
                     '新規No用入力文字列セット
@@ -658,7 +658,7 @@ Partial Public Class SFrm_PBMain
             '2016/06/23  数値チェック コントロールの内容物を大きくする。背景色を白に戻す。
             NumUpDown.BackColor = Color.White
             ' Restores the normal text size set before the enlarged focus font.
-            NumUpDown.Font = New Font(NumUpDown.Font.FontFamily, GetTextFontSize( , CYRIBEXTextBox.CYRIBEX_TEXT_INPUT_TEXT_SIZE.SIZE_NORMAL))
+            NumUpDown.Font = New Font(NumUpDown.Font.FontFamily, GetTextFontSize( , NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NORMAL))
             '枠の色を入れ替える
             GB_Search.BorderColor = Color.White
             GB_Search.Refresh() '再描画
@@ -694,7 +694,7 @@ Partial Public Class SFrm_PBMain
             If NUD_DispData.Value <> 1 Then
                 NUD_DispData.Value = 1
             Else
-                Call Disp_SearchData(CYRIBEX_PG_SearchDataNoStyle.Data_First, 0)
+                Call Disp_SearchData(NSD_PG_SearchDataNoStyle.Data_First, 0)
 
             End If
 
@@ -781,7 +781,7 @@ Partial Public Class SFrm_PBMain
                     .Value = .Maximum
                 Else
                     ' Maximum is a Decimal, so it is converted to the Integer the call expects.
-                    Call Disp_SearchData(CYRIBEX_PG_SearchDataNoStyle.Data_Last, CType(.Maximum, Integer))
+                    Call Disp_SearchData(NSD_PG_SearchDataNoStyle.Data_Last, CType(.Maximum, Integer))
 
                 End If
             End With 'NUD_DispData
@@ -850,14 +850,14 @@ Partial Public Class SFrm_PBMain
                     Call ClearData()
 
                 Else
-                    Call Disp_SearchData(CYRIBEX_PG_SearchDataNoStyle.Data_SelectNo, IntVal_DataNo)
+                    Call Disp_SearchData(NSD_PG_SearchDataNoStyle.Data_SelectNo, IntVal_DataNo)
 
                 End If
             Else
                 If IntVal_DataNo = 0 Then
                     ' With search results active, returning to 0 discards them, so the user
                     ' confirms first.
-                    If Mdl_Msg.CYRIBEXMsgBox("呼び出しデータを初期化して、新規状態に戻します。" & vbCrLf & "よろしいですか？", System.Windows.Forms.MessageBoxButtons.YesNo, Nothing, _
+                    If Mdl_Msg.NSDMsgBox("呼び出しデータを初期化して、新規状態に戻します。" & vbCrLf & "よろしいですか？", System.Windows.Forms.MessageBoxButtons.YesNo, Nothing, _
                      System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button1, Nothing) = System.Windows.Forms.DialogResult.Yes Then
                         Call ClearData()
                     Else
@@ -873,7 +873,7 @@ Partial Public Class SFrm_PBMain
                     End If
                 Else
                     '2006/02/20追加
-                    Call Disp_SearchData(CYRIBEX_PG_SearchDataNoStyle.Data_SelectNo, IntVal_DataNo - 1)
+                    Call Disp_SearchData(NSD_PG_SearchDataNoStyle.Data_SelectNo, IntVal_DataNo - 1)
 
                 End If
 

@@ -1,19 +1,19 @@
-Imports CYRIBEXClass
-Imports CYRIBEXDataFile
-Imports CYRIBEXSystemTable
-Imports CYRIBEXCalendar
+Imports NSDClass
+Imports NSDDataFile
+Imports NSDSystemTable
+Imports NSDCalendar
 
 ''' <summary>
 ''' Fills one output row per call from a data record, following a loaded output pattern. Keeps a
 ''' per-instance cache from table numbers to file numbers, so reuse one instance across rows to
 ''' avoid repeated lookups.
 ''' </summary>
-Public Class CYRIBEXOutPg
+Public Class NSDOutPg
     Implements IDisposable
 
 #Region "クラス内変数定義"
     ''' <summary>現在出力ファイル情報</summary>
-    Private ClsPrv_FileInfo As CYRIBEX_DataFileInfo = Nothing
+    Private ClsPrv_FileInfo As NSD_DataFileInfo = Nothing
     ''' <summary>テーブルNoからファイルNoへの変換テーブル</summary>
     Private IntCls_TableNoToFileNo() As Integer
     ''' <summary>データスタイルNo</summary>
@@ -63,11 +63,11 @@ Public Class CYRIBEXOutPg
     ''' </summary>
     ''' <value>出力したいデータテーブル</value>
     ''' <returns>現在の出力中のデータテーブル</returns>
-    Public Property FileInfo() As CYRIBEX_DataFileInfo
+    Public Property FileInfo() As NSD_DataFileInfo
         Get
             Return ClsPrv_FileInfo
         End Get
-        Set(value As CYRIBEX_DataFileInfo)
+        Set(value As NSD_DataFileInfo)
             ClsPrv_FileInfo = value
         End Set
     End Property
@@ -97,13 +97,13 @@ Public Class CYRIBEXOutPg
     ''' <param name="ClsVal_OutPatternListItem">出力パターンリスト項目情報</param>
     ''' <param name="ClsRef_Item">出力パターン情報</param>
     ''' <returns>取得OK/NG</returns>
-    Public Function GetOutPatternInfo(ByVal ClsVal_OutPatternListItem As CYRIBEX_OutPatternInfo.CYRIBEX_OutPattern_ListItem, ByRef ClsRef_Item() As CYRIBEXOut_ItemName) As Boolean
+    Public Function GetOutPatternInfo(ByVal ClsVal_OutPatternListItem As NSD_OutPatternInfo.NSD_OutPattern_ListItem, ByRef ClsRef_Item() As NSDOut_ItemName) As Boolean
         Const FUNCTION_NAME As String = "GetOutPatternInfo"
 
         Dim BlnRtn As Boolean = False
 
         Dim StrPattenFileName As String   'パターンファイル名
-        Dim ClsTmp_OutInfo() As CYRIBEXSystemTable.CYRIBEXOut_ItemName = Nothing
+        Dim ClsTmp_OutInfo() As NSDSystemTable.NSDOut_ItemName = Nothing
 
         Dim i As Integer
 
@@ -115,7 +115,7 @@ Public Class CYRIBEXOutPg
                 ReDim ClsTmp_OutInfo(.ItemCount - 1)
                 '項目情報の生成
                 For i = 0 To ClsTmp_OutInfo.Length - 1
-                    ClsTmp_OutInfo(i) = New CYRIBEXSystemTable.CYRIBEXOut_ItemName()
+                    ClsTmp_OutInfo(i) = New NSDSystemTable.NSDOut_ItemName()
                 Next
 
                 'パターン保存ファイル名の作成
@@ -153,10 +153,10 @@ Public Class CYRIBEXOutPg
     ''' <param name="IntVal_SetLineIndex">設定行</param>
     ''' <param name="ObjRef_Data">データセット用多次元配列</param>
     ''' <returns>出力OK/NG</returns>
-    Public Function SetOutOneData(ByVal IntVal_PgOutStyle As ClsSystemMain.CYRIBEX_PG_OutStyle, _
+    Public Function SetOutOneData(ByVal IntVal_PgOutStyle As ClsSystemMain.NSD_PG_OutStyle, _
                                   ByVal IntVal64_RecodeNo As Int64, _
                                   ByVal IntVal_AllDataCount As Integer, _
-                                  ByVal ClsRef_Item() As CYRIBEXSystemTable.CYRIBEXOut_ItemName,
+                                  ByVal ClsRef_Item() As NSDSystemTable.NSDOut_ItemName,
                                   ByVal IntVal_SetLineIndex As Integer, _
                                   ByRef ObjRef_Data(,) As Object) As Boolean
 
@@ -176,17 +176,17 @@ Public Class CYRIBEXOutPg
             Select Case ClsPrv_FileInfo.DataTableStyle
 
                 'データ伝票形式の場合
-                Case CYRIBEXDataFile.CYRIBEX_DATA_TABLE_STYLE.STYLE_DENPYOU
+                Case NSDDataFile.NSD_DATA_TABLE_STYLE.STYLE_DENPYOU
                     Select Case ClsPrv_FileInfo.DataTableDenpyouStyle
 
                         'データ伝票スタイルが『ひとつの任意スタイル』の場合 
-                        Case CYRIBEXDataFile.CYRIBEX_DENPYOU_DATA_STYLE.STYLE_ONE_ANY_STYLE_DATA
+                        Case NSDDataFile.NSD_DENPYOU_DATA_STYLE.STYLE_ONE_ANY_STYLE_DATA
                             BlnReadFile = ClsPub_DataFile.Read_AnyStyleDataFile(ObjVal_Read_Data, Data_Count, ClsPrv_FileInfo.FileNo, IntVal64_RecodeNo, Mdl_Common.StrPub_Field_Name_DenpyouKind, IntCls_DataStyleNo)
 
                     End Select
 
                     'マスタテーブルの場合
-                Case CYRIBEX_DATA_TABLE_STYLE.STYLE_MASTER
+                Case NSD_DATA_TABLE_STYLE.STYLE_MASTER
                     BlnReadFile = ClsPub_DataFile.Read_DataFile(ObjVal_Read_Data, Data_Count, ClsPrv_FileInfo.FileNo, IntVal64_RecodeNo)
 
             End Select
@@ -197,7 +197,7 @@ Public Class CYRIBEXOutPg
 
                 Select Case IntVal_PgOutStyle
                     'エクセル出力の場合
-                    Case ClsSystemMain.CYRIBEX_PG_OutStyle.Out_Excel
+                    Case ClsSystemMain.NSD_PG_OutStyle.Out_Excel
                         ' Excel output ignores each item's Format. Dates get a fixed pattern
                         ' and other values pass through raw.
                         BlnChangeExcel = True
@@ -216,7 +216,7 @@ Public Class CYRIBEXOutPg
                     ObjTmp_OutData = Nothing
 
                     Select Case ClsRef_Item(i).RunNo
-                        Case CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_Normal
+                        Case NSDSystemTable.NSD_OutItemRunStyle.Run_Normal
                             ' "A+B" joins the values of fields A and B with no separator, e.g.
                             ' "12" and "34" give "1234". Because of &, even a single field
                             ' comes out as text.
@@ -230,7 +230,7 @@ Public Class CYRIBEXOutPg
                             If Not ClsRef_Item(i).ValueInfo Is Nothing Then
                                 Select Case ClsRef_Item(i).ValueInfo.ValueStyle
                                     '内部No変換の場合
-                                    Case CYRIBEXSystemTable.CYRIBEX_OutItemValueStyle.Value_ChangeInsideNoToDispValue
+                                    Case NSDSystemTable.NSD_OutItemValueStyle.Value_ChangeInsideNoToDispValue
                                         '項目用入力情報数分ループ
                                         For j = 0 To ClsRef_Item(i).ValueInfo.ValueCount - 1
                                             ' The comparison is against the concatenated text.
@@ -245,7 +245,7 @@ Public Class CYRIBEXOutPg
                                         Next
 
                                         'リンク情報を取得する場合
-                                    Case CYRIBEXSystemTable.CYRIBEX_OutItemValueStyle.Value_GetLinkData
+                                    Case NSDSystemTable.NSD_OutItemValueStyle.Value_GetLinkData
                                         Dim ObjVal_LinkData As Object = Nothing
                                         Dim Int64_NoValue As Int64 = 0
 
@@ -267,7 +267,7 @@ Public Class CYRIBEXOutPg
                                                 ' The file number is resolved once per table and
                                                 ' stored in the cache, so later rows skip
                                                 ' GetFileInfo.
-                                                Dim TmpFileInfo As CYRIBEX_DataFileInfo
+                                                Dim TmpFileInfo As NSD_DataFileInfo
                                                 TmpFileInfo = ClsPub_DataFile.GetFileInfo(ClsRef_Item(i).ValueInfo.ValueEntry(0).LinkTableNo)
                                                 FileNo = TmpFileInfo.FileNo
                                                 IntCls_TableNoToFileNo(ClsRef_Item(i).ValueInfo.ValueEntry(0).LinkTableNo) = FileNo
@@ -296,12 +296,12 @@ Public Class CYRIBEXOutPg
                             End If
 
                             'Dummy項目の場合
-                        Case CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_DummyItem
+                        Case NSDSystemTable.NSD_OutItemRunStyle.Run_DummyItem
                             ' A dummy item always outputs the fixed display value of its first
                             ' entry, whatever the record holds.
                             ObjTmp_OutData = ClsRef_Item(i).ValueInfo.ValueEntry(0).DispValue
                             'カウンタの場合
-                        Case CYRIBEXSystemTable.CYRIBEX_OutItemRunStyle.Run_CountNo
+                        Case NSDSystemTable.NSD_OutItemRunStyle.Run_CountNo
                             ' For example, StartCountNo 100, NoAddCounter 10 and
                             ' IntVal_AllDataCount 3 give 130.
                             ObjTmp_OutData = ClsRef_Item(i).ValueInfo.ValueEntry(0).StartCountNo + (IntVal_AllDataCount * ClsRef_Item(i).ValueInfo.ValueEntry(0).NoAddCounter)
@@ -339,7 +339,7 @@ Public Class CYRIBEXOutPg
     ''' <returns>出力値</returns>
     Private Function GetDataValue(ByVal ObjVal_Data As Object, _
                                   ByVal StrVal_FieldName As String, _
-                                  ByVal ClsVal_Item As CYRIBEXSystemTable.CYRIBEXOut_ItemName,
+                                  ByVal ClsVal_Item As NSDSystemTable.NSDOut_ItemName,
                                   ByVal BlnVal_ChangeExcel As Boolean) As Object
 
         Const FUNCTION_NAME As String = "GetDataValue"
@@ -369,15 +369,15 @@ Public Class CYRIBEXOutPg
                     If Not ObjVal_FieldValue Is Nothing _
                     AndAlso Not (System.DateTime.MinValue = ObjVal_FieldValue) Then
 
-                        Dim ClsTmp_CYRIBEXDate As CYRIBEXDate = Nothing
+                        Dim ClsTmp_NSDDate As NSDDate = Nothing
 
                         Try
-                            ClsTmp_CYRIBEXDate = New CYRIBEXDate()
+                            ClsTmp_NSDDate = New NSDDate()
 
                             If BlnVal_ChangeExcel Then
                                 ' Excel always receives this fixed pattern, regardless of the
                                 ' item's Format setting.
-                                ObjRtn = ClsTmp_CYRIBEXDate.DateFormat(ObjVal_FieldValue, "yyyy/MM/dd HH:mm:ss")
+                                ObjRtn = ClsTmp_NSDDate.DateFormat(ObjVal_FieldValue, "yyyy/MM/dd HH:mm:ss")
                             Else
                                 '書式指定がない場合
                                 If String.IsNullOrEmpty(ClsVal_Item.Format) Then
@@ -386,12 +386,12 @@ Public Class CYRIBEXOutPg
                                     ObjRtn = ObjVal_FieldValue
                                     '書式指定がある場合
                                 Else
-                                    ObjRtn = ClsTmp_CYRIBEXDate.DateFormat(ObjVal_FieldValue, ClsVal_Item.Format)
+                                    ObjRtn = ClsTmp_NSDDate.DateFormat(ObjVal_FieldValue, ClsVal_Item.Format)
                                 End If
                             End If
                         Catch ex As Exception
                         Finally
-                            ClsTmp_CYRIBEXDate = Nothing
+                            ClsTmp_NSDDate = Nothing
                         End Try
 
                     End If

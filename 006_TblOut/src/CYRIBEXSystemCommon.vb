@@ -4,7 +4,7 @@ Option Explicit On
 ''' <summary>
 ''' Fields start as Nothing; version numbers are text, so never numerically checked.
 ''' </summary>
-Public Class CYRIBEXSystemCommon
+Public Class NSDSystemCommon
     '■システム名称
     Public SystemName As String = Nothing
     '■メジャーバージョン番号
