@@ -334,6 +334,12 @@ Partial Public Class NSDClass
         <XmlEnum("2")> ClearBuffer = 2
         <XmlEnum("3")> ClearCtrl = 3
         <XmlEnum("4")> ClearBufferCtrl = 4
+        ''' <summary>読込んだデータをコントロールに表示する(BufferToCtrlと同じ)</summary>
+        SCBM_DataToCtrl = BufferToCtrl
+        ''' <summary>読込んだデータをコントロールに表示する(BufferToCtrlと同じ)</summary>
+        Sys_CtrlToBuffer = BufferToCtrl
+        ''' <summary>コントロールをクリアする(ClearCtrlと同じ)</summary>
+        CONTROL_CLEAR_BUFF = ClearCtrl
     End Enum
 
     <XmlType("E_CYRIBEX_PO_S")>

@@ -75,6 +75,10 @@ Partial Public Class NSDClass
             ''' factor and font sizes.
             ''' </summary>
             MAXINDEX = 3
+            ''' <summary>
+            ''' 未設定(引数省略時の値)
+            ''' </summary>
+            UNINIT_DATA = -1
         End Enum
 
         ''' <summary>
@@ -212,6 +216,27 @@ Partial Public Class NSDClass
                         GetState(ChildCtrl, AddIndex)
                     End If
                 Next
+            Catch ex As Exception
+
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' フォームの初期状況(サイズ・最小最大サイズと全コントロールの位置・フォント)を記録する
+        ''' </summary>
+        ''' <param name="Ref_Form">対象フォーム</param>
+        ''' <remarks>表示サイズ種別は標準に戻る。</remarks>
+        Public Sub GetInitState(ByVal Ref_Form As Form)
+            Try
+                Cls_Form = Ref_Form
+                IntCls_Form_Height = Ref_Form.Height
+                IntCls_Form_Width = Ref_Form.Width
+                Cls_MinimumSize = Ref_Form.MinimumSize
+                Cls_MaximumSize = Ref_Form.MaximumSize
+                IntCls_StateStyle = NSD_CONTROL_STATE_STYLE.STATE_NORMAL
+                Cls_StateList = New ArrayList
+                If Cls_NotSizeChangeCtrlList Is Nothing Then Cls_NotSizeChangeCtrlList = New ArrayList
+                GetState(Ref_Form, -1)
             Catch ex As Exception
 
             End Try

@@ -246,7 +246,7 @@ Partial Public Class NSDDataFile
                     Index = wrk.IndexOf(StrVal_Division)
                     If Index = -1 Then Exit Do
                     ReDim Preserve NSDSplitAndDivisionData(ItemCount)
-                    NSDSplitAndDivisionData(ItemCount) = wrk.Substring(0, Index + StrVal_Division.Length)
+                    NSDSplitAndDivisionData.SetValue(wrk.Substring(0, Index + StrVal_Division.Length), ItemCount)
                     wrk = wrk.Substring(Index + StrVal_Division.Length)
                     ItemCount = ItemCount + 1
                 Loop

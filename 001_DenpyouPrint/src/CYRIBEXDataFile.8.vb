@@ -262,7 +262,9 @@ Check_DuplicationResult:
                 Dim IntLoopCount As Integer
                 Dim WriteData() As NSD_DATA_DataInfo
 
-                WriteData = Write_CleateWriteData(ClsRef_Class(IntCount2), ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), 0)  '書き込みデータ作成
+                ' The type number is the class's place in FileType (0 for a single-type table), so
+                ' each slip kind of a STYLE_ONE_ANY_STYLE_DATA file is written with its own type.
+                WriteData = Write_CleateWriteData(ClsRef_Class(IntCount2), ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), Math.Max(0, Array.IndexOf(ClsPrv_FileInfo(IntVal_FileNo(IntCount2)).FileType, ClsRef_Class(IntCount2).GetType)))  '書き込みデータ作成
                 ' ClsID is filled only by the read on the edit path, so on an append it stays
                 ' Nothing and no ID is copied.
                 If ClsID IsNot Nothing Then  '修正の場合は書き込みデータにレコードIDを書き込む(元に戻すデータのため)
@@ -286,7 +288,7 @@ Check_DuplicationResult:
                     Next
                 End If
                 If Write_OneDataFile(WriteData, ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), UseKind, Int64Ref_WriteRecodeNo) Then   '１件のファイル書き込み
-                    If ConnectionData(ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), WriteData, ClsRef_Class(IntCount2), 0) = False Then   '結ぶ情報がある場合は結ぶ
+                    If ConnectionData(ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), WriteData, ClsRef_Class(IntCount2), -1) = False Then   '結ぶ情報がある場合は結ぶ
                         Exit Try
                     End If
 

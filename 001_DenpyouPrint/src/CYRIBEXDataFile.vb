@@ -76,7 +76,7 @@ Partial Public Class NSDDataFile
     Private Function SearchKeyCompea(ByVal ClsVal_SearchKey1 As NSD_DATA_SearchKeyInfo, _
                                      ByVal ClsVal_SearchKey2 As NSD_DATA_SearchKeyInfo, _
                                      ByVal ClsVal_SearchInfo As NSD_SEARCH_DATA_INFO, _
-                                     ByVal IntVal_GetStyle() As NSD_SEARCH_GET_STYLE, _
+                                     Optional ByVal IntVal_GetStyle() As NSD_SEARCH_GET_STYLE = Nothing, _
                                      Optional ByVal IntVal_CheckIndexNo As Integer = -1) As Integer
 
         ' The result is -1, 0 or 1. It starts at -1, which is what is returned if an exception

@@ -1,9 +1,9 @@
 Option Strict On
 Option Explicit On
 
-Imports NSDClass
-Imports NSDPrinterPrintInfo
-Imports NSDSystemTable
+Imports DenpyouPrint.NSDClass
+Imports DenpyouPrint.NSDPrinterPrintInfo
+Imports DenpyouPrint.NSDSystemTable
 Partial Public Class NSDManifest
     Implements ICloneable
 

@@ -1,8 +1,8 @@
 Imports DenpyouPrint.NSDPrinterPrintInfo
-Imports NSDClass
-Imports NSDClass.NSD_FontInfo
-Imports NSDClass.NSD_Print_Horizontal_Setting_Style
-Imports NSDClass.NSD_PrintOutItem_Style
+Imports DenpyouPrint.NSDClass
+Imports DenpyouPrint.NSDClass.NSD_FontInfo
+Imports DenpyouPrint.NSDClass.NSD_Print_Horizontal_Setting_Style
+Imports DenpyouPrint.NSDClass.NSD_PrintOutItem_Style
 
 Partial Public Class NSDManifest
 

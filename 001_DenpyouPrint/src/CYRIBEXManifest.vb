@@ -192,6 +192,73 @@ Partial Public Class NSDManifest
             End Set
         End Property
 
+        ''' <summary>
+        ''' マニフェスト 収集運搬票 印字項目のインデックス（0～60、NSD_Wastes_Data_PrintState_Index と同じ順）
+        ''' </summary>
+        Public Enum Manifest_Wastes As Integer
+            WIDX_EntSts_EntItem_Name
+            WIDX_D_Date_Y
+            WIDX_D_Date_M
+            WIDX_D_Date_D
+            WIDX_D_Date_H
+            WIDX_SlipNo
+            WIDX_Part1_Title
+            WIDX_Part1_Zip
+            WIDX_Part1_Addr
+            WIDX_Part1_Company
+            WIDX_Part1_Business
+            WIDX_Part1_Tel
+            WIDX_Part1_CmpPlaceNo
+            WIDX_Part1_CmpPlaceAddr
+            WIDX_Part1_CmpPlaceAddr2
+            WIDX_Part1_CmpPlaceCmp
+            WIDX_Part1_CmpPlaceCmp2
+            WIDX_Part2_Title
+            WIDX_Part2_Position
+            WIDX_Part2_Name
+            WIDX_Part2_Tel
+            WIDX_Part3_Title
+            WIDX_Part3_M
+            WIDX_Part3_D
+            WIDX_Part4_Title
+            WIDX_Part4_Zentai
+            WIDX_Part4_01Shokutya
+            WIDX_Part4_02Kamikuzu
+            WIDX_Part4_03Kikuzu
+            WIDX_Part4_04Sennikuzu
+            WIDX_Part4_05Shoukyakuzan
+            WIDX_Part4_06DourokuKouen
+            WIDX_Part4_07Shisa
+            WIDX_Part4_08Other_Name
+            WIDX_Part4_08Other_Data
+            WIDX_Part4_09Other_Name
+            WIDX_Part4_09Other_Data
+            WIDX_Part4_10Other_Name
+            WIDX_Part4_10Other_Data
+            WIDX_Part5_Title
+            WIDX_Part5_HummanId
+            WIDX_Part5_Vehicle_User
+            WIDX_Part5_Vehicle_ID
+            WIDX_Part5_Manager_Zip
+            WIDX_Part5_Manager_Addr
+            WIDX_Part5_Manager_Store
+            WIDX_Part5_Manager_Tel
+            WIDX_Part5_ID
+            WIDX_Part6_Title
+            WIDX_Part6_Yes
+            WIDX_Part6_No
+            WIDX_Part7_Title
+            WIDX_Part7_TypeDamp
+            WIDX_Part7_TypeHiraBody
+            WIDX_Part7_TypePacker
+            WIDX_Part7_TypeContena
+            WIDX_Part7_TypeOther
+            WIDX_Part7_Weigth
+            WIDX_Part8_Title
+            WIDX_Part8_M
+            WIDX_Part8_D
+        End Enum
+
         ''' <summary>マニフェスト 収集運搬票 初期情報を設定します。</summary>
         ''' <param name="ClsRef_PPI">印字設定関係クラス</param>
         ''' <remarks>2022/08/01</remarks>

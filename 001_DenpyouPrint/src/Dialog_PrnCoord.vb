@@ -1626,6 +1626,7 @@ Public Class Dialog_PrnCoord
                     ' the caller's object after this dialog closes.
                     Me.RunInfo.Int_DenpyouPictureNo = Me.Cmb_Image01.SelectedIndex
                     .RunInfo = Me.RunInfo
+                    .InformationFolder = Me.StrCls_InformationFolder
                     If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                         Me.Cls_NSDPrinterSettingInfoList = CType(.PrintSettingInfoList.Clone, NSDPrinterInfo.SettingInfo())
 

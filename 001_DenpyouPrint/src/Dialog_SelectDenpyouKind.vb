@@ -47,6 +47,7 @@ Public Class Dialog_SelectDenpyouKind
                             '表示項目設定
                             .DenpyouName = Cls_Data.Cls_RunInfo.Str_DenpyouPaperName    '選択されたデータも内容は同じになっているので先頭値を利用 
                             .DenpyouKind = Cls_Data.Int_Kind
+                            .InformationFolder = Cls_Data.Str_PrinterInformationFolder
                             .RunInfo = Cls_Data.Cls_RunInfo                             'レポート・帳票情報も先頭値を利用
                             '各設定値をコピー(連続印刷用含め全パターン)
                             .PrintLayOutInfoList = Cls_Data.Cls_PPI_List.Clone
@@ -102,6 +103,7 @@ Public Class Dialog_SelectDenpyouKind
                                 '修正
                                 .DenpyouKind = FInt_SubKind
                             End If
+                            .InformationFolder = Cls_Data.Str_PrinterInformationFolder
                             .RunInfo = Cls_Data.Cls_RunInfo
                             '各設定値をコピー(連続印刷用含め全パターン)
                             .PrintSettingInfoList = Cls_Data.Cls_Printer_SettingInfoList.Clone

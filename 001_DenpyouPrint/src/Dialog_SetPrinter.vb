@@ -1,4 +1,4 @@
-Imports NSDClass.NSD_PrinterInfo
+Imports DenpyouPrint.NSDClass.NSD_PrinterInfo
 
 Public Class Dialog_SetPrinter
 
@@ -1284,6 +1284,7 @@ Public Class Dialog_SetPrinter
 
                     .PrintSettingInfo = CType(Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex).Clone, NSDPrinterInfo.SettingInfo)
                     .RunInfo = Me.RunInfo
+                    .InformationFolder = Me.StrCls_InformationFolder
 
                     .Event_P_PrintPreviewShow = Me.IntCls_Event_PrintPreviewShow
 
@@ -1311,7 +1312,7 @@ Public Class Dialog_SetPrinter
 
     Private Sub Btn_PrinterProperty_Click(sender As Object, e As EventArgs) Handles Btn_PrinterProperty.Click
         Try
-            Using opt As New NSDPrinterSetting
+            Using opt As New PrinterSetting
                 Dim StrPrinterName As String = Nothing
 
                 With Me.Cmb_PrinterName

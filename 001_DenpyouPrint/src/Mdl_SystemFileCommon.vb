@@ -1,9 +1,5 @@
 Module Mdl_SystemFileCommon
-    ''' <summary>
-    ''' Public module fields, so any caller's change applies application-wide.
-    ''' </summary>
-    Public IntPub_FileReadWriteRetryCount As Integer = 5       'デフォルトは5回リトライする
-    Public IntPub_FileReadWriteRetryTime As Integer = 10       'デフォルトは10ms待つ
+    ' IntPub_FileReadWriteRetryCount / IntPub_FileReadWriteRetryTime are declared once, in Mdl_Common.
 
     Public Sub setCodePagesEncodingProvider()
 

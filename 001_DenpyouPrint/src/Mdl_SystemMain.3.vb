@@ -22,7 +22,7 @@ Partial Module Mdl_SystemMain
 
         Try
 
-            Using My_File As New NSDLibrary.NSDFile
+            Using My_File As New NSDFile
 
                 'プログラムのパスを取得
                 StrTmpPathName = My_File.GetMyPath
@@ -63,7 +63,7 @@ Partial Module Mdl_SystemMain
         Dim StrTmpPathName As String = Nothing
 
         Try
-            Using My_File As New NSDLibrary.NSDFile
+            Using My_File As New NSDFile
 
                 'プログラムのパスを取得
                 StrTmpPathName = My_File.GetMyPath
@@ -113,7 +113,7 @@ Partial Module Mdl_SystemMain
                 StrTmp_FillName &= StrPub_SystemIniFileName
 
 
-                Using MyFile As New NSDLibrary.NSDFile
+                Using MyFile As New NSDFile
 
                     '指定されたファイルは存在するか？
                     BlnTmp_Ret = MyFile.IsFile(StrTmp_FillName)
@@ -157,7 +157,7 @@ Partial Module Mdl_SystemMain
                 StrTmp_FillName = StrTmp_FillName & "V3_" & StrMdl_DenpyouNoInfoFileName
 
 
-                Using MyFile As New NSDLibrary.NSDFile
+                Using MyFile As New NSDFile
 
                     '指定されたファイルは存在するか？
                     BlnTmp_Ret = MyFile.IsFile(StrTmp_FillName)

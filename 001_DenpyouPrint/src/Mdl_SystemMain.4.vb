@@ -1,4 +1,4 @@
-Imports NSDClass
+Imports DenpyouPrint.NSDClass
 
 Partial Module Mdl_SystemMain
 

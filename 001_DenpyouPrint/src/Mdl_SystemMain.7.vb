@@ -154,10 +154,10 @@ Partial Module Mdl_SystemMain
                         Cls_ReadDataInfo = ClsRef_DKind.Cls_Read_FileInfo
                 End Select
                 ' Init_CSVInfo runs only when the system table writer exists. It sizes the data to
-                ' the maximum field count of the denpyou table, version V3, across all styles.
+                ' the maximum field index of slip data 3 (this kind), across all styles.
                 ' Without the writer, Cls_Csv_Info keeps its previous state, and the replacement
                 ' step below is skipped whenever it is Nothing.
-                If Not Mdl_Common.ClsPub_SystemTableWrite Is Nothing Then Call Init_CSVInfo(Cls_ReadDataInfo, intDStyle, Mdl_Common.ClsPub_SystemTableWrite.GetTableFieldMaxCount(NSDSystemTable.TableNo.Tbl_Denpyou, NSDSystemTableWrite.TableVersion.V3, NSDSystemTableWrite.NSD_MAX_INDEX_STYLE.Style_All))
+                If Not Mdl_Common.ClsPub_SystemTableWrite Is Nothing Then Call Init_CSVInfo(Cls_ReadDataInfo, intDStyle, Mdl_Common.ClsPub_SystemTableWrite.GetTableFieldMaxCount(NSDSystemTable.TableNo.Tbl_Denpyou, 3, NSDSystemTableWrite.NSD_MAX_INDEX_STYLE.Style_All))
                 Select Case intCnt
                     Case 0
                     Case 1

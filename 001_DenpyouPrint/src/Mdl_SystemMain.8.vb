@@ -435,7 +435,7 @@ Partial Module Mdl_SystemMain
 
                     If Not ClsPub_SystemTableWrite Is Nothing Then
 
-                        ClsLocal_IndexInfo = ClsPub_SystemTableWrite.get_TableCtrlIndex(CInt(IntTableNo), IntTableCtrlPage)
+                        ClsLocal_IndexInfo = ClsPub_SystemTableWrite.TableCtrlIndex(CInt(IntTableNo), IntTableCtrlPage)
 
                         ' Position 72 of the control index gives the total, and the positions
                         ' added below give its sources. Position 72 is not among them.

@@ -433,39 +433,6 @@ SkipSystemFunctionNo311:
             ReDim ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(0 To 14 - 1)
             For IntCounter As Integer = 0 To ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo.Length - 1
                 Select Case IntCounter
-                    ' These two tables keep False and 0 from the ReDim above.
-                    Case NSDSystemTable.TableNo.BuyerMaster, NSDSystemTable.TableNo.MasterSyouhinInfo
-                        'データなし
-
-                    Case NSDSystemTable.TableNo.MasterKouzaList
-                        ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(IntCounter) = True
-                        ClsRef_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(IntCounter) = 2
-
-                    Case NSDSystemTable.TableNo.MasterTekiyouList
-                        ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(IntCounter) = True
-                        ClsRef_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(IntCounter) = 7
-
-                    Case NSDSystemTable.TableNo.ShiiresakiIreList
-                        ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(IntCounter) = True
-                        ClsRef_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(IntCounter) = 2
-
-                    Case NSDSystemTable.TableNo.MasterHaisoukubuntList
-                        ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(IntCounter) = True
-                        ClsRef_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(IntCounter) = 3
-
-                    Case NSDSystemTable.TableNo.MasterShiiresakiList
-                        ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(IntCounter) = True
-                        ClsRef_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(IntCounter) = 7
-
-                    Case NSDSystemTable.TableNo.MasterClientList
-                        ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(IntCounter) = True
-                        ClsRef_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(IntCounter) = 1
-
-                    Case NSDSystemTable.TableNo.MasterKeiyakuInfo
-                        ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(IntCounter) = True
-                        ClsRef_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(IntCounter) = 2
-
-                    ' Any table not listed above defaults to 5.
                     Case Else
                         ClsRef_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(IntCounter) = True
                         ClsRef_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(IntCounter) = 5
@@ -599,4 +566,33 @@ SkipSystemFunctionNo311:
         Finally
         End Try
     End Sub
+
+    ''' <summary>
+    ''' フォルダをサブフォルダごとコピーします
+    ''' </summary>
+    ''' <param name="StrVal_FromFolder">コピー元フォルダ</param>
+    ''' <param name="StrVal_ToFolder">コピー先フォルダ</param>
+    ''' <param name="BlnVal_OverWrite">True:同名ファイルを上書き</param>
+    Private Sub CopyFolder(ByVal StrVal_FromFolder As String, ByVal StrVal_ToFolder As String, ByVal BlnVal_OverWrite As Boolean)
+        Try
+            My.Computer.FileSystem.CopyDirectory(StrVal_FromFolder, StrVal_ToFolder, BlnVal_OverWrite)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' ファイルをコピーします
+    ''' </summary>
+    ''' <param name="StrVal_FromFile">コピー元ファイル</param>
+    ''' <param name="StrVal_ToFile">コピー先ファイル</param>
+    ''' <param name="BlnVal_OverWrite">True:上書き</param>
+    ''' <returns>True:コピー成功</returns>
+    Private Function fCopyFile(ByVal StrVal_FromFile As String, ByVal StrVal_ToFile As String, ByVal BlnVal_OverWrite As Boolean) As Boolean
+        Try
+            File.Copy(StrVal_FromFile, StrVal_ToFile, BlnVal_OverWrite)
+            Return True
+        Catch ex As Exception
+        End Try
+        Return False
+    End Function
 End Module

@@ -592,6 +592,33 @@ Partial Public Class NSDDataFile
         ''' MAX_Index, indexed by file number, therefore covers every member.
         ''' </summary>
         MAX_Index = 1024
+
+        ''' <summary>
+        ''' SetMasterDefaltFileNoが使う名前: 台帳 File_Master_01～20 と、その検索・削除ファイルの系列
+        ''' </summary>
+        File_Master_StaffMaster_M = File_Master_01
+        File_Master_CustomerMaster_M = File_Master_20
+        File_Master_StaffMaster_SRM = File_Master_SearchManagement_01
+        File_Master_StaffMaster_SRD = File_Master_Search_01
+        File_Master_StaffMaster_SRL = File_Master_SearchLink_01
+        File_Master_StaffMaster_SRS = File_Master_SearchSub_01
+        File_Master_StaffMaster_SRSD = File_Master_SearchSubDelete_01
+        File_Master_StaffMaster_SRDM = File_Master_SearchMirror_01
+        File_Master_StaffMaster_SRDS = File_Master_SearchS_01
+        File_Master_StaffMaster_MD = File_MasterDelete_01
+        ''' <summary>
+        ''' SetMasterDefaltFileNoが使う名前: 伝票 File_DenpyouHead01～04 と、その検索・削除ファイルの系列
+        ''' </summary>
+        File_Master_ViewStaffName = File_DenpyouHead01
+        File_Master_ViewCustomerName = File_DenpyouHead04
+        File_Master_ViewStaffName_SRM = File_DenpyouHead_SearchManagement_01
+        File_Master_ViewStaffName_SRD = File_DenpyouHead_Search_01
+        File_Master_ViewStaffName_SRL = File_DenpyouHead_SearchLink_01
+        File_Master_ViewStaffName_SRS = File_DenpyouHead_SearchSub_01
+        File_Master_ViewStaffName_SRSD = File_DenpyouHead_SearchSubDelete_01
+        File_Master_ViewStaffName_SRDM = File_DenpyouHead_SearchMirror_01
+        File_Master_ViewStaffName_SRDS = File_DenpyouHead_SearchS_01
+        File_Master_ViewStaffName_MD = File_DenpyouHeadDelete01
     End Enum
 
     Public Enum NSD_FILE_READ_WRITE As Integer
@@ -706,10 +733,10 @@ Partial Public Class NSDDataFile
     End Enum
 
     ''' <summary>
-    ''' Apart from GET_EQUAL, each member is a distinct bit, so styles can be joined with Or and
-    ''' tested with And. GET_EQUAL is 0 and has no bit of its own. It can only be found by comparing
-    ''' the whole value, and Or-ing it into another style leaves no trace: GET_LT Or GET_EQUAL is 1,
-    ''' the same as GET_LT alone.
+    ''' The ten basic members from GET_LT to GET_LAST_EQUAL are distinct bits and GET_EQUAL is 0.
+    ''' The search code compares only the low 16 bits of a style, so every other member is a name
+    ''' for one of the basic members (the same comparison under the name its search code uses) or
+    ''' a number of its own below 65536. Only GET_ALL_LARGE is tested as a bit with And.
     ''' </summary>
     Public Enum NSD_SEARCH_GET_STYLE As Integer
         GET_EQUAL = 0
@@ -726,6 +753,80 @@ Partial Public Class NSDDataFile
         ''' GET_ALL_LARGE is bit 16, clear of the comparison bits from 1 to 256.
         ''' </summary>
         GET_ALL_LARGE = 65536
+
+        ''' <summary>一致(比較結果 0)</summary>
+        EQUAL = GET_EQUAL
+        ''' <summary>小さい(比較結果 -1)</summary>
+        SMALL = GET_LT
+        ''' <summary>大きい(比較結果 1)</summary>
+        GREATER = GET_GT
+        ''' <summary>一致か小さい(比較結果 -1,0)</summary>
+        SMALLER_OVER = GET_LT_EQUAL
+        ''' <summary>一致か大きい(比較結果 0,1)</summary>
+        GREATER_UNDER = GET_GT_EQUAL
+        ''' <summary>完全一致</summary>
+        GET_ALL_MATCH = GET_EQUAL
+        ''' <summary>全体が小さい</summary>
+        GET_ALL_SMALL = GET_LT
+        ''' <summary>一致か小さい</summary>
+        GET_PART_SMALL_MATCH = GET_LT_EQUAL
+        ''' <summary>一致か大きい</summary>
+        GET_PART_LARGE_MATCH = GET_GT_EQUAL
+        ''' <summary>含まない</summary>
+        GET_NOT_CONTAIN = GET_NOTCONTAIN
+        ''' <summary>先頭一致(StartsWith)</summary>
+        GET_START_CONTAIN = GET_FIRST_EQUAL
+        ''' <summary>後方一致(EndsWith)</summary>
+        GET_END_CONTAIN = GET_LAST_EQUAL
+        ''' <summary>含む(全件を順に調べる)</summary>
+        GET_BLN_LIKE = GET_CONTAIN
+        ''' <summary>先頭一致(全件を順に調べる)</summary>
+        GET_BLN_START_WITH = GET_FIRST_EQUAL
+        GET_BLN_LIKE_LARGE = 1001
+        GET_BLN_LIKE_LARGE_EQUAL = 1002
+        GET_BLN_LIKE_NEW_NUMBER_UNSET_LARGE = 1003
+        ''' <summary>部分一致の文字列検索(最初の一致を順に探す)</summary>
+        GET_ANYSTRING_PARTIAL_SEARCH = GET_CONTAIN
+        ''' <summary>前方一致の文字列検索(最初の一致を順に探す)</summary>
+        GET_ANYSTRING_FORWARD_SEARCH = GET_FIRST_EQUAL
+        GET_ANYSTRING_SEARCH = 1101
+        GET_REGULAR_EXPRESSION = 1102
+        GET_REG_SELECT_MODEL_CODE = 1103
+        ''' <summary>特殊比較(SearchKeySpecialCompeaで判定する)</summary>
+        GET_KEY_PART_THROW = 1201
+        GET_PART_THROW = 1202
+        GET_PART_REVERSE = 1203
+        GET_SPECIAL_KEY_COMPEA1 = 1204
+        GET_SPECIAL_KEY_COMPEA2 = 1205
+        ''' <summary>前後データ取得の向き</summary>
+        STYLE_EQUAL = 2001
+        STYLE_UP = 2002
+        STYLE_DOWN = 2003
+        STYLE_EQUAL_UP = 2004
+        STYLE_EQUAL_DOWN = 2005
+        STYLE_IDENTIFY_SAME_DATA = 2101
+        STYLE_IDENTIFY_DATA_BEFORE = 2102
+        STYLE_IDENTIFY_DATA_AFTER = 2103
+        STYLE_CONTAINS_DATA_NO_CONTAINS = 2104
+        STYLE_NO_CONTAINS_DATA_CONTAINS_AFTER = 2105
+        STYLE_AUTO = 2200
+        STYLE_SPECIAL_CONTAINS_DATA_NO_CONTAINS = 2201
+        STYLE_SPECIAL_BEFORE_NO_CONTAINS_DATA_CONTAINS_AFTER = 2202
+        STYLE_SPECIAL_FIRST_END = 2203
+        STYLE_SPECIAL_IDENTIFY_SAME_DATA = 2204
+        ''' <summary>改定分の取得</summary>
+        REVISION_DATA_DOWN = 2301
+        REVISION_DATA_EQUAL = 2302
+        REVISION_DATA_UP = 2303
+        REVISION_ALL_DOWN = 2304
+        REVISION_ALL_UP = 2305
+    End Enum
+
+    ''' <summary>
+    ''' 検索キー比較の並び順(SearchKeyCompeaの比較項目番号に渡す)
+    ''' </summary>
+    Public Enum NSD_SORT_KEY_STYLE As Integer
+        SORT_ASC = NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.ASC
     End Enum
 
     Public Enum NSD_SEARCH_GET_STYLE_LARGE_SAMLL As Integer

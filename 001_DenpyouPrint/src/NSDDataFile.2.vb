@@ -390,9 +390,9 @@ Partial Public Class NSDDataFile
                     For j = 0 To .SearchInfo(i).FieldNames.Length - 1
 
                         ReDim Preserve GetSearchKeyFieldInfoList(k)
-                        GetSearchKeyFieldInfoList(k) = New NSD_SEARCH_KEY_FIELD_INFO
+                        GetSearchKeyFieldInfoList.SetValue(New NSD_SEARCH_KEY_FIELD_INFO, k)
 
-                        With GetSearchKeyFieldInfoList(k)
+                        With CType(GetSearchKeyFieldInfoList.GetValue(k), NSD_SEARCH_KEY_FIELD_INFO)
                             .FieldName = ClsPrv_FileInfo(IntVal_FileNo).SearchInfo(i).FieldNames(j).Clone
                             .SearchData = Nothing
 

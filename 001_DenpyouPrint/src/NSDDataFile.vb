@@ -339,6 +339,17 @@ Partial Public Class NSDDataFile
     End Property
 
     ''' <summary>
+    ''' テーブル（ファイル）情報（既定のプロパティ）
+    ''' </summary>
+    ''' <param name="IntVal_FileNo">ファイル番号</param>
+    ''' <returns>FileInfoと同じ</returns>
+    Default Friend ReadOnly Property Item(ByVal IntVal_FileNo As NSD_FILE_NO) As NSD_DataFileInfo
+        Get
+            Return FileInfo(IntVal_FileNo)
+        End Get
+    End Property
+
+    ''' <summary>
     ''' 検索中止中
     ''' </summary>
     ''' <value></value>

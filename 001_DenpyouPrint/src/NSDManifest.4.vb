@@ -411,7 +411,7 @@ Partial Public Class NSDManifest
 
                     ' The layout must have an entry at this index. If it does not, the fill
                     ' ends through the Catch.
-                    With ClsRef_PPI.EntryItems.Item(IntOBJCnt)
+                    With ClsRef_PPI.EntryItems(IntOBJCnt)
 
                         ' Sample mode replaces every entry, bodiless ones included. This runs
                         ' after the real value has been read, so the record and the date

@@ -233,5 +233,9 @@ Partial Public Class NSDSystemTable
         ''' Tbl_Denpyou would leave the two apart. MaxIndex is tied to 13 in the same way.
         ''' </summary>
         DenpyouTableNo = 13
+        ''' <summary>
+        ''' 最後のテーブル番号(テーブル数のループの終わり)
+        ''' </summary>
+        MAX_TableCnt = MaxIndex
     End Enum
 End Class

@@ -87,7 +87,7 @@ Partial Public Class NSDSystemTableWrite
     ''' <summary>
     ''' TABLE情報メンバ
     ''' </summary>
-    Default Public Property TableInputInfo(ByVal IntVal_TableNo As Integer, ByVal IntVal_StyleNo As Integer) As NSDTableItemInputInfo
+    Default Public Property Item(ByVal IntVal_TableNo As Integer, ByVal IntVal_StyleNo As Integer) As NSDTableItemInputInfo
         Get
 
             ' Only the upper bound of the table number is checked. The slot, its List and the

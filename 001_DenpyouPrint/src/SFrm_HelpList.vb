@@ -1766,13 +1766,13 @@ NextExit3:
                                                            Cls_FData.FileNo, .SearchKeyList(0).Int64_RecodeNo, Nothing) Then
 
                             ' Str_FieldNo is a list of "+"-joined parts. Each part lists
-                            ' "O"-separated indexes of the table's search name items, and the
-                            ' first one with a value is used. For example, "3O5+7" gives item 3
+                            ' "Or"-separated indexes of the table's search name items, and the
+                            ' first one with a value is used. For example, "3Or5+7" gives item 3
                             ' (or item 5 when item 3 has no value), followed by item 7.
                             StrField = Cls_HelpButtonInfo.Str_FieldNo.Split("+")
                             Dny_Data2 = Nothing
                             For IntFor = 0 To StrField.Length - 1
-                                StrCheck = StrField(IntFor).Split("O")
+                                StrCheck = StrField(IntFor).Split(New String() {"Or"}, StringSplitOptions.None)
 
                                 Dny_FieldValue = Nothing
 

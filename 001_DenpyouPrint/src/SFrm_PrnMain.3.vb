@@ -264,6 +264,56 @@ Partial Public Class SFrm_PrnMain
     End Sub
 
     ''' <summary>
+    ''' 伝票情報初期処理
+    ''' </summary>
+    ''' <remarks>伝票種類（データ種類 1～5）ごとの印刷制御情報を作成し、Cls_DenpyouInfoList に種類順（種類 n は n - 1）で格納します</remarks>
+    Private Sub Init_DenpyouInfo()
+        Try
+            Cls_DenpyouInfoList = New ArrayList
+
+            'イメージファイルの取得
+            Dim StrFiles() As String = New NSD_DenpyoDataInfo().ReadDenpyouImageFileName
+
+            For IntCnt As Integer = CstIntPub_DStyle_ManifestWastes To CstIntPub_DStyle_ManifestClericalWastes
+                Dim ClsInfo As New NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
+                Select Case IntCnt
+                    Case CstIntPub_DStyle_ManifestWastes
+                        ClsInfo.Str_Name = "一般廃棄物管理票(マニフェスト)"
+                        ClsInfo.Int_Kind = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_Wastes
+                        ClsInfo.Int_Instance_Event_PrintPage = AddressOf ManifestWastes_PrintPage
+                        Init_ManifestWastes(ClsInfo, StrFiles)
+                    Case CstIntPub_DStyle_ManifestIndustrialWaste_A_Nonstop
+                        ClsInfo.Str_Name = "産業廃棄物管理票(マニフェスト) 直行用"
+                        ClsInfo.Int_Kind = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop
+                        ClsInfo.Int_Instance_Event_PrintPage = AddressOf ManifestIndustrialWaste_A_Nonstop_PrintPage
+                        Init_ManifestIndustrialWaste_A_Nonstop(ClsInfo, StrFiles)
+                    Case CstIntPub_DStyle_ManifestIndustrialWaste_A_Transshipment
+                        ClsInfo.Str_Name = "産業廃棄物管理票(マニフェスト) 積替用"
+                        ClsInfo.Int_Kind = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Transshipment
+                        ClsInfo.Int_Instance_Event_PrintPage = AddressOf ManifestIndustrialWaste_A_Transshipment_PrintPage
+                        Init_ManifestIndustrialWaste_A_Transshipment(ClsInfo, StrFiles)
+                    Case CstIntPub_DStyle_ManifestIndustrialWaste_Construction_Relation_Waste
+                        ClsInfo.Str_Name = "産業廃棄物管理票(建設関連廃棄物マニフェスト)"
+                        ClsInfo.Int_Kind = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_Construction_Relation_Waste
+                        ClsInfo.Int_Instance_Event_PrintPage = AddressOf ManifestIndustrialWaste_Construction_Relation_Waste_PrintPage
+                        Init_ManifestIndustrialWaste_Construction_Relation_Waste(ClsInfo, StrFiles)
+                    Case CstIntPub_DStyle_ManifestClericalWastes
+                        ClsInfo.Str_Name = "事務系一般廃棄物管理票"
+                        ClsInfo.Int_Kind = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_ClericalWastes
+                        ClsInfo.Int_Instance_Event_PrintPage = AddressOf ManifestClericalWastes_PrintPage
+                        Init_ManifestClericalWastes(ClsInfo, StrFiles)
+                End Select
+                '全伝票共通のプレビュー処理
+                ClsInfo.Int_Instance_Event_PrintPreviewShow = AddressOf ClsPub_DenpyouPrint.Denpyou_PrintPreview
+                Cls_DenpyouInfoList.Add(ClsInfo)
+            Next IntCnt
+
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' 廃棄物マニフェスト 帳票印刷処理
     ''' </summary>
     ''' <param name="sender">イベント発生オブジェクト</param>

@@ -563,13 +563,13 @@ Partial Public Class SFrm_PrnMain
                                                          FD.FileNo,
                                                          .SearchKeyList(0).Int64_RecodeNo, Nothing) = True Then
                             ' Str_FieldNo lists field indexes. "+" separates parts that are joined
-                            ' in order, and "O" separates alternatives inside a part, where the
-                            ' first alternative that gives a value is used. For "1O2+3" the text
+                            ' in order, and "Or" separates alternatives inside a part, where the
+                            ' first alternative that gives a value is used. For "1Or2+3" the text
                             ' is field 1 (or field 2 when field 1 is Nothing) followed by field 3.
                             Dim StrBuf_Val As String() = Inst_Btn.Str_FieldNo.Split("+"c)
                             Dim ObjRef_Obj As Object = Nothing
                             For IntLoopCnt1 As Integer = 0 To StrBuf_Val.Length - 1
-                                Dim StrBufDtl_Val As String() = StrBuf_Val(IntLoopCnt1).Split("O"c)
+                                Dim StrBufDtl_Val As String() = StrBuf_Val(IntLoopCnt1).Split(New String() {"Or"}, StringSplitOptions.None)
                                 Dim ObjRefDtl_Obj As Object = Nothing
                                 For IntLoopCnt2 As Integer = 0 To StrBufDtl_Val.Length - 1
                                     '項目名取得

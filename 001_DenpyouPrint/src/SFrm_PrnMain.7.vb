@@ -312,6 +312,7 @@ Partial Public Class SFrm_PrnMain
                             .DenpyouName = ClsVal_DKind.Cls_RunInfo.Str_DenpyouPaperName
                             '----------- Next_Printerのときは印刷設定を画面の中に出さないため追加
                             .RunInfo = ClsVal_DKind.Cls_RunInfo
+                            .InformationFolder = ClsVal_DKind.Str_PrinterInformationFolder
                             ' The dialog edits clones, so Cancel leaves this slip kind's lists
                             ' untouched; only OK copies them back and writes them to the printer
                             ' information folder.
@@ -480,6 +481,9 @@ Partial Public Class SFrm_PrnMain
                             Case Else
                                 'エラー
                         End Select
+                        '印刷済フラグを書き戻すファイルとデータクラス（PrintPage_End で使用）
+                        NDP_class.DKind.IntCls_FileNo = ClsPrv_FileInfo.FileNo
+                        NDP_class.DKind.ObjCls_DataClassObject = obj_data
                         ' Only the first record that reads successfully is loaded; a failed read
                         ' moves on to the next index.
                         Exit For

@@ -258,6 +258,7 @@ Partial Public Class SFrm_PrnMain
                         CoordOBJ.DefalutImageIndex = 1
                     End If
                     CoordOBJ.RunInfo = DenpyouPrintManagementInfo.Cls_RunInfo
+                    CoordOBJ.InformationFolder = DenpyouPrintManagementInfo.Str_PrinterInformationFolder
                     ' The dialog gets cloned arrays, so adding or replacing entries there leaves
                     ' the stored lists untouched until OK. Array.Clone copies the array, not its
                     ' elements.
@@ -346,6 +347,7 @@ Partial Public Class SFrm_PrnMain
                         PrinterOBJ.DenpyouKind = CheckDenpyouKind
                     End If
                     PrinterOBJ.RunInfo = DenpyouPrintManagementInfo.Cls_RunInfo
+                    PrinterOBJ.InformationFolder = DenpyouPrintManagementInfo.Str_PrinterInformationFolder
                     ' The dialog works on cloned arrays. The stored lists change only on OK.
                     PrinterOBJ.PrintSettingInfoList = DirectCast(DenpyouPrintManagementInfo.Cls_Printer_SettingInfoList.Clone, NSDPrinterInfo.SettingInfo())
                     PrinterOBJ.PrintLayoutInfoList = DirectCast(DenpyouPrintManagementInfo.Cls_PPI_List.Clone, NSDPrinterPrintInfo.NSD_P_LayoutInfo())

@@ -297,15 +297,9 @@ Public Class Dialog_CommandLineBat
 
             With CType(sender, TextBox)
                 Select Case .Tag
-                    Case 0
-
-                    Case 1, 2, 3
+                    Case 0, 1
                         If Mdl_DragDrop.DragDropFileName(e, StrData) = True Then
                             CType(sender, TextBox).Text = StrData
-                            Select Case .Tag
-                                Case 1
-                                    Call CheckAndSetName()
-                            End Select
                         End If
                 End Select
             End With
@@ -318,15 +312,10 @@ Public Class Dialog_CommandLineBat
             With CType(sender, TextBox)
                 Select Case .Tag
                     Case 0
-
-                    Case 1
                         Mdl_DragDrop.DragEnterFileName(Mdl_DragDrop.FileOrFolder.File, e, "NDLF")
 
-                    Case 2
+                    Case 1
                         Mdl_DragDrop.DragEnterFileName(Mdl_DragDrop.FileOrFolder.File, e, "")
-
-                    Case 3
-                        Mdl_DragDrop.DragEnterFileName(Mdl_DragDrop.FileOrFolder.Folder, e, "")
                 End Select
             End With
         Catch ex As Exception

@@ -177,4 +177,19 @@ Public Class Dialog_ReadDataMove
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>
+    ''' ファイルを移動する
+    ''' </summary>
+    ''' <param name="StrVal_FileName">移動元ファイル名</param>
+    ''' <param name="StrVal_MoveFileName">移動先ファイル名</param>
+    ''' <returns>True:移動した</returns>
+    Private Function MoveFile(ByVal StrVal_FileName As String, ByVal StrVal_MoveFileName As String) As Boolean
+        Try
+            File.Move(StrVal_FileName, StrVal_MoveFileName)
+            Return True
+        Catch ex As Exception
+        End Try
+        Return False
+    End Function
 End Class

@@ -93,10 +93,10 @@ Public Class Dialog_SelectItem
                 Dim Flg As Boolean = False
                 ' If DenpyouDataItemInfo is Nothing, reading Length throws, the exception is
                 ' swallowed, and only the dummy entry is listed.
-                For Cnt = 0 To Cls_DenpyouData_ItemInfo.Length - 1
+                For Cnt As Integer = 0 To Cls_DenpyouData_ItemInfo.Length - 1
                     Flg = True
                     If Cls_DenpyouData_SelectedItemInfo IsNot Nothing Then
-                        For Int = 0 To Cls_DenpyouData_SelectedItemInfo.Length - 1
+                        For Int As Integer = 0 To Cls_DenpyouData_SelectedItemInfo.Length - 1
                             ' Items are matched by Name, so any item that shares a name with an
                             ' earlier pick is hidden.
                             If Cls_DenpyouData_ItemInfo(Cnt).Name = Cls_DenpyouData_SelectedItemInfo(Int).Name Then Flg = False : Exit For

@@ -9,6 +9,477 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     '*************************************************************
+    '機能：一般廃棄物管理票（マニフェスト） - 画面に関わる処理。
+    '
+    '引数：ClsRef_DKind：コントロール情報構造体。
+    '
+    '戻値：なし。
+    '
+    '備考：テキストボックスの並びは NSD_Wastes_Data_InputState_Index（0～TextMaxIndex）の順。
+    '    　積替・保管と車種はコードを入力し、コンボボックスで選択する。
+    '*************************************************************
+    ''' <summary>一般廃棄物管理票（マニフェスト）コントロールの初期化</summary>
+    ''' <param name="ClsRef_DKind">コントロール情報構造体</param>
+    Private Sub InitControl_ManifestWastes(ByRef ClsRef_DKind As NSD_DenpyouKindCtrlInfo)
+        Try
+
+            'グループボックスの文字色を黒にする。
+            Call InitCtrol_SetForeColorBlack(GB_Manifest_Wastes)
+            Call InitCtrol_SetForeColorBlack(GB_Create)
+            Call InitCtrol_SetForeColorBlack(GB_DischargeOfficePerson)
+            Call InitCtrol_SetForeColorBlack(GB_DenpyouCreater)
+            Call InitCtrol_SetForeColorBlack(GB_SIN)
+            Call InitCtrol_SetForeColorBlack(GB_KindQuantity)
+            Call InitCtrol_SetForeColorBlack(GB_KQ_1)
+            Call InitCtrol_SetForeColorBlack(GB_CTIC)
+            Call InitCtrol_SetForeColorBlack(GB_R)
+
+            '積替・保管（印刷なし）
+            With Cmb_TransshipmentNo
+                .Items.Clear()
+                .Items.Add("印刷なし")
+                .Items.Add("有")
+                .Items.Add("無")
+                .SelectedIndex = 0
+            End With
+
+            '車種（印刷なし）
+            With Cmb_CarStyle
+                .Items.Clear()
+                .Items.Add("印刷なし")
+                .Items.Add("ダンプ")
+                .Items.Add("平ボデー")
+                .Items.Add("パッカー")
+                .Items.Add("コンテナ")
+                .Items.Add("その他")
+                .SelectedIndex = 0
+            End With
+
+            '各コントロールにクラスをインスタンス、初期化する。
+            ReDim ClsRef_DKind.Cls_TextBox(NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.TextMaxIndex)
+            If ClsRef_DKind.Cls_TextBoxList Is Nothing Then
+                ClsRef_DKind.Cls_TextBoxList = New ArrayList
+            End If
+            For i_Index As NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index = NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Create_YMD To NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.TextMaxIndex
+                ClsRef_DKind.Cls_TextBox(i_Index) = New NSDTextBox
+                With ClsRef_DKind.Cls_TextBox(i_Index)
+                    .InputString = NSDTextBox.INPUT_STRING.All
+                    .GotFocusSelectedText = True    'ｷｬﾗｸﾀｰ選択。
+
+                    'テキストボックスの色を変える。
+                    .BackColorChange = True
+                    .LabelColorChange = True
+
+                    .SetToolStripStatusLabel = Me.ToolStripStatusLabel1
+                    .SetToolStripStatusLabel2 = Me.ToolStripStatusLabel2
+                End With
+
+                Select Case i_Index
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Create_YMD
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CreateDate
+                            .SetLabel = Me.Lbl_CreateDate
+                            .AddLabelCtrl(Me.GB_Create, False)
+                            .SetButton = Me.Btn_CreateDate
+                            .SetDialogForm = New Dialog_Calender
+                            .SetDialogForm.Tag = CType(.SetDialogForm, Dialog_Calender).Month_Calender
+                            .InputString = NSDTextBox.INPUT_STRING.DateNo
+                            .LostFocusDataChange = True
+                            .InputCustomMsg = "伝票作成 － 日付"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Create_YMD_Hour
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CreateTime
+                            .SetLabel = Me.Lbl_CreateTime
+                            .AddLabelCtrl(Me.GB_Create, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "伝票作成 － 時"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Create_PrintNo
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_PrintNo
+                            .SetLabel = Me.Lbl_PrintNo1
+                            .AddLabelCtrl(Me.GB_Create, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "伝票作成 － 発行番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_ZipCode
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_Zip
+                            .SetLabel = Me.LB_DOP_01
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputString = NSDTextBox.INPUT_STRING.ZipCode
+                            .LostFocusDataChange = True
+                            .InputCustomMsg = "排出事業者 － 郵便番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_Address
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_Address
+                            .SetLabel = Me.LB_DOP_02
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputCustomMsg = "排出事業者 － 住所"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_EntrepreneurName
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_EName
+                            .SetLabel = Me.LB_DOP_03
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputCustomMsg = "排出事業者 － 事業者名"
+                            .SetTextBox.Multiline = True
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_TypeOfIndustry
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_TypeOfIndustry
+                            .SetLabel = Me.LB_DOP_04
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputCustomMsg = "排出事業者 － 業種"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_TellNo
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_TelNo
+                            .SetLabel = Me.LB_DOP_05
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputString = NSDTextBox.INPUT_STRING.TelNo
+                            .InputCustomMsg = "排出事業者 － 電話番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceNumber
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_DPNo
+                            .SetLabel = Me.LB_DOP_06
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputCustomMsg = "排出事業者 － 排出場所番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceAddress1
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_DPAddress1
+                            .SetLabel = Me.LB_DOP_07
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputCustomMsg = "排出事業者 － 排出場所住所(上段)"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceAddress2
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_DPAddress2
+                            .SetLabel = Me.LB_DOP_07
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputCustomMsg = "排出事業者 － 排出場所住所(下段)"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceName1
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_DPName1
+                            .SetLabel = Me.LB_DOP_08
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputCustomMsg = "排出事業者 － 排出場所名称(上段)"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_DischargeOfficePerson_DischargePlaceName2
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_DOP_DPName2
+                            .SetLabel = Me.LB_DOP_08
+                            .AddLabelCtrl(Me.GB_DischargeOfficePerson, False)
+                            .InputCustomMsg = "排出事業者 － 排出場所名称(下段)"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Checkmaker_Affiliation
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_C_Affiliation
+                            .SetLabel = Me.Lbl_DC_01
+                            .AddLabelCtrl(Me.GB_DenpyouCreater, False)
+                            .InputCustomMsg = "伝票作成者 － 所属"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Checkmaker_Name
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_C_Name
+                            .SetLabel = Me.Lbl_DC_02
+                            .AddLabelCtrl(Me.GB_DenpyouCreater, False)
+                            .InputCustomMsg = "伝票作成者 － 氏名"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Checkmaker_TellNo
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_C_TelNo
+                            .SetLabel = Me.Lbl_DC_03
+                            .AddLabelCtrl(Me.GB_DenpyouCreater, False)
+                            .InputString = NSDTextBox.INPUT_STRING.TelNo
+                            .InputCustomMsg = "伝票作成者 － 電話番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_SealOfApproval_Month
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_S_Month
+                            .SetLabel = Me.Lbl_S_Month
+                            .AddLabelCtrl(Me.GB_SIN, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "検印 － 月"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_SealOfApproval_Day
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_S_Day
+                            .SetLabel = Me.Lbl_S_Day
+                            .AddLabelCtrl(Me.GB_SIN, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "検印 － 日"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_Total
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_All
+                            .SetLabel = Me.Lbl_KQ_All
+                            .AddLabelCtrl(Me.GB_KindQuantity, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K01, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "「全体量」"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_KitchenWaste
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_01
+                            .SetLabel = Me.Lbl_KQ_01
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K02, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "「厨芥」"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_Wastepaper
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_02
+                            .SetLabel = Me.Lbl_KQ_02
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K03, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "「紙くず」"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_TreeWaste
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_03
+                            .SetLabel = Me.Lbl_KQ_03
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K04, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "「木くず」"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_FiberWaste
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_04
+                            .SetLabel = Me.Lbl_KQ_04
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K05, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "「繊維くず」"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_IncinerationResidualAsh
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_05
+                            .SetLabel = Me.Lbl_KQ_05
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K06, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "「焼却残灰」"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_RoadParkGarbage_Quantity
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_06
+                            .SetLabel = Me.Lbl_KQ_06
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K07, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "「道路公園ごみ」"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_SisaFusa
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_07
+                            .SetLabel = Me.Lbl_KQ_07
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K08, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "「しさ、ふさ」"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_08_Name
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_N_08
+                            .SetLabel = Me.Lbl_KQ_08
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .InputCustomMsg = "事業系一般廃棄物種類・量（㎏） － 項目08の名前"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_08_Value
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_08
+                            .SetLabel = Me.Lbl_KQ_08
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K09, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "事業系一般廃棄物種類・量（㎏） － 項目08の値"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_09_Name
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_N_09
+                            .SetLabel = Me.Lbl_KQ_09
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .InputCustomMsg = "事業系一般廃棄物種類・量（㎏） － 項目09の名前"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_09_Value
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_09
+                            .SetLabel = Me.Lbl_KQ_09
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K10, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "事業系一般廃棄物種類・量（㎏） － 項目09の値"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_10_Name
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_N_10
+                            .SetLabel = Me.Lbl_KQ_10
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .InputCustomMsg = "事業系一般廃棄物種類・量（㎏） － 項目10の名前"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_KindQuantity_10_Value
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_KQ_V_10
+                            .SetLabel = Me.Lbl_KQ_10
+                            .AddLabelCtrl(Me.GB_KQ_1, False)
+                            .AddLabelCtrl(Me.Lbl_KQ_K11, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "事業系一般廃棄物種類・量（㎏） － 項目10の値"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Number
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_01
+                            .SetLabel = Me.Lbl_CTIC_01
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputCustomMsg = "収集・運搬業者 － 持込み事業者登録番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Driver
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_02
+                            .SetLabel = Me.Lbl_CTIC_02
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputCustomMsg = "収集・運搬業者 － 運転者名"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarNo
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_03
+                            .SetLabel = Me.Lbl_CTIC_03
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputCustomMsg = "収集・運搬業者 － 車両番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_No
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_04
+                            .SetLabel = Me.Lbl_CTIC_04
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputCustomMsg = "収集・運搬業者 － 業者番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_ZipCode
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_05
+                            .SetLabel = Me.Lbl_CTIC_05
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputString = NSDTextBox.INPUT_STRING.ZipCode
+                            .LostFocusDataChange = True
+                            .InputCustomMsg = "収集・運搬業者 － 郵便番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Address
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_06
+                            .SetLabel = Me.Lbl_CTIC_06
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputCustomMsg = "収集・運搬業者 － 住所"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Name
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_07
+                            .SetLabel = Me.Lbl_CTIC_07
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputCustomMsg = "収集・運搬業者 － 業者名"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_TellNo
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_08
+                            .SetLabel = Me.Lbl_CTIC_08
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputString = NSDTextBox.INPUT_STRING.TelNo
+                            .InputCustomMsg = "収集・運搬業者 － 電話番号"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_Storage
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_09
+                            .SetLabel = Me.Lbl_CTIC_09
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .SetComboBox = Me.Cmb_TransshipmentNo
+                            .InputString = NSDTextBox.INPUT_STRING.SelectCode
+                            .SelectKeyCodes = New Keys() {Keys.D0, Keys.D1, Keys.D2}
+                            .InputCustomMsg = "積替・保管(0:印刷なし 1:有 2:無)"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarStyle
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_10
+                            .SetLabel = Me.Lbl_CTIC_10
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .SetComboBox = Me.Cmb_CarStyle
+                            .InputString = NSDTextBox.INPUT_STRING.SelectCode
+                            .SelectKeyCodes = New Keys() {Keys.D0, Keys.D1, Keys.D2, Keys.D3, Keys.D4, Keys.D5}
+                            .InputCustomMsg = "車種(0:印刷なし 1:ダンプ 2:平ボデー 3:パッカー 4:コンテナ 5:その他)"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_CollectionTransportIndustryCompany_CarQuantity
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_CTIC_11
+                            .SetLabel = Me.Lbl_CTIC_11
+                            .AddLabelCtrl(Me.GB_CTIC, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "収集・運搬業者 － 車両重量"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Receipt_Month
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_R_1
+                            .SetLabel = Me.Lbl_R_Month
+                            .AddLabelCtrl(Me.GB_R, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "受領印 － 月"
+                        End With
+                    Case NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.Txt_Receipt_Day
+                        With ClsRef_DKind.Cls_TextBox(i_Index)
+                            .SetTextBox = Me.Txt_R_2
+                            .SetLabel = Me.Lbl_R_Day
+                            .AddLabelCtrl(Me.GB_R, False)
+                            .InputString = NSDTextBox.INPUT_STRING.Number
+                            .InputCustomMsg = "受領印 － 日"
+                        End With
+                End Select
+                '入力メッセージクリア（あれば）とＣＲを追加（なければ）処理。
+                With ClsRef_DKind.Cls_TextBox(i_Index)
+                    If String.IsNullOrEmpty(.InputCustomMsg) = False Then
+                        .InputCustomMsg &= "を入力します。"
+                    End If
+                    If .SetTextBox.Multiline = True Then
+                        .InputCustomMsg2 = " (改行入力:<Ctrl>+<Enter>)"
+                    End If
+                End With
+                ClsRef_DKind.Cls_TextBoxList.Add(ClsRef_DKind.Cls_TextBox(i_Index))
+                Call InitControl_TextBox_SetStdInfo(ClsRef_DKind.Cls_TextBox(i_Index))
+            Next i_Index
+
+            '伝票カーソル移動コントロールオブジェクトを用意する。
+            If ClsRef_DKind.Cls_CtrlMoveInfo Is Nothing Then
+                ClsRef_DKind.Cls_CtrlMoveInfo = New NSD_C_MoveInfo
+            End If
+            '伝票カーソル移動コントロールリストの作成。
+            If ClsRef_DKind.Cls_CtrlList Is Nothing Then
+                ClsRef_DKind.Cls_CtrlList = New ArrayList
+            End If
+
+            '項目情報と画面情報を関連付ける。（すべてテキストボックス、タブページなし）
+            Dim str_Info As New NSD_PG_DenpyouCtrlSettingInfo
+            str_Info.Cls_DKind = ClsRef_DKind
+            Do While str_Info.Int_MIndex <= NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index.TextMaxIndex
+                str_Info.Int_CStyle = NSD_CM_Ctrl_Style.Style_TextBox
+                str_Info.Ctrl_TabPage = Nothing
+                '本体のコントロールテーブルに各項目を追加する。
+                InitControl_SetDenpyouCtrlInfo(str_Info, -1)
+            Loop
+
+        Catch ex As Exception
+#If Debug Then
+            MessageBox.Show(ex.Message)
+#End If
+        End Try
+    End Sub
+
+
+    '*************************************************************
     '機能：マニフェスト事務系一般廃棄物伝票 - 画面に関わる処理。
     '
     '引数：なし。

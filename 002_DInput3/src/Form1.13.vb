@@ -374,7 +374,7 @@ Partial Public Class Form1
                     '--------------------------------------
                     '伝票ごとに印刷する場合は
                     '次のページへ進みます(設定で選択可能)
-                    If ClsRef_DKind.Cls_Printer_SettingInfoList.Item(ClsRef_DKind.Cls_RunInfo.Int_PatternNo).Bln_PrintUnitOneData = True Then
+                    If ClsRef_DKind.Cls_Printer_SettingInfoList(ClsRef_DKind.Cls_RunInfo.Int_PatternNo).Bln_PrintUnitOneData = True Then
                     Else
                         If ClsRef_DKind.Cls_ReadData IsNot Nothing Then
                             If ClsRef_DKind.Cls_ReadData.Count > 0 Then

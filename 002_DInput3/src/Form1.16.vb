@@ -669,7 +669,7 @@ Partial Public Class Form1
         Try
             CType(sender, NumericUpDown).BackColor = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_SystemColorInfo.Color_InputTextBackColor
             With CType(sender, NumericUpDown)
-                .Font = New Font(.Font.FontFamily, GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STYLE_NOTHING, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NOTHING))
+                .Font = New Font(.Font.FontFamily, GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.UNINIT_DATA, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NOTHING))
             End With
             Me.ToolStripStatusLabel1.Text = "表示するデータ番号を入力します。"
             Me.ToolStripStatusLabel2.Text = ""
@@ -685,13 +685,13 @@ Partial Public Class Form1
         Try
             CType(sender, NumericUpDown).BackColor = Color.White
 
-            Dim FltVal_FontSize = GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STYLE_NOTHING, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NORMAL)
+            Dim FltVal_FontSize = GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.UNINIT_DATA, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NORMAL)
 
             ' The font is replaced only when a size comes back. A zero size would make the Font
             ' constructor throw.
             If FltVal_FontSize = Nothing = False Then
                 With CType(sender, NumericUpDown)
-                    .Font = New Font(.Font.FontFamily, GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STYLE_NOTHING, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NORMAL))
+                    .Font = New Font(.Font.FontFamily, GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.UNINIT_DATA, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NORMAL))
                 End With
             End If
         Catch ex As Exception

@@ -109,7 +109,7 @@ Partial Public Class Form1
                     ' Stored through Clone rather than the parsed object. After this line the kind
                     ' already holds the new layout, even if rebinding below throws and False is
                     ' returned.
-                    .Cls_Read_FileInfo = CType(Cls_Sub_DenData.Clone, Global.NSD_DenpyoDataInfo.NSD_Denpyo_ReadData_Info)
+                    .Cls_Read_FileInfo = CType(Cls_Sub_DenData.Clone, NSD_Denpyo_ReadData_Info)
 
                     '// Control
                     Dim loopIdx1 As Integer = 0
@@ -409,7 +409,7 @@ Partial Public Class Form1
         Try
 
             '// 画面表示サイズ
-            Dim IntVal_DispSize As Global.NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize
+            Dim IntVal_DispSize As NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize
             ' Four slots are made, but only 0 to 2 are used. A screen size is checked only when
             ' its value is 0, 1 or 2, so any other value leaves all three items unchecked.
             ReDim BlnVal_Check(3)
@@ -485,13 +485,13 @@ Partial Public Class Form1
         Try
             '// 使用中伝票の入力テキストボックスの文字サイズを切り替え
             Dim FontSize_Input As Single
-            FontSize_Input = GetTextFontSize(CType(-1, Global.NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE), CType(-1, Global.NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE))
-            Dim Cls_Kind As Global.NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
+            FontSize_Input = GetTextFontSize(CType(-1, NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE), CType(-1, Global.NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE))
+            Dim Cls_Kind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
             With Cmb_DenpyouKind
                 ' Every slip kind in the combo is updated, not only the current one, so switching
                 ' kinds later shows the new size.
                 For iCnt_Kind As Integer = 0 To .Items.Count - 1
-                    Cls_Kind = CType(.Items(iCnt_Kind), Global.NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
+                    Cls_Kind = CType(.Items(iCnt_Kind), NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
                     With Cls_Kind
                         ' Each kind must have Cls_TextBox set. A Nothing array ends the loop
                         ' through the Catch, and later kinds keep the old font.
@@ -548,7 +548,7 @@ Partial Public Class Form1
                 ' The new screen size is written after the first Yes, so declining the restart
                 ' still applies it at the next start.
                 Call ReadProgramIni(StrPub_ProgramIniFileName, StrPub_SystemIniFileName, ClsPub_PgInfo)
-                ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize = CType(CType(sender, ToolStripMenuItem).Tag, Global.NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE)
+                ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize = CType(CType(sender, ToolStripMenuItem).Tag, NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE)
                 Call WriteProgramIni(ClsPub_PgInfo, StrPub_ProgramIniFileName, StrPub_SystemIniFileName, True)
 
                 If NSDMsgBox("プログラムを再起動します。" & vbCrLf & "よろしいですか？", MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, Nothing) = System.Windows.Forms.DialogResult.Yes Then
@@ -719,11 +719,12 @@ Partial Public Class Form1
                     With cls_Dialog
                         ' The dialog works on clones, so Cancel leaves the current kind's data
                         ' untouched.
-                        .ReadDataInfo = CType(Cls_NowDenpyouKind.Cls_Read_FileInfo.Clone, Global.NSD_DenpyoDataInfo.NSD_Denpyo_ReadData_Info)
-                        .ReadDataInitInfo = CType(Cls_NowDenpyouKind.Cls_Read_InitFileInfo.Clone, Global.NSD_DenpyoDataInfo.NSD_Denpyo_ReadData_Info)
-                        .DenpyouDataItemInfo = CType(Cls_NowDenpyouKind.Cls_DenpyouData_ItemInfo.Clone, Global.NSD_DenpyoDataInfo.ItemInfo())
+                        .ReadDataInfo = CType(Cls_NowDenpyouKind.Cls_Read_FileInfo.Clone, NSD_Denpyo_ReadData_Info)
+                        .ReadDataInitInfo = CType(Cls_NowDenpyouKind.Cls_Read_InitFileInfo.Clone, NSD_Denpyo_ReadData_Info)
+                        .DenpyouDataItemInfo = CType(Cls_NowDenpyouKind.Cls_DenpyouData_ItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
 
                         If .ShowDialog(Me) = DialogResult.OK Then
+                            Cls_NowDenpyouKind.Cls_Read_FileInfo = .ReadDataInfo
 
                             '// Control
                             Dim loopIdx1 As Integer = 0

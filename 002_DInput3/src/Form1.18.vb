@@ -314,7 +314,7 @@ Partial Public Class Form1
                         Case Is > 0
                             ' A clone of the list entry is held, and its layout file is read
                             ' before the labels and print pattern below are applied.
-                            Cls_NowSettingInfo = CType(ClsPub_DenpyouSettingFileList.Cls_ItemList.Item(.SelectedIndex - 1).Clone(), NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
+                            Cls_NowSettingInfo = CType(ClsPub_DenpyouSettingFileList.Cls_ItemList(.SelectedIndex - 1).Clone(), NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
                             Read_DataLayoutFile(Cls_NowSettingInfo.Str_SettingInfoFileName, True) 'データ読込
 
                         Case Else
@@ -479,6 +479,27 @@ Partial Public Class Form1
 
         End Try
 
+    End Function
+
+    ''' <summary>
+    ''' 機能：画面（クラス）ごとの情報ファイル名を取得する（フォルダが無ければ作成する）
+    ''' </summary>
+    ''' <param name="StrVal_ClassName">クラス名（画面名）</param>
+    ''' <param name="StrVal_AddName">ファイル名に付加する名称</param>
+    ''' <param name="BlnVal_CommonApplicationData">True = 全ユーザー共通のアプリケーションデータ、False = ユーザーのアプリケーションデータ</param>
+    ''' <returns>情報ファイル名（フルパス）。失敗時は Nothing</returns>
+    Private Function GetMyClassInfoFileName(ByVal StrVal_ClassName As String, ByVal StrVal_AddName As String, ByVal BlnVal_CommonApplicationData As Boolean) As String
+        Dim StrRet_FileName As String = Nothing
+        Try
+            Using Cls_Folder As New NSDClass.NSD_DataFolderInfo
+                StrRet_FileName = Cls_Folder.GetDataFolder(BlnVal_CommonApplicationData, True) & Path.DirectorySeparatorChar & "MyClassInfo"
+            End Using
+            Directory.CreateDirectory(StrRet_FileName)
+            StrRet_FileName &= Path.DirectorySeparatorChar & StrVal_ClassName & StrVal_AddName & ".xml"
+        Catch ex As Exception
+            StrRet_FileName = Nothing
+        End Try
+        Return StrRet_FileName
     End Function
 
     '-----------------------------------------------

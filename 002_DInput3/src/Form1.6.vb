@@ -117,7 +117,7 @@ Partial Public Class Form1
                     Case NSDControlMove.NSD_CM_Ctrl_Style.Style_TextBox
 
                         '移動クラス設定
-                        .Cls_DKind.Cls_CtrlMoveInfo.AddControl(.Cls_DKind.Cls_TextBox(.Int_TxtBoxIndex).SetTextBox, .Int_CStyle, .Int_MIndex, True, .Ctrl_TabPage)
+                        .Cls_DKind.Cls_CtrlMoveInfo.AddControl((.Cls_DKind.Cls_TextBox(.Int_TxtBoxIndex).SetTextBox), .Int_CStyle, .Int_MIndex, True, .Ctrl_TabPage)
 
                         'テキストボックスに設定する伝票情報設定
                         Dim ClsL_NSD_PG_Text_DenpyoInfo As New NSD_PG_Text_DenpyoInfo
@@ -148,7 +148,7 @@ Partial Public Class Form1
                     Case NSDControlMove.NSD_CM_Ctrl_Style.Style_CheckBox
 
                         '移動クラス設定
-                        .Cls_DKind.Cls_CtrlMoveInfo.AddControl(.Cls_DKind.Cls_CheckBox(.Int_CheckBoxIndex).SetCheckBox, .Int_CStyle, .Int_MIndex, True, .Ctrl_TabPage)
+                        .Cls_DKind.Cls_CtrlMoveInfo.AddControl((.Cls_DKind.Cls_CheckBox(.Int_CheckBoxIndex).SetCheckBox), .Int_CStyle, .Int_MIndex, True, .Ctrl_TabPage)
 
                         'テキストボックスに設定する伝票情報設定
                         Dim ClsL_NSD_PG_Text_DenpyoInfo As New NSD_PG_Text_DenpyoInfo
@@ -230,7 +230,7 @@ Partial Public Class Form1
                     Case NSDClass.NSD_PrintPreview_ShowDataStyle.Data_SampleCheck '印刷チェック
                         ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck
                         Using ClsL_PDocument As New PrintDocument
-                            AddHandler ClsL_PDocument.PrintPage, AddressOf ClsL_NSD_DenpyouKindCtrlInfo.Int_Instance_Event_PrintPage
+                            AddHandler ClsL_PDocument.PrintPage, ClsL_NSD_DenpyouKindCtrlInfo.Int_Instance_Event_PrintPage
                             ' StandardPrintController prints without the progress dialog that
                             ' PrintDocument shows by default.
                             ClsL_PDocument.PrintController = New System.Drawing.Printing.StandardPrintController
@@ -241,7 +241,7 @@ Partial Public Class Form1
                             ClsL_PDocument.Print()
                             ' AddressOf on the same instance method gives an equal delegate, so
                             ' this removes the handler added above.
-                            RemoveHandler ClsL_PDocument.PrintPage, AddressOf ClsL_NSD_DenpyouKindCtrlInfo.Int_Instance_Event_PrintPage
+                            RemoveHandler ClsL_PDocument.PrintPage, ClsL_NSD_DenpyouKindCtrlInfo.Int_Instance_Event_PrintPage
                         End Using
                         ' The check result and the item in error are passed back to the caller
                         ' through the event arguments.
@@ -258,7 +258,7 @@ Partial Public Class Form1
                                 ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Bln_PrintPreviewDataSample = True
                         End Select
                         Using ClsL_PrintPreview As New PrintPreview
-                            ClsL_PrintPreview.Event_PrintPage = AddressOf ClsL_NSD_DenpyouKindCtrlInfo.Int_Instance_Event_PrintPage
+                            ClsL_PrintPreview.Event_PrintPage = ClsL_NSD_DenpyouKindCtrlInfo.Int_Instance_Event_PrintPage
                             '設定されているプリンタ名称を設定する
                             If String.IsNullOrEmpty(.PrinterSetting.Str_PrinterName) = False Then ClsL_PrintPreview.PrinterName = .PrinterSetting.Str_PrinterName
                             SetPDocument(.PrinterSetting, ClsL_PrintPreview.PDocument)

@@ -37,8 +37,8 @@ Partial Public Class Form1
             Call InitCtrol_SetForeColorBlack(GB_A_Transshipment_20)
 
             ' ReDim without Preserve replaces the whole array, so any wrappers from an earlier
-            ' call are dropped here. The array holds indexes 0 to UBound_Index.
-            ReDim ClsRef_DKind.Cls_TextBox(NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.UBound_Index)
+            ' call are dropped here. The array holds indexes 0 to TextMaxIndex.
+            ReDim ClsRef_DKind.Cls_TextBox(NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.TextMaxIndex)
             ' The list is created only when absent. An existing list is kept, and this method
             ' appends to it.
             If ClsRef_DKind.Cls_TextBoxList Is Nothing Then
@@ -46,9 +46,9 @@ Partial Public Class Form1
             End If
 
             ' A For over an enum steps by 1 through the underlying values. Every value between
-            ' Txt_Grant_YMD and UBound_Index therefore gets a wrapper, even one with no case
+            ' Txt_Grant_YMD and TextMaxIndex therefore gets a wrapper, even one with no case
             ' below. Such a wrapper keeps SetTextBox as Nothing and an empty message.
-            For Int_Index As NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index = NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.Txt_Grant_YMD To NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.UBound_Index
+            For Int_Index As NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index = NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.Txt_Grant_YMD To NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.TextMaxIndex
 
                 ClsRef_DKind.Cls_TextBox(Int_Index) = New NSDTextBox
 
@@ -1033,8 +1033,8 @@ Partial Public Class Form1
             ' ReDim without Preserve replaces the checkbox array, dropping any wrappers from an
             ' earlier call. The loop below starts at Txt_Grant_YMD, the same first index the
             ' text-box loop uses.
-            ReDim ClsRef_DKind.Cls_CheckBox(NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.Chk_UBound_Index)
-            For Int_Index As NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index = NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.Txt_Grant_YMD To NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.Chk_UBound_Index
+            ReDim ClsRef_DKind.Cls_CheckBox(NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.CheckBoxMaxIndex)
+            For Int_Index As NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index = NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.Txt_Grant_YMD To NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment.NSD_IndustrialWaste_A_Transshipment_Data_InputState_Index.CheckBoxMaxIndex
 
                 ClsRef_DKind.Cls_CheckBox(Int_Index) = New NSDCheckBox
 
@@ -1144,7 +1144,7 @@ Partial Public Class Form1
                     ' Exit For stops the whole loop at the first index with no case; it does not
                     ' just skip that index. The wrapper already created for that index stays in
                     ' the array without a checkbox, message or standard setup. All later slots up
-                    ' to Chk_UBound_Index stay Nothing. A new checkbox therefore needs its own
+                    ' to CheckBoxMaxIndex stay Nothing. A new checkbox therefore needs its own
                     ' case here.
                     Case Else
                         Exit For

@@ -363,6 +363,7 @@ Public Class ClsKanriMain
                 End If
             End Using
 
+            rBool_Ret = True
         Catch ex As Exception
 
         End Try

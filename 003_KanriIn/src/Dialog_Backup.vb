@@ -562,7 +562,7 @@ Public Class Dialog_Backup
                                     ' Nothing in this method deletes files under the restore
                                     ' folder. Files that are not in the backup stay where they
                                     ' are.
-                                    If NSDMsgBox("復元を行うと現在のデータは全て削除されます。" & vbCrLf & _
+                                    If NSDMsgBox("復元を行うと現在のデータはバックアップのデータで上書きされます。" & vbCrLf & _
                                                     "[" & StrPub_SystemName & "]の他プログラムを全て終了してくだい。" & vbCrLf & _
                                                     "復元を開始しますか？", MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, Nothing) = System.Windows.Forms.DialogResult.No Then
                                         NSDMsgBox("復元を中止しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, Nothing)

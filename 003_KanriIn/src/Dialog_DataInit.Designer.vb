@@ -49,7 +49,6 @@ Partial Class Dialog_DataInit
         '
         'OK_Button
         '
-        Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.OK_Button.Enabled = False
         Me.OK_Button.Location = New System.Drawing.Point(319, 317)
         Me.OK_Button.Name = "OK_Button"

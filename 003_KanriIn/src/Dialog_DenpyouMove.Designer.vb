@@ -37,7 +37,6 @@ Partial Class Dialog_DenpyouMove
         'OK_Button
         '
         Me.OK_Button.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.OK_Button.Enabled = False
         Me.OK_Button.Location = New System.Drawing.Point(449, 38)
         Me.OK_Button.Name = "OK_Button"

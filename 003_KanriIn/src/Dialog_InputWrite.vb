@@ -81,17 +81,17 @@ Public Class Dialog_InputWrite
                     With DGV_Code
                         Dim RowCount As Integer = 0
 
-                        ' The flag and digit arrays are indexed by position in UseTableName (I).
+                        ' The flag and digit arrays are indexed by TableNo, as their readers do.
                         ' Grid rows exist only for master tables, so row and array index differ.
-                        ' For example, with tables 0 and 2 as masters, row 1 maps to index 2.
                         For I As Integer = 0 To ClsPub_DataFile.UseTableName.Count - 1
                             Dim intNo As Integer = CType(ClsPub_DataFile.UseTableName.Item(I), NSDDataFile.NSD_DataFileInfoName).FileNo
+                            Dim intTableNo As Integer = CType(ClsPub_DataFile.UseTableName.Item(I), NSDDataFile.NSD_DataFileInfoName).TableNo
                             If ClsPub_DataFile.Item(intNo).DataTableStyle = NSDDataFile.NSD_DATA_TABLE_STYLE.STYLE_MASTER Then
 
                                 ' Only master tables advance RowCount. This filter must match the
                                 ' one at 512, or values land on the wrong table.
-                                ClsPub_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(I) = CBool(DGV_Code.Rows(RowCount).Cells(NSDColumnsNo.Columns_OutOnOff).Value)
-                                ClsPub_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(I) = CInt(DGV_Code.Rows(RowCount).Cells(NSDColumnsNo.Columns_Count).Value)
+                                ClsPub_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(intTableNo) = CBool(DGV_Code.Rows(RowCount).Cells(NSDColumnsNo.Columns_OutOnOff).Value)
+                                ClsPub_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(intTableNo) = CInt(DGV_Code.Rows(RowCount).Cells(NSDColumnsNo.Columns_Count).Value)
 
                                 RowCount += 1
                             End If
@@ -165,6 +165,7 @@ Public Class Dialog_InputWrite
 
                         For I As Integer = 0 To ClsPub_DataFile.UseTableName.Count - 1
                             Dim intNo As Integer = CType(ClsPub_DataFile.UseTableName.Item(I), NSDDataFile.NSD_DataFileInfoName).FileNo
+                            Dim intTableNo As Integer = CType(ClsPub_DataFile.UseTableName.Item(I), NSDDataFile.NSD_DataFileInfoName).TableNo
                             If ClsPub_DataFile.Item(intNo).DataTableStyle = NSDDataFile.NSD_DATA_TABLE_STYLE.STYLE_MASTER Then
 
                                 Dim DGV_Row As New DataGridViewRow
@@ -172,7 +173,7 @@ Public Class Dialog_InputWrite
                                 ' template. Each row supplies its own cells, added in NSDColumnsNo
                                 ' order.
                                 DGV_Row.Cells.Add(New DataGridViewCheckBoxCell)
-                                DGV_Row.Cells(NSDColumnsNo.Columns_OutOnOff).Value = ClsPub_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(I)
+                                DGV_Row.Cells(NSDColumnsNo.Columns_OutOnOff).Value = ClsPub_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(intTableNo)
                                 DGV_Row.Cells(NSDColumnsNo.Columns_OutOnOff).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                                 DGV_Row.ReadOnly = False
 
@@ -182,7 +183,7 @@ Public Class Dialog_InputWrite
                                 DGV_Row.Cells(NSDColumnsNo.Columns_ItemName).Style.BackColor = Color.LightGray
 
                                 DGV_Row.Cells.Add(New DataGridViewTextBoxCell)
-                                DGV_Row.Cells(NSDColumnsNo.Columns_Count).Value = ClsPub_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(I)
+                                DGV_Row.Cells(NSDColumnsNo.Columns_Count).Value = ClsPub_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(intTableNo)
                                 DGV_Row.Cells(NSDColumnsNo.Columns_Count).Style.Alignment = DataGridViewContentAlignment.MiddleRight
                                 DGV_Row.Cells(NSDColumnsNo.Columns_Count).ReadOnly = False
 

@@ -269,7 +269,7 @@ Public Class Dialog_ReadOtherSystemData
                         ' Numbering rule: a row with no No keeps counting on from the previous
                         ' number; the first such row starts one above the last numeric key already
                         ' stored under USE_OK. For example, a stored last key of 41 makes the
-                        ' first generated number 42, then 43, and so on.
+                        ' first generated number 42, then 43, and so on. An empty ledger starts at 1.
                         If ObjCode Is Nothing OrElse String.IsNullOrEmpty(CStr(ObjCode)) = True Then
                             If IntCode <> -1 Then
                                 IntCode += 1
@@ -293,6 +293,7 @@ Public Class Dialog_ReadOtherSystemData
                                 IntCode = Convert.ToInt32(ObjCode)
                             End If
                         End If
+                        If IntCode = -1 Then IntCode = 1
                         Dim codeItem As String = Nothing
 
                         Dim BlnCode As Boolean = False

@@ -584,16 +584,16 @@ Partial Public Class SFrm_PBMain
                             If NSDIsNullOrEmpty(TargetTableInfo.Items(IntWk_Idx).Str_LinkFieldNo) Then Continue For
                             'フィールド名称にて検索
                             'デリミタを”Ｏ”→”+”に変更し、複数台帳を対象には対応しない
-                            strWk_String = TargetTableInfo.Items(IntWk_Idx).Str_LinkFieldNo.Split("O"c)
+                            strWk_String = TargetTableInfo.Items(IntWk_Idx).Str_LinkFieldNo.Split(New String() {"Or"}, StringSplitOptions.None)
 
                             ' Reset for each item so a value built for one field never carries
                             ' into the next.
                             strWk_ValList = Nothing
 
-                            ' The link definition is a list of alternatives separated by "O". Each
+                            ' The link definition is a list of alternatives separated by "Or". Each
                             ' alternative is a "+"-joined list of field numbers whose values are
                             ' concatenated. The first alternative that gives a non-empty result
-                            ' wins. Example: "3+4O7" gives field3 & field4, or field 7 when both
+                            ' wins. Example: "3+4Or7" gives field3 & field4, or field 7 when both
                             ' of those are empty.
                             For IntWk_Idx2 = 0 To strWk_String.Length - 1
 

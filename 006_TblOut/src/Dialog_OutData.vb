@@ -347,6 +347,7 @@ Public Class Dialog_OutData
                 With PageInfo
                     'データファイル情報
                     .FileInfo = ClsPrv_FileInfo
+                    .DataStyleNo = IntCls_DataStyleNo
                     Dim Obj(,) As Object = Nothing
 
                     Try

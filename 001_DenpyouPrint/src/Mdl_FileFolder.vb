@@ -1,0 +1,208 @@
+Option Explicit On
+
+''' <summary>
+''' ファイル・フォルダ関連の共通関数
+''' </summary>
+''' <remarks></remarks>
+Public Module Mdl_FileFolder
+
+    ''' <summary>
+    ''' アプリケーション名を取得する
+    ''' </summary>
+    ''' <returns>実行ファイル名(拡張子なし)</returns>
+    Public Function GetAppName() As String
+        Dim StrRet_Name As String = Nothing
+        Try
+            StrRet_Name = System.IO.Path.GetFileNameWithoutExtension(Application.ExecutablePath)
+        Catch ex As Exception
+        End Try
+        Return StrRet_Name
+    End Function
+
+    ''' <summary>
+    ''' アプリケーションのフォルダを取得する
+    ''' </summary>
+    ''' <returns>実行ファイルのあるフォルダ</returns>
+    Public Function GetAppPath() As String
+        Dim StrRet_Path As String = Nothing
+        Try
+            StrRet_Path = Application.StartupPath
+        Catch ex As Exception
+        End Try
+        Return StrRet_Path
+    End Function
+
+    ''' <summary>
+    ''' 文字列の最後が区切り文字でなければ付ける
+    ''' </summary>
+    ''' <param name="StrVal_Path">パス</param>
+    ''' <param name="StrVal_Mark">区切り文字("\"はこの環境の区切り文字として扱う)</param>
+    ''' <returns>区切り文字で終わるパス</returns>
+    Public Function CheckAndSetLastMark(ByVal StrVal_Path As String, ByVal StrVal_Mark As String) As String
+        Dim StrRet_Path As String = StrVal_Path
+        Try
+            If StrVal_Mark = "\" Then StrVal_Mark = System.IO.Path.DirectorySeparatorChar
+            If StrRet_Path Is Nothing Then StrRet_Path = ""
+            If StrRet_Path.EndsWith(StrVal_Mark) = False Then StrRet_Path &= StrVal_Mark
+        Catch ex As Exception
+        End Try
+        Return StrRet_Path
+    End Function
+
+    ''' <summary>
+    ''' ファイルが存在するか
+    ''' </summary>
+    ''' <param name="StrVal_FileName">ファイル名</param>
+    Public Function IsFile(ByVal StrVal_FileName As String) As Boolean
+        Try
+            Return String.IsNullOrEmpty(StrVal_FileName) = False AndAlso System.IO.File.Exists(StrVal_FileName)
+        Catch ex As Exception
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' フォルダが存在するか
+    ''' </summary>
+    ''' <param name="StrVal_FolderName">フォルダ名</param>
+    Public Function IsFolder(ByVal StrVal_FolderName As String) As Boolean
+        Try
+            Return String.IsNullOrEmpty(StrVal_FolderName) = False AndAlso System.IO.Directory.Exists(StrVal_FolderName)
+        Catch ex As Exception
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' フォルダを作成する(途中のフォルダも作る)
+    ''' </summary>
+    ''' <param name="StrVal_FolderName">フォルダ名</param>
+    ''' <returns>True:フォルダがある</returns>
+    Public Function CreateFolder(ByVal StrVal_FolderName As String) As Boolean
+        Try
+            If IsFolder(StrVal_FolderName) = False Then System.IO.Directory.CreateDirectory(StrVal_FolderName)
+            Return IsFolder(StrVal_FolderName)
+        Catch ex As Exception
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' ファイルを削除する(無ければ何もしない)
+    ''' </summary>
+    ''' <param name="StrVal_FileName">ファイル名</param>
+    ''' <returns>True:ファイルが無い</returns>
+    Public Function DeleteFile(ByVal StrVal_FileName As String) As Boolean
+        Try
+            If IsFile(StrVal_FileName) Then
+                System.IO.File.SetAttributes(StrVal_FileName, System.IO.FileAttributes.Normal)
+                System.IO.File.Delete(StrVal_FileName)
+            End If
+            Return Not IsFile(StrVal_FileName)
+        Catch ex As Exception
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' フォルダと拡張子を除いたファイル名を取得する
+    ''' </summary>
+    ''' <param name="StrVal_FileName">ファイル名</param>
+    ''' <returns>例 "C:\a\V3_PBInfo01.NSD" → "V3_PBInfo01"</returns>
+    Public Function GetFileNameOnly(ByVal StrVal_FileName As String) As String
+        Dim StrRet_Name As String = Nothing
+        Try
+            StrRet_Name = System.IO.Path.GetFileNameWithoutExtension(StrVal_FileName)
+        Catch ex As Exception
+        End Try
+        Return StrRet_Name
+    End Function
+
+    ''' <summary>
+    ''' フルパスからフォルダ部分を取得する
+    ''' </summary>
+    ''' <param name="StrVal_FullPath">ファイルのフルパス</param>
+    ''' <returns>例 "C:\a\b.txt" → "C:\a"</returns>
+    Public Function GetFullPathFolder(ByVal StrVal_FullPath As String) As String
+        Dim StrRet_Folder As String = Nothing
+        Try
+            StrRet_Folder = System.IO.Path.GetDirectoryName(StrVal_FullPath)
+        Catch ex As Exception
+        End Try
+        Return StrRet_Folder
+    End Function
+
+    ''' <summary>
+    ''' フォルダ内のファイル一覧を取得する
+    ''' </summary>
+    ''' <param name="StrVal_FolderName">フォルダ名</param>
+    ''' <param name="IntVal_Attribute">取得するファイル属性(Normalは全てのファイル)</param>
+    ''' <param name="BlnVal_FullPath">True:フルパスで返す False:ファイル名のみ</param>
+    ''' <param name="StrVal_SearchPattern">検索パターン(空は全て)</param>
+    ''' <param name="BlnVal_SubFolder">True:サブフォルダも調べる</param>
+    ''' <param name="BlnVal_AddFolder">True:フォルダも一覧に含める</param>
+    ''' <returns>ファイル名の配列(フォルダが無いか失敗したときはNothing)</returns>
+    Public Function GetFileList(ByVal StrVal_FolderName As String, ByVal IntVal_Attribute As FileAttribute, ByVal BlnVal_FullPath As Boolean,
+                                ByVal StrVal_SearchPattern As String, ByVal BlnVal_SubFolder As Boolean, ByVal BlnVal_AddFolder As Boolean) As String()
+        Dim StrRet_List() As String = Nothing
+        Try
+            If IsFolder(StrVal_FolderName) = False Then Exit Try
+            If String.IsNullOrEmpty(StrVal_SearchPattern) Then StrVal_SearchPattern = "*"
+            Dim IntOption As System.IO.SearchOption = If(BlnVal_SubFolder, System.IO.SearchOption.AllDirectories, System.IO.SearchOption.TopDirectoryOnly)
+            Dim ClsList As New List(Of String)
+            For Each StrName As String In System.IO.Directory.GetFiles(StrVal_FolderName, StrVal_SearchPattern, IntOption)
+                If IntVal_Attribute = FileAttribute.Normal OrElse (GetAttr(StrName) And IntVal_Attribute) <> 0 Then ClsList.Add(StrName)
+            Next
+            If BlnVal_AddFolder Then ClsList.AddRange(System.IO.Directory.GetDirectories(StrVal_FolderName, StrVal_SearchPattern, IntOption))
+            If BlnVal_FullPath = False Then
+                For i As Integer = 0 To ClsList.Count - 1
+                    ClsList(i) = System.IO.Path.GetFileName(ClsList(i))
+                Next
+            End If
+            StrRet_List = ClsList.ToArray
+        Catch ex As Exception
+            StrRet_List = Nothing
+        End Try
+        Return StrRet_List
+    End Function
+
+    ''' <summary>
+    ''' プログラム共通データのフォルダを取得する
+    ''' </summary>
+    ''' <param name="BlnVal_UserApplicationData">True:ユーザーのApplicationData False:全ユーザー共通のCommonApplicationData</param>
+    ''' <param name="StrVal_FolderName">データの種類のフォルダ名(例 "ClientData")</param>
+    ''' <param name="StrVal_ProgramName">プログラム名(空はシステム名かアプリケーション名)</param>
+    ''' <param name="BlnVal_UserFolder">True:ユーザー名のフォルダを付ける</param>
+    ''' <param name="StrVal_RootFolder">基準のフォルダ(Nothingは特殊フォルダ)</param>
+    ''' <param name="BlnVal_CreateFolder">True:フォルダを作成する</param>
+    ''' <returns>基準\会社名\プログラム名\フォルダ名[\ユーザー名]</returns>
+    Public Function GetPgCommonDataFolder(ByVal BlnVal_UserApplicationData As Boolean, ByVal StrVal_FolderName As String, ByVal StrVal_ProgramName As String,
+                                          ByVal BlnVal_UserFolder As Boolean, ByVal StrVal_RootFolder As String, ByVal BlnVal_CreateFolder As Boolean) As String
+        Dim StrRet_Folder As String = Nothing
+        Try
+            Dim StrRoot As String = StrVal_RootFolder
+            If String.IsNullOrEmpty(StrRoot) Then
+                If BlnVal_UserApplicationData Then
+                    StrRoot = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+                Else
+                    StrRoot = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
+                End If
+            End If
+            Dim StrCompanyName As String = My.Application.Info.CompanyName
+            If String.IsNullOrEmpty(StrCompanyName) Then StrCompanyName = My.Application.Info.AssemblyName
+            Dim StrProgramName As String = StrVal_ProgramName
+            If String.IsNullOrEmpty(StrProgramName) Then StrProgramName = Mdl_NSDSystemCommonInformation.StrPub_SystemName
+            If String.IsNullOrEmpty(StrProgramName) Then StrProgramName = GetAppName()
+
+            StrRet_Folder = System.IO.Path.Combine(StrRoot, StrCompanyName, StrProgramName)
+            If String.IsNullOrEmpty(StrVal_FolderName) = False Then StrRet_Folder = System.IO.Path.Combine(StrRet_Folder, StrVal_FolderName)
+            If BlnVal_UserFolder AndAlso String.IsNullOrEmpty(Environment.UserName) = False Then
+                StrRet_Folder = System.IO.Path.Combine(StrRet_Folder, Environment.UserName)
+            End If
+            If BlnVal_CreateFolder Then CreateFolder(StrRet_Folder)
+        Catch ex As Exception
+        End Try
+        Return StrRet_Folder
+    End Function
+
+End Module
