@@ -1084,7 +1084,7 @@ Public Class Dialog_SetPrinter
 
                                         Sng_DlgPaperHight = 0
                                         'これは、アプリケーションで定義された定型用紙を検索しています。
-                                        If ObjNSDPrinterSetting.GetFormsList(.SelectedItem.ToString, _FORM_INFO_1, PrinterSetting.FORM.FORM_USER) Then
+                                        If ObjNSDPrinterSetting.GetFormsList(StrPrinterName, _FORM_INFO_1, PrinterSetting.FORM.FORM_USER) Then
                                             If _FORM_INFO_1 IsNot Nothing Then
                                                 For Lng_DlgLoopSearch = 0 To _FORM_INFO_1.Length - 1
                                                     '指定している用紙が有るか確認します

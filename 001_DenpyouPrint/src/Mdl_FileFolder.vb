@@ -205,4 +205,30 @@ Public Module Mdl_FileFolder
         Return StrRet_Folder
     End Function
 
+
+    ''' <summary>
+    ''' フォルダ内のサブフォルダ一覧を取得する
+    ''' </summary>
+    ''' <param name="StrVal_FolderName">フォルダ名</param>
+    ''' <param name="IntVal_Attribute">取得する属性(Normalは全て)</param>
+    ''' <param name="BlnVal_FullPath">True:フルパスで返す False:フォルダ名のみ</param>
+    ''' <param name="BlnVal_SubFolder">True:サブフォルダの下も調べる</param>
+    ''' <param name="BlnVal_Hidden">True:隠しフォルダも含める</param>
+    ''' <returns>フォルダ名の配列(フォルダが無いか失敗したときはNothing)</returns>
+    Public Function GetSubFolder(ByVal StrVal_FolderName As String, ByVal IntVal_Attribute As FileAttribute, ByVal BlnVal_FullPath As Boolean,
+                                 ByVal BlnVal_SubFolder As Boolean, ByVal BlnVal_Hidden As Boolean) As String()
+        Dim StrRet_List() As String = Nothing
+        Try
+            If IO.Directory.Exists(StrVal_FolderName) = False Then Exit Try
+            Dim ClsList As New List(Of String)
+            For Each StrName As String In IO.Directory.GetDirectories(StrVal_FolderName, "*", If(BlnVal_SubFolder, IO.SearchOption.AllDirectories, IO.SearchOption.TopDirectoryOnly))
+                If BlnVal_Hidden = False AndAlso (IO.File.GetAttributes(StrName) And IO.FileAttributes.Hidden) <> 0 Then Continue For
+                ClsList.Add(If(BlnVal_FullPath, StrName, IO.Path.GetFileName(StrName)))
+            Next
+            StrRet_List = ClsList.ToArray
+        Catch ex As Exception
+            StrRet_List = Nothing
+        End Try
+        Return StrRet_List
+    End Function
 End Module

@@ -306,10 +306,9 @@ Partial Module Mdl_SystemMain
 
                     Dim Ary_NSD_InputState_Index As NSDManifest.NSDManifest_Wastes.NSD_Wastes_Data_InputState_Index = 0
                     ' Each slot counts the items placed so far with that CtrlStyle, and an item
-                    ' takes the count from before its own increment. CtrlStyle is never changed
-                    ' from 0 here, so only slot 0 advances.
+                    ' takes the count from before its own increment.
                     Dim SizeStyle(4) As Object
-                    Dim CtrlStyle As NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE = 0
+                    Dim CtrlStyle As NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE = NSD_DenpyoDataInfo.NSD_D_DDI_ITEM_CTRL_STYLE.Style_TextBox
                     Dim SampleName As String = Nothing
                     Dim SampleData As String = Nothing
                     Do

@@ -50,6 +50,7 @@ Partial Public Class Form1
             Using DlgPrnLay As New Dialog_PrnCoord
                 With DlgPrnLay
                     .DenpyouKind = Cls_DenpyouKindInfo.Int_Kind
+                    .InformationFolder = Cls_DenpyouKindInfo.Str_PrinterInformationFolder
                     .PatternNo = Cmb_PrintPattern.SelectedIndex
                     .DenpyouName = Cls_DenpyouKindInfo.Cls_RunInfo.Str_DenpyouPaperName
                     ' Only the two Nonstop manifest kinds set a default image index. Other kinds
@@ -117,6 +118,7 @@ Partial Public Class Form1
             Using DlgPrnLay As New Dialog_SetPrinter
                 With DlgPrnLay
                     .DenpyouKind = Cls_DenpyouKindInfo.Int_Kind
+                    .InformationFolder = Cls_DenpyouKindInfo.Str_PrinterInformationFolder
                     .PatternNo = Cmb_PrintPattern.SelectedIndex
                     .DenpyouName = Cls_DenpyouKindInfo.Cls_RunInfo.Str_DenpyouPaperName
                     Select Case (Cls_DenpyouKindInfo.Int_Kind)

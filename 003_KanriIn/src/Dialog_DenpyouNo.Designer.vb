@@ -35,7 +35,7 @@ Partial Class Dialog_DenpyouNo
         '
         Me.OK_Button.Location = New System.Drawing.Point(160, 80)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(67, 23)
         Me.OK_Button.TabIndex = 4
         Me.OK_Button.Text = "OK"
         '
@@ -44,7 +44,7 @@ Partial Class Dialog_DenpyouNo
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Cancel_Button.Location = New System.Drawing.Point(233, 80)
         Me.Cancel_Button.Name = "Cancel_Button"
-        Me.Cancel_Button.Size = New System.Drawing.Size(67, 21)
+        Me.Cancel_Button.Size = New System.Drawing.Size(67, 23)
         Me.Cancel_Button.TabIndex = 5
         Me.Cancel_Button.Text = "キャンセル"
         '

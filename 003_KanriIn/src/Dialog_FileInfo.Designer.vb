@@ -106,7 +106,7 @@ Partial Class Dialog_FileInfo
         '
         Me.OK_Button.Location = New System.Drawing.Point(163, 142)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(67, 23)
         Me.OK_Button.TabIndex = 5
         Me.OK_Button.Text = "OK"
         '
@@ -115,7 +115,7 @@ Partial Class Dialog_FileInfo
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Cancel_Button.Location = New System.Drawing.Point(236, 142)
         Me.Cancel_Button.Name = "Cancel_Button"
-        Me.Cancel_Button.Size = New System.Drawing.Size(67, 21)
+        Me.Cancel_Button.Size = New System.Drawing.Size(67, 23)
         Me.Cancel_Button.TabIndex = 6
         Me.Cancel_Button.Text = "キャンセル"
         '

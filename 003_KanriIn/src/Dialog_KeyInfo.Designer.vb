@@ -82,7 +82,7 @@ Partial Class Dialog_KeyInfo
         '
         Me.OK_Button.Location = New System.Drawing.Point(172, 310)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(67, 23)
         Me.OK_Button.TabIndex = 3
         Me.OK_Button.Text = "OK"
         '
@@ -90,7 +90,7 @@ Partial Class Dialog_KeyInfo
         '
         Me.Cancel_Button.Location = New System.Drawing.Point(245, 310)
         Me.Cancel_Button.Name = "Cancel_Button"
-        Me.Cancel_Button.Size = New System.Drawing.Size(67, 21)
+        Me.Cancel_Button.Size = New System.Drawing.Size(67, 23)
         Me.Cancel_Button.TabIndex = 4
         Me.Cancel_Button.Text = "キャンセル"
         '

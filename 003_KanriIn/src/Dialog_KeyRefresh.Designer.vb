@@ -88,7 +88,7 @@ Partial Class Dialog_KeyRefresh
         '
         Me.OK_Button.Location = New System.Drawing.Point(230, 112)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(67, 23)
         Me.OK_Button.TabIndex = 3
         Me.OK_Button.Text = "再構築"
         '
@@ -96,7 +96,7 @@ Partial Class Dialog_KeyRefresh
         '
         Me.Cancel_Button.Location = New System.Drawing.Point(303, 112)
         Me.Cancel_Button.Name = "Cancel_Button"
-        Me.Cancel_Button.Size = New System.Drawing.Size(67, 21)
+        Me.Cancel_Button.Size = New System.Drawing.Size(67, 23)
         Me.Cancel_Button.TabIndex = 4
         Me.Cancel_Button.Text = "閉じる"
         '

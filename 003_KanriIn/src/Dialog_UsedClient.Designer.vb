@@ -38,7 +38,7 @@ Partial Class Dialog_UsedClient
         '
         Me.OK_Button.Location = New System.Drawing.Point(130, 100)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(139, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(139, 23)
         Me.OK_Button.TabIndex = 1
         Me.OK_Button.Text = "使用情報を削除(&D)"
         '
@@ -47,7 +47,7 @@ Partial Class Dialog_UsedClient
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Cancel_Button.Location = New System.Drawing.Point(275, 100)
         Me.Cancel_Button.Name = "Cancel_Button"
-        Me.Cancel_Button.Size = New System.Drawing.Size(67, 21)
+        Me.Cancel_Button.Size = New System.Drawing.Size(67, 23)
         Me.Cancel_Button.TabIndex = 2
         Me.Cancel_Button.Text = "キャンセル"
         '

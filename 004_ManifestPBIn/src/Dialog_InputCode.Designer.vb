@@ -44,18 +44,18 @@ Partial Class Dialog_InputCode
         '
         'OK_Button
         '
-        Me.OK_Button.Location = New System.Drawing.Point(132, 74)
+        Me.OK_Button.Location = New System.Drawing.Point(116, 72)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(75, 23)
         Me.OK_Button.TabIndex = 2
         Me.OK_Button.Text = "OK"
         '
         'Cancel_Button
         '
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Cancel_Button.Location = New System.Drawing.Point(205, 74)
+        Me.Cancel_Button.Location = New System.Drawing.Point(197, 72)
         Me.Cancel_Button.Name = "Cancel_Button"
-        Me.Cancel_Button.Size = New System.Drawing.Size(67, 21)
+        Me.Cancel_Button.Size = New System.Drawing.Size(75, 23)
         Me.Cancel_Button.TabIndex = 3
         Me.Cancel_Button.Text = "キャンセル"
         '

@@ -40,18 +40,18 @@ Partial Class Dialog_Memo
         '
         'OK_Button
         '
-        Me.OK_Button.Location = New System.Drawing.Point(232, 222)
+        Me.OK_Button.Location = New System.Drawing.Point(216, 220)
         Me.OK_Button.Name = "OK_Button"
-        Me.OK_Button.Size = New System.Drawing.Size(67, 21)
+        Me.OK_Button.Size = New System.Drawing.Size(75, 23)
         Me.OK_Button.TabIndex = 1
         Me.OK_Button.Text = "OK"
         '
         'Cancel_Button
         '
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Cancel_Button.Location = New System.Drawing.Point(305, 222)
+        Me.Cancel_Button.Location = New System.Drawing.Point(297, 220)
         Me.Cancel_Button.Name = "Cancel_Button"
-        Me.Cancel_Button.Size = New System.Drawing.Size(67, 21)
+        Me.Cancel_Button.Size = New System.Drawing.Size(75, 23)
         Me.Cancel_Button.TabIndex = 2
         Me.Cancel_Button.Text = "キャンセル"
         '

@@ -37,18 +37,18 @@ Partial Class SFrm_WriteMain
         '
         'Btn_Write
         '
-        Me.Btn_Write.Location = New System.Drawing.Point(232, 236)
+        Me.Btn_Write.Location = New System.Drawing.Point(216, 236)
         Me.Btn_Write.Name = "Btn_Write"
-        Me.Btn_Write.Size = New System.Drawing.Size(67, 21)
+        Me.Btn_Write.Size = New System.Drawing.Size(75, 23)
         Me.Btn_Write.TabIndex = 1
         Me.Btn_Write.Text = "登録"
         '
         'Btn_End
         '
         Me.Btn_End.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Btn_End.Location = New System.Drawing.Point(305, 236)
+        Me.Btn_End.Location = New System.Drawing.Point(297, 236)
         Me.Btn_End.Name = "Btn_End"
-        Me.Btn_End.Size = New System.Drawing.Size(67, 21)
+        Me.Btn_End.Size = New System.Drawing.Size(75, 23)
         Me.Btn_End.TabIndex = 2
         Me.Btn_End.Text = "閉じる"
         '

@@ -65,7 +65,8 @@ Public Class SFrm_WriteMain
 
                 Lbl = New Label
                 Lbl.Text = Txt_Info.Str_Name
-                Lbl.SetBounds(8, IntWk_Top + 3, 110, 12)
+                Lbl.AutoSize = True
+                Lbl.Location = New Point(8, IntWk_Top + 3)
                 P_Input.Controls.Add(Lbl)
 
                 Txt_Field(IntWk_Idx) = New TextBox

@@ -6,7 +6,7 @@ Namespace My
         End Sub
 
         Protected Overrides Sub OnCreateSplashScreen()
-            Me.SplashScreen = Global.DenpyouPrint.SplashScreen1
+            Me.SplashScreen = Global.Manifest_PBIn.SplashScreen1
         End Sub
     End Class
 End Namespace

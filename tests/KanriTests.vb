@@ -1,0 +1,174 @@
+''' <summary>管理台帳登録(KanriIn)の処理</summary>
+<Collection("DataFolder")>
+Public Class KanriTests
+
+    ''' <summary>モーダル画面（メッセージ・伝票№設定）に「はい/OK」で答えながら処理を実行する</summary>
+    Private Shared Function RunAnswering(ByVal Fnc As Func(Of Object)) As Object
+        Using Tmr As New System.Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Tmr.Tick, Sub()
+                                     For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                         If Frm.Modal = False OrElse Frm.InvokeRequired Then Continue For   ' 他のテストのスレッドの画面には触らない
+                                         If TypeOf Frm Is KanriIn.Dialog_DenpyouNo Then
+                                             Ctrl(Of Button)(Frm, "OK_Button").PerformClick()
+                                         Else
+                                             Frm.DialogResult = DialogResult.Yes
+                                         End If
+                                     Next
+                                 End Sub
+            Tmr.Start()
+            Return Fnc()
+        End Using
+    End Function
+
+    ''' <summary>フォームのコントロール(Friend)を取得する</summary>
+    Private Shared Function Ctrl(Of T)(ByVal Obj As Object, ByVal StrName As String) As T
+        Return DirectCast(Obj.GetType.GetProperty(StrName, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).GetValue(Obj), T)
+    End Function
+
+    ''' <summary>Privateフィールドの値を取得する</summary>
+    Private Shared Function Fld(ByVal Obj As Object, ByVal StrName As String) As Object
+        Return Obj.GetType.GetField(StrName, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).GetValue(Obj)
+    End Function
+
+    ''' <summary>Privateメソッドを呼ぶ</summary>
+    Private Shared Function CallPrivate(ByVal Obj As Object, ByVal StrName As String, ParamArray Args() As Object) As Object
+        Return Obj.GetType.GetMethod(StrName, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(Obj, Args)
+    End Function
+
+    ''' <summary>一時フォルダを SFrm_Main の登録処理でデータ用フォルダとして登録する</summary>
+    Private Shared Function RegisterNewFolder() As String
+        Dim StrFolder As String = IO.Path.Combine(IO.Path.GetTempPath, "kanri_" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(StrFolder)
+        ClsPub_PgInfo = New ClsSystemMain.NSDPgInfo
+        ClsPub_PgInfo.Cls_SystemInfo.Bln_BeforeWriteMsg = False
+        ' 起動時(SetDefaultPgInfo)と同じく、桁数設定は TableNo 0～13 の14件
+        ReDim ClsPub_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(13)
+        ReDim ClsPub_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(13)
+        ClsPub_PgInfo.Str_SystemClientDataFolder = IO.Path.Combine(StrFolder, "ClientData")
+        ClsPub_PgInfo.Str_SystemPrinterInfoFolder = IO.Path.Combine(StrFolder, "PrinterInfo")
+        StrPub_ProgramIniFileName = IO.Path.Combine(StrFolder, "KanriTest.In2")
+        StrPub_SystemIniFileName = "KanriTest.NSD"
+        Using Frm As New KanriIn.SFrm_Main
+            Ctrl(Of TextBox)(Frm, "Txt_DataFolder").Text = StrFolder
+            Assert.True(CBool(RunAnswering(Function() CallPrivate(Frm, "CreateDataFolder"))))
+        End Using
+        Return StrFolder
+    End Function
+
+    ''' <summary>K2: 登録したデータ用フォルダは、保存された設定から他プログラムの確認(IsSetOkMainDataFolder)で見つかる</summary>
+    <Fact>
+    Public Sub RegisteredFolderIsFoundFromTheIni()
+        Dim StrFolder As String = RegisterNewFolder()
+        Dim ClsInfo As New ClsSystemMain.NSDPgInfo
+        Call ReadProgramIni(StrPub_ProgramIniFileName, StrPub_SystemIniFileName, ClsInfo)
+        Assert.Equal(StrFolder, ClsInfo.Str_SystemDataFolder)
+        Assert.True(IsSetOkMainDataFolder(ClsInfo))
+        Assert.True(IsDenpyouNoInfo(StrFolder))
+        Assert.NotEmpty(IO.Directory.GetFiles(StrFolder, "V3_*.NSD"))
+    End Sub
+
+    ''' <summary>K8: 初期データ作成は、同梱データが無くても成功を返す</summary>
+    <Fact>
+    Public Sub CreateInitDataReportsSuccess()
+        RegisterNewFolder()
+        Using Cls As New KanriIn.ClsKanriMain
+            Assert.True(Cls.Create_InitData())
+        End Using
+    End Sub
+
+    ''' <summary>K6: 桁数の設定は TableNo の位置に保存され、設定ファイルから読み戻せる</summary>
+    <Fact>
+    Public Sub DigitSettingIsSavedUnderTableNo()
+        RegisterNewFolder()
+        Dim ClsMasters = ClsPub_DataFile.UseTableName.Cast(Of NSDDataFile.NSD_DataFileInfoName) _
+                            .Where(Function(N) ClsPub_DataFile(N.FileNo).DataTableStyle = NSDDataFile.NSD_DATA_TABLE_STYLE.STYLE_MASTER).ToList
+        Using Dlg As New KanriIn.Dialog_InputWrite
+            Dim DGV As DataGridView = Ctrl(Of DataGridView)(Dlg, "DGV_Code")
+            CallPrivate(Dlg, "SetControl", True)
+            Assert.Equal(ClsMasters.Count, DGV.Rows.Count)
+            For IntRow As Integer = 0 To DGV.Rows.Count - 1
+                DGV.Rows(IntRow).Cells(2).Value = 3 + IntRow Mod 5
+            Next
+            RunAnswering(Function() CallPrivate(Dlg, "OK_Button_Click_Sub"))
+        End Using
+        Dim ClsInfo As New ClsSystemMain.NSDPgInfo
+        Call ReadProgramIni(StrPub_ProgramIniFileName, StrPub_SystemIniFileName, ClsInfo)
+        For IntRow As Integer = 0 To ClsMasters.Count - 1
+            Assert.Equal(3 + IntRow Mod 5, ClsInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(ClsMasters(IntRow).TableNo))
+        Next
+    End Sub
+
+    ''' <summary>K9: CSVの取り込みは件数分を書き込み、空の台帳では№を1から振る</summary>
+    <Fact>
+    Public Sub CsvImportIntoEmptyMasterNumbersFromOne()
+        Dim StrFolder As String = RegisterNewFolder()
+        Dim StrCsv As String = IO.Path.Combine(StrFolder, "in.csv")
+        IO.File.WriteAllText(StrCsv, "名称" & vbCrLf & "テスト商事" & vbCrLf & "サンプル工業" & vbCrLf, New Text.UTF8Encoding(False))
+        Dim ClsName As NSDDataFile.NSD_DataFileInfoName
+        Using Dlg As New KanriIn.Dialog_ReadOtherSystemData
+            CallPrivate(Dlg, "Dialog_ReadOtherSystemData_Load", Dlg, EventArgs.Empty)
+            Dim Cmb As ComboBox = Ctrl(Of ComboBox)(Dlg, "Cmb_TableName")
+            Cmb.SelectedIndex = 0
+            ClsName = DirectCast(Cmb.SelectedItem, NSDDataFile.NSD_DataFileInfoName)
+            Ctrl(Of TextBox)(Dlg, "Txt_File").Text = StrCsv
+            CallPrivate(Dlg, "Read_CSVFile")
+            Dim IntIndex() As Integer = DirectCast(Fld(Dlg, "IntCls_SelectedIndex"), Integer())
+            Dim ClsCell As DataGridViewComboBoxCell = DirectCast(Fld(Dlg, "Cls_ItemCell"), DataGridViewComboBoxCell)
+            For K As Integer = 1 To ClsCell.Items.Count - 1
+                If DirectCast(ClsCell.Items(K), NSD_DenpyoDataInfo.ItemInfo).Name = "名称" Then IntIndex(K) = 0
+            Next
+            RunAnswering(Function() CallPrivate(Dlg, "OK_Button_Click_Sub"))
+        End Using
+        Dim ClsFile As NSDDataFile.NSD_DataFileInfo = ClsPub_DataFile(ClsName.FileNo)
+        Dim ClsLast As NSDDataFile.NSD_DATA_SearchKeyInfo = Nothing
+        Assert.True(ClsPub_DataFile.GetLastSearchKeyData(ClsFile.SearchInfo(0), NSDDataFile.NSD_DATA_USE_KIND.USE_OK, 0, ClsFile, ClsLast))
+        Assert.Equal("2", CStr(ClsLast.Obj_DispData(0)).TrimStart("0"c))
+    End Sub
+
+    ''' <summary>K10/K11: バックアップは gz で作られ、復元で消したファイルが元に戻る</summary>
+    <Fact>
+    Public Sub BackupThenRestoreBringsBackADeletedFile()
+        Dim StrFolder As String = RegisterNewFolder()
+        Dim StrBackup As String = StrFolder & "_bk"
+        Dim StrFile As String = IO.Path.Combine(StrFolder, "V3_DenpyouNoInfo.NSD")
+        Dim BinOrg() As Byte = IO.File.ReadAllBytes(StrFile)
+        For Each IntKind As Integer In {0, 1}
+            If IntKind = 1 Then IO.File.Delete(StrFile)
+            Using Dlg As New KanriIn.Dialog_Backup
+                CallPrivate(Dlg, "Dialog_Backup_Load", Dlg, EventArgs.Empty)
+                Ctrl(Of ComboBox)(Dlg, "Cmb_Kind").SelectedIndex = IntKind
+                Ctrl(Of ComboBox)(Dlg, "Cmb_Contents").SelectedIndex = 0
+                Ctrl(Of TextBox)(Dlg, "Txt_Folder").Text = StrBackup
+                RunAnswering(Function() CallPrivate(Dlg, "OK_Button_Click_Sub"))
+            End Using
+            If IntKind = 0 Then Assert.NotEmpty(IO.Directory.GetFiles(IO.Path.Combine(StrBackup, "BK-DataFolder"), "*.gz"))
+        Next
+        Assert.Equal(BinOrg, IO.File.ReadAllBytes(StrFile))
+    End Sub
+
+    ''' <summary>K3: 参照フォルダのルート(マイコンピュータ)の指定は設定ファイルに保存される</summary>
+    <Fact>
+    Public Sub RootFolderChoiceIsSaved()
+        RegisterNewFolder()
+        Using Frm As New KanriIn.SFrm_Main
+            Ctrl(Of CheckBox)(Frm, "Chk_RootFolder_MyComputer").Checked = True
+        End Using
+        Dim ClsInfo As New ClsSystemMain.NSDPgInfo
+        Call ReadProgramIni(StrPub_ProgramIniFileName, StrPub_SystemIniFileName, ClsInfo)
+        Assert.True(ClsInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Bln_RootFolder_MyComputer)
+    End Sub
+
+    ''' <summary>K4: 伝票移動順の登録で、その伝票の移動情報ファイルが書かれる</summary>
+    <Fact>
+    Public Sub MoveOrderIsWrittenForTheSlip()
+        Dim StrFolder As String = RegisterNewFolder()
+        Using Dlg As New KanriIn.Dialog_DenpyouMove
+            CallPrivate(Dlg, "Dialog_DenpyouMove_Load", Dlg, EventArgs.Empty)
+            Ctrl(Of ComboBox)(Dlg, "Cmb_DenpyouName").SelectedIndex = 0
+            Assert.Empty(IO.Directory.GetFiles(StrFolder, "*_MoveInfo_1.NSD"))
+            RunAnswering(Function() CallPrivate(Dlg, "OK_Button_Click_Sub"))
+        End Using
+        Assert.NotEmpty(IO.Directory.GetFiles(StrFolder, "*_MoveInfo_1.NSD"))
+    End Sub
+
+End Class

@@ -1,0 +1,251 @@
+''' <summary>伝票印刷(SFrm_PrnMain)の仕事: 伝票種類の準備、印刷、印刷済の書き戻し、確認、設定ファイル、設定チェック、桁数調整</summary>
+<Collection("DataFolder")>
+Public Class PrintTests
+    Implements IDisposable
+
+    Private Const Flags As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
+    Private ReadOnly StrFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "PrintTests_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Frm As SFrm_PrnMain
+    Private ReadOnly StrPicFile As String = IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "PicFile.xml")
+    Private ReadOnly BlnPicFileCopied As Boolean
+
+    ''' <summary>データ用フォルダを登録し、SFrm_PrnMain の起動と同じ順に検索項目と伝票種類を準備する</summary>
+    Public Sub New()
+        IO.Directory.CreateDirectory(StrFolder)
+        ClsPub_PgInfo = New ClsSystemMain.NSDPgInfo With {.Str_SystemDataFolder = StrFolder, .Str_SystemClientDataFolder = StrFolder}
+        ClsPub_Table = New NSDSystemTable
+        Using ClsInit As New Cls_Main_Init
+            Assert.True(ClsInit.InitDataFileInfo(StrFolder, StrFolder))
+        End Using
+        ' 伝票画像の一覧 PicFile.xml は実行ファイルの横から読まれる（テストでは testhost の横に一時的に置く）
+        If Not IO.File.Exists(StrPicFile) Then
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PicFile.xml"), StrPicFile)
+            BlnPicFileCopied = True
+        End If
+        ClsPub_DenpyouPrint = New NSDDenpyouPrint
+        Frm = New SFrm_PrnMain
+        CallPrivate("SetTextBoxInitInfo")
+        CallPrivate("SetControl")
+        CallPrivate("Init_DenpyouInfo")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Frm.Dispose()
+        If BlnPicFileCopied Then IO.File.Delete(StrPicFile)
+        ' 伝票種類ごとの実行情報は種類番号の位置に作られるので、他の画面（002 の抄票 0～5）のために空に戻す
+        ClsPub_Denpyou_PRunInfo = Nothing
+        If ClsPub_DataFile IsNot Nothing Then ClsPub_DataFile.Dispose()
+        ClsPub_DataFile = Nothing
+        IO.Directory.Delete(StrFolder, True)
+    End Sub
+
+    Private Function CallPrivate(ByVal StrName As String, ParamArray Args() As Object) As Object
+        Return GetType(SFrm_PrnMain).GetMethod(StrName, Flags).Invoke(Frm, Args)
+    End Function
+
+    Private Function Field(Of T)(ByVal StrName As String) As T
+        Dim ClsField As System.Reflection.FieldInfo = GetType(SFrm_PrnMain).GetField(StrName, Flags)
+        If ClsField Is Nothing Then Return DirectCast(GetType(SFrm_PrnMain).GetProperty(StrName, Flags).GetValue(Frm), T)
+        Return DirectCast(ClsField.GetValue(Frm), T)
+    End Function
+
+    Private Function Kinds() As ArrayList
+        Return Field(Of ArrayList)("Cls_DenpyouInfoList")
+    End Function
+
+    ''' <summary>モーダル画面（メッセージ）に「はい」で答えながら処理を実行する</summary>
+    Private Shared Sub RunAnswering(ByVal Act As Action)
+        Using Tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler Tmr.Tick, Sub()
+                                     For Each Dlg As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                         If Dlg.Modal Then Dlg.DialogResult = DialogResult.Yes
+                                     Next
+                                 End Sub
+            Tmr.Start()
+            Act()
+        End Using
+    End Sub
+
+    ''' <summary>P1/P2: 5つの伝票種類が揃い、どの種類も試用版の見本文字入りで1ページ印刷される</summary>
+    <Fact>
+    Public Sub EachSlipKindPrintsOnePage()
+        Assert.Equal(5, Kinds.Count)
+        For IntKind As Integer = 1 To 5
+            Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(IntKind - 1)
+            ClsPub_DenpyouPrint.DenpyouKind = IntKind
+            ClsKind.Cls_PPI = ClsKind.Cls_PPI_List(0).Clone
+            ClsKind.Cls_RunInfo.Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrinterPrint
+            Dim Ctl As New Printing.PreviewPrintController
+            Using Doc As New Printing.PrintDocument
+                AddHandler Doc.PrintPage, ClsKind.Int_Instance_Event_PrintPage
+                Doc.PrintController = Ctl
+                Doc.Print()
+            End Using
+            Dim Pages() As Printing.PreviewPageInfo = Ctl.GetPreviewPageInfo()
+            Assert.Single(Pages)
+            Using Bmp As New Bitmap(Pages(0).Image)
+                Dim BlnInk As Boolean = False
+                For X As Integer = 0 To Bmp.Width - 1 Step 2
+                    For Y As Integer = 0 To Math.Min(Bmp.Height, 60) - 1
+                        If Bmp.GetPixel(X, Y).GetBrightness < 0.5 Then BlnInk = True : Exit For
+                    Next
+                    If BlnInk Then Exit For
+                Next
+                Assert.True(BlnInk, ClsKind.Str_Name)
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>P2: 新規発行で範囲の伝票をPDFプリンターへ印刷すると印刷済が書き戻され、次の新規発行では見つからない</summary>
+    <Fact>
+    Public Sub PrintingMarksTheSlipsPrinted()
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
+        Dim LngNo(1) As Long
+        For I As Integer = 0 To 1
+            Dim ObjSlip As Object = New NSDSystemTable.NSDTbl_Manifest_Wastes_Info With {.Str_JisyaDenpyouNo = (I + 1).ToString("0000000000")}
+            Assert.True(ClsPub_DataFile.Write_DataFile(ObjSlip, 0, IntFileNo, LngNo(I)))
+        Next
+        For Each ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo In Kinds()
+            ClsKind.Cls_Printer_SettingInfoList(0).Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0)
+        Next
+        Field(Of ComboBox)("Cmb_Key").SelectedIndex = 0
+
+        RunAnswering(Sub() CallPrivate("GetSearchDataList", False))
+        For I As Integer = 0 To 1
+            Dim ObjRead As Object = Nothing
+            Dim IntStyle As Integer = 0
+            Assert.True(ClsPub_DataFile.Read_AnyStyleDataFile(ObjRead, 0, IntFileNo, LngNo(I), IntStyle))
+            Assert.True(CBool(ObjRead.GetType.GetField(StrPub_Field_Name_DenpyouPrint).GetValue(ObjRead)))
+        Next
+
+        RunAnswering(Sub() CallPrivate("GetSearchDataList", False))
+        Assert.Equal(0, Field(Of Integer())("IntCls_ReadDenpyouMaxCount")(0))
+    End Sub
+
+    ''' <summary>P3: 検索中に印刷ボタン（中止）を押すと中止の確認を求める</summary>
+    <Fact>
+    Public Sub PrintButtonDuringSearchAsksToStop()
+        GetType(SFrm_PrnMain).GetField("BlnCls_Searching", Flags).SetValue(Frm, True)
+        CallPrivate("Btn_PrintOut_Click_Sub")
+        Assert.True(Field(Of Boolean)("BlnCls_SearchStopCheck"))
+        Assert.False(Field(Of Boolean)("BlnCls_SearchStop"))
+    End Sub
+
+    ''' <summary>P4: 1枚ずつの印刷確認は選んだ答え（次・もう一度・全て・中止）を返す</summary>
+    <Fact>
+    Public Sub PrintCheckAnswersTheCheckedChoice()
+        Using Dlg As New Dialog_PrintCheck With {.PrintCount = 1}
+            Dlg.RB_02.Checked = True
+            Assert.Equal(Dialog_PrintCheck.NSD_PrintCheck_Select_Value.Select_BeforePrint, Dlg.SelectNo)
+            Dlg.RB_03.Checked = True
+            Assert.Equal(Dialog_PrintCheck.NSD_PrintCheck_Select_Value.Select_AllPrint, Dlg.SelectNo)
+            Dlg.RB_04.Checked = True
+            Assert.Equal(Dialog_PrintCheck.NSD_PrintCheck_Select_Value.Select_PrintStop, Dlg.SelectNo)
+        End Using
+    End Sub
+
+    ''' <summary>P5/P7: 伝票種類の印刷設定とレイアウトはパターン毎のファイルに保存され、次の読込みで使われる</summary>
+    <Fact>
+    Public Sub SettingAndLayoutArePerPatternFiles()
+        Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(2)
+        ClsKind.Cls_Printer_SettingInfoList(3).Str_PrinterName = "PDF"
+        ClsKind.Cls_PPI_List(3).EntryItems(1).Sng_Print_Hosei_X = 5
+        Dim ClsInfo As New NSDPrinterInfo
+        ClsInfo.WriteInfo_PrinterSetting(StrFolder, 3, ClsKind.Cls_Printer_SettingInfoList)
+        ClsInfo.WriteInfo_PrinterLayOut(StrFolder, 3, ClsKind.Cls_PPI_List)
+        Assert.True(IO.File.Exists(IO.Path.Combine(StrFolder, "P_Setting_3")))
+        Assert.False(IO.File.Exists(IO.Path.Combine(StrFolder, "P_Setting_2")))
+
+        Dim ClsSettings(10) As NSDPrinterInfo.SettingInfo
+        Dim ClsLayouts(10) As NSDPrinterPrintInfo.NSD_P_LayoutInfo
+        ClsLayouts(3) = ClsKind.Cls_PPI_InitData.Clone
+        ClsInfo.ReadInfo_PrinterSetting(StrFolder, 3, ClsSettings, False)
+        ClsInfo.ReadInfo_PrinterLayOut(StrFolder, 3, ClsLayouts, ClsKind.Cls_PPI_InitData, False)
+        Assert.Equal("PDF", ClsSettings(3).Str_PrinterName)
+        Assert.Equal(5.0F, ClsLayouts(3).EntryItems(1).Sng_Print_Hosei_X)
+    End Sub
+
+    ''' <summary>P10: 設定チェックは用紙に収まらない項目の名前を返す</summary>
+    <Fact>
+    Public Sub FitCheckNamesTheItemOffThePaper()
+        Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(0)
+        ClsPub_DenpyouPrint.DenpyouKind = 1
+        Dim ClsLayout As NSDPrinterPrintInfo.NSD_P_LayoutInfo = ClsKind.Cls_PPI_List(0).Clone
+        Dim ClsSetting As NSDPrinterInfo.SettingInfo = ClsKind.Cls_Printer_SettingInfoList(0)
+        Dim E As New NSDClass.NSD_PrinterInfo.NSDPrintPreviewEventArgs(NSDClass.NSD_PrintPreview_ShowDataStyle.Data_SampleCheck, 0, ClsLayout, ClsSetting)
+        ClsKind.Int_Instance_Event_PrintPreviewShow.Invoke(Frm, E)
+        Assert.False(E.SettingCheckErr)
+
+        ClsLayout.EntryItems(1).Sng_Print_X = 5000
+        E = New NSDClass.NSD_PrinterInfo.NSDPrintPreviewEventArgs(NSDClass.NSD_PrintPreview_ShowDataStyle.Data_SampleCheck, 0, ClsLayout, ClsSetting)
+        ClsKind.Int_Instance_Event_PrintPreviewShow.Invoke(Frm, E)
+        Assert.True(E.SettingCheckErr)
+        Assert.Contains(ClsLayout.EntryItems(1).Str_ItemName, E.SettingCheckErrItem)
+    End Sub
+
+    ''' <summary>P11: 事業者名の参照ボタンは一覧で選んだ事業所の名称を、名称が空なら名前を欄に入れる（"2Or3"）</summary>
+    <Fact>
+    Public Sub HelpListFillsTheFieldWithTheChosenOffice()
+        Dim ObjOffice As Object = New NSDSystemTable.NSDTbl_PBInfo With {.Str_No = "0000000001", .Str_PersonalName = "山田太郎", .Int_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK}
+        Assert.True(ClsPub_DataFile.Write_DataFile(ObjOffice, 0, ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo), 0L))
+        Field(Of ComboBox)("Cmb_Key").SelectedIndex = 4
+        Dim Btn As Button = Field(Of Button)("Btn_Start_Help_01")
+        Dim ClsInfo As SFrm_PrnMain.NSD_PG_HelpListButtonInfo = Btn.Tag
+        Assert.Equal("2Or3", ClsInfo.Str_FieldNo)
+
+        Dim BlnDone As Boolean = False
+        Using Tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler Tmr.Tick, Sub()
+                                     Dim Dlg As SFrm_HelpList = Application.OpenForms.OfType(Of SFrm_HelpList).FirstOrDefault
+                                     If Dlg Is Nothing OrElse BlnDone Then Exit Sub
+                                     BlnDone = True
+                                     GetType(SFrm_HelpList).GetMethod("Btn_SearchData_Click", Flags).Invoke(Dlg, {Nothing, EventArgs.Empty})
+                                     Dlg.LV_Data.Items(0).Selected = True
+                                     Dlg.OK_Button.PerformClick()
+                                 End Sub
+            Tmr.Start()
+            CallPrivate("Btn_HelpList_Click", Btn, EventArgs.Empty)
+        End Using
+        Assert.Equal("山田太郎", ClsInfo.Cls_TextBox.Text)
+    End Sub
+
+    ''' <summary>P13: 桁数自動調整は自社伝票№を伝票№の書式の桁まで0で埋め、桁が足りていればそのまま</summary>
+    <Fact>
+    Public Sub SlipNumberIsPaddedToItsStyle()
+        WriteDenpyouNoInfo(New NSDSystemTable.NSDDenpyouNo_Info With {.Int_DenpyoNoStyle = NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_NO})
+        Dim ClsFile As NSDDataFile.NSD_DataFileInfo = ClsPub_DataFile(ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou))
+        Using Txt As New TextBox With {.Text = "5"}
+            Assert.True(SetAutoNoCount(ClsFile, NSDSystemTable.TableNo.Tbl_Denpyou, 0, Nothing, Txt))
+            Assert.Equal("00000005", Txt.Text)
+            Txt.Text = "123456789"
+            SetAutoNoCount(ClsFile, NSDSystemTable.TableNo.Tbl_Denpyou, 0, Nothing, Txt)
+            Assert.Equal("123456789", Txt.Text)
+        End Using
+    End Sub
+
+    ''' <summary>P18: 終了すると選んでいた検索項目・自動桁数・印刷確認がクライアント設定に保存され、次の起動で読まれる</summary>
+    <Fact>
+    Public Sub ExitSavesTheSelections()
+        StrPub_ProgramIniFileName = IO.Path.Combine(StrFolder, "PrintTests.In2")
+        StrPub_SystemIniFileName = "PrintTests.NSD"
+        Field(Of ComboBox)("Cmb_Key").SelectedIndex = 0
+        Field(Of CheckBox)("Chk_AutoNoCount").Checked = False
+        Field(Of RadioButton)("RB_Check2").Checked = True
+        CallPrivate("SFrm_Main_FormClosed", Frm, New FormClosedEventArgs(CloseReason.UserClosing))
+        ' 終了処理(Pg_End_Dispose)で解放されたモジュールの共通クラスを、他のテストのために作り直す
+        ClsPub_NSDPBPS = New NSDPrintOut
+        ClsPub_AllFont = New NSDClass.NSD_FontInfo.NSDFontInfo
+        ClsPub_CheckFont = New NSDClass.NSD_FontInfo
+        ClsPub_DenpyouSettingFileList = New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileListInfo
+        ClsPub_DenpyouStyleInfo = New ClsSystemMain.NSDDenpyouStyleInfo
+
+        Dim ClsInfo As New ClsSystemMain.NSDPgInfo With {.Str_SystemClientDataFolder = StrFolder}
+        ReadProgramIni(StrPub_ProgramIniFileName, StrPub_SystemIniFileName, ClsInfo)
+        With ClsInfo.Cls_SystemInfo.Cls_SystemCliantInfo
+            Assert.Equal(0, .Int_Print_SearchKind)
+            Assert.False(.Bln_Print_AutoStringCheck)
+            Assert.Equal(1, .Int_Print_CheckNo)
+        End With
+    End Sub
+
+End Class
