@@ -13,27 +13,15 @@ Public Class NSDInfoFile
     Public Property Cryptography As Boolean = False
 
     ''' <summary>
-    ''' 情報ファイル（XML）を読み込む
+    ''' 情報ファイルを読み込む。暗号化された情報ファイルは復号しないので、読み込めない
     ''' </summary>
     ''' <param name="StrVal_FileName">ファイル名</param>
     ''' <param name="ObjRef_Info">読み込んだ情報</param>
     ''' <param name="ClsVal_Type">情報の型</param>
     ''' <param name="ObjVal_Option">未使用</param>
-    ''' <returns>True = 読み込めた。暗号化されたファイルは復号しないので False</returns>
+    ''' <returns>常に False</returns>
     Public Function ReadInfoFile(ByVal StrVal_FileName As String, ByRef ObjRef_Info As Object, ByVal ClsVal_Type As Type, ByVal ObjVal_Option As Object) As Boolean
-        ReadInfoFile = False
-        Try
-            If Cryptography = True Then
-                '復号しない
-                Exit Function
-            End If
-            Using FS As New System.IO.FileStream(StrVal_FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                ObjRef_Info = New System.Xml.Serialization.XmlSerializer(ClsVal_Type).Deserialize(FS)
-            End Using
-            ReadInfoFile = True
-        Catch ex As Exception
-
-        End Try
+        Return False
     End Function
 
     ''' <summary>
