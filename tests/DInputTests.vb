@@ -5,33 +5,6 @@
 ''' </summary>
 Public Class DInputTests
 
-    Private Const BF As System.Reflection.BindingFlags = System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic
-
-    Private Shared Function Run(ByVal Obj As Object, ByVal StrName As String, ParamArray Args() As Object) As Object
-        Return Obj.GetType().GetMethod(StrName, BF).Invoke(Obj, Args)
-    End Function
-
-    Private Shared Function Member(ByVal Obj As Object, ByVal StrName As String) As Object
-        Dim P = Obj.GetType().GetProperty(StrName, BF)
-        If P IsNot Nothing Then Return P.GetValue(Obj)
-        Return Obj.GetType().GetField(StrName, BF).GetValue(Obj)
-    End Function
-
-    ''' <summary>Form1_Load と同じ手順で一般廃棄物管理票 (種類0) を用意する。</summary>
-    Private Shared Function NewForm1Kind0() As DInput3.Form1
-        Dim F As New DInput3.Form1
-        Run(F, "Init_DenpyouComboBox")
-        Dim Kind = CType(CType(Member(F, "Cmb_DenpyouKind"), ComboBox).Items(0), NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
-        If ClsPub_SystemTableWrite Is Nothing Then
-            ClsPub_SystemTableWrite = New NSDSystemTableWrite
-            ClsPub_SystemTableWrite.Init_InputInfo(Nothing, -1, -1)
-        End If
-        Init_ManifestWastes(Kind, New String(99) {}, True, False)
-        Run(F, "InitControl_ManifestWastes", Kind)
-        F.GetType().GetField("Cls_NowDenpyouKind", BF).SetValue(F, Kind)
-        Return F
-    End Function
-
     ''' <summary>読込設定：CSV の列0～2 を 伝票作成 年月日・排出事業者 事業者名・厨芥に（タイトル1行）。</summary>
     Private Shared Sub SetThreeColumns(ByVal Kind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
         With Kind.Cls_Read_FileInfo.Cls_Csv_Info
@@ -46,17 +19,17 @@ Public Class DInputTests
         Dim StrCsv = IO.Path.Combine(StrDir, "data.csv")
         IO.File.WriteAllText(StrCsv, "日付,事業者名,厨芥" & vbCrLf & "2024/05/01,見本商事,120" & vbCrLf)
         Using F = NewForm1Kind0()
-            Dim Kind = CType(Member(F, "Cls_NowDenpyouKind"), NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
+            Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
             SetThreeColumns(Kind)
             Kind.Cls_Read_FileInfo.Cls_Encode = Text.Encoding.UTF8
             ' ファイル選択ダイアログを出さない読込方法（ファイルはコマンド実行と同じく引数で渡す）
-            CType(Member(F, "Cls_NowSettingInfo"), NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo).Int_DataFileStyle = CType(-1, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE)
+            Member(Of NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)(F, "Cls_NowSettingInfo").Int_DataFileStyle = CType(-1, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE)
             Run(F, "DataRead", False, 0, New String() {StrCsv})
 
             Assert.Equal(1, Kind.Cls_ReadData.Count)
-            Assert.Equal("見本商事", CType(Member(F, "Txt_DOP_EName"), TextBox).Text)
-            Assert.Equal("120", CType(Member(F, "Txt_KQ_V_01"), TextBox).Text)
-            Assert.StartsWith("2024", CType(Member(F, "Txt_CreateDate"), TextBox).Text)
+            Assert.Equal("見本商事", Member(Of TextBox)(F, "Txt_DOP_EName").Text)
+            Assert.Equal("120", Member(Of TextBox)(F, "Txt_KQ_V_01").Text)
+            Assert.StartsWith("2024", Member(Of TextBox)(F, "Txt_CreateDate").Text)
         End Using
         IO.Directory.Delete(StrDir, True)
     End Sub
@@ -65,7 +38,7 @@ Public Class DInputTests
     Public Sub D12_D13_DataLayoutFileIsSavedAndReadBack()
         Dim StrFile = IO.Path.Combine(IO.Path.GetTempPath(), "dinput_" & Guid.NewGuid.ToString("N") & ".NDLF")
         Using F = NewForm1Kind0()
-            Dim Kind = CType(Member(F, "Cls_NowDenpyouKind"), NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
+            Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
             SetThreeColumns(Kind)
             ' 保存（TSMI_WriteDataLayoutFile_Click の保存処理）
             Kind.Cls_Read_FileInfo.IntCls_DenpyouStyle = Kind.Int_Kind
@@ -88,17 +61,17 @@ Public Class DInputTests
         Dim StrLayout = IO.Path.Combine(StrDir, "a.NDLF")
         IO.File.WriteAllText(StrLayout, "x")
         Using D As New DInput3.Dialog_CommandLineBat
-            CType(Member(D, "Txt_Set_02"), TextBox).Text = StrLayout
-            CType(Member(D, "Txt_Set_03"), TextBox).Text = IO.Path.Combine(StrDir, "b.csv")
-            CType(Member(D, "Txt_BatName"), TextBox).Text = "run"
-            CType(Member(D, "Txt_SelectFolder"), TextBox).Text = StrDir
+            Member(Of TextBox)(D, "Txt_Set_02").Text = StrLayout
+            Member(Of TextBox)(D, "Txt_Set_03").Text = IO.Path.Combine(StrDir, "b.csv")
+            Member(Of TextBox)(D, "Txt_BatName").Text = "run"
+            Member(Of TextBox)(D, "Txt_SelectFolder").Text = StrDir
             ' 指定フォルダ：RB_SelectFolder の選択時に開くフォルダ選択ダイアログは外して選ぶ
-            Dim Rb = CType(Member(D, "RB_SelectFolder"), RadioButton)
+            Dim Rb = Member(Of RadioButton)(D, "RB_SelectFolder")
             D.GetType().GetProperty("RB_SelectFolder", BF).SetValue(D, Nothing)
             Rb.Checked = True
-            CType(Member(D, "Cmb_Pattern"), ComboBox).Items.AddRange({"指定しない", "0", "1", "2"})
-            CType(Member(D, "Cmb_Pattern"), ComboBox).SelectedIndex = 3
-            CloseDialogsWhile(Sub() Run(D, "OK_Button_Click", Nothing, EventArgs.Empty))
+            Member(Of ComboBox)(D, "Cmb_Pattern").Items.AddRange({"指定しない", "0", "1", "2"})
+            Member(Of ComboBox)(D, "Cmb_Pattern").SelectedIndex = 3
+            Answering(Sub(Frm) Frm.Close(), Sub() Run(D, "OK_Button_Click", Nothing, EventArgs.Empty))
         End Using
         Dim StrText = IO.File.ReadAllText(IO.Path.Combine(StrDir, "run.bat"))
         Assert.Equal(Chr(34) & Application.ExecutablePath & Chr(34) & " /F:""" & StrLayout & """ /D:""" & IO.Path.Combine(StrDir, "b.csv") & """ /P:2" & vbCrLf, StrText)
@@ -128,19 +101,6 @@ Public Class DInputTests
             Mdl_ProgramRegKeyCheck.IntPub_PgCommandLineValueCount = 0
             IO.Directory.Delete(StrDir, True)
         End Try
-    End Sub
-
-    ''' <summary>処理中に開いたメッセージボックスなどのダイアログを閉じる。</summary>
-    Private Shared Sub CloseDialogsWhile(ByVal Act As Action)
-        Using T As New Timer With {.Interval = 200}
-            AddHandler T.Tick, Sub()
-                                   For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                       If Frm.Modal Then Frm.Close()
-                                   Next
-                               End Sub
-            T.Start()
-            Act()
-        End Using
     End Sub
 
 End Class

@@ -1,23 +1,7 @@
 ''' <summary>データエンジン(NSDDataFile): Cls_Main_Init.InitDataFileInfoで登録した新しいデータフォルダに台帳と伝票を記録する</summary>
 <Collection("DataFolder")>
 Public Class EngineTests
-    Implements IDisposable
-
-    Private ReadOnly StrFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "EngineTests_" & Guid.NewGuid().ToString("N"))
-
-    Public Sub New()
-        IO.Directory.CreateDirectory(StrFolder)
-        Mdl_Common.ClsPub_Table = New NSDSystemTable
-        Using ClsInit As New Cls_Main_Init
-            Assert.True(ClsInit.InitDataFileInfo(StrFolder, StrFolder))
-        End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Mdl_Common.ClsPub_DataFile.Dispose()
-        Mdl_Common.ClsPub_DataFile = Nothing
-        IO.Directory.Delete(StrFolder, True)
-    End Sub
+    Inherits DataFolderTest
 
     Private Shared Function NewOffice(ByVal StrNo As String, ByVal StrName As String) As NSDSystemTable.NSDTbl_PBInfo
         Return New NSDSystemTable.NSDTbl_PBInfo With {.Str_No = StrNo, .Str_Name = StrName, .Int_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK}

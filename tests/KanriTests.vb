@@ -2,37 +2,17 @@
 <Collection("DataFolder")>
 Public Class KanriTests
 
-    ''' <summary>モーダル画面（メッセージ・伝票№設定）に「はい/OK」で答えながら処理を実行する</summary>
-    Private Shared Function RunAnswering(ByVal Fnc As Func(Of Object)) As Object
-        Using Tmr As New System.Windows.Forms.Timer With {.Interval = 200}
-            AddHandler Tmr.Tick, Sub()
-                                     For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                         If Frm.Modal = False OrElse Frm.InvokeRequired Then Continue For   ' 他のテストのスレッドの画面には触らない
-                                         If TypeOf Frm Is KanriIn.Dialog_DenpyouNo Then
-                                             Ctrl(Of Button)(Frm, "OK_Button").PerformClick()
-                                         Else
-                                             Frm.DialogResult = DialogResult.Yes
-                                         End If
-                                     Next
-                                 End Sub
-            Tmr.Start()
-            Return Fnc()
-        End Using
-    End Function
-
-    ''' <summary>フォームのコントロール(Friend)を取得する</summary>
-    Private Shared Function Ctrl(Of T)(ByVal Obj As Object, ByVal StrName As String) As T
-        Return DirectCast(Obj.GetType.GetProperty(StrName, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).GetValue(Obj), T)
-    End Function
-
-    ''' <summary>Privateフィールドの値を取得する</summary>
-    Private Shared Function Fld(ByVal Obj As Object, ByVal StrName As String) As Object
-        Return Obj.GetType.GetField(StrName, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).GetValue(Obj)
-    End Function
-
-    ''' <summary>Privateメソッドを呼ぶ</summary>
-    Private Shared Function CallPrivate(ByVal Obj As Object, ByVal StrName As String, ParamArray Args() As Object) As Object
-        Return Obj.GetType.GetMethod(StrName, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(Obj, Args)
+    ''' <summary>モーダル画面（メッセージ・伝票№設定）に「はい/OK」で答えながら Private メソッドを実行する</summary>
+    Private Shared Function RunAnswering(ByVal Obj As Object, ByVal StrName As String) As Object
+        Dim ObjRtn As Object = Nothing
+        Answering(Sub(Frm)
+                      If TypeOf Frm Is KanriIn.Dialog_DenpyouNo Then
+                          Member(Of Button)(Frm, "OK_Button").PerformClick()
+                      Else
+                          Frm.DialogResult = DialogResult.Yes
+                      End If
+                  End Sub, Sub() ObjRtn = Run(Obj, StrName))
+        Return ObjRtn
     End Function
 
     ''' <summary>一時フォルダを SFrm_Main の登録処理でデータ用フォルダとして登録する</summary>
@@ -49,8 +29,8 @@ Public Class KanriTests
         StrPub_ProgramIniFileName = IO.Path.Combine(StrFolder, "KanriTest.In2")
         StrPub_SystemIniFileName = "KanriTest.NSD"
         Using Frm As New KanriIn.SFrm_Main
-            Ctrl(Of TextBox)(Frm, "Txt_DataFolder").Text = StrFolder
-            Assert.True(CBool(RunAnswering(Function() CallPrivate(Frm, "CreateDataFolder"))))
+            Member(Of TextBox)(Frm, "Txt_DataFolder").Text = StrFolder
+            Assert.True(CBool(RunAnswering(Frm, "CreateDataFolder")))
         End Using
         Return StrFolder
     End Function
@@ -83,13 +63,13 @@ Public Class KanriTests
         Dim ClsMasters = ClsPub_DataFile.UseTableName.Cast(Of NSDDataFile.NSD_DataFileInfoName) _
                             .Where(Function(N) ClsPub_DataFile(N.FileNo).DataTableStyle = NSDDataFile.NSD_DATA_TABLE_STYLE.STYLE_MASTER).ToList
         Using Dlg As New KanriIn.Dialog_InputWrite
-            Dim DGV As DataGridView = Ctrl(Of DataGridView)(Dlg, "DGV_Code")
-            CallPrivate(Dlg, "SetControl", True)
+            Dim DGV As DataGridView = Member(Of DataGridView)(Dlg, "DGV_Code")
+            Run(Dlg, "SetControl", True)
             Assert.Equal(ClsMasters.Count, DGV.Rows.Count)
             For IntRow As Integer = 0 To DGV.Rows.Count - 1
                 DGV.Rows(IntRow).Cells(2).Value = 3 + IntRow Mod 5
             Next
-            RunAnswering(Function() CallPrivate(Dlg, "OK_Button_Click_Sub"))
+            RunAnswering(Dlg, "OK_Button_Click_Sub")
         End Using
         Dim ClsInfo As New ClsSystemMain.NSDPgInfo
         Call ReadProgramIni(StrPub_ProgramIniFileName, StrPub_SystemIniFileName, ClsInfo)
@@ -106,18 +86,18 @@ Public Class KanriTests
         IO.File.WriteAllText(StrCsv, "名称" & vbCrLf & "テスト商事" & vbCrLf & "サンプル工業" & vbCrLf, New Text.UTF8Encoding(False))
         Dim ClsName As NSDDataFile.NSD_DataFileInfoName
         Using Dlg As New KanriIn.Dialog_ReadOtherSystemData
-            CallPrivate(Dlg, "Dialog_ReadOtherSystemData_Load", Dlg, EventArgs.Empty)
-            Dim Cmb As ComboBox = Ctrl(Of ComboBox)(Dlg, "Cmb_TableName")
+            Run(Dlg, "Dialog_ReadOtherSystemData_Load", Dlg, EventArgs.Empty)
+            Dim Cmb As ComboBox = Member(Of ComboBox)(Dlg, "Cmb_TableName")
             Cmb.SelectedIndex = 0
             ClsName = DirectCast(Cmb.SelectedItem, NSDDataFile.NSD_DataFileInfoName)
-            Ctrl(Of TextBox)(Dlg, "Txt_File").Text = StrCsv
-            CallPrivate(Dlg, "Read_CSVFile")
-            Dim IntIndex() As Integer = DirectCast(Fld(Dlg, "IntCls_SelectedIndex"), Integer())
-            Dim ClsCell As DataGridViewComboBoxCell = DirectCast(Fld(Dlg, "Cls_ItemCell"), DataGridViewComboBoxCell)
+            Member(Of TextBox)(Dlg, "Txt_File").Text = StrCsv
+            Run(Dlg, "Read_CSVFile")
+            Dim IntIndex() As Integer = Member(Of Integer())(Dlg, "IntCls_SelectedIndex")
+            Dim ClsCell As DataGridViewComboBoxCell = Member(Of DataGridViewComboBoxCell)(Dlg, "Cls_ItemCell")
             For K As Integer = 1 To ClsCell.Items.Count - 1
                 If DirectCast(ClsCell.Items(K), NSD_DenpyoDataInfo.ItemInfo).Name = "名称" Then IntIndex(K) = 0
             Next
-            RunAnswering(Function() CallPrivate(Dlg, "OK_Button_Click_Sub"))
+            RunAnswering(Dlg, "OK_Button_Click_Sub")
         End Using
         Dim ClsFile As NSDDataFile.NSD_DataFileInfo = ClsPub_DataFile(ClsName.FileNo)
         Dim ClsLast As NSDDataFile.NSD_DATA_SearchKeyInfo = Nothing
@@ -135,11 +115,11 @@ Public Class KanriTests
         For Each IntKind As Integer In {0, 1}
             If IntKind = 1 Then IO.File.Delete(StrFile)
             Using Dlg As New KanriIn.Dialog_Backup
-                CallPrivate(Dlg, "Dialog_Backup_Load", Dlg, EventArgs.Empty)
-                Ctrl(Of ComboBox)(Dlg, "Cmb_Kind").SelectedIndex = IntKind
-                Ctrl(Of ComboBox)(Dlg, "Cmb_Contents").SelectedIndex = 0
-                Ctrl(Of TextBox)(Dlg, "Txt_Folder").Text = StrBackup
-                RunAnswering(Function() CallPrivate(Dlg, "OK_Button_Click_Sub"))
+                Run(Dlg, "Dialog_Backup_Load", Dlg, EventArgs.Empty)
+                Member(Of ComboBox)(Dlg, "Cmb_Kind").SelectedIndex = IntKind
+                Member(Of ComboBox)(Dlg, "Cmb_Contents").SelectedIndex = 0
+                Member(Of TextBox)(Dlg, "Txt_Folder").Text = StrBackup
+                RunAnswering(Dlg, "OK_Button_Click_Sub")
             End Using
             If IntKind = 0 Then Assert.NotEmpty(IO.Directory.GetFiles(IO.Path.Combine(StrBackup, "BK-DataFolder"), "*.gz"))
         Next
@@ -151,7 +131,7 @@ Public Class KanriTests
     Public Sub RootFolderChoiceIsSaved()
         RegisterNewFolder()
         Using Frm As New KanriIn.SFrm_Main
-            Ctrl(Of CheckBox)(Frm, "Chk_RootFolder_MyComputer").Checked = True
+            Member(Of CheckBox)(Frm, "Chk_RootFolder_MyComputer").Checked = True
         End Using
         Dim ClsInfo As New ClsSystemMain.NSDPgInfo
         Call ReadProgramIni(StrPub_ProgramIniFileName, StrPub_SystemIniFileName, ClsInfo)
@@ -163,10 +143,10 @@ Public Class KanriTests
     Public Sub MoveOrderIsWrittenForTheSlip()
         Dim StrFolder As String = RegisterNewFolder()
         Using Dlg As New KanriIn.Dialog_DenpyouMove
-            CallPrivate(Dlg, "Dialog_DenpyouMove_Load", Dlg, EventArgs.Empty)
-            Ctrl(Of ComboBox)(Dlg, "Cmb_DenpyouName").SelectedIndex = 0
+            Run(Dlg, "Dialog_DenpyouMove_Load", Dlg, EventArgs.Empty)
+            Member(Of ComboBox)(Dlg, "Cmb_DenpyouName").SelectedIndex = 0
             Assert.Empty(IO.Directory.GetFiles(StrFolder, "*_MoveInfo_1.NSD"))
-            RunAnswering(Function() CallPrivate(Dlg, "OK_Button_Click_Sub"))
+            RunAnswering(Dlg, "OK_Button_Click_Sub")
         End Using
         Assert.NotEmpty(IO.Directory.GetFiles(StrFolder, "*_MoveInfo_1.NSD"))
     End Sub

@@ -1,10 +1,8 @@
 ''' <summary>事業所台帳登録(ManifestPBIn の SFrm_PBMain)と№変更(TblWrite の Dialog_ChangeNo)のジョブ</summary>
 <Collection("DataFolder")>
 Public Class PBInTests
-    Implements IDisposable
+    Inherits DataFolderTest
 
-    Private Const Flags As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.Instance
-    Private ReadOnly StrFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "pbin_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Frm As Manifest_PBIn.SFrm_PBMain
     Private ReadOnly LstMsg As New List(Of String)
     Private Answer As DialogResult = DialogResult.Yes
@@ -12,62 +10,37 @@ Public Class PBInTests
 
     ''' <summary>新しいデータフォルダを登録し、事業所台帳登録を他の登録画面からの呼出し(CallDenpyouIn)で開く</summary>
     Public Sub New()
-        IO.Directory.CreateDirectory(StrFolder)
-        ClsPub_PgInfo = New ClsSystemMain.NSDPgInfo With {.Str_SystemDataFolder = StrFolder, .Str_SystemClientDataFolder = StrFolder}
         ' 起動時(SetDefaultPgInfo)の既定: 台帳の№は5桁
         ClsPub_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo = Enumerable.Repeat(5, 14).ToArray
         ClsPub_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo = Enumerable.Repeat(True, 14).ToArray
-        ClsPub_Table = New NSDSystemTable
         ClsPub_SystemTableWrite = Nothing
-        Using ClsInit As New Cls_Main_Init
-            Assert.True(ClsInit.InitDataFileInfo(StrFolder, StrFolder))
-        End Using
         Frm = New Manifest_PBIn.SFrm_PBMain
         Frm.GetType.GetProperty("CallDenpyouIn").SetValue(Frm, True)
         Answering(Sub() Frm.Show())
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         Frm.Dispose()
         ClsPub_SystemTableWrite = Nothing
-        ClsPub_DataFile.Dispose()
-        ClsPub_DataFile = Nothing
-        IO.Directory.Delete(StrFolder, True)
+        MyBase.Dispose()
     End Sub
 
     ''' <summary>メッセージには Answer で、その他のモーダル画面には OnDialog で答えながら実行する</summary>
     Private Sub Answering(ByVal Act As Action)
-        Using Tmr As New Timer With {.Interval = 100}
-            AddHandler Tmr.Tick, Sub()
-                                     For Each Dlg As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                         If Dlg.Modal = False Then Continue For
-                                         If Dlg.GetType.Name = "MessageBoxForm" Then
-                                             LstMsg.Add(CStr(Dlg.GetType.GetField("msgbox_text", Flags).GetValue(Dlg)).TrimEnd("　"c))
-                                             Dlg.DialogResult = Answer
-                                         ElseIf OnDialog IsNot Nothing Then
-                                             Dim ActDlg As Action(Of Form) = OnDialog
-                                             OnDialog = Nothing
-                                             ActDlg(Dlg)
-                                         End If
-                                     Next
-                                 End Sub
-            Tmr.Start()
-            Act()
-        End Using
+        TestSupport.Answering(Sub(Dlg)
+                                  If Dlg.GetType.Name = "MessageBoxForm" Then
+                                      LstMsg.Add(Member(Of String)(Dlg, "msgbox_text").TrimEnd("　"c))
+                                      Dlg.DialogResult = Answer
+                                  ElseIf OnDialog IsNot Nothing Then
+                                      Dim ActDlg As Action(Of Form) = OnDialog
+                                      OnDialog = Nothing
+                                      ActDlg(Dlg)
+                                  End If
+                              End Sub, Act, 100)
     End Sub
 
-    Private Shared Function Member(ByVal Obj As Object, ByVal StrName As String) As Object
-        Dim ClsField As System.Reflection.FieldInfo = Obj.GetType.GetField(StrName, Flags)
-        If ClsField IsNot Nothing Then Return ClsField.GetValue(Obj)
-        Return Obj.GetType.GetProperty(StrName, Flags).GetValue(Obj)
-    End Function
-
-    Private Shared Function Run(ByVal Obj As Object, ByVal StrName As String, ParamArray Args() As Object) As Object
-        Return Obj.GetType.GetMethod(StrName, Flags).Invoke(Obj, Args)
-    End Function
-
     Private Function Box(ByVal StrName As String) As TextBox
-        Return CType(Member(Frm, StrName), TextBox)
+        Return Member(Of TextBox)(Frm, StrName)
     End Function
 
     ''' <summary>画面の入力で事業所を登録する(番号の自動設定のあと)</summary>
@@ -104,8 +77,8 @@ Public Class PBInTests
     Public Sub EmptyNumberIsAskedThroughInputCode()
         OnDialog = Sub(Dlg)
                        Assert.IsType(Of Manifest_PBIn.Dialog_InputCode)(Dlg)
-                       CType(Member(Dlg, "Txt_CodeNo"), TextBox).Text = "00777"
-                       CType(Member(Dlg, "OK_Button"), Button).PerformClick()
+                       Member(Of TextBox)(Dlg, "Txt_CodeNo").Text = "00777"
+                       Member(Of Button)(Dlg, "OK_Button").PerformClick()
                    End Sub
         WriteOffice("", "佐藤工業")
         Assert.Equal("佐藤工業", ReadOffice("00777").Str_Name)
@@ -120,7 +93,7 @@ Public Class PBInTests
         Run(Frm, "SetNewNoInputText")
         Assert.Equal("山田商事", Box("Txt_Name").Text)
         Box("Txt_Name").Text = "山田商事(株)"
-        CType(Member(Frm, "Cmb_UseKind"), ComboBox).SelectedIndex = 1
+        Member(Of ComboBox)(Frm, "Cmb_UseKind").SelectedIndex = 1
         Answering(Sub() Run(Frm, "WriteData"))
         Assert.Equal("山田商事(株)", ReadOffice("00100").Str_Name)
         Assert.Equal(NSDDataFile.NSD_DATA_USE_KIND.USE_STOP, CType(ReadOffice("00100").Int_UseKind, NSDDataFile.NSD_DATA_USE_KIND))
@@ -129,7 +102,7 @@ Public Class PBInTests
         Box("Txt_No").Text = "00100"
         Run(Frm, "SetNewNoInputText")
         Dim ObjOther As Object = Nothing
-        Dim LngNo As Long = CLng(Member(Frm, "IntCls64_ReadDataID"))
+        Dim LngNo As Long = Member(Of Long)(Frm, "IntCls64_ReadDataID")
         Dim IntChange As Integer = 0
         Assert.True(ClsPub_DataFile.Read_DataFile(ObjOther, IntChange, ClsPub_Table.IntPub_TableFileNo(2), LngNo))
         Assert.True(ClsPub_DataFile.Write_DataFile(ObjOther, IntChange, ClsPub_Table.IntPub_TableFileNo(2), LngNo))
@@ -144,9 +117,9 @@ Public Class PBInTests
     Public Sub FirstAndLastButtonsShowRecords()
         WriteOffice("00001", "一番")
         WriteOffice("00002", "二番")
-        CType(Member(Frm, "Btn_LastData"), Button).PerformClick()
+        Member(Of Button)(Frm, "Btn_LastData").PerformClick()
         Assert.Equal("二番", Box("Txt_Name").Text)
-        CType(Member(Frm, "Btn_FirstData"), Button).PerformClick()
+        Member(Of Button)(Frm, "Btn_FirstData").PerformClick()
         Assert.Equal("一番", Box("Txt_Name").Text)
     End Sub
 
@@ -154,12 +127,12 @@ Public Class PBInTests
     <Fact>
     Public Sub NewClearsTheScreenOrKeepsTheLoadedData()
         WriteOffice("00001", "一番")
-        CType(Member(Frm, "Btn_FirstData"), Button).PerformClick()
+        Member(Of Button)(Frm, "Btn_FirstData").PerformClick()
         Answer = DialogResult.No
         Answering(Sub() Run(Frm, "ClearData", True))
         Assert.Equal("", Box("Txt_Name").Text)
         Assert.Equal("00002", Box("Txt_No").Text)
-        CType(Member(Frm, "Btn_FirstData"), Button).PerformClick()
+        Member(Of Button)(Frm, "Btn_FirstData").PerformClick()
         Answer = DialogResult.Yes
         Answering(Sub() Run(Frm, "ClearData", True))
         Assert.Equal("一番", Box("Txt_Name").Text)
@@ -172,11 +145,11 @@ Public Class PBInTests
         WriteOffice("00001", "一番")
         WriteOffice("00002", "二番")
         WriteOffice("00003", "三番")
-        Dim TxtSearch As TextBox = CType(Member(Frm, "Cls_SearchTextBox"), NSDTextBox())(0).SetTextBox
+        Dim TxtSearch As TextBox = Member(Of NSDTextBox())(Frm, "Cls_SearchTextBox")(0).SetTextBox
         TxtSearch.Text = "00002"
         Answering(Sub() Run(Frm, "Txt_SearchTextBox_KeyDown", TxtSearch, New KeyEventArgs(Keys.Return)))
         Assert.Equal("二番", Box("Txt_Name").Text)
-        Assert.Equal(2, CType(Member(Frm, "Cls_SearchKeyList"), Array).Length)
+        Assert.Equal(2, Member(Of Array)(Frm, "Cls_SearchKeyList").Length)
         TxtSearch.Text = "00009"
         Answering(Sub() Run(Frm, "Txt_SearchTextBox_KeyDown", TxtSearch, New KeyEventArgs(Keys.Return)))
         Assert.Contains("検索データが見つかりません。", LstMsg)
@@ -188,11 +161,11 @@ Public Class PBInTests
         WriteOffice("00001", "一番")
         WriteOffice("00002", "二番")
         OnDialog = Sub(Dlg)
-                       CType(Member(Dlg, "Btn_SearchData"), Button).PerformClick()
-                       CType(Member(Dlg, "LV_Data"), ListView).Items(1).Selected = True
-                       CType(Member(Dlg, "OK_Button"), Button).PerformClick()
+                       Member(Of Button)(Dlg, "Btn_SearchData").PerformClick()
+                       Member(Of ListView)(Dlg, "LV_Data").Items(1).Selected = True
+                       Member(Of Button)(Dlg, "OK_Button").PerformClick()
                    End Sub
-        Answering(Sub() CType(Member(Frm, "Btn_HelpList"), Button).PerformClick())
+        Answering(Sub() Member(Of Button)(Frm, "Btn_HelpList").PerformClick())
         Assert.Equal("二番", Box("Txt_Name").Text)
     End Sub
 
@@ -201,7 +174,7 @@ Public Class PBInTests
     Public Sub KanaButtonBuildsTheReading()
         Box("Txt_Name").Text = "やまだ商事"
         Box("Txt_PersonalName").Text = "たろう"
-        CType(Member(Frm, "Btn_KanaName"), Button).PerformClick()
+        Member(Of Button)(Frm, "Btn_KanaName").PerformClick()
         Assert.Equal("ヤマダ商事 タロウ", Box("Txt_KanaName").Text)
     End Sub
 
@@ -211,13 +184,13 @@ Public Class PBInTests
         Dim IntGyousyu As Integer = NSDSystemTable.TableNo.Tbl_Gyousyu
         Using FrmW As New Manifest_PBIn.SFrm_WriteMain With {.CallDenpyouIn = True, .StartTableNo = IntGyousyu}
             FrmW.Show()
-            Dim TxtFields() As TextBox = CType(Member(FrmW, "Txt_Field"), TextBox())
+            Dim TxtFields() As TextBox = Member(Of TextBox())(FrmW, "Txt_Field")
             TxtFields(0).Text = "05"
             TxtFields(2).Text = "製造業"
-            Answering(Sub() CType(Member(FrmW, "Btn_Write"), Button).PerformClick())
+            Answering(Sub() Member(Of Button)(FrmW, "Btn_Write").PerformClick())
             Assert.Equal("登録しました。", LstMsg.Last)
             TxtFields(0).Text = "05"
-            Answering(Sub() CType(Member(FrmW, "Btn_Write"), Button).PerformClick())
+            Answering(Sub() Member(Of Button)(FrmW, "Btn_Write").PerformClick())
             Assert.StartsWith("同一の", LstMsg.Last)
         End Using
 
@@ -239,10 +212,10 @@ Public Class PBInTests
         ClsPub_DataFile.GetSearchOneData(ClsPub_DataFile(IntFileNo), 0, "00001", 1, {NSDDataFile.NSD_DATA_USE_KIND.USE_OK}, ClsKeys)
         Using Dlg As New TblWrite.Dialog_ChangeNo With {.TitleName = "事業所№の変更", .RecodeNo = ClsKeys(0).Int64_RecodeNo, .TableNo = 2, .FileInfo = ClsPub_DataFile.GetFileInfo(2)}
             Dlg.Show()
-            Dim TxtNew As TextBox = CType(Member(Dlg, "Txt_NewNo"), TextBox)
+            Dim TxtNew As TextBox = Member(Of TextBox)(Dlg, "Txt_NewNo")
             Dim Press As Func(Of String, String) = Function(StrNo)
                                                        TxtNew.Text = StrNo
-                                                       Answering(Sub() CType(Member(Dlg, "OK_Button"), Button).PerformClick())
+                                                       Answering(Sub() Member(Of Button)(Dlg, "OK_Button").PerformClick())
                                                        Return LstMsg.LastOrDefault
                                                    End Function
             Assert.Equal("新しい№が入力されていません。", Press(" "))
@@ -263,12 +236,12 @@ Public Class PBInTests
     <Fact>
     Public Sub MenuChangesTheShownOfficeNumber()
         WriteOffice("00001", "一番")
-        CType(Member(Frm, "Btn_FirstData"), Button).PerformClick()
+        Member(Of Button)(Frm, "Btn_FirstData").PerformClick()
         OnDialog = Sub(Dlg)
-                       CType(Member(Dlg, "Txt_NewNo"), TextBox).Text = "00009"
-                       CType(Member(Dlg, "OK_Button"), Button).PerformClick()
+                       Member(Of TextBox)(Dlg, "Txt_NewNo").Text = "00009"
+                       Member(Of Button)(Dlg, "OK_Button").PerformClick()
                    End Sub
-        Answering(Sub() CType(Member(Frm, "TSMI_ChangeNo"), ToolStripMenuItem).PerformClick())
+        Answering(Sub() Member(Of ToolStripMenuItem)(Frm, "TSMI_ChangeNo").PerformClick())
         Assert.Equal("00009", Box("Txt_No").Text)
         Assert.Equal("一番", ReadOffice("00009").Str_Name)
         Assert.Null(ReadOffice("00001"))
@@ -279,13 +252,13 @@ Public Class PBInTests
     Public Sub MemoIsEditedInDialogMemo()
         Box("Txt_Memo").Text = "前のメモ"
         OnDialog = Sub(Dlg)
-                       CType(Member(Dlg, "Txt_Memo"), TextBox).Text &= vbCrLf & "追記"
-                       CType(Member(Dlg, "OK_Button"), Button).PerformClick()
+                       Member(Of TextBox)(Dlg, "Txt_Memo").Text &= vbCrLf & "追記"
+                       Member(Of Button)(Dlg, "OK_Button").PerformClick()
                    End Sub
-        Answering(Sub() CType(Member(Frm, "Btn_Memo"), Button).PerformClick())
+        Answering(Sub() Member(Of Button)(Frm, "Btn_Memo").PerformClick())
         Assert.Equal("前のメモ" & vbCrLf & "追記", Box("Txt_Memo").Text)
-        OnDialog = Sub(Dlg) CType(Member(Dlg, "Cancel_Button"), Button).PerformClick()
-        Answering(Sub() CType(Member(Frm, "Btn_Memo"), Button).PerformClick())
+        OnDialog = Sub(Dlg) Member(Of Button)(Dlg, "Cancel_Button").PerformClick()
+        Answering(Sub() Member(Of Button)(Frm, "Btn_Memo").PerformClick())
         Assert.Equal("前のメモ" & vbCrLf & "追記", Box("Txt_Memo").Text)
     End Sub
 

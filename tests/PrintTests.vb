@@ -1,22 +1,14 @@
 ''' <summary>伝票印刷(SFrm_PrnMain)の仕事: 伝票種類の準備、印刷、印刷済の書き戻し、確認、設定ファイル、設定チェック、桁数調整</summary>
 <Collection("DataFolder")>
 Public Class PrintTests
-    Implements IDisposable
+    Inherits DataFolderTest
 
-    Private Const Flags As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
-    Private ReadOnly StrFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "PrintTests_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Frm As SFrm_PrnMain
     Private ReadOnly StrPicFile As String = IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "PicFile.xml")
     Private ReadOnly BlnPicFileCopied As Boolean
 
     ''' <summary>データ用フォルダを登録し、SFrm_PrnMain の起動と同じ順に検索項目と伝票種類を準備する</summary>
     Public Sub New()
-        IO.Directory.CreateDirectory(StrFolder)
-        ClsPub_PgInfo = New ClsSystemMain.NSDPgInfo With {.Str_SystemDataFolder = StrFolder, .Str_SystemClientDataFolder = StrFolder}
-        ClsPub_Table = New NSDSystemTable
-        Using ClsInit As New Cls_Main_Init
-            Assert.True(ClsInit.InitDataFileInfo(StrFolder, StrFolder))
-        End Using
         ' 伝票画像の一覧 PicFile.xml は実行ファイルの横から読まれる（テストでは testhost の横に一時的に置く）
         If Not IO.File.Exists(StrPicFile) Then
             IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PicFile.xml"), StrPicFile)
@@ -24,47 +16,22 @@ Public Class PrintTests
         End If
         ClsPub_DenpyouPrint = New NSDDenpyouPrint
         Frm = New SFrm_PrnMain
-        CallPrivate("SetTextBoxInitInfo")
-        CallPrivate("SetControl")
-        CallPrivate("Init_DenpyouInfo")
+        Run(Frm, "SetTextBoxInitInfo")
+        Run(Frm, "SetControl")
+        Run(Frm, "Init_DenpyouInfo")
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         Frm.Dispose()
         If BlnPicFileCopied Then IO.File.Delete(StrPicFile)
         ' 伝票種類ごとの実行情報は種類番号の位置に作られるので、他の画面（002 の抄票 0～5）のために空に戻す
         ClsPub_Denpyou_PRunInfo = Nothing
-        If ClsPub_DataFile IsNot Nothing Then ClsPub_DataFile.Dispose()
-        ClsPub_DataFile = Nothing
-        IO.Directory.Delete(StrFolder, True)
+        MyBase.Dispose()
     End Sub
-
-    Private Function CallPrivate(ByVal StrName As String, ParamArray Args() As Object) As Object
-        Return GetType(SFrm_PrnMain).GetMethod(StrName, Flags).Invoke(Frm, Args)
-    End Function
-
-    Private Function Field(Of T)(ByVal StrName As String) As T
-        Dim ClsField As System.Reflection.FieldInfo = GetType(SFrm_PrnMain).GetField(StrName, Flags)
-        If ClsField Is Nothing Then Return DirectCast(GetType(SFrm_PrnMain).GetProperty(StrName, Flags).GetValue(Frm), T)
-        Return DirectCast(ClsField.GetValue(Frm), T)
-    End Function
 
     Private Function Kinds() As ArrayList
-        Return Field(Of ArrayList)("Cls_DenpyouInfoList")
+        Return Member(Of ArrayList)(Frm, "Cls_DenpyouInfoList")
     End Function
-
-    ''' <summary>モーダル画面（メッセージ）に「はい」で答えながら処理を実行する</summary>
-    Private Shared Sub RunAnswering(ByVal Act As Action)
-        Using Tmr As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler Tmr.Tick, Sub()
-                                     For Each Dlg As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                         If Dlg.Modal Then Dlg.DialogResult = DialogResult.Yes
-                                     Next
-                                 End Sub
-            Tmr.Start()
-            Act()
-        End Using
-    End Sub
 
     ''' <summary>P1/P2: 5つの伝票種類が揃い、どの種類も試用版の見本文字入りで1ページ印刷される</summary>
     <Fact>
@@ -108,9 +75,9 @@ Public Class PrintTests
         For Each ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo In Kinds()
             ClsKind.Cls_Printer_SettingInfoList(0).Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0)
         Next
-        Field(Of ComboBox)("Cmb_Key").SelectedIndex = 0
+        Member(Of ComboBox)(Frm, "Cmb_Key").SelectedIndex = 0
 
-        RunAnswering(Sub() CallPrivate("GetSearchDataList", False))
+        Answering(Sub(Dlg) Dlg.DialogResult = DialogResult.Yes, Sub() Run(Frm, "GetSearchDataList", False), 100)
         For I As Integer = 0 To 1
             Dim ObjRead As Object = Nothing
             Dim IntStyle As Integer = 0
@@ -118,17 +85,17 @@ Public Class PrintTests
             Assert.True(CBool(ObjRead.GetType.GetField(StrPub_Field_Name_DenpyouPrint).GetValue(ObjRead)))
         Next
 
-        RunAnswering(Sub() CallPrivate("GetSearchDataList", False))
-        Assert.Equal(0, Field(Of Integer())("IntCls_ReadDenpyouMaxCount")(0))
+        Answering(Sub(Dlg) Dlg.DialogResult = DialogResult.Yes, Sub() Run(Frm, "GetSearchDataList", False), 100)
+        Assert.Equal(0, Member(Of Integer())(Frm, "IntCls_ReadDenpyouMaxCount")(0))
     End Sub
 
     ''' <summary>P3: 検索中に印刷ボタン（中止）を押すと中止の確認を求める</summary>
     <Fact>
     Public Sub PrintButtonDuringSearchAsksToStop()
-        GetType(SFrm_PrnMain).GetField("BlnCls_Searching", Flags).SetValue(Frm, True)
-        CallPrivate("Btn_PrintOut_Click_Sub")
-        Assert.True(Field(Of Boolean)("BlnCls_SearchStopCheck"))
-        Assert.False(Field(Of Boolean)("BlnCls_SearchStop"))
+        GetType(SFrm_PrnMain).GetField("BlnCls_Searching", BF).SetValue(Frm, True)
+        Run(Frm, "Btn_PrintOut_Click_Sub")
+        Assert.True(Member(Of Boolean)(Frm, "BlnCls_SearchStopCheck"))
+        Assert.False(Member(Of Boolean)(Frm, "BlnCls_SearchStop"))
     End Sub
 
     ''' <summary>P4: 1枚ずつの印刷確認は選んだ答え（次・もう一度・全て・中止）を返す</summary>
@@ -188,24 +155,20 @@ Public Class PrintTests
     Public Sub HelpListFillsTheFieldWithTheChosenOffice()
         Dim ObjOffice As Object = New NSDSystemTable.NSDTbl_PBInfo With {.Str_No = "0000000001", .Str_PersonalName = "山田太郎", .Int_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK}
         Assert.True(ClsPub_DataFile.Write_DataFile(ObjOffice, 0, ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo), 0L))
-        Field(Of ComboBox)("Cmb_Key").SelectedIndex = 4
-        Dim Btn As Button = Field(Of Button)("Btn_Start_Help_01")
+        Member(Of ComboBox)(Frm, "Cmb_Key").SelectedIndex = 4
+        Dim Btn As Button = Member(Of Button)(Frm, "Btn_Start_Help_01")
         Dim ClsInfo As SFrm_PrnMain.NSD_PG_HelpListButtonInfo = Btn.Tag
         Assert.Equal("2Or3", ClsInfo.Str_FieldNo)
 
         Dim BlnDone As Boolean = False
-        Using Tmr As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler Tmr.Tick, Sub()
-                                     Dim Dlg As SFrm_HelpList = Application.OpenForms.OfType(Of SFrm_HelpList).FirstOrDefault
-                                     If Dlg Is Nothing OrElse BlnDone Then Exit Sub
-                                     BlnDone = True
-                                     GetType(SFrm_HelpList).GetMethod("Btn_SearchData_Click", Flags).Invoke(Dlg, {Nothing, EventArgs.Empty})
-                                     Dlg.LV_Data.Items(0).Selected = True
-                                     Dlg.OK_Button.PerformClick()
-                                 End Sub
-            Tmr.Start()
-            CallPrivate("Btn_HelpList_Click", Btn, EventArgs.Empty)
-        End Using
+        Answering(Sub(F)
+                      Dim Dlg As SFrm_HelpList = TryCast(F, SFrm_HelpList)
+                      If Dlg Is Nothing OrElse BlnDone Then Exit Sub
+                      BlnDone = True
+                      Run(Dlg, "Btn_SearchData_Click", Nothing, EventArgs.Empty)
+                      Dlg.LV_Data.Items(0).Selected = True
+                      Dlg.OK_Button.PerformClick()
+                  End Sub, Sub() Run(Frm, "Btn_HelpList_Click", Btn, EventArgs.Empty), 100)
         Assert.Equal("山田太郎", ClsInfo.Cls_TextBox.Text)
     End Sub
 
@@ -228,10 +191,10 @@ Public Class PrintTests
     Public Sub ExitSavesTheSelections()
         StrPub_ProgramIniFileName = IO.Path.Combine(StrFolder, "PrintTests.In2")
         StrPub_SystemIniFileName = "PrintTests.NSD"
-        Field(Of ComboBox)("Cmb_Key").SelectedIndex = 0
-        Field(Of CheckBox)("Chk_AutoNoCount").Checked = False
-        Field(Of RadioButton)("RB_Check2").Checked = True
-        CallPrivate("SFrm_Main_FormClosed", Frm, New FormClosedEventArgs(CloseReason.UserClosing))
+        Member(Of ComboBox)(Frm, "Cmb_Key").SelectedIndex = 0
+        Member(Of CheckBox)(Frm, "Chk_AutoNoCount").Checked = False
+        Member(Of RadioButton)(Frm, "RB_Check2").Checked = True
+        Run(Frm, "SFrm_Main_FormClosed", Frm, New FormClosedEventArgs(CloseReason.UserClosing))
         ' 終了処理(Pg_End_Dispose)で解放されたモジュールの共通クラスを、他のテストのために作り直す
         ClsPub_NSDPBPS = New NSDPrintOut
         ClsPub_AllFont = New NSDClass.NSD_FontInfo.NSDFontInfo

@@ -13,19 +13,11 @@ Public Class StartTests
     Public Sub CancelOnTheRegistrationFormRunsAsTrial()
         ' 起動時と同じ Fnc_RegInputShow で SFrm_RegKeyInput を開き、＜キャンセル＞を押す
         Dim BlnShown As Boolean = False
-        Using ClsTimer As New Windows.Forms.Timer With {.Interval = 200}
-            AddHandler ClsTimer.Tick,
-                Sub()
-                    Dim Frm As SFrm_RegKeyInput = Application.OpenForms.OfType(Of SFrm_RegKeyInput).FirstOrDefault
-                    If Frm IsNot Nothing Then
-                        ClsTimer.Stop()
-                        BlnShown = True
-                        Frm._Command1_1.PerformClick()
-                    End If
-                End Sub
-            ClsTimer.Start()
-            Assert.False(Mdl_ProgramRegKeyCheck.Fnc_RegInputShow(Now, IntPub_ProgramSerialNo, IntPub_ProgramSerialNoDummy, False, False))
-        End Using
+        Answering(Sub(Frm)
+                      If BlnShown OrElse TypeOf Frm IsNot SFrm_RegKeyInput Then Exit Sub
+                      BlnShown = True
+                      CType(Frm, SFrm_RegKeyInput)._Command1_1.PerformClick()
+                  End Sub, Sub() Assert.False(Mdl_ProgramRegKeyCheck.Fnc_RegInputShow(Now, IntPub_ProgramSerialNo, IntPub_ProgramSerialNoDummy, False, False)))
         Assert.True(BlnShown)
         Assert.False(Mdl_ProgramRegKeyCheck.BlnPub_SampleProgram)
         ' ライセンス情報がないので簡易版(0,1)にはならず、SFrm_PrnMain は閉じないで続ける

@@ -1,40 +1,16 @@
 ''' <summary>stubs/ の部品（issue 4, 5）を、使う側の画面・処理から確かめる</summary>
 <Collection("DataFolder")>
 Public Class StubTests
-    Implements IDisposable
-
-    Private Const BF = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
-    Private ReadOnly StrFolder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "StubTests_" & Guid.NewGuid().ToString("N"))).FullName
+    Inherits DataFolderTest
 
     Public Sub New()
-        ClsPub_PgInfo = New ClsSystemMain.NSDPgInfo
-        ClsPub_PgInfo.Str_SystemDataFolder = StrFolder
-        ClsPub_PgInfo.Str_SystemClientDataFolder = IO.Directory.CreateDirectory(IO.Path.Combine(StrFolder, "ClientData")).FullName
+        MyBase.New(True)
         With ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_SystemColorInfo   '起動時と同じく色名から
             .Color_InputTextBackColor = ColorTranslator.FromHtml(.Str_InputTextBackColor)
             .Color_TextForColor = ColorTranslator.FromHtml(.Str_TextForColor)
             .Color_TitleForColor = ColorTranslator.FromHtml(.Str_TitleForColor)
         End With
-        ClsPub_Table = New NSDSystemTable
-        Using ClsInit As New Cls_Main_Init
-            Assert.True(ClsInit.InitDataFileInfo(StrFolder, ClsPub_PgInfo.Str_SystemClientDataFolder, Cls_Main_Init.NSD_Program_Style.PG_DataOut))
-        End Using
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ClsPub_DataFile.Dispose()
-        ClsPub_DataFile = Nothing
-        IO.Directory.Delete(StrFolder, True)
-    End Sub
-
-    Private Shared Function Run(ByVal Obj As Object, ByVal StrName As String, ParamArray Args() As Object) As Object
-        Return Obj.GetType().GetMethod(StrName, BF).Invoke(Obj, Args)
-    End Function
-
-    Private Shared Function Member(Of T)(ByVal Obj As Object, ByVal StrName As String) As T
-        Dim P = Obj.GetType().GetProperty(StrName, BF)
-        Return CType(If(P IsNot Nothing, P.GetValue(Obj), Obj.GetType().GetField(StrName, BF).GetValue(Obj)), T)
-    End Function
 
     Private Shared Function Paint(ByVal Ctrl As Control) As Bitmap
         Dim Bmp As New Bitmap(Ctrl.Width, Ctrl.Height)
@@ -43,15 +19,6 @@ Public Class StubTests
         End Using
         Return Bmp
     End Function
-
-    ''' <summary>開いたモーダル画面に Act で答えながら Fnc を実行する</summary>
-    Private Shared Sub Answering(ByVal Act As Action(Of Form), ByVal Fnc As Action)
-        Using Tmr As New Timer With {.Interval = 200}
-            AddHandler Tmr.Tick, Sub() Array.ForEach(Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToArray, Act)
-            Tmr.Start()
-            Fnc()
-        End Using
-    End Sub
 
     ''' <summary>Load と同じ手順で SFrm_PrnMain のコントロールを設定する</summary>
     Private Shared Function NewPrnMain() As SFrm_PrnMain
@@ -127,15 +94,7 @@ Public Class StubTests
     <Fact>
     Public Sub SlipDateButtonTakesTheDoubleClickedCalendarDate()
         ' 002：作成日付のボタンで開く Dialog_Calender の日付をダブルクリック
-        Using F As New DInput3.Form1
-            Run(F, "Init_DenpyouComboBox")
-            Dim Kind = CType(Member(Of ComboBox)(F, "Cmb_DenpyouKind").Items(0), NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
-            If ClsPub_SystemTableWrite Is Nothing Then
-                ClsPub_SystemTableWrite = New NSDSystemTableWrite
-                ClsPub_SystemTableWrite.Init_InputInfo(Nothing, -1, -1)
-            End If
-            Init_ManifestWastes(Kind, New String(99) {}, True, False)
-            Run(F, "InitControl_ManifestWastes", Kind)
+        Using F = NewForm1Kind0()
             Dim DtPicked As Date = Nothing
             Answering(Sub(Frm)
                           Dim Cal = TryCast(Frm, Dialog_Calender)?.Month_Calender

@@ -1,25 +1,10 @@
 ''' <summary>006 TblOut の出力: Cls_Main_Init(PG_DataOut) が書いた既定の出力パターンで台帳のレコードを行にして見せる</summary>
 <Collection("DataFolder")>
 Public Class TblOutTests
-    Implements IDisposable
-
-    Private ReadOnly StrFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "TblOutTests_" & Guid.NewGuid().ToString("N"))
+    Inherits DataFolderTest
 
     Public Sub New()
-        ClsPub_PgInfo = New ClsSystemMain.NSDPgInfo
-        ClsPub_PgInfo.Str_SystemDataFolder = StrFolder
-        ClsPub_PgInfo.Str_SystemClientDataFolder = IO.Path.Combine(StrFolder, "ClientData")
-        IO.Directory.CreateDirectory(ClsPub_PgInfo.Str_SystemClientDataFolder)
-        ClsPub_Table = New NSDSystemTable
-        Using ClsInit As New Cls_Main_Init
-            Assert.True(ClsInit.InitDataFileInfo(StrFolder, ClsPub_PgInfo.Str_SystemClientDataFolder, Cls_Main_Init.NSD_Program_Style.PG_DataOut))
-        End Using
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ClsPub_DataFile.Dispose()
-        ClsPub_DataFile = Nothing
-        IO.Directory.Delete(StrFolder, True)
+        MyBase.New(True)
     End Sub
 
     ''' <summary>Cls_Main_Init が書いたパターン一覧の最初のパターン(パターン1)</summary>
@@ -66,7 +51,7 @@ Public Class TblOutTests
                                                      .KeysList = New ArrayList From {ClsKeys}, .MaxDataCount = ClsKeys.Length}
             Dlg.Show()
             '最初のページはフォームが前面になった時(Activated)に読まれる。ウィンドウマネージャのないXvfbではその通知がないので渡す
-            GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Dlg, {EventArgs.Empty})
+            Run(Dlg, "OnActivated", EventArgs.Empty)
             Dim IntNoCol As Integer = Dlg.DGV_Data.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.HeaderText.StartsWith("自社伝票")).Index
             Assert.Equal("/2", Dlg.Lbl_PageNo.Text)
             Assert.Equal({"0000000001", "0000000002"}, Dlg.DGV_Data.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(IntNoCol).Value))
