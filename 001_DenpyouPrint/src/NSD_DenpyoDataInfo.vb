@@ -1307,6 +1307,12 @@ Public Class NSD_DenpyoDataInfo
                 StrCls_Name = value
             End Set
         End Property
+        ''' <summary>
+        ''' 項目名（DisplayMember の効かない一覧でも項目名を表示する）
+        ''' </summary>
+        Public Overrides Function ToString() As String
+            Return StrCls_Name
+        End Function
         <System.Xml.Serialization.XmlElement("I02")>
         Public Property SampleData As String
             Get
