@@ -49,16 +49,15 @@ Public Module Mdl_FileFolder
         Return StrRet_Path
     End Function
 
+    ''' <summary>ファイル・フォルダの操作(ファイルライブラリ)</summary>
+    Private ReadOnly ClsMdl_File As New NSDFile
+
     ''' <summary>
     ''' ファイルが存在するか
     ''' </summary>
     ''' <param name="StrVal_FileName">ファイル名</param>
     Public Function IsFile(ByVal StrVal_FileName As String) As Boolean
-        Try
-            Return String.IsNullOrEmpty(StrVal_FileName) = False AndAlso System.IO.File.Exists(StrVal_FileName)
-        Catch ex As Exception
-        End Try
-        Return False
+        Return ClsMdl_File.IsFile(StrVal_FileName)
     End Function
 
     ''' <summary>
@@ -66,11 +65,7 @@ Public Module Mdl_FileFolder
     ''' </summary>
     ''' <param name="StrVal_FolderName">フォルダ名</param>
     Public Function IsFolder(ByVal StrVal_FolderName As String) As Boolean
-        Try
-            Return String.IsNullOrEmpty(StrVal_FolderName) = False AndAlso System.IO.Directory.Exists(StrVal_FolderName)
-        Catch ex As Exception
-        End Try
-        Return False
+        Return ClsMdl_File.IsFolder(StrVal_FolderName)
     End Function
 
     ''' <summary>
@@ -79,12 +74,7 @@ Public Module Mdl_FileFolder
     ''' <param name="StrVal_FolderName">フォルダ名</param>
     ''' <returns>True:フォルダがある</returns>
     Public Function CreateFolder(ByVal StrVal_FolderName As String) As Boolean
-        Try
-            If IsFolder(StrVal_FolderName) = False Then System.IO.Directory.CreateDirectory(StrVal_FolderName)
-            Return IsFolder(StrVal_FolderName)
-        Catch ex As Exception
-        End Try
-        Return False
+        Return ClsMdl_File.CreateFolder(StrVal_FolderName)
     End Function
 
     ''' <summary>
@@ -93,15 +83,7 @@ Public Module Mdl_FileFolder
     ''' <param name="StrVal_FileName">ファイル名</param>
     ''' <returns>True:ファイルが無い</returns>
     Public Function DeleteFile(ByVal StrVal_FileName As String) As Boolean
-        Try
-            If IsFile(StrVal_FileName) Then
-                System.IO.File.SetAttributes(StrVal_FileName, System.IO.FileAttributes.Normal)
-                System.IO.File.Delete(StrVal_FileName)
-            End If
-            Return Not IsFile(StrVal_FileName)
-        Catch ex As Exception
-        End Try
-        Return False
+        Return ClsMdl_File.DeleteFile(StrVal_FileName)
     End Function
 
     ''' <summary>
