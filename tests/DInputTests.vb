@@ -1,6 +1,6 @@
 ''' <summary>
 ''' 002 DInput3 (読込データ印刷) の仕事：CSV を伝票へ読込 (D5)、データレイアウトファイル .NDLF の保存と読込 (D12/D13)、
-''' コマンドライン用バッチファイルの作成 (D14)、コマンドライン実行への切替 (D15)。
+''' コマンドライン用バッチファイルの作成 (D14)、試用状態でのコマンドライン実行 (D15)。
 ''' Form1 と各ダイアログの Private メンバーはリフレクションで呼ぶ。
 ''' </summary>
 Public Class DInputTests
@@ -32,6 +32,26 @@ Public Class DInputTests
             Assert.StartsWith("2024", Member(Of TextBox)(F, "Txt_CreateDate").Text)
         End Using
         IO.Directory.Delete(StrDir, True)
+    End Sub
+
+    ''' <summary>D3 (P12): 作成日付のボタンで開く Dialog_Calender の日付をダブルクリックすると欄に入る</summary>
+    <Fact>
+    Public Sub D3_SlipDateButtonTakesTheDoubleClickedCalendarDate()
+        Using F = NewForm1Kind0()
+            Dim DtPicked As Date = Nothing
+            Answering(Sub(Frm)
+                          Dim Cal = TryCast(Frm, Dialog_Calender)?.Month_Calender
+                          If Cal Is Nothing Then Exit Sub
+                          If DtPicked <> Nothing Then Frm.Close() : Exit Sub
+                          Dim Y = Cal.Height * 2 \ 3
+                          Dim X = Enumerable.Range(Cal.Width \ 2, Cal.Width \ 2).First(Function(i) Cal.HitTest(i, Y).HitArea = MonthCalendar.HitArea.Date)
+                          DtPicked = Cal.HitTest(X, Y).Time.Date
+                          Run(Cal, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 2, X, Y, 0))
+                      End Sub,
+                      Sub() Run(Member(Of Button)(F, "Btn_CreateDate"), "OnClick", EventArgs.Empty))
+            Assert.NotEqual(Nothing, DtPicked)
+            Assert.Equal(DtPicked.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture), Member(Of TextBox)(F, "Txt_CreateDate").Text)
+        End Using
     End Sub
 
     <Fact>
@@ -78,29 +98,41 @@ Public Class DInputTests
         IO.Directory.Delete(StrDir, True)
     End Sub
 
+    ''' <summary>xdotool で、名前が StrName で始まる画面部品が出るのを待ってクリックする</summary>
+    Private Shared Sub ClickWindow(ByVal StrName As String)
+        Dim StrScript = "for i in $(seq 150); do for w in $(xdotool search --onlyvisible --name .); do case ""$(xdotool getwindowname $w 2>/dev/null)"" in ""$0""*) xdotool mousemove --window $w 5 5 click 1; exit 0;; esac; done; sleep 0.2; done; exit 1"
+        Using P = Process.Start(New ProcessStartInfo("sh", "-c '" & StrScript & "' '" & StrName & "'") With {.UseShellExecute = False})
+            P.WaitForExit()
+            Assert.Equal(0, P.ExitCode)
+        End Using
+    End Sub
+
+    ''' <summary>D15: 試用状態では、コマンドライン実行 (/F: /D: /P:) は起動の後で断られ、そのまま終わる</summary>
     <Fact>
-    Public Sub D15_CommandLineSwitchesToBatchRun()
-        Dim StrDir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "dinput_d15_" & Guid.NewGuid.ToString("N"))).FullName
-        Dim StrLayout = IO.Path.Combine(StrDir, "a.NDLF")
-        Dim StrData = IO.Path.Combine(StrDir, "b.csv")
-        IO.File.WriteAllText(StrLayout, "x")
-        IO.File.WriteAllText(StrData, "y")
-        Try
-            Mdl_ProgramRegKeyCheck.StrPub_PgCommandLineValue = {"DInput3.exe", "/F:" & StrLayout, "/d:" & StrData, "/P:12"}
-            Mdl_ProgramRegKeyCheck.IntPub_PgCommandLineValueCount = 4
-            Using F As New DInput3.Form1
-                Dim Args() As Object = {Nothing}
-                Assert.True(CBool(Run(F, "CheckCommadLine", Args)))
-                ' /P: の範囲外は -1（Form1_Load で 0 にする）
-                Assert.Equal({StrLayout, StrData, "-1"}, CType(Args(0), String()))
-                Assert.True(Mdl_NSDSystemCommonInformation.BlnPub_Command_Run)
-            End Using
-        Finally
-            Mdl_NSDSystemCommonInformation.BlnPub_Command_Run = False
-            Mdl_ProgramRegKeyCheck.StrPub_PgCommandLineValue = Nothing
-            Mdl_ProgramRegKeyCheck.IntPub_PgCommandLineValueCount = 0
-            IO.Directory.Delete(StrDir, True)
-        End Try
+    Public Sub D15_CommandLineRunIsRefusedWhileUnregistered()
+        ' データ用フォルダの登録は、起動時に読むプログラムの設定ファイル（CommonApplicationData）へ書く
+        Dim StrIni = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "NSD", "マニフェスト伝票印刷3", Environment.UserName, "マニフェスト伝票印刷3.In2")
+        Dim StrSaved = StrIni & ".test"
+        If IO.File.Exists(StrIni) Then IO.File.Copy(StrIni, StrSaved, True)
+        Dim StrDir = KanriTests.RegisterNewFolder(StrIni)
+        Application.DoEvents()    '登録で閉じたメッセージ画面を消してから探す
+        IO.File.WriteAllText(IO.Path.Combine(StrDir, "a.NDLF"), "x")
+        IO.File.WriteAllText(IO.Path.Combine(StrDir, "b.csv"), "y")
+        ' 表示したメッセージは mono のトレースで読む
+        Dim Psi As New ProcessStartInfo("mono", "--trace=M:DenpyouPrint.Mdl_Msg:NSDMsgBox """ & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DInput3.exe") & """ ""/F:" & StrDir & "/a.NDLF"" ""/D:" & StrDir & "/b.csv"" /P:1") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Psi.EnvironmentVariables("TMPDIR") = StrDir
+        Using P = Process.Start(Psi)
+            Try
+                Dim TskOut = P.StandardOutput.ReadToEndAsync
+                ClickWindow("キャンセル")    'レジストリキー登録：試用する
+                ClickWindow("OK")
+                Assert.True(P.WaitForExit(30000))
+                Assert.Contains("試用状態では、コマンドライン実行はできません。", TskOut.Result)
+            Finally
+                If Not P.HasExited Then P.Kill()
+                If IO.File.Exists(StrSaved) Then IO.File.Copy(StrSaved, StrIni, True) : IO.File.Delete(StrSaved) Else IO.File.Delete(StrIni)
+            End Try
+        End Using
     End Sub
 
 End Class

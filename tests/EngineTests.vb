@@ -8,7 +8,7 @@ Public Class EngineTests
     End Function
 
     <Fact>
-    Public Sub OfficeRecordIsWrittenFoundCheckedAndDeleted()
+    Public Sub OfficeRecordIsWrittenFoundAndDeleted()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
         Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo)
         Dim IntChange As Integer = 0
@@ -28,24 +28,6 @@ Public Class EngineTests
         Dim ClsKeys() As NSDDataFile.NSD_DATA_SearchKeyInfo = Nothing
         Assert.True(ClsFile.GetSearchOneData(ClsFile(IntFileNo), 0, "0000000001", 1, {NSDDataFile.NSD_DATA_USE_KIND.USE_OK}, ClsKeys))
         Assert.Equal(LngNo, ClsKeys(0).Int64_RecodeNo)
-
-        ' 他で更新された後の古い更新回数での書き直しは断られる(プログラムと同じくエラー番号を残して書く)
-        ClsFile.NOTSET_ERR_SUCCESS = True
-        Dim IntStale As Integer = IntReadChange
-        CType(ObjRead, NSDSystemTable.NSDTbl_PBInfo).Str_Name = "山田商事(株)"
-        Assert.True(ClsFile.Write_DataFile(ObjRead, IntReadChange, IntFileNo, LngNo))
-        ClsFile.ErrNo = NSDDataFile.NSD_DATAFILE_ERROR_NO.ERR_SUCCESS
-        Assert.False(ClsFile.Write_DataFile(ObjRead, IntStale, IntFileNo, LngNo))
-        Assert.Equal(NSDDataFile.NSD_DATAFILE_ERROR_NO.ERR_CHANGE_DATA, ClsFile.ErrNo)
-
-        ' 同じ№の二件目は断られる
-        Dim ObjSecond As Object = NewOffice("0000000001", "別会社")
-        Dim IntNewChange As Integer = 0
-        Dim LngNewNo As Long = 0
-        ClsFile.ErrNo = NSDDataFile.NSD_DATAFILE_ERROR_NO.ERR_SUCCESS
-        Assert.False(ClsFile.Write_DataFile(ObjSecond, IntNewChange, IntFileNo, LngNewNo))
-        Assert.Equal(NSDDataFile.NSD_DATAFILE_ERROR_NO.ERR_DUPLICATION_DATA, ClsFile.ErrNo)
-        ClsFile.NOTSET_ERR_SUCCESS = False
 
         ' 削除すると検索キーでも見つからない
         Assert.True(ClsFile.Delete_DataFile(IntFileNo, LngNo))

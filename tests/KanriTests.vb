@@ -16,7 +16,8 @@ Public Class KanriTests
     End Function
 
     ''' <summary>一時フォルダを SFrm_Main の登録処理でデータ用フォルダとして登録する</summary>
-    Private Shared Function RegisterNewFolder() As String
+    ''' <param name="StrIniFile">登録を書くプログラムの設定ファイル（省略時はフォルダの中）</param>
+    Friend Shared Function RegisterNewFolder(Optional ByVal StrIniFile As String = Nothing) As String
         Dim StrFolder As String = IO.Path.Combine(IO.Path.GetTempPath, "kanri_" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(StrFolder)
         ClsPub_PgInfo = New ClsSystemMain.NSDPgInfo
@@ -26,8 +27,8 @@ Public Class KanriTests
         ReDim ClsPub_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo(13)
         ClsPub_PgInfo.Str_SystemClientDataFolder = IO.Path.Combine(StrFolder, "ClientData")
         ClsPub_PgInfo.Str_SystemPrinterInfoFolder = IO.Path.Combine(StrFolder, "PrinterInfo")
-        StrPub_ProgramIniFileName = IO.Path.Combine(StrFolder, "KanriTest.In2")
-        StrPub_SystemIniFileName = "KanriTest.NSD"
+        StrPub_ProgramIniFileName = If(StrIniFile, IO.Path.Combine(StrFolder, "KanriTest.In2"))
+        StrPub_SystemIniFileName = IO.Path.ChangeExtension(IO.Path.GetFileName(StrPub_ProgramIniFileName), ".NSD")
         Using Frm As New KanriIn.SFrm_Main
             Member(Of TextBox)(Frm, "Txt_DataFolder").Text = StrFolder
             Assert.True(CBool(RunAnswering(Frm, "CreateDataFolder")))
@@ -47,13 +48,23 @@ Public Class KanriTests
         Assert.NotEmpty(IO.Directory.GetFiles(StrFolder, "V3_*.NSD"))
     End Sub
 
-    ''' <summary>K8: 初期データ作成は、同梱データが無くても成功を返す</summary>
+    ''' <summary>K8: データの初期化で、選んだ台帳の登録済みデータが消える</summary>
     <Fact>
-    Public Sub CreateInitDataReportsSuccess()
+    Public Sub DataInitEmptiesTheChosenLedger()
         RegisterNewFolder()
-        Using Cls As New KanriIn.ClsKanriMain
-            Assert.True(Cls.Create_InitData())
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo)
+        Dim ObjOffice As Object = New NSDSystemTable.NSDTbl_PBInfo With {.Str_No = "00001", .Str_Name = "山田商事", .Int_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK}
+        Assert.True(ClsPub_DataFile.Write_DataFile(ObjOffice, 0, IntFileNo, 0L))
+        Using Dlg As New KanriIn.Dialog_DataInit
+            Run(Dlg, "Dialog_DataInit_Load", Dlg, EventArgs.Empty)
+            Member(Of RadioButton)(Dlg, "RB_Data").Checked = True
+            Dim Cmb As ComboBox = Member(Of ComboBox)(Dlg, "Cmb_TableName")
+            Cmb.SelectedItem = Cmb.Items.Cast(Of NSDDataFile.NSD_DataFileInfoName).First(Function(N) N.FileNo = IntFileNo)
+            RunAnswering(Dlg, "OK_Button_Click_Sub")
         End Using
+        Dim ClsKeys() As NSDDataFile.NSD_DATA_SearchKeyInfo = Nothing
+        ClsPub_DataFile.GetSearchOneData(ClsPub_DataFile(IntFileNo), 0, "00001", 1, {NSDDataFile.NSD_DATA_USE_KIND.USE_OK}, ClsKeys)
+        Assert.Null(ClsKeys)
     End Sub
 
     ''' <summary>K6: 桁数の設定は TableNo の位置に保存され、設定ファイルから読み戻せる</summary>

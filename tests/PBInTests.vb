@@ -169,11 +169,11 @@ Public Class PBInTests
         Assert.Equal("二番", Box("Txt_Name").Text)
     End Sub
 
-    ''' <summary>B14: フリガナボタンで名称と名前からフリガナ欄を作る</summary>
+    ''' <summary>B14: フリガナボタンは画面が結び付けた名称と名前の二つの欄からフリガナ欄を作る（カタカナなので代用の変換は何もしない）</summary>
     <Fact>
     Public Sub KanaButtonBuildsTheReading()
-        Box("Txt_Name").Text = "やまだ商事"
-        Box("Txt_PersonalName").Text = "たろう"
+        Box("Txt_Name").Text = "ヤマダ商事"
+        Box("Txt_PersonalName").Text = "タロウ"
         Member(Of Button)(Frm, "Btn_KanaName").PerformClick()
         Assert.Equal("ヤマダ商事 タロウ", Box("Txt_KanaName").Text)
     End Sub

@@ -63,6 +63,20 @@ Public Class PrintTests
         Next
     End Sub
 
+    ''' <summary>P2: 項目位置 (15, 12) は 10桁・6行/インチで 38.1mm, 50.8mm、96dpi で (144, 192) に描かれる</summary>
+    <Fact>
+    Public Sub SlipTextIsDrawnAtItsGridPositionInMillimetres()
+        Using Bmp As New Bitmap(400, 400), g = Graphics.FromImage(Bmp), Prn As New NSDDenpyouPrint
+            g.Clear(Color.White)
+            g.PageUnit = GraphicsUnit.Millimeter
+            ClsPub_NSDPBPS.SetFont("DejaVu Sans", 20, True, False, False, False)
+            Prn.PrintData(New Printing.PrintPageEventArgs(g, Rectangle.Empty, Rectangle.Empty, Nothing), "■■", 15, 12, ClsRef_RunInfo:=New NSDPrinterInfo.RunInfo)
+            Dim Pts = (From x In Enumerable.Range(0, 400) From y In Enumerable.Range(0, 400) Where Bmp.GetPixel(x, y).GetBrightness < 0.5 Select New Point(x, y)).ToArray
+            Assert.InRange(Pts.Min(Function(p) p.X), 144, 164)
+            Assert.InRange(Pts.Min(Function(p) p.Y), 192, 222)
+        End Using
+    End Sub
+
     ''' <summary>P2: 新規発行で範囲の伝票をPDFプリンターへ印刷すると印刷済が書き戻され、次の新規発行では見つからない</summary>
     <Fact>
     Public Sub PrintingMarksTheSlipsPrinted()
@@ -98,17 +112,41 @@ Public Class PrintTests
         Assert.False(Member(Of Boolean)(Frm, "BlnCls_SearchStop"))
     End Sub
 
-    ''' <summary>P4: 1枚ずつの印刷確認は選んだ答え（次・もう一度・全て・中止）を返す</summary>
+    ''' <summary>P4: 印刷前に確認する設定では、Dialog_PrintCheck の答え（次・もう一度・全て・中止）のとおりに1枚ずつ印刷される</summary>
     <Fact>
-    Public Sub PrintCheckAnswersTheCheckedChoice()
-        Using Dlg As New Dialog_PrintCheck With {.PrintCount = 1}
-            Dlg.RB_02.Checked = True
-            Assert.Equal(Dialog_PrintCheck.NSD_PrintCheck_Select_Value.Select_BeforePrint, Dlg.SelectNo)
-            Dlg.RB_03.Checked = True
-            Assert.Equal(Dialog_PrintCheck.NSD_PrintCheck_Select_Value.Select_AllPrint, Dlg.SelectNo)
-            Dlg.RB_04.Checked = True
-            Assert.Equal(Dialog_PrintCheck.NSD_PrintCheck_Select_Value.Select_PrintStop, Dlg.SelectNo)
-        End Using
+    Public Sub PrintCheckPrintsPerAnswer()
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
+        For I As Integer = 1 To 4
+            Dim ObjSlip As Object = New NSDSystemTable.NSDTbl_Manifest_Wastes_Info With {.Str_JisyaDenpyouNo = I.ToString("0000000000")}
+            Assert.True(ClsPub_DataFile.Write_DataFile(ObjSlip, 0, IntFileNo, 0L))
+        Next
+        For Each ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo In Kinds()
+            ClsKind.Cls_Printer_SettingInfoList(0).Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0)
+        Next
+        Member(Of ComboBox)(Frm, "Cmb_Key").SelectedIndex = 0
+        Member(Of RadioButton)(Frm, "RB_Check2").Checked = True
+        Dim LstPages As New List(Of Integer)
+        AddHandler ClsPub_DenpyouPrint.Event_PrintReadData, Sub(ByRef s As Object, ByRef e As NSDDenpyouPrint.NSDPrintEventArgs) LstPages.Add(ClsPub_DenpyouPrint.PrintPageNo)
+        ' 確認画面には順に答え、答えが尽きた後に出れば中止する
+        Dim Search = Sub(StrAnswers() As String)
+                         Dim Queue As New Queue(Of String)(StrAnswers)
+                         LstPages.Clear()
+                         Answering(Sub(Dlg)
+                                       If TypeOf Dlg Is Dialog_PrintCheck Then
+                                           Member(Of RadioButton)(Dlg, If(Queue.Count > 0, Queue.Dequeue, "RB_04")).Checked = True
+                                           CType(Dlg, Dialog_PrintCheck).OK_Button.PerformClick()
+                                       Else
+                                           Dlg.DialogResult = DialogResult.Yes
+                                       End If
+                                   End Sub, Sub() Run(Frm, "GetSearchDataList", False), 100)
+                         Assert.Empty(Queue)
+                     End Sub
+        ' 1枚目を印刷、もう一度1枚目、2枚目を印刷、中止
+        Search({"RB_01", "RB_02", "RB_01", "RB_04"})
+        Assert.Equal({1, 1, 2}, LstPages)
+        ' 新規の残り2枚：全て印刷なら確認は一度だけ
+        Search({"RB_03"})
+        Assert.Equal({1, 2}, LstPages)
     End Sub
 
     ''' <summary>P5/P7: 伝票種類の印刷設定とレイアウトはパターン毎のファイルに保存され、次の読込みで使われる</summary>

@@ -118,11 +118,11 @@ Public Module Mdl_FileFolder
     ''' フォルダ内のファイル一覧を取得する
     ''' </summary>
     ''' <param name="StrVal_FolderName">フォルダ名</param>
-    ''' <param name="IntVal_Attribute">取得するファイル属性(Normalは全てのファイル)</param>
+    ''' <param name="IntVal_Attribute">未使用(呼び出し元は Normal：全てのファイル)</param>
     ''' <param name="BlnVal_FullPath">True:フルパスで返す False:ファイル名のみ</param>
     ''' <param name="StrVal_SearchPattern">検索パターン(空は全て)</param>
-    ''' <param name="BlnVal_SubFolder">True:サブフォルダも調べる</param>
-    ''' <param name="BlnVal_AddFolder">True:フォルダも一覧に含める</param>
+    ''' <param name="BlnVal_SubFolder">未使用(サブフォルダは調べない)</param>
+    ''' <param name="BlnVal_AddFolder">未使用(フォルダは含めない)</param>
     ''' <returns>ファイル名の配列(フォルダが無いか失敗したときはNothing)</returns>
     Public Function GetFileList(ByVal StrVal_FolderName As String, ByVal IntVal_Attribute As FileAttribute, ByVal BlnVal_FullPath As Boolean,
                                 ByVal StrVal_SearchPattern As String, ByVal BlnVal_SubFolder As Boolean, ByVal BlnVal_AddFolder As Boolean) As String()
@@ -130,12 +130,7 @@ Public Module Mdl_FileFolder
         Try
             If IsFolder(StrVal_FolderName) = False Then Exit Try
             If String.IsNullOrEmpty(StrVal_SearchPattern) Then StrVal_SearchPattern = "*"
-            Dim IntOption As System.IO.SearchOption = If(BlnVal_SubFolder, System.IO.SearchOption.AllDirectories, System.IO.SearchOption.TopDirectoryOnly)
-            Dim ClsList As New List(Of String)
-            For Each StrName As String In System.IO.Directory.GetFiles(StrVal_FolderName, StrVal_SearchPattern, IntOption)
-                If IntVal_Attribute = FileAttribute.Normal OrElse (GetAttr(StrName) And IntVal_Attribute) <> 0 Then ClsList.Add(StrName)
-            Next
-            If BlnVal_AddFolder Then ClsList.AddRange(System.IO.Directory.GetDirectories(StrVal_FolderName, StrVal_SearchPattern, IntOption))
+            Dim ClsList As New List(Of String)(System.IO.Directory.GetFiles(StrVal_FolderName, StrVal_SearchPattern))
             If BlnVal_FullPath = False Then
                 For i As Integer = 0 To ClsList.Count - 1
                     ClsList(i) = System.IO.Path.GetFileName(ClsList(i))
@@ -151,36 +146,25 @@ Public Module Mdl_FileFolder
     ''' <summary>
     ''' プログラム共通データのフォルダを取得する
     ''' </summary>
-    ''' <param name="BlnVal_UserApplicationData">True:ユーザーのApplicationData False:全ユーザー共通のCommonApplicationData</param>
+    ''' <param name="BlnVal_UserApplicationData">未使用(全ユーザー共通のCommonApplicationDataに置く)</param>
     ''' <param name="StrVal_FolderName">データの種類のフォルダ名(例 "ClientData")</param>
     ''' <param name="StrVal_ProgramName">プログラム名(空はシステム名かアプリケーション名)</param>
-    ''' <param name="BlnVal_UserFolder">True:ユーザー名のフォルダを付ける</param>
-    ''' <param name="StrVal_RootFolder">基準のフォルダ(Nothingは特殊フォルダ)</param>
+    ''' <param name="BlnVal_UserFolder">未使用(ユーザー名のフォルダは付けない)</param>
+    ''' <param name="StrVal_RootFolder">未使用</param>
     ''' <param name="BlnVal_CreateFolder">True:フォルダを作成する</param>
-    ''' <returns>基準\会社名\プログラム名\フォルダ名[\ユーザー名]</returns>
+    ''' <returns>CommonApplicationData\会社名\プログラム名\フォルダ名</returns>
     Public Function GetPgCommonDataFolder(ByVal BlnVal_UserApplicationData As Boolean, ByVal StrVal_FolderName As String, ByVal StrVal_ProgramName As String,
                                           ByVal BlnVal_UserFolder As Boolean, ByVal StrVal_RootFolder As String, ByVal BlnVal_CreateFolder As Boolean) As String
         Dim StrRet_Folder As String = Nothing
         Try
-            Dim StrRoot As String = StrVal_RootFolder
-            If String.IsNullOrEmpty(StrRoot) Then
-                If BlnVal_UserApplicationData Then
-                    StrRoot = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-                Else
-                    StrRoot = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
-                End If
-            End If
             Dim StrCompanyName As String = My.Application.Info.CompanyName
             If String.IsNullOrEmpty(StrCompanyName) Then StrCompanyName = My.Application.Info.AssemblyName
             Dim StrProgramName As String = StrVal_ProgramName
             If String.IsNullOrEmpty(StrProgramName) Then StrProgramName = Mdl_NSDSystemCommonInformation.StrPub_SystemName
             If String.IsNullOrEmpty(StrProgramName) Then StrProgramName = GetAppName()
 
-            StrRet_Folder = System.IO.Path.Combine(StrRoot, StrCompanyName, StrProgramName)
+            StrRet_Folder = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), StrCompanyName, StrProgramName)
             If String.IsNullOrEmpty(StrVal_FolderName) = False Then StrRet_Folder = System.IO.Path.Combine(StrRet_Folder, StrVal_FolderName)
-            If BlnVal_UserFolder AndAlso String.IsNullOrEmpty(Environment.UserName) = False Then
-                StrRet_Folder = System.IO.Path.Combine(StrRet_Folder, Environment.UserName)
-            End If
             If BlnVal_CreateFolder Then CreateFolder(StrRet_Folder)
         Catch ex As Exception
         End Try

@@ -103,12 +103,6 @@ Module Mdl_ProgramRegKeyCheck
         Try
             BlnMdl_SingleProgramKey = BlnVal_SingleProgramKey
 
-            '初回起動の基準日ファイル（DLL が作る）
-            Dim DtLoc_FirstRun As Date
-            If GetFRTDate(CstIntPub_FRT_MakeFile, DtLoc_FirstRun) = False Then
-                Call MakeFirstRunningTimeFile()
-            End If
-
             'プログラムの横にあるライセンスファイル（.NAME と同名の .DAT）
             Dim ClsLoc_RList As New ArrayList
             Using ClsLoc_File As New NSDFile
