@@ -475,7 +475,11 @@ Public Class NSDTextBox
     ''' <summary>アドレスを既定のブラウザ・メーラーで開く</summary>
     Private Sub OpenAddress(ByVal StrVal_Address As String)
         Try
-            Process.Start(New ProcessStartInfo(StrVal_Address) With {.UseShellExecute = True})
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                Process.Start(New ProcessStartInfo(StrVal_Address) With {.UseShellExecute = True})
+            Else
+                Process.Start("xdg-open", """" & StrVal_Address.Replace("\"c, IO.Path.DirectorySeparatorChar) & """")
+            End If
         Catch ex As Exception
             MessageBox.Show(StrVal_Address & " を開けませんでした。" & vbCrLf & ex.Message, "NSDTextBox",
                             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

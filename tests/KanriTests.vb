@@ -151,4 +151,20 @@ Public Class KanriTests
         Assert.NotEmpty(IO.Directory.GetFiles(StrFolder, "*_MoveInfo_1.NSD"))
     End Sub
 
+    ''' <summary>K5: 入力コントロール設定の選択欄で選んだ項目は、その名前(可/不可 など)でセルに入る</summary>
+    <Fact>
+    Public Sub ItemImeChoiceEntersTheCellByName()
+        RegisterNewFolder()
+        Using Dlg As New KanriIn.Dialog_ItemIme
+            Dlg.Show()
+            Member(Of ComboBox)(Dlg, "Cmb_TableName").SelectedIndex = 0
+            Member(Of CheckBox)(Dlg, "Chk_Change").Checked = True
+            Dim DGV As DataGridView = Member(Of DataGridView)(Dlg, "DGV_InputInfo")
+            DGV.CurrentCell = DGV.Rows(1).Cells(3)
+            DirectCast(DGV.EditingControl, ComboBox).SelectedIndex = 1
+            DGV.EndEdit()
+            Assert.Equal("不可", DGV.CurrentCell.Value)
+        End Using
+    End Sub
+
 End Class

@@ -49,6 +49,18 @@ Public Module Mdl_FileFolder
         Return StrRet_Path
     End Function
 
+    ''' <summary>
+    ''' ファイル・アドレスをデスクトップの既定のプログラムで開く(Windows以外は xdg-open)
+    ''' </summary>
+    ''' <param name="StrVal_Path">ファイル名かアドレス("\"はこの環境の区切り文字として扱う)</param>
+    Public Sub OpenFileOrAddress(ByVal StrVal_Path As String)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            System.Diagnostics.Process.Start(StrVal_Path)
+        Else
+            System.Diagnostics.Process.Start("xdg-open", """" & StrVal_Path.Replace("\"c, System.IO.Path.DirectorySeparatorChar) & """")
+        End If
+    End Sub
+
     ''' <summary>ファイル・フォルダの操作(ファイルライブラリ)</summary>
     Private ReadOnly ClsMdl_File As New NSDFile
 

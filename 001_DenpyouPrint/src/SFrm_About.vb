@@ -25,7 +25,7 @@ Public Class SFrm_About
     ''' </summary>
     Private Sub Lbl_Link_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Lbl_Link.LinkClicked
         Try
-            System.Diagnostics.Process.Start(StrPub_NSD_WebAddress)
+            OpenFileOrAddress(StrPub_NSD_WebAddress)
         Catch ex As Exception
 
         End Try

@@ -403,8 +403,8 @@ Partial Public Class SFrm_PrnMain
 
             ' When the help file is missing, nothing opens and no message is shown.
             If System.IO.File.Exists(StrHelpFile) = True Then
-                ' Process.Start opens the file with the program associated with .HTM.
-                Call System.Diagnostics.Process.Start(StrHelpFile)
+                ' OpenFileOrAddress opens the file with the program associated with .HTM.
+                Call OpenFileOrAddress(StrHelpFile)
             End If
 
 
@@ -424,7 +424,7 @@ Partial Public Class SFrm_PrnMain
         Try
 
             ' Any failure to open the address is swallowed without a message.
-            Call System.Diagnostics.Process.Start(StrPub_NSD_WebAddress)
+            Call OpenFileOrAddress(StrPub_NSD_WebAddress)
 
         Catch ex As Exception
 

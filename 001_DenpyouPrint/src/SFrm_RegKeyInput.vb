@@ -374,10 +374,7 @@ Friend Class SFrm_RegKeyInput
 #Region "ProgramRegKey1"
 	Private Sub Lbl_Link1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Lbl_Link1.LinkClicked
 		Try
-			Dim pr As New System.Diagnostics.Process
-			pr.StartInfo.FileName = CType(sender, LinkLabel).Text
-			pr.StartInfo.UseShellExecute = True
-			pr.Start()
+			OpenFileOrAddress(CType(sender, LinkLabel).Text)
 		Catch ex As Exception
 
 		End Try

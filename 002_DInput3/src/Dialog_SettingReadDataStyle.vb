@@ -1612,7 +1612,7 @@ Public Class Dialog_SettingReadDataStyle
                 If System.IO.File.Exists(StrT_Path) = True Then
                     ' This opens the written file with the application associated with its
                     ' extension.
-                    System.Diagnostics.Process.Start(StrT_Path)
+                    Mdl_FileFolder.OpenFileOrAddress(StrT_Path)
                 End If
             End Using
 

@@ -208,7 +208,7 @@ Partial Public Class Form1
             ' Opened through the shell, so the program associated with .HTM displays it. Nothing
             ' happens if the file does not exist.
             If File.Exists(StrW_HelpFileName) Then
-                System.Diagnostics.Process.Start(StrW_HelpFileName)
+                Mdl_FileFolder.OpenFileOrAddress(StrW_HelpFileName)
             End If
         Catch ex As Exception
 
@@ -228,7 +228,7 @@ Partial Public Class Form1
     '-----------------------------------------------
     Private Sub HPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HPToolStripMenuItem.Click
         Try
-            System.Diagnostics.Process.Start(Mdl_NSDSystemCommonInformation.StrPub_NSD_WebAddress)
+            Mdl_FileFolder.OpenFileOrAddress(Mdl_NSDSystemCommonInformation.StrPub_NSD_WebAddress)
         Catch ex As Exception
 
         End Try

@@ -71,7 +71,7 @@ Public Class Dialog_ItemIme
                 Int_String = value
             End Set
         End Property
-        Function ToString() As String
+        Overrides Function ToString() As String
             Return (Str_Name)
         End Function
     End Class
@@ -111,7 +111,7 @@ Public Class Dialog_ItemIme
                 Int_IME = value
             End Set
         End Property
-        Function ToString() As String
+        Overrides Function ToString() As String
             Return (Str_Name)
         End Function
     End Class
@@ -151,7 +151,7 @@ Public Class Dialog_ItemIme
                 Bln_Value = value
             End Set
         End Property
-        Function ToString() As String
+        Overrides Function ToString() As String
             Return (Str_Name)
         End Function
     End Class
@@ -191,7 +191,7 @@ Public Class Dialog_ItemIme
                 Int_Value = value
             End Set
         End Property
-        Function ToString() As String
+        Overrides Function ToString() As String
             Return (Str_Name)
         End Function
     End Class

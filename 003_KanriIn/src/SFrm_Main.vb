@@ -640,7 +640,7 @@ Public Class SFrm_Main
 
             If System.IO.File.Exists(StrLoc_HelpFilePath) = True Then
 
-                Call System.Diagnostics.Process.Start(StrLoc_HelpFilePath)
+                Call OpenFileOrAddress(StrLoc_HelpFilePath)
             End If
 
         Catch ex As Exception
@@ -651,7 +651,7 @@ Public Class SFrm_Main
     Private Sub HPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HPToolStripMenuItem.Click
         Try
 
-            System.Diagnostics.Process.Start(StrPub_NSD_WebAddress)
+            OpenFileOrAddress(StrPub_NSD_WebAddress)
         Catch ex As Exception
 
         End Try

@@ -195,7 +195,7 @@ Partial Public Class SFrm_PBMain
             ' menu does nothing.
             StrWk_String = CheckAndSetLastMark(GetAppPath(), "\") & "HELP\HELP.HTM"
 
-            If File.Exists(StrWk_String) Then System.Diagnostics.Process.Start(StrWk_String)
+            If File.Exists(StrWk_String) Then OpenFileOrAddress(StrWk_String)
 
         Catch ex As Exception
 
@@ -212,7 +212,7 @@ Partial Public Class SFrm_PBMain
 
         Try
 
-            System.Diagnostics.Process.Start(StrPub_NSD_WebAddress)
+            OpenFileOrAddress(StrPub_NSD_WebAddress)
 
         Catch ex As Exception
 
