@@ -211,4 +211,37 @@ Public Class PrintTests
         End With
     End Sub
 
+    ''' <summary>P5: RawKind で区別できない用紙 (CUPS の RawKind 0) は名前で保存され、印刷設定を開き直しても印刷しても選んだ用紙になる</summary>
+    <Fact>
+    Public Sub ChosenPaperIsKeptByNameWhereRawKindIsZero()
+        Dim ClsSetting As New NSDPrinterInfo.SettingInfo With {.Str_Name = "標準", .Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0), .Bln_PaperKind = True}
+        Dim ObjPaper As Printing.PaperSize
+        Using Dlg As New Dialog_SetPrinter With {.PrintSettingInfoList = {ClsSetting}}
+            Run(Dlg, "Dialog_SetPrinter_Load", Dlg, EventArgs.Empty)
+            ObjPaper = Dlg.Cmb_PaperKind.Items.Cast(Of Printing.PaperSize).Where(Function(P) P.RawKind = 0).ElementAt(1)
+            Dlg.Cmb_PaperKind.SelectedItem = ObjPaper
+            Run(Dlg, "OK_Button_Click", Dlg, EventArgs.Empty)
+        End Using
+        Using Dlg As New Dialog_SetPrinter With {.PrintSettingInfoList = {ClsSetting}}
+            Run(Dlg, "Dialog_SetPrinter_Load", Dlg, EventArgs.Empty)
+            Assert.Equal(ObjPaper.PaperName, CType(Dlg.Cmb_PaperKind.SelectedItem, Printing.PaperSize).PaperName)
+        End Using
+        Using Doc As New Printing.PrintDocument
+            ClsPub_DenpyouPrint.SetPDocument(ClsSetting, Doc)
+            Assert.Equal(ObjPaper.PaperName, Doc.DefaultPageSettings.PaperSize.PaperName)
+        End Using
+    End Sub
+
+    ''' <summary>P10: 設定チェックは用紙の右端を越えた項目（250mm右へ移動）を見つける（限度は位置と同じミリメートル）</summary>
+    <Fact>
+    Public Sub FitCheckFindsAnItemMovedPastTheRightEdge()
+        Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(0)
+        ClsPub_DenpyouPrint.DenpyouKind = 1
+        Dim ClsLayout As NSDPrinterPrintInfo.NSD_P_LayoutInfo = ClsKind.Cls_PPI_List(0).Clone
+        ClsLayout.EntryItems(1).Sng_Print_Hosei_X = 250
+        Dim E As New NSDClass.NSD_PrinterInfo.NSDPrintPreviewEventArgs(NSDClass.NSD_PrintPreview_ShowDataStyle.Data_SampleCheck, 0, ClsLayout, ClsKind.Cls_Printer_SettingInfoList(0))
+        ClsKind.Int_Instance_Event_PrintPreviewShow.Invoke(Frm, E)
+        Assert.True(E.SettingCheckErr)
+    End Sub
+
 End Class

@@ -542,9 +542,9 @@ Public Class NSDDenpyouPrint
                     ClsRef_DKind.Cls_RunInfo.Bln_SettingCheckResultErr = False   '設定チェック結果
                     ClsRef_DKind.Cls_RunInfo.Str_SettingErrItem = Nothing     '設定チェックでエラーがあった時の項目名
 
-                    'ピクセルサイズに変換
-                    ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Width = e.Graphics.DpiX * ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Inch_Width
-                    ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Height = e.Graphics.DpiY * ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Inch_Height
+                    'ミリメートルに変換（項目の位置と同じ単位）
+                    ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Width = 25.4 * ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Inch_Width
+                    ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Height = 25.4 * ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Inch_Height
 
             End Select
             '--------------------------
@@ -853,9 +853,9 @@ Public Class NSDDenpyouPrint
                 Dim tmp2 As System.Drawing.Printing.PaperSize
                 If .Bln_PaperKind = True Then
                     For Each tmp2 In ClsRef_PDocument.PrinterSettings.PaperSizes
-                        ' The paper size is matched by RawKind. If nothing matches, the printer
-                        ' default is kept.
-                        If tmp2.RawKind = .Int_PaperKind Then
+                        ' The paper size is matched by RawKind, and RawKind 0 (Custom) also by
+                        ' the paper name. If nothing matches, the printer default is kept.
+                        If tmp2.RawKind = .Int_PaperKind AndAlso (tmp2.RawKind <> 0 OrElse tmp2.PaperName = .Str_PaperName) Then
                             ClsRef_PDocument.DefaultPageSettings.PaperSize = tmp2
                             Exit For
                         End If

@@ -799,12 +799,12 @@ Partial Public Class NSDPrinterInfo
         Public Bln_SettingCheckResultErr As Boolean = False
 
         ''' <summary>
-        ''' 印刷物サイズ 高さ(pixel)
+        ''' 印刷物サイズ 高さ(mm)
         ''' </summary>
         ''' <remarks></remarks>
         Public Sng_PaperSize_Height As Single = 0
         ''' <summary>
-        ''' 印刷物サイズ 幅(pixel)
+        ''' 印刷物サイズ 幅(mm)
         ''' </summary>
         ''' <remarks></remarks>
         Public Sng_PaperSize_Width As Single = 0

@@ -1,5 +1,5 @@
 ''' <summary>
-''' 表示色の設定（プログラム情報の色情報を変える。プログラム終了時に保存される）
+''' 表示色の設定（プログラム情報の色情報を変え、クライアント設定に保存する）
 ''' </summary>
 Public Class Dialog_Color
 
@@ -38,10 +38,11 @@ Public Class Dialog_Color
     End Sub
 
     ''' <summary>
-    ''' 選んだ色をプログラム情報に入れる
+    ''' 選んだ色をプログラム情報に入れ、クライアント設定に保存する
     ''' </summary>
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Try
+            Call ReadProgramIni(StrPub_ProgramIniFileName, StrPub_SystemIniFileName, ClsPub_PgInfo)
             With ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_SystemColorInfo
                 .Str_InputTextBackColor = ColorTranslator.ToHtml(Btn_Color_0.BackColor)
                 .Str_TextForColor = ColorTranslator.ToHtml(Btn_Color_1.BackColor)
@@ -52,6 +53,7 @@ Public Class Dialog_Color
                 .Color_TitleForColor = Btn_Color_2.BackColor
                 .Color_ChangeBackColor = Btn_Color_3.BackColor
             End With
+            Call WriteProgramIni(ClsPub_PgInfo, StrPub_ProgramIniFileName, StrPub_SystemIniFileName, True)
         Catch ex As Exception
 
         End Try

@@ -166,8 +166,9 @@ Public Class Dialog_PrnCoord_Detail
                         .Enabled = False
                     End With
                     ' This height fits both the horizontal and the vertical groups. The mark
-                    ' styles shrink the form to one group.
-                    Me.Height = 504
+                    ' styles shrink the form to one group. Heights are scaled by the font like the
+                    ' rest of the form (designed at AutoScaleDimensions height 12).
+                    Me.Height = CInt(504 * Me.CurrentAutoScaleDimensions.Height / 12)
                 Case NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle, NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                     With GB_Cricle
                         Select Case Cls_ItemInfo.Int_ItemStyle
@@ -193,7 +194,7 @@ Public Class Dialog_PrnCoord_Detail
                         .Visible = False
                         .Enabled = False
                     End With
-                    Me.Height = 213
+                    Me.Height = CInt(213 * Me.CurrentAutoScaleDimensions.Height / 12)
                 Case NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                     With GB_X
                         .Top = GB_W.Top
@@ -211,7 +212,7 @@ Public Class Dialog_PrnCoord_Detail
                         .Visible = False
                         .Enabled = False
                     End With
-                    Me.Height = 213
+                    Me.Height = CInt(213 * Me.CurrentAutoScaleDimensions.Height / 12)
             End Select
             '第三：オーナーフォームにおけるセンターに来るよう設定する
             Me.Location = New System.Drawing.Point(Owner.Location.X + (Owner.Width - Me.Width) \ 2, Owner.Location.Y + (Owner.Height - Me.Height) \ 2)

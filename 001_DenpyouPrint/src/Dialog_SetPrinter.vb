@@ -464,6 +464,7 @@ Public Class Dialog_SetPrinter
                 If Me.Cmb_PaperKind.SelectedItem IsNot Nothing Then
                     ObjPaperSize = CType(Me.Cmb_PaperKind.SelectedItem, System.Drawing.Printing.PaperSize)
                     Me.Cls_SelectPrinterSettingInfoList.Int_PaperKind = ObjPaperSize.RawKind
+                    Me.Cls_SelectPrinterSettingInfoList.Str_PaperName = ObjPaperSize.PaperName
                 End If
 
                 .Bln_PaperLandscape = Me.Chk_Landscape.Checked
@@ -702,8 +703,10 @@ Public Class Dialog_SetPrinter
             With Me.Cmb_PaperKind
                 IntIndexSelect = -1
                 IntIndexSelectKind = -1
+                Dim StrSelectName As String = Me.Cls_SelectPrinterSettingInfoList.Str_PaperName
                 If .Items.Count <> 0 AndAlso .SelectedIndex <> -1 Then
                     IntIndexSelectKind = CType(.SelectedItem, System.Drawing.Printing.PaperSize).RawKind
+                    StrSelectName = CType(.SelectedItem, System.Drawing.Printing.PaperSize).PaperName
                 Else
                     IntIndexSelectKind = Me.Cls_SelectPrinterSettingInfoList.Int_PaperKind
                 End If
@@ -714,8 +717,9 @@ Public Class Dialog_SetPrinter
                 Dim IntKind As Integer = -1
                 For Each ObjPaperSize In Me.Cls_PD.PrinterSettings.PaperSizes
                     .Items.Add(ObjPaperSize)
-                    ' When several sizes share a RawKind, the last one is selected.
-                    If ObjPaperSize.RawKind = IntIndexSelectKind Then
+                    ' When several sizes share a RawKind, the last one is selected. RawKind 0
+                    ' (Custom, as most sizes under CUPS) is told apart by the paper name.
+                    If ObjPaperSize.RawKind = IntIndexSelectKind AndAlso (IntIndexSelectKind <> 0 OrElse ObjPaperSize.PaperName = StrSelectName) Then
                         IntKind = IntIndex
                     End If
                     IntIndex = IntIndex + 1
