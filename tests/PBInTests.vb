@@ -262,4 +262,22 @@ Public Class PBInTests
         Assert.Equal("前のメモ" & vbCrLf & "追記", Box("Txt_Memo").Text)
     End Sub
 
+    ''' <summary>B11: 業種の登録画面(SFrm_WriteMain)を開き直しても、見えている入力枠で二つ目の業種が登録され、重複は項目名で伝える</summary>
+    <Fact>
+    Public Sub SecondGyousyuIsRegisteredWhenTheWriteFormIsShownAgain()
+        Dim TxtSeen() As TextBox = Nothing
+        For Each StrNo As String In {"05", "06", "06"}
+            ' 入力枠に入れて登録を押す(登録後のメッセージに答えられるよう画面の処理として)
+            OnDialog = Sub(Dlg) Dlg.BeginInvoke(Sub()
+                                                    If TxtSeen Is Nothing Then TxtSeen = Member(Of TextBox())(Dlg, "Txt_Field")
+                                                    TxtSeen(0).Text = StrNo
+                                                    TxtSeen(2).Text = "業種" & StrNo
+                                                    Member(Of Button)(Dlg, "Btn_Write").PerformClick()
+                                                    If Dlg.Visible Then Dlg.Close()
+                                                End Sub)
+            Answering(Sub() Member(Of Button)(Frm, "Btn_Gyousyu_Write").PerformClick())
+        Next
+        Assert.Equal({"登録しました。", "登録しました。", "同一の業種№が存在します。"}, LstMsg)
+    End Sub
+
 End Class

@@ -227,8 +227,8 @@ Try_DuplicationData:
                                             End If
                                         Next
                                     Else
-                                        ' On an append, any hit is a duplicate, and StrErrItem
-                                        ' stays Nothing, so StrPrv_ERR_ITEM is cleared.
+                                        ' On an append, any hit is a duplicate of this key.
+                                        StrErrItem = ClsPrv_FileInfo(IntVal_FileNo(IntCount2)).SearchInfo(IntSearchNo).Name
                                         BlnTrue = False
                                         GoTo Check_DuplicationResult
                                     End If

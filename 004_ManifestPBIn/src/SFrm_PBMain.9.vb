@@ -263,6 +263,8 @@ Partial Public Class SFrm_PBMain
                     If .ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                         Cls_CtrlInfo.Cls_TextBox(IntCls_TextIndex_Memo).SetTextBox.Text = .MemoText
+                        '入力で変わった時と同じく登録ボタンを使用可能にする
+                        Call TextBox_LostFocus_Sub(Cls_CtrlInfo.Cls_TextBox(IntCls_TextIndex_Memo))
 
                     End If
 

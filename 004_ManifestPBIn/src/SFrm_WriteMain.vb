@@ -47,6 +47,8 @@ Public Class SFrm_WriteMain
         Dim Lbl As Label
 
         Try
+            '入力枠は最初の表示で一度だけ作る（閉じた後の再表示でも同じ枠を使う）
+            If Txt_Field IsNot Nothing Then Exit Sub
             Me.Text = ClsPub_Table.TableName.GetTableName(CType(IntCls_StartTableNo, NSDSystemTable.TableNo)) & "登録"
 
             DataType = ClsPub_Table.GetNewTableData(CType(IntCls_StartTableNo, NSDSystemTable.TableNo), 0).GetType
