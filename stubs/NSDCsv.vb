@@ -19,7 +19,7 @@ Public Class NSDCsv
 
     ''' <summary>読み書きの文字コード</summary>
     Public Property Encode As Text.Encoding = Text.Encoding.Default
-    ''' <summary>書き込むファイルのパス</summary>
+    ''' <summary>読み書きするファイルのパス</summary>
     Public Property Path As String = Nothing
     ''' <summary>Trueなら数値も""で囲んで書く</summary>
     Public Property NumericAddQuote As Boolean = False
@@ -33,6 +33,7 @@ Public Class NSDCsv
         DataRead_End()
         StrCls_Delimiter = If(String.IsNullOrEmpty(StrVal_Delimiters), ",", StrVal_Delimiters)
         StmCls_Read = New IO.StreamReader(StrVal_Path, Encode, True)
+        Me.Path = StrVal_Path
         Return True
     End Function
 

@@ -37,7 +37,7 @@ Public Class NSDTextBox
 
     ''' <summary>入力文字サイズ（FontSizeRate の添字）</summary>
     Public Enum NSD_TEXT_INPUT_TEXT_SIZE
-        SIZE_NOTHING = -2
+        SIZE_NOTHING = -1
         UNINIT_DATA = -1
         SIZE_NORMAL = 0
         SIZE_01

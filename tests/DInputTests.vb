@@ -1,6 +1,6 @@
 ''' <summary>
 ''' 002 DInput3 (読込データ印刷) の仕事：CSV を伝票へ読込 (D5)、データレイアウトファイル .NDLF の保存と読込 (D12/D13)、
-''' コマンドライン用バッチファイルの作成 (D14)、コマンドライン実行への切替 (D15)。
+''' コマンドライン用バッチファイルの作成 (D14)、コマンドライン実行への切替 (D15)、読込データファイルの移動 (D16)。
 ''' Form1 と各ダイアログの Private メンバーはリフレクションで呼ぶ。
 ''' </summary>
 Public Class DInputTests
@@ -101,6 +101,34 @@ Public Class DInputTests
             Mdl_ProgramRegKeyCheck.IntPub_PgCommandLineValueCount = 0
             IO.Directory.Delete(StrDir, True)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub D16_ReadDataFileIsMovedIntoDatedArchiveFolder()
+        Dim StrDir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "dinput_d16_" & Guid.NewGuid.ToString("N"))).FullName
+        Dim StrCsv = IO.Path.Combine(StrDir, "data.csv")
+        Dim StrArchive = IO.Path.Combine(StrDir, "old")
+        IO.File.WriteAllText(StrCsv, "日付,事業者名,厨芥" & vbCrLf & "2024/05/01,見本商事,120" & vbCrLf)
+        Using F = NewForm1Kind0()
+            SetThreeColumns(Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind"))
+            With Member(Of NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)(F, "Cls_NowSettingInfo")
+                .Int_DataFileStyle = CType(-1, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE)
+                .Str_MoveFolderName = StrArchive
+            End With
+            Run(F, "DataRead", False, 0, New String() {StrCsv})
+            ' 移動画面は一度だけ OK を押し、前面に戻れば閉じる（メッセージは閉じる）
+            Dim BlnOK As Boolean = False
+            Answering(Sub(Frm)
+                          If TypeOf Frm IsNot DInput3.Dialog_ReadDataMove Then
+                              Frm.Close()
+                          ElseIf Frm.Enabled Then
+                              If BlnOK Then Frm.Close() Else BlnOK = True : Frm.BeginInvoke(Sub() Run(Frm, "OK_Button_Click", Nothing, EventArgs.Empty))
+                          End If
+                      End Sub, Sub() Run(F, "TSMI_MoveFile_Click", Nothing, EventArgs.Empty))
+        End Using
+        Assert.False(IO.File.Exists(StrCsv))
+        Assert.True(IO.File.Exists(IO.Path.Combine(StrArchive, Now.ToString("yyyyMM"), Now.ToString("yyyyMMdd"), "data.csv")))
+        IO.Directory.Delete(StrDir, True)
     End Sub
 
 End Class
