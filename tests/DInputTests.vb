@@ -13,25 +13,30 @@ Public Class DInputTests
         End With
     End Sub
 
+    ''' <summary>一時フォルダに CSV (タイトル1行＋1件) を作り、列0～2 の読込設定で Form1 に読む。ファイル選択ダイアログを出さない読込方法（ファイルはコマンド実行と同じく引数で渡す）</summary>
+    Private Shared Function ReadNewCsv(ByVal F As DInput3.Form1, ByVal StrTest As String) As String
+        Dim StrCsv = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), StrTest & "_" & Guid.NewGuid.ToString("N"))).FullName, "data.csv")
+        IO.File.WriteAllText(StrCsv, "日付,事業者名,厨芥" & vbCrLf & "2024/05/01,見本商事,120" & vbCrLf)
+        Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
+        SetThreeColumns(Kind)
+        Kind.Cls_Read_FileInfo.Cls_Encode = Text.Encoding.UTF8
+        Member(Of NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)(F, "Cls_NowSettingInfo").Int_DataFileStyle = CType(-1, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE)
+        Run(F, "DataRead", False, 0, New String() {StrCsv})
+        Return StrCsv
+    End Function
+
     <Fact>
     Public Sub D5_CsvLineIsReadIntoSlipFieldsPerReadSetting()
-        Dim StrDir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "dinput_d5_" & Guid.NewGuid.ToString("N"))).FullName
-        Dim StrCsv = IO.Path.Combine(StrDir, "data.csv")
-        IO.File.WriteAllText(StrCsv, "日付,事業者名,厨芥" & vbCrLf & "2024/05/01,見本商事,120" & vbCrLf)
+        Dim StrCsv As String
         Using F = NewForm1Kind0()
+            StrCsv = ReadNewCsv(F, "dinput_d5")
             Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
-            SetThreeColumns(Kind)
-            Kind.Cls_Read_FileInfo.Cls_Encode = Text.Encoding.UTF8
-            ' ファイル選択ダイアログを出さない読込方法（ファイルはコマンド実行と同じく引数で渡す）
-            Member(Of NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)(F, "Cls_NowSettingInfo").Int_DataFileStyle = CType(-1, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE)
-            Run(F, "DataRead", False, 0, New String() {StrCsv})
-
             Assert.Equal(1, Kind.Cls_ReadData.Count)
             Assert.Equal("見本商事", Member(Of TextBox)(F, "Txt_DOP_EName").Text)
             Assert.Equal("120", Member(Of TextBox)(F, "Txt_KQ_V_01").Text)
             Assert.StartsWith("2024", Member(Of TextBox)(F, "Txt_CreateDate").Text)
         End Using
-        IO.Directory.Delete(StrDir, True)
+        IO.Directory.Delete(IO.Path.GetDirectoryName(StrCsv), True)
     End Sub
 
     ''' <summary>D3 (P12): 作成日付のボタンで開く Dialog_Calender の日付をダブルクリックすると欄に入る</summary>
@@ -135,19 +140,14 @@ Public Class DInputTests
         End Using
     End Sub
 
+    ''' <summary>D16: 読み込んだファイルは読込データファイルの移動 (Dialog_ReadDataMove) で日付の保管フォルダへ移る</summary>
     <Fact>
     Public Sub D16_ReadDataFileIsMovedIntoDatedArchiveFolder()
-        Dim StrDir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "dinput_d16_" & Guid.NewGuid.ToString("N"))).FullName
-        Dim StrCsv = IO.Path.Combine(StrDir, "data.csv")
-        Dim StrArchive = IO.Path.Combine(StrDir, "old")
-        IO.File.WriteAllText(StrCsv, "日付,事業者名,厨芥" & vbCrLf & "2024/05/01,見本商事,120" & vbCrLf)
+        Dim StrCsv As String, StrArchive As String
         Using F = NewForm1Kind0()
-            SetThreeColumns(Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind"))
-            With Member(Of NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)(F, "Cls_NowSettingInfo")
-                .Int_DataFileStyle = CType(-1, NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo.NSD_DENPYOU_READ_DATA_FILE_STYLE)
-                .Str_MoveFolderName = StrArchive
-            End With
-            Run(F, "DataRead", False, 0, New String() {StrCsv})
+            StrCsv = ReadNewCsv(F, "dinput_d16")
+            StrArchive = IO.Path.Combine(IO.Path.GetDirectoryName(StrCsv), "old")
+            Member(Of NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)(F, "Cls_NowSettingInfo").Str_MoveFolderName = StrArchive
             ' 移動画面は一度だけ OK を押し、前面に戻れば閉じる（メッセージは閉じる）
             Dim BlnOK As Boolean = False
             Answering(Sub(Frm)
@@ -160,7 +160,7 @@ Public Class DInputTests
         End Using
         Assert.False(IO.File.Exists(StrCsv))
         Assert.True(IO.File.Exists(IO.Path.Combine(StrArchive, Now.ToString("yyyyMM"), Now.ToString("yyyyMMdd"), "data.csv")))
-        IO.Directory.Delete(StrDir, True)
+        IO.Directory.Delete(IO.Path.GetDirectoryName(StrCsv), True)
     End Sub
 
 End Class

@@ -170,7 +170,7 @@ Public Class PrintTests
         Assert.Equal(5.0F, ClsLayouts(3).EntryItems(1).Sng_Print_Hosei_X)
     End Sub
 
-    ''' <summary>P10: 設定チェックは用紙に収まらない項目の名前を返す</summary>
+    ''' <summary>P10: 設定チェックは標準の配置を通し、用紙の右端を越えた項目（250mm右へ移動、限度は位置と同じミリメートル）の名前を返す</summary>
     <Fact>
     Public Sub FitCheckNamesTheItemOffThePaper()
         Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(0)
@@ -181,7 +181,7 @@ Public Class PrintTests
         ClsKind.Int_Instance_Event_PrintPreviewShow.Invoke(Frm, E)
         Assert.False(E.SettingCheckErr)
 
-        ClsLayout.EntryItems(1).Sng_Print_X = 5000
+        ClsLayout.EntryItems(1).Sng_Print_Hosei_X = 250
         E = New NSDClass.NSD_PrinterInfo.NSDPrintPreviewEventArgs(NSDClass.NSD_PrintPreview_ShowDataStyle.Data_SampleCheck, 0, ClsLayout, ClsSetting)
         ClsKind.Int_Instance_Event_PrintPreviewShow.Invoke(Frm, E)
         Assert.True(E.SettingCheckErr)
@@ -268,18 +268,6 @@ Public Class PrintTests
             ClsPub_DenpyouPrint.SetPDocument(ClsSetting, Doc)
             Assert.Equal(ObjPaper.PaperName, Doc.DefaultPageSettings.PaperSize.PaperName)
         End Using
-    End Sub
-
-    ''' <summary>P10: 設定チェックは用紙の右端を越えた項目（250mm右へ移動）を見つける（限度は位置と同じミリメートル）</summary>
-    <Fact>
-    Public Sub FitCheckFindsAnItemMovedPastTheRightEdge()
-        Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(0)
-        ClsPub_DenpyouPrint.DenpyouKind = 1
-        Dim ClsLayout As NSDPrinterPrintInfo.NSD_P_LayoutInfo = ClsKind.Cls_PPI_List(0).Clone
-        ClsLayout.EntryItems(1).Sng_Print_Hosei_X = 250
-        Dim E As New NSDClass.NSD_PrinterInfo.NSDPrintPreviewEventArgs(NSDClass.NSD_PrintPreview_ShowDataStyle.Data_SampleCheck, 0, ClsLayout, ClsKind.Cls_Printer_SettingInfoList(0))
-        ClsKind.Int_Instance_Event_PrintPreviewShow.Invoke(Frm, E)
-        Assert.True(E.SettingCheckErr)
     End Sub
 
 End Class
