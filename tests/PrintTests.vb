@@ -33,6 +33,21 @@ Public Class PrintTests
         Return Member(Of ArrayList)(Frm, "Cls_DenpyouInfoList")
     End Function
 
+    ''' <summary>一般廃棄物管理票を IntCount 件書き、どの伝票種類も PDF プリンターに設定し、検索項目を先頭（自社伝票№）にする</summary>
+    ''' <returns>書いた伝票のレコード番号</returns>
+    Private Function WriteSlipsToPrint(ByVal IntCount As Integer) As Long()
+        Dim LngNo(IntCount - 1) As Long
+        For I As Integer = 0 To IntCount - 1
+            Dim ObjSlip As Object = New NSDSystemTable.NSDTbl_Manifest_Wastes_Info With {.Str_JisyaDenpyouNo = (I + 1).ToString("0000000000")}
+            Assert.True(ClsPub_DataFile.Write_DataFile(ObjSlip, 0, ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou), LngNo(I)))
+        Next
+        For Each ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo In Kinds()
+            ClsKind.Cls_Printer_SettingInfoList(0).Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0)
+        Next
+        Member(Of ComboBox)(Frm, "Cmb_Key").SelectedIndex = 0
+        Return LngNo
+    End Function
+
     ''' <summary>P1/P2: 5つの伝票種類が揃い、どの種類も試用版の見本文字入りで1ページ印刷される</summary>
     <Fact>
     Public Sub EachSlipKindPrintsOnePage()
@@ -81,15 +96,7 @@ Public Class PrintTests
     <Fact>
     Public Sub PrintingMarksTheSlipsPrinted()
         Dim IntFileNo As NSDDataFile.NSD_FILE_NO = ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
-        Dim LngNo(1) As Long
-        For I As Integer = 0 To 1
-            Dim ObjSlip As Object = New NSDSystemTable.NSDTbl_Manifest_Wastes_Info With {.Str_JisyaDenpyouNo = (I + 1).ToString("0000000000")}
-            Assert.True(ClsPub_DataFile.Write_DataFile(ObjSlip, 0, IntFileNo, LngNo(I)))
-        Next
-        For Each ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo In Kinds()
-            ClsKind.Cls_Printer_SettingInfoList(0).Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0)
-        Next
-        Member(Of ComboBox)(Frm, "Cmb_Key").SelectedIndex = 0
+        Dim LngNo() As Long = WriteSlipsToPrint(2)
 
         Answering(Sub(Dlg) Dlg.DialogResult = DialogResult.Yes, Sub() Run(Frm, "GetSearchDataList", False), 100)
         For I As Integer = 0 To 1
@@ -115,15 +122,7 @@ Public Class PrintTests
     ''' <summary>P4: 印刷前に確認する設定では、Dialog_PrintCheck の答え（次・もう一度・全て・中止）のとおりに1枚ずつ印刷される</summary>
     <Fact>
     Public Sub PrintCheckPrintsPerAnswer()
-        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
-        For I As Integer = 1 To 4
-            Dim ObjSlip As Object = New NSDSystemTable.NSDTbl_Manifest_Wastes_Info With {.Str_JisyaDenpyouNo = I.ToString("0000000000")}
-            Assert.True(ClsPub_DataFile.Write_DataFile(ObjSlip, 0, IntFileNo, 0L))
-        Next
-        For Each ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo In Kinds()
-            ClsKind.Cls_Printer_SettingInfoList(0).Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0)
-        Next
-        Member(Of ComboBox)(Frm, "Cmb_Key").SelectedIndex = 0
+        WriteSlipsToPrint(4)
         Member(Of RadioButton)(Frm, "RB_Check2").Checked = True
         Dim LstPages As New List(Of Integer)
         AddHandler ClsPub_DenpyouPrint.Event_PrintReadData, Sub(ByRef s As Object, ByRef e As NSDDenpyouPrint.NSDPrintEventArgs) LstPages.Add(ClsPub_DenpyouPrint.PrintPageNo)

@@ -155,6 +155,9 @@ Public Class Dialog_PrnCoord_Detail
             '第一：コントロール群への値の設定
             SetControlValue(Cls_ItemInfo)
             '第二：項目内容（スタイル）によりコントロールの表示・非表示を設定
+            ' Heights are scaled by the font like the rest of the form (designed at
+            ' AutoScaleDimensions height 12).
+            Dim SngLoc_Scale As Single = Me.CurrentAutoScaleDimensions.Height / 12
             Select Case Cls_ItemInfo.Int_ItemStyle
                 Case NSDClass.NSD_PrintOutItem_Style.Style_Data
                     With GB_Cricle
@@ -166,9 +169,8 @@ Public Class Dialog_PrnCoord_Detail
                         .Enabled = False
                     End With
                     ' This height fits both the horizontal and the vertical groups. The mark
-                    ' styles shrink the form to one group. Heights are scaled by the font like the
-                    ' rest of the form (designed at AutoScaleDimensions height 12).
-                    Me.Height = CInt(504 * Me.CurrentAutoScaleDimensions.Height / 12)
+                    ' styles shrink the form to one group.
+                    Me.Height = CInt(504 * SngLoc_Scale)
                 Case NSDClass.NSD_PrintOutItem_Style.Style_PrintCircle, NSDClass.NSD_PrintOutItem_Style.Style_PrintCheckMark
                     With GB_Cricle
                         Select Case Cls_ItemInfo.Int_ItemStyle
@@ -194,7 +196,7 @@ Public Class Dialog_PrnCoord_Detail
                         .Visible = False
                         .Enabled = False
                     End With
-                    Me.Height = CInt(213 * Me.CurrentAutoScaleDimensions.Height / 12)
+                    Me.Height = CInt(213 * SngLoc_Scale)
                 Case NSDClass.NSD_PrintOutItem_Style.Style_PrintX_Mark
                     With GB_X
                         .Top = GB_W.Top
@@ -212,7 +214,7 @@ Public Class Dialog_PrnCoord_Detail
                         .Visible = False
                         .Enabled = False
                     End With
-                    Me.Height = CInt(213 * Me.CurrentAutoScaleDimensions.Height / 12)
+                    Me.Height = CInt(213 * SngLoc_Scale)
             End Select
             '第三：オーナーフォームにおけるセンターに来るよう設定する
             Me.Location = New System.Drawing.Point(Owner.Location.X + (Owner.Width - Me.Width) \ 2, Owner.Location.Y + (Owner.Height - Me.Height) \ 2)
