@@ -1,6 +1,6 @@
 ''' <summary>
 ''' 002 DInput3 (読込データ印刷) の仕事：カレンダーでの日付入力 (D3)、CSV を伝票へ読込 (D5)、データレイアウトファイル .NDLF の保存と読込 (D12/D13)、
-''' コマンドライン用バッチファイルの作成 (D14)、試用状態でのコマンドライン実行 (D15)、読込データファイルの移動 (D16)。
+''' コマンドライン用バッチファイルの作成 (D14)、印刷の用紙 (D6/D7)、試用状態でのコマンドライン実行 (D15)、読込データファイルの移動 (D16)。
 ''' Form1 と各ダイアログの Private メンバーはリフレクションで呼ぶ。
 ''' </summary>
 Public Class DInputTests
@@ -140,27 +140,44 @@ Public Class DInputTests
         End Using
     End Sub
 
+    ''' <summary>D6/D7: 印刷設定で選んだ用紙（CUPS では A4・A5 も RawKind 0）を、Form1 の印刷準備は名前で選ぶ</summary>
+    <Fact>
+    Public Sub D6_D7_ChosenPaperIsPrintedByNameWhereRawKindIsZero()
+        Dim StrPrinter = Printing.PrinterSettings.InstalledPrinters(0)
+        Dim ObjA5 = New Printing.PrinterSettings With {.PrinterName = StrPrinter}.PaperSizes.Cast(Of Printing.PaperSize).First(Function(P) P.PaperName = "A5")
+        Dim ClsSetting As New NSDPrinterInfo.SettingInfo With {.Str_PrinterName = StrPrinter, .Bln_PaperKind = True, .Int_PaperKind = ObjA5.RawKind, .Str_PaperName = ObjA5.PaperName}
+        Using F As New DInput3.Form1, Doc As New Printing.PrintDocument
+            Run(F, "SetPDocument", ClsSetting, Doc)
+            Assert.Equal("A5", Doc.DefaultPageSettings.PaperSize.PaperName)
+        End Using
+    End Sub
+
     ''' <summary>D16: 読み込んだファイルは読込データファイルの移動 (Dialog_ReadDataMove) で日付の保管フォルダへ移る</summary>
     <Fact>
     Public Sub D16_ReadDataFileIsMovedIntoDatedArchiveFolder()
-        Dim StrCsv As String, StrArchive As String
+        Dim StrArchive As String = Nothing, StrDirs As New List(Of String)
         Using F = NewForm1Kind0()
-            StrCsv = ReadNewCsv(F, "dinput_d16")
-            StrArchive = IO.Path.Combine(IO.Path.GetDirectoryName(StrCsv), "old")
-            Member(Of NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)(F, "Cls_NowSettingInfo").Str_MoveFolderName = StrArchive
-            ' 移動画面は一度だけ OK を押し、前面に戻れば閉じる（メッセージは閉じる）
-            Dim BlnOK As Boolean = False
-            Answering(Sub(Frm)
-                          If TypeOf Frm IsNot DInput3.Dialog_ReadDataMove Then
-                              Frm.Close()
-                          ElseIf Frm.Enabled Then
-                              If BlnOK Then Frm.Close() Else BlnOK = True : Frm.BeginInvoke(Sub() Run(Frm, "OK_Button_Click", Nothing, EventArgs.Empty))
-                          End If
-                      End Sub, Sub() Run(F, "TSMI_MoveFile_Click", Nothing, EventArgs.Empty))
+            ' 同じ日に同じ名前のファイルをもう一度読んで移すと、保管フォルダの古い方と置き換わる
+            For Each StrMark In {"1", "2"}
+                Dim StrCsv = ReadNewCsv(F, "dinput_d16")
+                IO.File.AppendAllText(StrCsv, StrMark)
+                StrDirs.Add(IO.Path.GetDirectoryName(StrCsv))
+                If StrArchive Is Nothing Then StrArchive = IO.Path.Combine(StrDirs(0), "old")
+                Member(Of NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)(F, "Cls_NowSettingInfo").Str_MoveFolderName = StrArchive
+                ' 移動画面は一度だけ OK を押し、前面に戻れば閉じる（メッセージは閉じる）
+                Dim BlnOK As Boolean = False
+                Answering(Sub(Frm)
+                              If TypeOf Frm IsNot DInput3.Dialog_ReadDataMove Then
+                                  Frm.Close()
+                              ElseIf Frm.Enabled Then
+                                  If BlnOK Then Frm.Close() Else BlnOK = True : Frm.BeginInvoke(Sub() Run(Frm, "OK_Button_Click", Nothing, EventArgs.Empty))
+                              End If
+                          End Sub, Sub() Run(F, "TSMI_MoveFile_Click", Nothing, EventArgs.Empty))
+                Assert.False(IO.File.Exists(StrCsv))
+            Next
         End Using
-        Assert.False(IO.File.Exists(StrCsv))
-        Assert.True(IO.File.Exists(IO.Path.Combine(StrArchive, Now.ToString("yyyyMM"), Now.ToString("yyyyMMdd"), "data.csv")))
-        IO.Directory.Delete(IO.Path.GetDirectoryName(StrCsv), True)
+        Assert.EndsWith("2", IO.File.ReadAllText(IO.Path.Combine(StrArchive, Now.ToString("yyyyMM"), Now.ToString("yyyyMMdd"), "data.csv")))
+        StrDirs.ForEach(Sub(S) IO.Directory.Delete(S, True))
     End Sub
 
 End Class

@@ -186,6 +186,8 @@ Public Class Dialog_ReadDataMove
     ''' <returns>True:移動した</returns>
     Private Function MoveFile(ByVal StrVal_FileName As String, ByVal StrVal_MoveFileName As String) As Boolean
         Try
+            ' A file of the same name already in the archive folder is replaced.
+            If File.Exists(StrVal_MoveFileName) Then File.Delete(StrVal_MoveFileName)
             File.Move(StrVal_FileName, StrVal_MoveFileName)
             Return True
         Catch ex As Exception

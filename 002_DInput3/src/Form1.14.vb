@@ -324,9 +324,9 @@ Partial Public Class Form1
                 '-------------------------------------
                 If .Bln_PaperKind = True Then
                     For Each PaperS As Printing.PaperSize In ClsRef_PDocument.PrinterSettings.PaperSizes
-                        ' The paper is matched by RawKind. If no size matches, the default paper
-                        ' is kept.
-                        If PaperS.RawKind = .Int_PaperKind Then
+                        ' The paper is matched by RawKind, and RawKind 0 (Custom) also by the
+                        ' paper name. If no size matches, the default paper is kept.
+                        If PaperS.RawKind = .Int_PaperKind AndAlso (PaperS.RawKind <> 0 OrElse PaperS.PaperName = .Str_PaperName) Then
                             ClsRef_PDocument.DefaultPageSettings.PaperSize = PaperS
                             Exit For
                         End If
