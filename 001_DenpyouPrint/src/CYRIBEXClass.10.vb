@@ -10,7 +10,9 @@ Partial Public Class NSDClass
             ' The whole cell is first filled with the style's BackColor. The base paint then skips
             ' ContentBackground, so the row header shows BackColor instead of the themed header
             ' background.
-            graphics.FillRectangle(New SolidBrush(cellStyle.BackColor), cellBounds)
+            Using backBrush As New SolidBrush(cellStyle.BackColor)
+                graphics.FillRectangle(backBrush, cellBounds)
+            End Using
             MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentBackground)
         End Sub
     End Class
