@@ -32,7 +32,7 @@ Partial Public Class NSDClass
                     ' The themed renderer is used only when visual styles are available. Otherwise
                     ' the classic ControlPaint button is drawn.
                     If ComboBoxRenderer.IsSupported = True Then
-                        ComboBoxRenderer.DrawDropDownButton(Grafa, StdRect, CType(0, System.Windows.Forms.VisualStyles.ComboBoxState))
+                        ComboBoxRenderer.DrawDropDownButton(Grafa, StdRect, System.Windows.Forms.VisualStyles.ComboBoxState.Normal)
                     Else
                         ControlPaint.DrawComboButton(Grafa, StdRect, ButtonState.Normal)
                     End If
