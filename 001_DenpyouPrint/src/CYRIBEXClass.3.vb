@@ -69,7 +69,9 @@ Partial Public Class NSDClass
                     For ListCount = 0 To SelectStr.Length - 1
                         ' A file that cannot be loaded throws out of the loop. Only the images
                         ' before it are added, and every later index is missing.
-                        Cls_ImageList.Images.Add(System.Drawing.Image.FromFile(SelectStr(ListCount)))
+                        Using LoadImage As System.Drawing.Image = System.Drawing.Image.FromFile(SelectStr(ListCount))
+                            Cls_ImageList.Images.Add(New System.Drawing.Bitmap(LoadImage))
+                        End Using
                     Next
                 End If
             Catch ex As Exception
