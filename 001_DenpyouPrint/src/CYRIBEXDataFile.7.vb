@@ -172,9 +172,8 @@ Partial Public Class NSDDataFile
 
                     ' ClsTmp_ClsClass is a shallow copy of the caller's array, so an element
                     ' Read_DataFile assigns lands in the copy while the objects inside stay
-                    ' shared. For a non-zero record number the stored record is read first and the
-                    ' key fields below come from that element; with 0 the caller's values are used
-                    ' as given.
+                    ' shared. For a non-zero record number the stored record is read first; the
+                    ' key fields below always come from the caller's values as given.
                     If Int64Ref_WriteRecodeNo <> 0 Then
                         Call Read_DataFile(ClsTmp_ClsClass(IntLoop_Ptr01), _
                                             Int32Tmp_ChangeCount, _
@@ -198,14 +197,14 @@ Partial Public Class NSDDataFile
                             ' positions keep what GetMemorySearchDataInfo returned.
                             If StrTmp_FieldName = .SearchInfo(Int32Tmp_SearchDataNameNo).FieldNames(IntLoop_Ptr03) Then
 
-                                ClsReflection_FieldInfo = ClsTmp_ClsClass(IntLoop_Ptr01).GetType().GetField(StrTmp_FieldName)
+                                ClsReflection_FieldInfo = ClsRef_Class(IntLoop_Ptr01).GetType().GetField(StrTmp_FieldName)
 
                                 ' A missing field leaves the key position unset, yet the search
                                 ' still runs.
                                 If ClsReflection_FieldInfo Is Nothing Then Exit For
 
                                 'フィールドの内容を取得
-                                ClsTmp_NowSearchClass.Item(IntLoop_Ptr03) = ClsReflection_FieldInfo.GetValue(ClsTmp_ClsClass(IntLoop_Ptr01))
+                                ClsTmp_NowSearchClass.Item(IntLoop_Ptr03) = ClsReflection_FieldInfo.GetValue(ClsRef_Class(IntLoop_Ptr01))
                                 Exit For
                             End If
                         Next
@@ -771,6 +770,8 @@ Partial Public Class NSDDataFile
                         Exit Try
                     End If
 
+                Else
+                    Exit Try
                 End If
             Next
 
