@@ -39,9 +39,9 @@ Partial Public Class NSDManifest
 
                 Dim BaseFontSet As New NSDClass.NSD_FontInfo.NSDFontInfo()
                 ' Items work from a copy of Cls_AllFont, so a per-slot size change, as in slot
-                ' 4, cannot alter the shared font. If Cls_AllFont is Nothing this call throws
-                ' before any slot is filled, and all 168 slots stay Nothing.
-                BaseFontSet = ClsRef_PPI.Cls_AllFont.Clone
+                ' 4, cannot alter the shared font. If Cls_AllFont is Nothing the new default
+                ' font above is used as the base instead.
+                If ClsRef_PPI.Cls_AllFont IsNot Nothing Then BaseFontSet = ClsRef_PPI.Cls_AllFont.Clone
 
                 'データ書込処理
                 For i As Integer = 0 To ITEM_MAX_COUNT - 1
