@@ -359,9 +359,9 @@ Partial Public Class NSDManifest
         Private Cls_Manifest As NSDManifest
 
         ''' <summary>
-        ''' All setup runs inside one Try whose Catch discards the exception. If a step throws, the
-        ''' object is still returned, the remaining steps are skipped, and a field may be left as
-        ''' Nothing. In that case the folder properties throw NullReferenceException on first use.
+        ''' All setup runs inside one Try whose Catch rethrows the exception. If a step throws, the
+        ''' remaining steps are skipped and the exception propagates to the caller, so no
+        ''' partially set up object is returned.
         ''' </summary>
         Public Sub New()
             ' Cls_Manifest is created before the Try, so an exception here is not caught and
@@ -395,6 +395,7 @@ Partial Public Class NSDManifest
                 Cls_DenpyoReadStructureInfo.SetInfomation(StrCstCls_MyName, True)
 
             Catch ex As System.Exception
+                Throw
 
             Finally
 
