@@ -736,6 +736,7 @@ Partial Public Class NSDManifest
                 Loop
 
             Catch ex As Exception
+                Throw
             End Try
 
         End Sub
