@@ -118,9 +118,8 @@ Partial Public Class NSDManifest
         ''' <remarks>2022/08/01</remarks>
         Public Sub New()
 
-            ' Every exception is caught and dropped, so construction always completes. If creating
-            ' an info object fails, its field can stay Nothing, and the folder properties below
-            ' then throw NullReferenceException.
+            ' Any exception during setup is passed on to the caller, so construction does not
+            ' complete with an info object left unset.
             Try
 
                 'プリンタ情報クラスを生成
@@ -143,7 +142,7 @@ Partial Public Class NSDManifest
                 Cls_DenpyoReadStructureInfo.SetInfomation(StrCstCls_MyName, True)
 
             Catch ex As Exception
-
+                Throw
             Finally
 
             End Try
@@ -264,7 +263,7 @@ Partial Public Class NSDManifest
         ''' <remarks>2022/08/01</remarks>
         Public Sub Init_ManifestWastes_Item(ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo)
 
-            ' Any exception ends this method quietly. That includes Cls_AllFont being Nothing when
+            ' Any exception is passed on to the caller. That includes Cls_AllFont being Nothing when
             ' the base font is cloned. Entries filled before the failure stay, and the rest remain
             ' Nothing. ReDim without Preserve throws away earlier entries and leaves 61 slots, 0
             ' to 60, which must match the loop bounds. Because the parameter is ByRef, a Nothing
@@ -966,7 +965,7 @@ Partial Public Class NSDManifest
                 Next WK_int_RowIndex
 
             Catch ex As Exception
-
+                Throw
             End Try
 
         End Sub
