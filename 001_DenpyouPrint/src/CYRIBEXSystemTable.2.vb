@@ -298,7 +298,7 @@ Partial Public Class NSDSystemTable
 
                     Select Case (i)
                         Case 0
-                            aryItemInfo = New Object() {"車両№", StrPub_Field_Name_No, 100, "", True}
+                            aryItemInfo = New Object() {"車両№", StrPub_Field_Name_No, 100, "", "", True}
                         Case 1
                             aryItemInfo = New Object() {"車両番号", "Str_SyaryouBangou", 100, "", "", True}
                         Case 2
