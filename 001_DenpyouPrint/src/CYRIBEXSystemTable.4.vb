@@ -422,7 +422,7 @@ Partial Public Class NSDSystemTable
                 ' after the lookups have been built.
                 NSDOItem = Nothing
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
     End Class
