@@ -420,6 +420,7 @@ Partial Public Class NSDSystemTable : Implements IDisposable
                     ClsPub_WriteTableItemListInfo(i) = ClsWk_Item
                 End If
             Next
+            ReturnVal = True
         Catch ex As Exception
 
         End Try
@@ -587,6 +588,7 @@ Partial Public Class NSDSystemTable : Implements IDisposable
                 If System.IO.File.Exists(StrVal_InfoFileName) = True Then
                     Dim BlnWk_Retry As Boolean = False
                     Dim IntWk_RetryCount As Integer = 0
+                    Dim BlnWk_Read As Boolean = False
                     Do
                         BlnWk_Retry = False
                         ' The XML is read as an array of NSDOut_ItemName, so that array is
@@ -606,6 +608,7 @@ Partial Public Class NSDSystemTable : Implements IDisposable
                                 End If
                                 fs.Close()
                             End Using
+                            BlnWk_Read = True
                         Catch ex As Exception
                             IntWk_RetryCount = IntWk_RetryCount + 1
                             ' Any exception is retried, a malformed XML body as well as a locked
@@ -624,10 +627,10 @@ Partial Public Class NSDSystemTable : Implements IDisposable
                         End Try
                         serializer = Nothing
                     Loop While BlnWk_Retry = True
-                    ' True here only means the name was non-empty and the file existed. An empty
-                    ' file, or a read that failed on every attempt, still returns True and leaves
-                    ' ClsRef_Info as it was, so callers must check ClsRef_Info as well.
-                    ReturnVal = True
+                    ' True here means one attempt opened the file without error. An empty file
+                    ' still returns True and leaves ClsRef_Info as it was, so callers must check
+                    ' ClsRef_Info as well. A read that failed on every attempt returns False.
+                    ReturnVal = BlnWk_Read
                 End If
             End If
         Catch ex As Exception
