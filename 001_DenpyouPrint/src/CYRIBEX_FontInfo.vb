@@ -29,7 +29,13 @@ Partial Public Class NSDClass
             ''' </summary>
             ''' <remarks></remarks>
             <XmlElement("FontName")>
-            Public FontName As String = System.Windows.Forms.SystemInformation.MenuFont.Name
+            Public FontName As String = GetMenuFontName()
+
+            Private Shared Function GetMenuFontName() As String
+                Using MenuFont As System.Drawing.Font = System.Windows.Forms.SystemInformation.MenuFont
+                    Return MenuFont.Name
+                End Using
+            End Function
 
             ''' <summary>
             ''' フォントサイズ
