@@ -23,8 +23,9 @@ Public Class Cls_Main_Init
     ''' <remarks></remarks>
     Friend Function InitDataFileInfo(ByVal StrVal_ServerDataPath As String, ByVal StrVal_ClientDataPath As String, _
                                      Optional ByVal IntVal_PgStyle As NSD_Program_Style = NSD_Program_Style.PG_DataWrite) As Boolean
-        ' Returns True only when the data folder is set and the management file opens. Any
-        ' exception is caught, leaves the result False and shows no message.
+        ' Returns True only when the data folder is set, the tables register and the management
+        ' file opens. With ClsPub_Table Nothing (DInput3) no table is registered and that is no
+        ' failure. Any exception is caught, leaves the result False and shows no message.
         Dim RtnVal As Boolean = False
 
         Try
@@ -44,7 +45,10 @@ Public Class Cls_Main_Init
                 Exit Try
             End If
 
-            SetFileInfo(IntVal_PgStyle)
+            If SetFileInfo(IntVal_PgStyle) = False AndAlso ClsPub_Table IsNot Nothing Then
+                NSDMsgBox("データファイル情報が設定できません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, Nothing)
+                Exit Try
+            End If
 
             ' The management file is opened only after every table has been registered by
             ' SetFileInfo.
@@ -91,11 +95,13 @@ Public Class Cls_Main_Init
             ' number the loop reaches must therefore be 13 or less.
             ClsPub_Table.IntPub_TableFileNo = New NSDDataFile.NSD_FILE_NO(13) {}
 
-            ' An existing list is kept rather than cleared, and entries are appended in loop
+            ' An existing list is cleared, and entries are appended in loop
             ' order. The two management tables add empty placeholders so the list stays in step
             ' with the loop.
             If ClsPub_Table.ClsPub_OutInfoClassList Is Nothing Then
                 ClsPub_Table.ClsPub_OutInfoClassList = New ArrayList
+            Else
+                ClsPub_Table.ClsPub_OutInfoClassList.Clear()
             End If
 
             'マスタの設定
