@@ -467,13 +467,8 @@ Public Class Dialog_PrnCoord
             If Me.Cls_NSDPrinterPrintLayoutInfoList Is Nothing Then
                 'Nothing
             Else
-                Dim IntLoopCnt As Integer = 0
-                For IntLoopCnt = 0 To Me.Cls_NSDPrinterPrintLayoutInfoList.Length - 1
-                    ' The array is the same instance that was passed to PrintLayOutInfoList, so
-                    ' this loop also sets every entry of the caller's array to Nothing. A caller
-                    ' must take the results it needs before the form is disposed.
-                    Me.Cls_NSDPrinterPrintLayoutInfoList(IntLoopCnt) = Nothing
-                Next
+                ' The array is the same instance that was passed to PrintLayOutInfoList, so only
+                ' this form's reference is released and the caller's entries stay intact.
                 Me.Cls_NSDPrinterPrintLayoutInfoList = Nothing
             End If
 
@@ -492,13 +487,8 @@ Public Class Dialog_PrnCoord
             If Me.Cls_NSDPrinterSettingInfoList Is Nothing Then
                 'Nothing
             Else
-                Dim IntLoopCnt As Integer = 0
-                For IntLoopCnt = 0 To Me.Cls_NSDPrinterSettingInfoList.Length - 1
-                    ' As with the layouts, this clears the entries of the array passed to
-                    ' PrintSettingInfoList, unless Btn_Printer_Click has already replaced the list
-                    ' with a copy.
-                    Me.Cls_NSDPrinterSettingInfoList(IntLoopCnt) = Nothing
-                Next
+                ' As with the layouts, only this form's reference is released; the entries of the
+                ' array passed to PrintSettingInfoList stay intact.
                 Me.Cls_NSDPrinterSettingInfoList = Nothing
             End If
 
@@ -1336,8 +1326,11 @@ Public Class Dialog_PrnCoord
                 SetInputData(Cls_SelectPrinterPrintLayoutInfoList)
 
                 Dim CLS_Printer As NSDPrinterInfo.SettingInfo = Nothing
-                ' Here the printer settings list must hold an entry for the selected pattern.
-                CLS_Printer = Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex)
+                If Me.Cls_NSDPrinterSettingInfoList Is Nothing = False AndAlso Me.Cls_NSDPrinterSettingInfoList.Length <> 0 Then
+                    CLS_Printer = Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex)
+                Else
+                    CLS_Printer = Cls_SelectPrinterSettingInfoList
+                End If
 
                 ' The image comes from RunInfo.Int_DenpyouPictureNo, not from Cmb_Image01; only
                 ' Btn_Printer_Click copies the list selection into it.
