@@ -15,7 +15,7 @@ Public Class Dialog_PrnCoord_Detail
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
 
-        ' Any exception here is swallowed and the dialog still closes with OK. Fields written
+        ' Any exception here is reported and the dialog stays open without returning OK. Fields written
         ' before the failure stay changed on the item.
         Try
             'OKで画面を閉じる場合に値を専用のシンボルへ退避する処理を記述
@@ -89,6 +89,8 @@ Public Class Dialog_PrnCoord_Detail
                     Cls_ItemInfo.Sng_Print_Width_Space = CSng(NUD_X_LineWidth.Value)
             End Select
         Catch ex As Exception
+            Mdl_Msg.NSDMsgBox("設定内容を反映できませんでした。" & vbCrLf & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
+            Exit Sub
         End Try
         Me.DialogResult = DialogResult.OK
         Me.Close()
@@ -225,6 +227,7 @@ Public Class Dialog_PrnCoord_Detail
 
     Private Sub SetControlValue(ClsVal_InitItemInfo As NSDPrinterPrintInfo.NSDPPI_ItemInfo)
         Try
+            OK_Button.Enabled = True
             'コントロール値の設定を行う
             With ClsVal_InitItemInfo
                 ' An unlisted style fills no controls.
@@ -320,6 +323,7 @@ Public Class Dialog_PrnCoord_Detail
             End With
 
         Catch ex As Exception
+            OK_Button.Enabled = False
         End Try
     End Sub
 
