@@ -429,6 +429,7 @@ Module Mdl_Common
             For Each OneControl As Control In OneFrom.Controls
                 Call InitPgControl_Sub(OneControl)
             Next
+            BlnRet_Function = True
         Catch ex As Exception
 
         End Try
