@@ -161,7 +161,7 @@ Module Mdl_Msg
 
                     ' 改行が存在しない(１行)場合、メッセージの長さがタイトルの長さより２文字短いとメッセージボックスの幅が大きくなってしまうので
                     ' 表示したい長さにする為に文字数の差の分スペースでパディングする
-                    AddSpaceTitleIdx = GetMyAppTitle.Length - AryStrPromptAddSpace(AryStrPromptAddSpace.Length - 1).Length
+                    AddSpaceTitleIdx = StrTitle.Length - AryStrPromptAddSpace(AryStrPromptAddSpace.Length - 1).Length
 
                     ' アイコンが存在する場合は下記のAddSpaceLpの分アイコン分のスペース場所が大きくなってしまうのでその分調整する
                     If IconNo <> MessageBoxIcon.None Then
