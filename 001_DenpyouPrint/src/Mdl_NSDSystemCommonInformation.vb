@@ -254,9 +254,9 @@ Module Mdl_NSDSystemCommonInformation
             ' replaces it.
             StrPub_SystemName = StrPara_SystemName
 
-            ' The read always runs with the display flag on, so a missing or non-numeric major
+            ' The read uses the given display flag; with it on, a missing or non-numeric major
             ' number yields 1.0.0.
-            GetNSDSystemVersion(True)
+            GetNSDSystemVersion(BlnVal_SystemVersionIni)
 
         Catch ex As Exception
 
