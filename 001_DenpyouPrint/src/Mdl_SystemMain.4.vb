@@ -14,7 +14,7 @@ Partial Module Mdl_SystemMain
                                    Optional ByVal BlnVal_AbridgedEdition As Boolean = False,
                                    Optional ByVal BlnVal_PrintPatternConvert As Boolean = False)
 
-        ' Any exception stops initialization where it happens and is not passed to the caller, so
+        ' Any exception stops initialization where it happens and is reported in a message, so
         ' ClsRef_DKind can be left partly filled.
         Try
             Dim IntCnt As Integer
@@ -560,7 +560,7 @@ Partial Module Mdl_SystemMain
             End If
 
         Catch ex As Exception
-
+            Call NSDMsgBox("伝票の初期設定に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
