@@ -22,8 +22,8 @@ Partial Module Mdl_SystemMain
         ' Sets up the direct-delivery manifest form in a fixed order: shared objects, printer
         ' patterns, run info (paper, images, margins), CSV read settings, then for the simplified
         ' mode the item list. When BlnVal_PrintPatternConvert is True, only the printer patterns
-        ' are refreshed. The Catch below is empty, so any exception ends the method quietly and
-        ' leaves whatever was filled in so far.
+        ' are refreshed. The Catch below reports any exception in a message, and whatever
+        ' was filled in so far is left as it is.
         Try
             Dim IntLoopCnt As Integer
 
@@ -126,8 +126,8 @@ Partial Module Mdl_SystemMain
                 '伝票画像設定
                 ReDim .Str_DenpyouPictureFileName(1)
                 ' StrVal_ImageFileName must have entries at both picture-number constants. A
-                ' shorter array throws here, the empty Catch absorbs it, and the rest of the setup
-                ' is skipped.
+                ' shorter array throws here, the Catch reports it, and the rest of
+                ' the setup is skipped.
                 .Str_DenpyouPictureFileName(0) = StrVal_ImageFileName(CstIntMdl_PicNo_ManifestIndustrialWaste_A_Nonstop)
                 .Str_DenpyouPictureFileName(1) = StrVal_ImageFileName(CstIntMdl_PicNo_ManifestIndustrialWaste_A_Nonstop2)
 
@@ -218,8 +218,8 @@ Partial Module Mdl_SystemMain
                         ' Every empty change-item slot gets an object, so later code can use each
                         ' entry without a Nothing check. Slots that are already filled are left as
                         ' they are. Cls_DataChangeInfo and its Cls_ItemList are used here without
-                        ' a check, so if either is Nothing the code throws and the empty Catch
-                        ' ends the setup.
+                        ' a check, so if either is Nothing the code throws and the Catch reports
+                        ' the exception.
                         If (ClsWK_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(intLoopCnt2) Is Nothing) Then
                             ClsWK_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DataChangeInfo.Cls_ItemList(intLoopCnt2) = New NSD_DenpyoDataInfo.NSD_DDI_DCI_Item
                         End If
@@ -244,7 +244,7 @@ Partial Module Mdl_SystemMain
                 If (ClsRef_DKind.Cls_DenpyouData_ItemInfo Is Nothing OrElse ClsRef_DKind.Cls_DenpyouData_ItemInfo.Length = 0) Then
                     ' The upper bound of 120 gives slots 0 to 120. Each item is stored at the slot
                     ' equal to its enum value, so no item value may exceed 120. A larger value
-                    ' throws, and the empty Catch ends the setup with the list only partly built.
+                    ' throws, and the Catch reports it with the list only partly built.
                     ReDim ClsRef_DKind.Cls_DenpyouData_ItemInfo(120)
 
                     '帳票に項目の設定をする
@@ -707,10 +707,10 @@ new_cyokkou:
                 End If
             End If
 ' Both the end of the item list and the normal finish of the simplified setup arrive here. After
-' this label there is only the empty Catch, which discards any exception raised above.
+' this label there is only the Catch, which reports any exception raised above in a message.
 Init_ManifestIndustrialWaste_A_Nonstop_previous:
         Catch ex As Exception
-
+            Call NSDMsgBox("伝票の初期設定に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
