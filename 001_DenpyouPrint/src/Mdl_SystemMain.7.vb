@@ -8,8 +8,8 @@ Partial Module Mdl_SystemMain
     ''' <param name="BlnVal_AbridgedEdition">省式実行フラグ</param>
     ''' <param name="BlnVal_PrintPatternConvert">パターン変更 省式対応は行わない。また、印字データは初期化しない</param>
     Public Sub Init_ManifestIndustrialWaste_A_Transshipment(ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo, ByVal StrVal_ImageFileName() As String, Optional ByVal BlnVal_AbridgedEdition As Boolean = False, Optional ByVal BlnVal_PrintPatternConvert As Boolean = False)
-        ' Every exception below is caught by the empty Catch at the end, so the method returns
-        ' normally. On a failure, ClsRef_DKind keeps whatever earlier steps had already assigned,
+        ' Every exception below is reported in a message by the Catch at the end. On a failure,
+        ' ClsRef_DKind keeps whatever earlier steps had already assigned,
         ' and later steps do not run.
         Try
 
@@ -102,8 +102,8 @@ Partial Module Mdl_SystemMain
             With ClsPub_Denpyou_PRunInfo(intDStyle)
                 .Str_DenpyouPaperName = "産業廃棄物管理票(マニフェスト) 積替用"
                 ' There are two page images, index 0 and index 1. StrVal_ImageFileName must reach
-                ' both picture-number constants. A shorter array throws here, and the Catch then
-                ' ends the method with the rest unset.
+                ' both picture-number constants. A shorter array throws here, and the Catch
+                ' reports it with the rest unset.
                 ReDim .Str_DenpyouPictureFileName(1)
                 .Str_DenpyouPictureFileName(0) = StrVal_ImageFileName(CstIntMdl_PicNo_ManifestIndustrialWaste_A_Transshipment)
                 .Str_DenpyouPictureFileName(1) = StrVal_ImageFileName(CstIntMdl_PicNo_ManifestIndustrialWaste_A_Transshipment2)
@@ -579,6 +579,7 @@ Partial Module Mdl_SystemMain
                 End If
             End If
         Catch ex As Exception
+            Call NSDMsgBox("伝票の初期設定に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
