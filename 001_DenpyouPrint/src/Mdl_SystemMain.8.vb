@@ -1264,7 +1264,7 @@ Partial Module Mdl_SystemMain
 
 
         Catch ex As Exception
-
+            Call NSDMsgBox("伝票の初期設定に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
