@@ -479,7 +479,8 @@ Partial Module Mdl_SystemMain
             If ClsPub_Denpyou_PRunInfo Is Nothing OrElse
                     (ClsPub_Denpyou_PRunInfo.Length - 1) < IntVal_DStyleNo Then
                 ReDim Preserve ClsPub_Denpyou_PRunInfo(IntVal_DStyleNo)
-
+            End If
+            If ClsPub_Denpyou_PRunInfo(IntVal_DStyleNo) Is Nothing Then
                 ClsPub_Denpyou_PRunInfo(IntVal_DStyleNo) = New NSDPrinterInfo.RunInfo
             End If
         Catch ex As Exception
