@@ -339,7 +339,7 @@ Partial Public Class NSDDataFile
                                                 End If
                                             End If
                                         Next lngForKey1
-                                        Select Case CInt(ary_GetStyle(intForC)) And 65535
+                                        Select Case chkType
                                             Case NSD_SEARCH_GET_STYLE.GET_EQUAL,
                                                 NSD_SEARCH_GET_STYLE.GET_GT,
                                                 NSD_SEARCH_GET_STYLE.GET_GT_EQUAL
