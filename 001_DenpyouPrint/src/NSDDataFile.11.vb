@@ -219,6 +219,7 @@ Partial Public Class NSDDataFile
                                                                         Select Case IntVal_KeyGetStyle(IntVal_Loop) And &HFFFF
                                                                             Case NSD_SEARCH_GET_STYLE.GET_LT
                                                                                 IntVal_KeyAddRecodeNo = IntVal_SSearchMid
+                                                                                ReadSearchKeyRecodeManagement(ClsVal_SearchArgument, IntVal_SSearchMid, ClsData_RecodeSearchInfo, ClsData_RecodeKeyInfo, ClsData_RecodeInfo, True)
                                                                                 IntVal_KeyAddStartNo = ClsData_RecodeSearchInfo.Int64_EndRecodeNo
                                                                             Case NSD_SEARCH_GET_STYLE.GET_LT_EQUAL
                                                                                 If IntVal_SearchStart = IntVal_SearchMid Then
@@ -309,7 +310,10 @@ Partial Public Class NSDDataFile
                                                         Exit Do
                                                     End If
 
-                                                    GetInputSearchKeyData_Sub(ClsVal_SearchArgument, IntVal_KeyGetStyle, ClsData_RecodeSearchInfo.Int64_StartRecodeNo, ClsData_RecodeSearchInfo.Int64_EndRecodeNo, IntVal_KeyAddStartNo)
+                                                    If GetInputSearchKeyData_Sub(ClsVal_SearchArgument, IntVal_KeyGetStyle, ClsData_RecodeSearchInfo.Int64_StartRecodeNo, ClsData_RecodeSearchInfo.Int64_EndRecodeNo, IntVal_KeyAddStartNo) = False Then
+                                                        ' No block at or after this one holds a greater key, so the search ends.
+                                                        IntVal_SearchStart = IntVal_SearchEnd + 1
+                                                    End If
                                                 Case NSD_SEARCH_GET_STYLE.GET_EQUAL, NSD_SEARCH_GET_STYLE.GET_GT_EQUAL
                                                     IntVal_KeyAddRecodeNo = IntVal_SSearchMid
                                                     ' Walks back to the earliest block that can still
@@ -413,6 +417,7 @@ Partial Public Class NSDDataFile
                                                                 Select Case IntVal_KeyGetStyle(IntVal_Loop) And &HFFFF
                                                                     Case NSD_SEARCH_GET_STYLE.GET_GT
                                                                         IntVal_KeyAddRecodeNo = IntVal_SSearchMid
+                                                                        ReadSearchKeyRecodeManagement(ClsVal_SearchArgument, IntVal_SSearchMid, ClsData_RecodeSearchInfo, ClsData_RecodeKeyInfo, ClsData_RecodeInfo, True)
                                                                         IntVal_KeyAddStartNo = ClsData_RecodeSearchInfo.Int64_StartRecodeNo
                                                                     Case NSD_SEARCH_GET_STYLE.GET_GT_EQUAL
                                                                         If IntVal_SearchEnd = IntVal_SearchMid Then
