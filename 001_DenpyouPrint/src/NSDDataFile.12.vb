@@ -131,17 +131,19 @@ Partial Public Class NSDDataFile : Implements IDisposable
                             ' Each search record covers the key positions Int64_StartRecodeNo
                             ' to Int64_EndRecodeNo. Whole record sizes are subtracted from the
                             ' wanted count until the remainder falls inside one record.
-                            ' Counting starts at the first key of the record that holds the
-                            ' first match, not at the matched key itself. For example, with
-                            ' records of 5, 5 and 5 keys and a count of 12, 7 remain after the
-                            ' first record and 2 after the second. The third record has 5
-                            ' keys, more than 2, so the key taken is Start + 1.
+                            ' Counting starts at the matched key itself, so in the record that
+                            ' holds the first match only the keys from the match onward count.
+                            ' For example, with records of 5, 5 and 5 keys, the match at the
+                            ' first key and a count of 12, 7 remain after the first record and
+                            ' 2 after the second. The third record has 5 keys, more than 2, so
+                            ' the key taken is Start + 1.
                             For LngLop_Counter = ClsSearchKeyInfo(0).Int64_SSearchRecodeNo To ClsWK_Management.Int64_SearchManagementRecodeCount
                                 ' 使用状況レコードの取得
                                 If GetSearchRecode(ClsVal_FileInfo, _
                                                    ClsVal_SearchInfo, _
                                                    LngLop_Counter, _
                                                    ClsWK_ChkSearchRecodeInfo) = False Then Exit Try
+                                If LngLop_Counter = ClsSearchKeyInfo(0).Int64_SSearchRecodeNo Then ClsWK_ChkSearchRecodeInfo.Int64_StartRecodeNo = ClsSearchKeyInfo(0).Int64_SearchKeyRecodeNo
 
                                 ' レコード位置の格納
                                 SSearchRecodeNo = LngLop_Counter
