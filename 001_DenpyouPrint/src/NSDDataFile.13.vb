@@ -707,7 +707,7 @@ Partial Public Class NSDDataFile
                 End If
 
                 IntRef_DataStyleNo = intDataKind
-                Int64Ref_ID(intLoopCounter) = ClsSetData(intLoopCounter).Cls_DataRecodeInfo.Int64_ID
+                Int64Ref_ID(intLoopCounter) = ClsSetData(0).Cls_DataRecodeInfo.Int64_ID
             Next
             blnRtn = True
 
