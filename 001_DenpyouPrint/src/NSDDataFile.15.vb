@@ -165,7 +165,7 @@ Partial Public Class NSDDataFile
          '***最大取得レコード数に達した場合
          If IntLoop_GetMaxCount <> -1 Then
            If IntLoop_GetMaxCount = IntLoop_DataCount Then
-             ClsRef_SearchArgument.Int64_SearchID = IntLoop_KeyData + 1
+             ClsRef_SearchArgument.Int64_SearchID = IntLoop_KeyData + IntVal_SkipID
              Exit For
            End If
          End If
@@ -198,7 +198,7 @@ Partial Public Class NSDDataFile
          IntLoop_DataCount = IntLoop_DataCount + 1
          '***最大取得レコード数に達した場合
          If IntLoop_GetMaxCount <> -1 AndAlso IntLoop_GetMaxCount = IntLoop_DataCount Then
-           ClsRef_SearchArgument.Int64_SearchID = IntLoop_KeyData + 1
+           ClsRef_SearchArgument.Int64_SearchID = IntLoop_KeyData + IntVal_SkipID
            Exit For
          End If
        Next
@@ -339,7 +339,7 @@ EndJP:
        '***処理を終了します。
        Exit Function
      End If
-     ' Count is above zero here, because CheckSearchArgument returns False for an empty index.
+     ' Count is above zero here, because CheckSearchArgument sets BlnLoc_DataNothing for an empty index.
      With ClsVal_FileInfo.SearchDataList(ClsLoc_SearchArgument.Int32_SearchDataListIndex)
        Int64Ref_RecodeNo = .GetByIndex(((.Count - 1)))
      End With
@@ -404,6 +404,7 @@ EndJP:
      If ClsVal_FileInfo.SearchDataList(ClsRef_SearchArgument.Int32_SearchDataListIndex).Count = 0 Then
        '***データなし設定
        BlnRef_DataNothing = True
+       CheckSearchArgument = True
        '***処理を終了します。
        Exit Function
      End If
