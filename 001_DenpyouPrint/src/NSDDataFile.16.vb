@@ -820,6 +820,7 @@ Partial Public Class NSDDataFile
 
                     Catch ex As Exception
                         IntLcl_RetryCount -= 1
+                        If IntLcl_RetryCount <= 0 Then Throw
                     Finally
                         If IntPtr_Ptr <> IntPtr.Zero Then
                             System.Runtime.InteropServices.Marshal.FreeHGlobal(IntPtr_Ptr)
