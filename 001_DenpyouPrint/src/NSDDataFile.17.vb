@@ -51,6 +51,7 @@ Partial Public Class NSDDataFile
                         SearchFileNoS = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_SRDS + IntP_Increment), NSD_FILE_NO)
 
                         DeleteManagementFileNo = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_MD + IntP_Increment), NSD_FILE_NO)
+                        BLnRtn = True
                     Case NSD_FILE_NO.File_Master_ViewStaffName To NSD_FILE_NO.File_Master_ViewCustomerName
                         ' The view-name range has its own base, so its offsets also start at zero.
                         ' File_Master_ViewStaffName maps to the _SRM, _SRD and other ViewStaffName
@@ -67,6 +68,7 @@ Partial Public Class NSDDataFile
                         SearchFileNoS = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_SRDS + IntP_Increment), NSD_FILE_NO)
 
                         DeleteManagementFileNo = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_MD + IntP_Increment), NSD_FILE_NO)
+                        BLnRtn = True
                 End Select
 
             Catch ex As Exception
@@ -680,6 +682,7 @@ Partial Public Class NSDDataFile
                     ' data file info.
                     .SearchDataNameNo = CType(ClsVal_DataFileInfo.GetSearchInfoIndex(StrVal_SearchName), Integer)
                 End With
+                BLnRtn = True
 
             Catch ex As Exception
 
@@ -833,6 +836,7 @@ Partial Public Class NSDDataFile
                 ' object are seen through ItemInfo. Passing Nothing is allowed. It still adds a
                 ' counted slot that holds Nothing.
                 ClsPrv_Item(IntP_Loop) = ClsVal_Item
+                BLnRtn = True
 
             Catch ex As Exception
 
@@ -1089,13 +1093,10 @@ Partial Public Class NSDDataFile
                 ' This calls the one-argument overload taking NSD_SEARCH_KEY_SETTING_INFO. The
                 ' display entry is appended only when that overload returns True. Otherwise the
                 ' display array is left untouched and the result is False.
+                ' Without display info nothing is added and the result is False, so
+                ' SearchDispNameInfo and SearchNameInfo keep the same length.
+                If ClsVal_DispNameInfo Is Nothing = True Then Exit Try
                 If AddSearchKeyInfo(ClsVal_SettingIngo) = True Then
-                    ' Leaving here skips BLnRtn = True. The call then returns False even though
-                    ' AddSearchKeyInfo has already appended a search name entry.
-                    ' SearchDispNameInfo is left one shorter than SearchNameInfo, so index i in
-                    ' the two arrays refers to the same search only while every call passes
-                    ' display info.
-                    If ClsVal_DispNameInfo Is Nothing = True Then Exit Try
 
                     Dim IntP_DispIndex As Integer = 0
                     If ClsPrv_SearchDispNameInfo Is Nothing = False Then
