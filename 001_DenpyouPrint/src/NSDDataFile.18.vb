@@ -139,10 +139,10 @@ Partial Public Class NSDDataFile : Implements IDisposable
                         ' even after an exception. The switch only affects the current thread.
                         System.Threading.Thread.CurrentThread.CurrentCulture = TmpComparison
                     End Try
-                    ' The string result is returned as is and is not flipped by the sort type, so
-                    ' string items always sort in the order given by ComparisonType.
+                    ' The string result takes the sign pair of the item's sort type, so DESC
+                    ' reverses the order given by ComparisonType.
                     If TmpCompare <> 0 Then
-                        Return TmpCompare
+                        Return If(TmpCompare < 0, Int_X_Small(ItemNo), Int_Y_Small(ItemNo))
                     End If
                 Else
                     'CLS_YYYYMMDDHHMMSS,CLS_DATE,CLS_CURRENCY,CLS_NUMERIC,CLS_LONG,CLS_DOUBLE,
@@ -355,8 +355,8 @@ Partial Public Class NSDDataFile : Implements IDisposable
                                     If String.IsNullOrEmpty(StrTmp_1) = True Then
                                         StrTmp_1 = .SearchFileName
                                         IntTmp_IchiPeriod = StrTmp_1.LastIndexOf(".")
-                                        If IntTmp_IchiPeriod <> 0 Then
-                                            StrTmp_2 = StrTmp_1.Substring(0, (IntTmp_IchiPeriod - 1))
+                                        If IntTmp_IchiPeriod > 0 Then
+                                            StrTmp_2 = StrTmp_1.Substring(0, IntTmp_IchiPeriod)
                                             If StrTmp_1.Length > IntTmp_IchiPeriod Then
                                                 StrTmp_3 = StrTmp_1.Substring(IntTmp_IchiPeriod + 1)
                                             End If
@@ -445,7 +445,7 @@ Partial Public Class NSDDataFile : Implements IDisposable
                                     If String.IsNullOrEmpty(StrTmp_1) = True Then
                                         StrTmp_1 = .SearchFileName
                                         IntTmp_IchiPeriod = StrTmp_1.LastIndexOf(".")
-                                        If IntTmp_IchiPeriod <> 0 Then
+                                        If IntTmp_IchiPeriod > 0 Then
                                             ' For "Index.dat", LastIndexOf gives 5, so StrTmp_2 is
                                             ' "Index" and StrTmp_3 is "dat". The resulting names
                                             ' are Index_M.dat, Index_S.dat, Index_Sub.dat,
