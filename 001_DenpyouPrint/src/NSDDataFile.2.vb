@@ -221,6 +221,16 @@ Partial Public Class NSDDataFile
             If True Then
 
 
+                ' A name that is already registered returns False with ERR_SET_FILE_INFO before
+                ' anything is stored.
+                SearchWorkInfo = New NSD_SEARCH_DATA_INFO
+                ReDim SearchWorkInfo.Item(0)
+                SearchWorkInfo.Item(0) = ClsVal_DataFileInfo.Name
+                If ClsPrv_DataFileInfoSearch IsNot Nothing AndAlso ClsPrv_DataFileInfoSearch.ContainsKey(SearchWorkInfo) Then
+                    SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SET_FILE_INFO)
+                    Exit Function
+                End If
+
                 ' ClsPrv_FileInfo is indexed by FileNo and DeleteManagementFileNo, so it must
                 ' already be large enough for both. The deletion entry carries only its FullPath.
                 ClsPrv_FileInfo(ClsVal_DataFileInfo.FileNo) = ClsVal_DataFileInfo
@@ -248,14 +258,15 @@ Partial Public Class NSDDataFile
                     Dim SearchInfo As New NSD_SEARCH_DATA_INFO
                     ReDim SearchInfo.Item(0)
 
+                    SearchInfo.SetSortType(New NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE() {NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.ASC})
                     ClsPrv_DataFileInfoSearch = New SortedList(SearchInfo)
                 End If
 
                 SearchWorkInfo = New NSD_SEARCH_DATA_INFO
                 ReDim SearchWorkInfo.Item(0)
                 SearchWorkInfo.Item(0) = ClsVal_DataFileInfo.Name
-                ' SortedList.Add throws on a name that is already registered. The entries stored
-                ' above stay in place, and the function returns False with ERR_SET_FILE_INFO.
+                ' A name that is already registered was turned away above, before the entries
+                ' were stored.
                 ClsPrv_DataFileInfoSearch.Add(SearchWorkInfo, ClsVal_DataFileInfo.FileNo)
 
                 SetFileInfo = True
@@ -422,7 +433,7 @@ Partial Public Class NSDDataFile
             n = 0
 
             ' With an array FileClass, the first element is cloned. If cloning fails, Nothing is
-            ' returned while the error number still reads ERR_SUCCESS.
+            ' returned and the error number reads ERR_SET_SEARCH_KEY_DATA.
             Try
                 If IsArray(ClsVal_FileInfo.FileClass) Then
                     SetDataClassSearchKeyData = ClsVal_FileInfo.FileClass(n).Clone
@@ -430,6 +441,7 @@ Partial Public Class NSDDataFile
                     SetDataClassSearchKeyData = ClsVal_FileInfo.FileClass.Clone
                 End If
             Catch ex As Exception
+                SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SET_SEARCH_KEY_DATA)
             End Try
 
             If SetDataClassSearchKeyData IsNot Nothing Then
