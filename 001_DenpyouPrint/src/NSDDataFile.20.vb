@@ -307,6 +307,8 @@ Public Class NSDDate
 
             End With
 
+            BlnL_ret = True
+
         Catch ex As Exception
 
         End Try
@@ -332,12 +334,15 @@ Public Class NSDDate
             If StrVal_FormatString.StartsWith("和暦") Then
 
                 ' Removing two characters drops the "和暦" prefix and keeps everything after it.
+                ' The offered list's entries also carry a style letter and a space ("和暦A ",
+                ' "和暦B "), which are dropped too.
                 ' A format string of Nothing makes StartsWith throw, which is caught, so the
                 ' result is Nothing.
                 Dim StrL_FormatString As String = Nothing
 
                 '日付に関する書式と、カレンダー設定のための値に分ける
                 StrL_FormatString = StrVal_FormatString.Substring(2)
+                If StrL_FormatString.StartsWith("A ") OrElse StrL_FormatString.StartsWith("B ") Then StrL_FormatString = StrL_FormatString.Substring(2)
 
                 'カルチャー設定作成
                 Dim KungFu As New Globalization.CultureInfo("ja-JP", True)
