@@ -747,6 +747,7 @@ Partial Public Class NSDDataFile
 
                 Next
             End With
+            BoolLoc_Ret = True
 
 ExitFunction:
         Catch ex As Exception
