@@ -47,6 +47,7 @@ Partial Public Class NSDDataFile
         Dim IntLocal_SearchSelectEnd As Integer                                 '選択終了
         Dim TmpSortType() As NSDDataFile.NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE  '検索キーデータ構造体(比較対象項目構造体)
         Dim ObjFieldValue As Object
+        Dim BlnLocal_KeyError As Boolean = False                                'キー処理エラーフラグ
 
         Dim ClsLocal_SearchStartKeyInfo_tmp As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture  'ローカルスレッドのCulture情報退避用
 
@@ -197,15 +198,18 @@ Partial Public Class NSDDataFile
                             End If
                         End If
                     Catch ex As Exception
-                        ' A failure on one key index is recorded and the loop moves on to the next
-                        ' index, so the function can still return True.
-                        SetErrorNo(NSDDataFile.NSD_DATAFILE_ERROR_NO.ERR_ADD_FILE_ONE_SEARCH_INFO_DATA1)
-                        Continue For
+                        ' A failure on one key index is recorded, and once the files are closed
+                        ' the error number is set and the function returns False.
+                        BlnLocal_KeyError = True
                     Finally
                         ' Files are opened and closed once per key index, so each index works on
                         ' its own freshly opened set.
                         CloseSearchFileAll(ClsVal_FileInfo) ' <-- Add 2014/02/13 関連ファイル更新に伴う、検索情報Add処理に関するファイル開閉処理対応
                     End Try
+                    If BlnLocal_KeyError = True Then
+                        SetErrorNo(NSDDataFile.NSD_DATAFILE_ERROR_NO.ERR_ADD_FILE_ONE_SEARCH_INFO_DATA1)
+                        Exit Function
+                    End If
                 Next
             End With
 
@@ -480,9 +484,9 @@ Partial Public Class NSDDataFile
 
                 Case NSDData.NSD_DATA_STYLE.STYLE_DATE
                     ' A value equal to "0:00:00" or "00:00:00" is stored as "0000/00/00", which
-                    ' sorts as text before any real date. Unlike the DATETIME branch, an empty
-                    ' string is not matched here.
-                    If ObjVal_Value = "0:00:00" OrElse ObjVal_Value = "00:00:00" Then
+                    ' sorts as text before any real date. As in the DATETIME branch, an empty
+                    ' string is matched here too.
+                    If ObjVal_Value = "0:00:00" OrElse ObjVal_Value = "00:00:00" OrElse String.IsNullOrEmpty(CStr(ObjVal_Value)) = True Then
                         GetSearchKeyDataAndDispData = "0000/00/00"
                     Else
                         GetSearchKeyDataAndDispData = Format(CDate(ObjVal_Value), "yyyy/MM/dd")
