@@ -171,7 +171,7 @@ Partial Public Class NSDDataFile
     Private Function Delete_OneDataSearchKeyFile(ByVal ClsVal_FileInfo As NSD_DataFileInfo, ByVal ClsVal_SearchInfo As NSD_SEARCH_DATA_INFO, ByVal IntVal_SearchInfoNo As Integer, ByRef Int64Ref_ReadRecodeNo As Long, ByRef Int64Ref_DeleteRecodeNo() As Long) As Boolean
         ' Follows the chain from Int64Ref_ReadRecodeNo through each record's Int64_AfterRecodeNo
         ' until it reaches 0, keeping every position and its key data. Each kept record is then
-        ' rebuilt in memory with its use flag set to DELETE_DATA. The visited positions come back
+        ' written back with its use flag set to DELETE_DATA. The visited positions come back
         ' in Int64Ref_DeleteRecodeNo in chain order.
         Dim FuncBln_Return As Boolean   '関数の戻り値
         Dim Bln_FirstFile As Boolean     '一つ目のファイルフラグ(上書きを１つにする為)
@@ -238,7 +238,7 @@ Partial Public Class NSDDataFile
                 Readwrite_DataCount += 1
             Loop
             ReDim Int64Ref_DeleteRecodeNo(0 To InsertPointer.Length - 1)
-            Bln_FirstFile = False
+            Bln_FirstFile = True
             For IntCnt_InsertCount = 0 To InsertPointer.Length - 1
                 '削除レコード情報入れ替え
                 SearchData(IntCnt_InsertCount).Cls_DataRecodeInfo.Int32_UseData = NSD_MASTERDATA_DELETE_STYLE.DELETE_DATA
@@ -255,7 +255,7 @@ Partial Public Class NSDDataFile
                 Else
                     SubFileNo = ClsVal_FileInfo.SearchSubFileNo
                 End If
-                If Not (ReadWrite_SearchKeyData(NSDDataFile.NSD_FILE_READ_WRITE.FILE_READ, SubFileNo, ClsVal_FileInfo.SearchInfo(IntVal_SearchInfoNo).SearchKeyOneDataBlockSize, InsertPointer(IntCnt_InsertCount), WriteBuf, True, 0)) Then
+                If Not (ReadWrite_SearchKeyData(NSDDataFile.NSD_FILE_READ_WRITE.FILE_WRITE, SubFileNo, ClsVal_FileInfo.SearchInfo(IntVal_SearchInfoNo).SearchKeyOneDataBlockSize, InsertPointer(IntCnt_InsertCount), WriteBuf, True, 0)) Then
                     Exit Try
                 End If
                 Int64Ref_DeleteRecodeNo(IntCnt_InsertCount) = InsertPointer(IntCnt_InsertCount)
@@ -407,6 +407,7 @@ Partial Public Class NSDDataFile
 
                 '１検索キーデータを書き込む
                 If Not (Write_SearchKeyOneDataFile(ClsPrv_WriteDataInfo, ClsRef_SearchArg, FuncInt64_Return, ClsRef_SearchArg.SearchStartKey.Int64_RecodeNo)) Then
+                    FuncInt64_Return = 0
                     Exit Try
                 End If
                 ClsPrv_Management_SearchFile.Int64_SearchManagementRecodeCount += 1
