@@ -650,8 +650,8 @@ Partial Public Class NSDDataFile : Implements IDisposable
                 End Select
             Loop
 
-            ' This is the fallback when bisection gave nothing. A full scan keeps the last slot
-            ' whose key is not larger than the search key, or End+1 if there is none.
+            ' This is the fallback when bisection gave nothing. A full scan returns the first slot
+            ' whose key is larger than the search key, or End+1 if there is none.
             If GetSearchKeyInsertPointer = 0 Then
                 For i_Loop = ClsVal_RecodeInfo.Int64_StartRecodeNo To ClsVal_RecodeInfo.Int64_EndRecodeNo                                                 '検索キー情報のカウントで繰り返す
                     If ReadSearchKeyTable(ClsRef_SearchArg, i_Loop, ClsLoc_SearchKeyInfo, True) = False Then
@@ -659,8 +659,10 @@ Partial Public Class NSDDataFile : Implements IDisposable
                     End If
                     Select Case SearchKeyCompea(ClsLoc_SearchKeyInfo, ClsRef_SearchArg.SearchStartKey, ClsRef_SearchArg.SearchInfo)
                         Case -1, 0                                                                            '検索キーと比較対象キーが検索に該当した場合、データを決定する。
-                            GetSearchKeyInsertPointer = i_Loop                                                '決定  
+                            GetSearchKeyInsertPointer = i_Loop + 1                                            '決定  
                         Case Else
+                            GetSearchKeyInsertPointer = i_Loop
+                            Exit For
                     End Select
                 Next
                 If GetSearchKeyInsertPointer = 0 Then
@@ -764,7 +766,7 @@ Partial Public Class NSDDataFile : Implements IDisposable
                     '読み込む数だけ読込み
                     If ReadWrite_SearchKeyBlockData(NSD_FILE_READ_WRITE.FILE_READ, ClsRef_SearchArg.FileInfo.SearchFileNo, IntLoc_KeySize, Int64Loc_LastDataPointer, IntLoc_WorkCount, Byte_Data, True) = False Then
                         '読み込み失敗
-                        Exit Do
+                        Exit Try
                     End If
 
                     i_Loop2 = 0
@@ -782,7 +784,7 @@ Partial Public Class NSDDataFile : Implements IDisposable
                     'ポインタは後方にシフトしているため、ポインタを１加算し書き込み
                     If ReadWrite_SearchKeyBlockData(NSD_FILE_READ_WRITE.FILE_WRITE, ClsRef_SearchArg.FileInfo.SearchFileNo, IntLoc_KeySize, Int64Loc_LastDataPointer + 1, IntLoc_WorkCount, Byte_Data, True) = False Then
                         '書込み失敗
-                        Exit Do
+                        Exit Try
                     End If
 
                     '読み込み後の引数準備
