@@ -410,10 +410,11 @@ Partial Public Class NSDDataFile
                 ' The record number is stored on the key, so a caller can tell which search-key
                 ' record it came from.
                 ClsRef_SearchKey.Int64_SearchKeyRecodeNo = IntVal_RecodeNo
+                BlnRtn = True
             End If
-            BlnRtn = True
 
         Catch ex As Exception
+            SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_READ_SEARCH_KEY_TABLE)    '検索キーテーブル読み込みエラー
         Finally
 
         End Try
