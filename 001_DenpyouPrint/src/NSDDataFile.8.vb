@@ -97,7 +97,7 @@ Partial Public Class NSDDataFile
                     Case Is = NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
                         blnEachTimeOpenClose = BlnVal_ServerFile
                 End Select
-                If blnEachTimeOpenClose Then
+                If blnEachTimeOpenClose AndAlso IntFileNo > 0 AndAlso .ClsPrv_FileStream(IntFileNo) IsNot Nothing Then
                     .ClsPrv_FileStream(IntFileNo).Close()
                     .ClsPrv_FileStream(IntFileNo).Dispose()
                     .ClsPrv_FileStream(IntFileNo) = Nothing
@@ -298,7 +298,7 @@ Partial Public Class NSDDataFile
                     Case Is = NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
                         blnEachTimeOpenClose = BlnVal_ServerFile
                 End Select
-                If blnEachTimeOpenClose Then
+                If blnEachTimeOpenClose AndAlso IntFileNo > 0 AndAlso .ClsPrv_FileStream(IntFileNo) IsNot Nothing Then
                     .ClsPrv_FileStream(IntFileNo).Close()
                     .ClsPrv_FileStream(IntFileNo).Dispose()
                     .ClsPrv_FileStream(IntFileNo) = Nothing
@@ -771,9 +771,9 @@ Partial Public Class NSDDataFile
                                        , ByteRecodeData _
                                        , True _
                                        , IntReadSize) = False Then
-                    ' A failed read ends the walk, but the function still returns True, and the
-                    ' record that failed is already in the list.
-                    Exit Do
+                    ' A failed read ends the walk and the function returns False with both
+                    ' lists left as Nothing.
+                    Exit Function
                 End If
 
                 Dim ClsSearchDataFileRecodeInfo As NSD_DATA_SearchDataRecodeInfo = Nothing
