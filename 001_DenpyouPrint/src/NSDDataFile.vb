@@ -403,7 +403,7 @@ Partial Public Class NSDDataFile
 
                 StrTmpVesion = Application.ProductVersion
                 IntTmpIndexof = StrTmpVesion.IndexOf(".")
-                If IntTmpIndexof <> -1 Then StrTmpVesion = StrTmpVesion.Substring(0, IntTmpIndexof - 1)
+                If IntTmpIndexof <> -1 Then StrTmpVesion = StrTmpVesion.Substring(0, IntTmpIndexof)
                 StrTmpClientFolder &= StrPrv_DirectorySeparatorChar & StrTmpVesion
             End If
             ' The client ledger always lives in a per-user folder unless a client folder is passed
