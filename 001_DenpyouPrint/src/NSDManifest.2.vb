@@ -23,7 +23,7 @@ Partial Public Class NSDManifest
             Dim NSD0001 As NSDDate
             Dim Out_Date As Date
 
-            ' Any exception ends the method without a report. Entries already written keep their
+            ' Any exception ends the method and is passed on to the caller. Entries already written keep their
             ' new data, and later ones are left as they were.
             Try
 
@@ -634,7 +634,7 @@ Partial Public Class NSDManifest
 
 
             Catch ex As Exception
-
+                Throw
             End Try
 
         End Sub
