@@ -538,13 +538,12 @@ Partial Public Class NSDManifest
         ''' </summary>
         Public Sub New()
 
-            ' Created before the Try, so an exception here leaves New, unlike the loading steps
+            ' Created before the Try; an exception here leaves New, as do the loading steps
             ' below.
             Cls_Manifest = New NSDManifest
 
-            ' Exceptions in this block are caught and dropped, so New always returns. If loading
-            ' the printer settings throws, the layout settings object is never created, and
-            ' DenpyoReadStructureInfoInformationFolder then throws NullReferenceException.
+            ' Exceptions in this block are passed on to the caller, so New does not return a
+            ' half-built object.
             Try
 
                 If Cls_PrinterInfo Is Nothing Then
@@ -568,6 +567,7 @@ Partial Public Class NSDManifest
                 Cls_DenpyoReadStructureInfo.SetInfomation(StrCstCls_MyName, True)
 
             Catch ex As Exception
+                Throw
 
             Finally
 
@@ -607,8 +607,7 @@ Partial Public Class NSDManifest
         ''' </summary>
         Public Property PrinterInformationFolder() As String
             Get
-                ' There is no Nothing check, so this throws NullReferenceException after Dispose,
-                ' or when construction failed before the printer settings object was created.
+                ' There is no Nothing check, so this throws NullReferenceException after Dispose.
                 Return Cls_PrinterInfo.InformationFolder
             End Get
             Set(ByVal value As String)
