@@ -15,7 +15,7 @@ Partial Public Class NSDManifest
         Public Sub SetReadDataToPrintData(ByVal ClsVal_Data As IndustrialWaste_A_Nonstop2_Data,
                                                ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo, Optional BlnVal_SampleDataSet As Boolean = False)
 
-            ' The Catch block is empty, so any exception returns normally. Entries up to the
+            ' The Catch block rethrows, so any exception reaches the caller. Entries up to the
             ' failing index hold their new values, and the rest keep what they held before.
             Try
                 Dim IntOBJCnt As Integer = 0
@@ -431,7 +431,7 @@ Partial Public Class NSDManifest
 
 
             Catch ex As Exception
-
+                Throw
             End Try
 
         End Sub
