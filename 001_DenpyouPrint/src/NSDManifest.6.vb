@@ -441,7 +441,9 @@ Partial Public Class NSDManifest
                             End If
                         Case 114
                             '▼▼▼中間処理業者(再生含む)への委託③_交付年月日
-                            StrTmp = Cls_Manifest.GetPrnYearStr(StrAr_tmp(3), ClsRef_PPI)
+                            If Not String.IsNullOrEmpty(StrAr_tmp(3)) Then
+                                StrTmp = ClsVal_Data.Date_TrustOfConveyance_3_Date.Month.ToString.PadLeft(2, Space(1))
+                            End If
                         Case 115
                             '▼▼▼中間処理業者(再生含む)への委託③_交付年月日_日
                             If Not String.IsNullOrEmpty(StrAr_tmp(3)) Then
