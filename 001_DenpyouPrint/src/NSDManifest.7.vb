@@ -166,10 +166,10 @@ Partial Public Class NSDManifest
             Public Str_ConveyanceTrustee_2_Address2 As String
 
             <System.Xml.Serialization.XmlElement("IWAT046")>
-            Public Bln_ConveyanceTrustee_2_Office_DisposalInstitution As String
+            Public Bln_ConveyanceTrustee_2_Office_DisposalInstitution As Boolean
 
             <System.Xml.Serialization.XmlElement("IWAT047")>
-            Public Bln_ConveyanceTrustee_2_Office_TransshipmentStorage As String
+            Public Bln_ConveyanceTrustee_2_Office_TransshipmentStorage As Boolean
 
             <System.Xml.Serialization.XmlElement("IWAT048")>
             Public Str_ConveyanceTrustee_2_Office_Name As String
