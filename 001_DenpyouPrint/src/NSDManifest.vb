@@ -32,11 +32,11 @@ Partial Public Class NSDManifest
         Public Sub New()
 
             ' Created before the Try, so a failure here reaches the caller. Failures in the
-            ' steps below are swallowed instead.
+            ' steps below reach the caller too.
             Cls_Manifest = New NSDManifest
 
-            ' If a step in this block throws, the later steps are skipped silently. The fields
-            ' left Nothing then make the folder properties throw on use.
+            ' If a step in this block throws, the later steps are skipped and the exception
+            ' is passed on to the caller.
             Try
 
                 '印刷制御
@@ -63,6 +63,7 @@ Partial Public Class NSDManifest
                 Call Cls_DenpyoReadStructureInfo.SetInfomation(StrCstCls_MyName, True)
 
             Catch ex As Exception
+                Throw
             Finally
             End Try
         End Sub
