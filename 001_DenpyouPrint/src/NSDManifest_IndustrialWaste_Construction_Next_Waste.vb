@@ -37,8 +37,8 @@ Partial Public Class NSDManifest : Implements ICloneable
             ' Created outside the Try, so an exception here reaches the caller.
             Cls_Manifest = New NSDManifest
 
-            ' Any failure below is swallowed and the remaining steps are skipped, so construction
-            ' can succeed with Cls_DenpyoReadStructureInfo still Nothing.
+            ' Any failure below is passed on to the caller, so construction does not
+            ' succeed with Cls_DenpyoReadStructureInfo still Nothing.
             Try
                 'プリンター情報定義の初期化
                 If Cls_PrinterInfo Is Nothing Then
@@ -62,7 +62,8 @@ Partial Public Class NSDManifest : Implements ICloneable
                 Cls_DenpyoReadStructureInfo.SetInfomation(StrCstCls_MyName, True)
 
             Catch ex As Exception
-                'エラー時は、何もしない
+                'エラー時は、呼び出し元へ通知する
+                Throw
             End Try
 
         End Sub
@@ -96,7 +97,7 @@ Partial Public Class NSDManifest : Implements ICloneable
         ''' <remarks></remarks>
         Public Property PrinterInformationFolder() As String
             Get
-                ' There is no Nothing check: after Dispose, or after a failed setup step, this
+                ' There is no Nothing check: after Dispose this
                 ' throws NullReferenceException.
                 Return Cls_PrinterInfo.InformationFolder
             End Get
