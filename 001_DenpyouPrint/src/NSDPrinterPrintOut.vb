@@ -29,9 +29,9 @@ Public Class NSDPrinterPrintOut
 
 
         ' A missing or unreadable file, or any other error, makes the function return False.
+        Dim ImgOriginalFile As Bitmap = Nothing
         Try
 
-            Dim ImgOriginalFile As Bitmap = Nothing
             Using FileTmp As New NSDFile
                 FileTmp.ReadImageFile(StrVal_ImageFileName, ImgOriginalFile)
             End Using
@@ -65,14 +65,14 @@ Public Class NSDPrinterPrintOut
                 ' The size is turned into printer pixels and then back into hundredths of an inch,
                 ' the page's drawing unit; for example, 2 inches at 600 dpi gives 1200 pixels,
                 ' then 1200 / 600 * 100 = 200.
-                rtImgDisplaySize.Height = (CInt(ChangePixel(IntVal_ActuallyUnit, e.Graphics.DpiY, True, SngVal_ActuallyHeight) / e.Graphics.DpiX * 100))
+                rtImgDisplaySize.Height = (CInt(ChangePixel(IntVal_ActuallyUnit, e.Graphics.DpiY, True, SngVal_ActuallyHeight) / e.Graphics.DpiY * 100))
             Else
                 ' When only one size is given, the other side still uses the fit rate, so the
                 ' shape can change.
                 rtImgDisplaySize.Height = ImgOriginalFile.Height * SngVal_PercentValue
             End If
             If SngVal_ActuallyWidth <> 0 Then
-                rtImgDisplaySize.Width = (CInt(ChangePixel(IntVal_ActuallyUnit, e.Graphics.DpiX, True, SngVal_ActuallyWidth) / e.Graphics.DpiY * 100))
+                rtImgDisplaySize.Width = (CInt(ChangePixel(IntVal_ActuallyUnit, e.Graphics.DpiX, True, SngVal_ActuallyWidth) / e.Graphics.DpiX * 100))
             Else
                 rtImgDisplaySize.Width = ImgOriginalFile.Width * SngVal_PercentValue
             End If
@@ -86,6 +86,8 @@ Public Class NSDPrinterPrintOut
 
         Catch ex As Exception
 
+        Finally
+            If ImgOriginalFile IsNot Nothing Then ImgOriginalFile.Dispose()
         End Try
 
         Return BlnRtn
