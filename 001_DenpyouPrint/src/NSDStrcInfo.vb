@@ -190,11 +190,11 @@ Public Class NSDStrcInfo
                 Case "DATE"
                   'date型変数(XP)
                   Dim dummy As Date = Now
-                  ret = Marshal.SizeOf(dummy)
+                  ret = 8
                 Case "DATETIME"
                   'datetime型変数(Vista)
                   Dim dummy As DateTime = Now
-                  ret = Marshal.SizeOf(dummy)
+                  ret = 8
                 Case "DECIMAL"
                   'decimal型変数
                   Dim dummy As Decimal = Nothing
@@ -235,7 +235,9 @@ Public Class NSDStrcInfo
                 ' field's current value. A nested record counts only when declared with such a
                 ' type, and a Nothing value adds 0.
                 Case Else
-                  ret = GetFileOneDataSize(Field.GetValue(Val_Obj))
+                  If Field.FieldType.IsEnum = False Then
+                    ret = GetFileOneDataSize(Field.GetValue(Val_Obj))
+                  End If
               End Select
             Loop While bln_Enum = True '配列チェック用
             '配列のチェック
@@ -463,7 +465,7 @@ Public Class NSDStrcInfo
               Dim dummy As Date = Now
               Select Case IntVal_FieldSize
                 Case NSD_Field_Size_Style.FieldSize
-                  GetOneFieldSize = Marshal.SizeOf(dummy)
+                  GetOneFieldSize = 8
                 Case NSD_Field_Size_Style.DataSize
                   ' The width comes from a fixed pattern: 10 characters here, 19 for DATETIME.
                   size_Max = "9999/99/99"
