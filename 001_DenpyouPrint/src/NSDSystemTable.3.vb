@@ -193,7 +193,7 @@ Partial Public Class NSDSystemTable
                             ' The field string joins all ten content fields with '+'. This
                             ' combined entry carries True in its last slot, while the ten
                             ' single-field entries after it carry False.
-                            InfoWk = New Object() {"内容1", "Str_Contents1+Str_Contents2+Str_Contents3+Str_Contents4+Str_Contents5+Str_Contents6+Str_Contents7+Str_Contents8+Str_Contents9+Str_Contents10", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
+                            InfoWk = New Object() {"内容", "Str_Contents1+Str_Contents2+Str_Contents3+Str_Contents4+Str_Contents5+Str_Contents6+Str_Contents7+Str_Contents8+Str_Contents9+Str_Contents10", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", True}
                         Case 2
                             InfoWk = New Object() {"内容1", "Str_Contents1", -1, -1, "", NSD_OutItemRunStyle.Run_Normal, 0, "", "@", False}
                         Case 3
