@@ -25,7 +25,7 @@ Partial Public Class NSDSystemTable
             If (IntTmp <> -1) Then
                 TmpFolder = TmpFolder.Substring(0, IntTmp)
             End If
-            If (System.IO.Directory.Exists(TmpFolder) = False) Then
+            If (IntTmp <> -1) AndAlso (System.IO.Directory.Exists(TmpFolder) = False) Then
                 System.IO.Directory.CreateDirectory(TmpFolder)
             End If
 
