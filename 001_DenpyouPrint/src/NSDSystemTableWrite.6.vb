@@ -148,7 +148,7 @@ Partial Public Class NSDSystemTableWrite
                     '読込み時にエラーが出る場合 ... 旧型の可能性あり ... 上書き
                     If IsFile(Str_SaveFileName) Then
                         Read_DenpyouMoveInfo(Str_SaveFileName, Cls_StyleInfo2)
-                        If Cls_StyleInfo2.List.Length <> Int_CheckMax + 1 Then BlnExec_StyleInfoWrite = True
+                        If Cls_StyleInfo2 Is Nothing OrElse Cls_StyleInfo2.List Is Nothing OrElse Cls_StyleInfo2.List.Length <> Int_CheckMax + 1 Then BlnExec_StyleInfoWrite = True
                     Else
                         BlnExec_StyleInfoWrite = True
                     End If
@@ -157,8 +157,10 @@ Partial Public Class NSDSystemTableWrite
                 Dim BlnExec_InfoSaveWaitFlg As Boolean = False
                 '一覧表示の場合
                 If IntVal_DataStyleNo = -1 AndAlso Not BlnExec_StyleInfoWrite Then
-                    If IsFile(Str_SaveFileName) Then
-                        Read_DenpyouMoveInfo(Str_SaveFileName, Cls_DenpyouMoveInfo(Int_No))
+                    Dim ClsRead_MoveInfo_List As NSDControlMove.NSD_CM_MoveInfo_List = Nothing
+                    If IsFile(Str_SaveFileName) Then Read_DenpyouMoveInfo(Str_SaveFileName, ClsRead_MoveInfo_List)
+                    If ClsRead_MoveInfo_List IsNot Nothing AndAlso ClsRead_MoveInfo_List.List IsNot Nothing Then
+                        Cls_DenpyouMoveInfo(Int_No) = ClsRead_MoveInfo_List
 
                         Dim ClsTmp_CM_MoveInfo_List As New NSDControlMove.NSD_CM_MoveInfo_List
                         ' The loaded entries are placed at the slot given by their
@@ -232,6 +234,9 @@ Partial Public Class NSDSystemTableWrite
                             Int_OldFieldGroupNo = ClsInfo.Int_GroupNo
                         End If
                     Next
+                    If Int_NowBeginNo <> -1 Then
+                        Cls_DenpyouMoveInfo(Int_No).List(Int_NowBeginNo).IntCls_AfterMoveCount = Int_NowMoveCounter
+                    End If
                     ' Only the style 2 layout is written here. The defaults for the other styles
                     ' stay in memory until something writes them.
                     If BlnExec_StyleInfoWrite Then
