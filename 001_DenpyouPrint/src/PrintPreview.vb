@@ -196,6 +196,11 @@ Public Class PrintPreview
                 Cls_PD.PrinterSettings.PrinterName = StrCls_PrinterName
             End If
 
+            '用紙サイズ
+            If Cls_PaperSize Is Nothing = False Then
+                Cls_PD.DefaultPageSettings.PaperSize = Cls_PaperSize
+            End If
+
             '処理終了-------------------------------------------------------------------------------------
 
         Catch ex As Exception
