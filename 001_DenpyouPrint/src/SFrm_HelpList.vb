@@ -603,7 +603,11 @@ Public Class SFrm_HelpList
                 ' position written by OK_Button_Click_Sub. An index outside the list throws into
                 ' the Catch. Finally clears the flag either way, so later key changes never
                 ' restore settings.
-                Cmb_SearchKeyName.SelectedIndex = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_Help_SearchKeyNo(IntCls_TableNo)
+                If Cmb_SearchKeyName.SelectedIndex = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_Help_SearchKeyNo(IntCls_TableNo) Then
+                    Cmb_SearchKeyName_SelectedIndexChanged(Cmb_SearchKeyName, EventArgs.Empty)
+                Else
+                    Cmb_SearchKeyName.SelectedIndex = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_Help_SearchKeyNo(IntCls_TableNo)
+                End If
 
             End If
 
@@ -1334,6 +1338,7 @@ NextExit3:
                             Cls_CtrlInfo.Cls_TextBox(IntCnt_Control).SetTextBox.TabStop = BlnVisible
                             Cls_CtrlInfo.Cls_TextBox(IntCnt_Control).SetTextBox.Left = Cls_SearchComboBox(IntCnt_Control).Left + Cls_SearchComboBox(IntCnt_Control).Width + IntCls_OneTexthorizontalSpace
 
+                            Cls_CtrlInfo.Cls_TextBox(IntCnt_Control).SetButton = Nothing
                             Select Case Cls_FileInfo.SearchInfo(IntCls_SearchInfoNo).SearchHelpDispInfo.HelpListTableNo(IntCnt_Control)
                                 '非表示の場合
                                 Case -1, 0
@@ -1363,6 +1368,7 @@ NextExit3:
                                     Cls_HelpButton.Str_FieldNo = Cls_FileInfo.SearchInfo(IntCls_SearchInfoNo).SearchHelpDispInfo.HelpValueField(IntCnt_Control)
                                     Cls_HelpButton.Cls_TextBox = Cls_CtrlInfo.Cls_TextBox(IntCnt_Control).SetTextBox
                                     Cls_HelpList(IntCnt_Control).Tag = Cls_HelpButton
+                                    Cls_CtrlInfo.Cls_TextBox(IntCnt_Control).SetButton = Cls_HelpList(IntCnt_Control)
 
                             End Select
 
@@ -1984,6 +1990,8 @@ NextExit3:
                                             Else
                                                 .SearchData(0) = .SearchData(0) & Cls_CtrlInfo.Cls_TextBox(S).SetTextBox.Text.Clone
                                             End If
+                                        Else
+                                            .SearchData(0) = .SearchData(0) & Cls_CtrlInfo.Cls_TextBox(S).SetTextBox.Text.Clone
                                         End If
                                     End If
                                 Else
