@@ -190,9 +190,11 @@ Partial Public Class SFrm_PrnMain
                     For LngCnt_FontSize As Integer = 0 To SngCls_FontRate.Length - 1
                         Dim ClsLoc_SizeF As SizeF
                         'フォントの大きさ
-                        ClsLoc_SizeF = ClsLoc_Gra.MeasureString(
-                                        "Aあ",
-                                        New Font(Font.FontFamily, GetTextFontSize(ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize, LngCnt_FontSize)))
+                        Using ClsLoc_Font As New Font(Font.FontFamily, GetTextFontSize(ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize, LngCnt_FontSize))
+                            ClsLoc_SizeF = ClsLoc_Gra.MeasureString(
+                                            "Aあ",
+                                            ClsLoc_Font)
+                        End Using
                         'フォントの大きさ
                         SngCls_FontRate(LngCnt_FontSize) = ClsLoc_SizeF.Width
                     Next
