@@ -23,10 +23,11 @@ Partial Public Class SFrm_PrnMain
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub SFrm_Main_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' Everything below shares one Try. The first exception skips every later step, including
-        ' Pg_End_Dispose, and is not reported.
+        ' The settings step has its own Try: its exception is reported and the releases continue.
+        ' Any other exception skips every later step, including Pg_End_Dispose, and is not reported.
         Try
 
+            Try
             ' Settings are written only while this flag is False. When it is True, the form still
             ' releases its controls but leaves the files untouched.
             If BlnCls_WriteProgramIni_NotSave = False Then
@@ -55,6 +56,10 @@ Partial Public Class SFrm_PrnMain
                 Call WriteProgramIni(ClsPub_PgInfo, StrPub_ProgramIniFileName, StrPub_SystemIniFileName, True)
 
             End If
+            Catch ex As System.Exception
+                'プログラム設定ファイルの保存に失敗したことを通知し、解放処理は続ける
+                Call NSDMsgBox("プログラム設定ファイルの保存に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
+            End Try
 
             'NSD_DenpyoDataInfo.Ⅲ.3.SFrm_PrnMain イベントプロシージャ
 
