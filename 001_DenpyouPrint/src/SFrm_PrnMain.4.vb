@@ -64,9 +64,9 @@ Partial Class SFrm_PrnMain
                             ' Entries that are Nothing or plain strings carry no output items and
                             ' are skipped.
                             If Not (.Item(cnt) Is Nothing OrElse TypeOf .Item(cnt) Is String) Then
-                                ItemCnt = 0
+                                ItemCnt = 1
                                 If TypeOf (.Item(cnt)) Is ArrayList Then
-                                    ItemCnt = CType(.Item(cnt), ArrayList).Count - 1
+                                    ItemCnt = CType(.Item(cnt), ArrayList).Count
                                 End If
 
                                 For colCnt As Integer = 0 To ItemCnt - 1
