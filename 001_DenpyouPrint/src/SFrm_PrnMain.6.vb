@@ -495,6 +495,7 @@ Partial Public Class SFrm_PrnMain
                 BlnCls_SearchStopCheck = True
             End If
         Catch ex As Exception
+            MessageBox.Show(Me, "印刷処理中にエラーが発生しました。" & vbCrLf & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
         End Try
     End Sub
