@@ -133,12 +133,14 @@ Partial Public Class SFrm_PrnMain
                 '------------ データを取得
                 AddHandler ClsPub_DataFile.Event_SearchOneDataCheck, AddressOf SearchOneDataCheckEventHandler
                 ' Handlers are attached just for this call and removed in Finally, so repeated
-                ' searches never subscribe twice. A failure inside the search is swallowed; the
-                ' count below then depends only on DS_GetDataInfo_list.
+                ' searches never subscribe twice. A failure inside the search is reported and
+                ' ends the search before the count below.
                 AddHandler ClsPub_DataFile.Event_SearchGetOneData, AddressOf SearchGetOneDataEventHandler
                 Try
                     blnAns = ClsPub_DataFile.GetInputSearchKeyData(O_ArgInfo, GSGE_Get_Style_List, Cls_SearchInfo, IntCls_SearchInfoNo, DS_GetDataInfo_list, intKeyDataCnt, NSDDataFile.NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL, False)
                 Catch ex As Exception
+                    Call NSDMsgBox("伝票の検索に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
+                    Throw
                 Finally
                     RemoveHandler ClsPub_DataFile.Event_SearchGetOneData, AddressOf SearchGetOneDataEventHandler
                     RemoveHandler ClsPub_DataFile.Event_SearchOneDataCheck, AddressOf SearchOneDataCheckEventHandler
@@ -417,12 +419,13 @@ Partial Public Class SFrm_PrnMain
                 End If
 
                 ' The read handler is attached only for this print call. A failed print is
-                ' swallowed and the loop carries on.
+                ' reported and ends printing of this slip kind.
                 AddHandler ClsPub_DenpyouPrint.Event_PrintReadData, AddressOf Event_PrintReadData
                 Try
                     ClsPub_DenpyouPrint.DispDenpyou_Print(ClsVal_DKind, intPrinterNo)
                 Catch ex As Exception
-
+                    Call NSDMsgBox("伝票の印刷に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
+                    Exit For
                 Finally
                     RemoveHandler ClsPub_DenpyouPrint.Event_PrintReadData, AddressOf Event_PrintReadData
                 End Try
