@@ -244,6 +244,7 @@ Partial Public Class SFrm_PrnMain
                 End If
 
                 Using CoordOBJ As New Dialog_PrnCoord
+                    Try
                     ' プロパティセット
                     CoordOBJ.Btn_Image02.Enabled = False
                     CoordOBJ.PatternNo = 0
@@ -279,10 +280,12 @@ Partial Public Class SFrm_PrnMain
                         Call ClsPrinter.WriteInfo_PrinterSetting(DenpyouPrintManagementInfo.Str_PrinterInformationFolder, -1, DenpyouPrintManagementInfo.Cls_Printer_SettingInfoList)
                         ClsPrinter = Nothing
                     End If
+                    Finally
                     If DenpyouCheckFlg = True Then
                         ' サブキーの復元
                         ClsPub_ManifestIndustrialWaste_A_Nonstop_DataInfo.Str_DenpyouSubKind = BackSubKind
                     End If
+                    End Try
                 End Using
             Else
                 ' With no slip chosen, the selection dialog opens in print layout style instead.
@@ -298,6 +301,7 @@ Partial Public Class SFrm_PrnMain
             End If
 
         Catch ex As Exception
+            Call NSDMsgBox(ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
         Call ClsPub_DenpyouPrint?.SetDenpyouName_PRunInfo(False)
     End Sub
@@ -337,6 +341,7 @@ Partial Public Class SFrm_PrnMain
                 End If
 
                 Using PrinterOBJ As New Dialog_SetPrinter
+                    Try
                     ' プロパティセット
                     PrinterOBJ.PatternNo = 0
                     PrinterOBJ.DenpyouName = DenpyouPrintManagementInfo.Cls_RunInfo.Str_DenpyouPaperName
@@ -365,10 +370,12 @@ Partial Public Class SFrm_PrnMain
                         Call ClsPrinter.WriteInfo_PrinterSetting(DenpyouPrintManagementInfo.Str_PrinterInformationFolder, -1, DenpyouPrintManagementInfo.Cls_Printer_SettingInfoList)
                         ClsPrinter = Nothing
                     End If
+                    Finally
                     If DenpyouCheckFlg = True Then
                         ' サブキーの復元
                         ClsPub_ManifestIndustrialWaste_A_Nonstop_DataInfo.Str_DenpyouSubKind = BackSubKind
                     End If
+                    End Try
                 End Using
             Else
                 ' With no slip chosen, the selection dialog opens in printer settings style
@@ -382,6 +389,7 @@ Partial Public Class SFrm_PrnMain
                 End Using
             End If
         Catch ex As Exception
+            Call NSDMsgBox(ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
         Call ClsPub_DenpyouPrint?.SetDenpyouName_PRunInfo(False)
     End Sub
