@@ -54,7 +54,9 @@ Public Class Dialog_ReadDataMove
                                 CreateFolder(Str_MoveFolder)
                             End If
 
-                            MoveFile(StrCls_FileList(i), Str_MoveFolder + System.IO.Path.DirectorySeparatorChar + ClsP_FileInfo.Name)
+                            If MoveFile(StrCls_FileList(i), Str_MoveFolder + System.IO.Path.DirectorySeparatorChar + ClsP_FileInfo.Name) = False Then
+                                Throw New IOException(ClsP_FileInfo.Name)
+                            End If
 
                             ' Clearing the entry marks the file as moved, and the loop below drops
                             ' it. Index i matches the list row only because Load adds one row per
@@ -94,7 +96,13 @@ Public Class Dialog_ReadDataMove
             Me.Close()
             Exit Sub
         Catch ex As Exception
-
+            NSDMsgBox("ファイルの移動に失敗しました。" + vbCrLf + ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+            ' Files already moved are dropped from the list, and the caller is given the files left behind.
+            If StrCls_FileList IsNot Nothing AndAlso Array.Exists(StrCls_FileList, Function(s) s Is Nothing) Then
+                StrCls_FileList = Array.FindAll(StrCls_FileList, Function(s) Not String.IsNullOrEmpty(s))
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+                Me.Close()
+            End If
         End Try
     End Sub
 
