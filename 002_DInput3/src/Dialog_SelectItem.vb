@@ -57,16 +57,16 @@ Public Class Dialog_SelectItem
             Return Cls_DenpyouData_ItemInfo
         End Get
         Set(ByVal Value As NSD_DenpyoDataInfo.ItemInfo())
-            Cls_DenpyouData_ItemInfo = Value
+            Cls_DenpyouData_ItemInfo = If(Value Is Nothing, Nothing, CType(Value.Clone(), NSD_DenpyoDataInfo.ItemInfo()))
         End Set
     End Property
     '選択された設定項目
     Public Property SelectDenpyouDataItemInfo() As NSD_DenpyoDataInfo.ItemInfo()
         Get
-            Return Cls_DenpyouData_SelectedItemInfo
+            Return If(Cls_DenpyouData_SelectedItemInfo Is Nothing, Nothing, CType(Cls_DenpyouData_SelectedItemInfo.Clone(), NSD_DenpyoDataInfo.ItemInfo()))
         End Get
         Set(ByVal Value As NSD_DenpyoDataInfo.ItemInfo())
-            Cls_DenpyouData_SelectedItemInfo = Value
+            Cls_DenpyouData_SelectedItemInfo = If(Value Is Nothing, Nothing, CType(Value.Clone(), NSD_DenpyoDataInfo.ItemInfo()))
         End Set
     End Property
     'ダミー項目
@@ -114,8 +114,8 @@ Public Class Dialog_SelectItem
 
     Private Sub Dialog_SelectItem_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Try
-            ' These are the same arrays passed in or read out through the properties, so clearing
-            ' them here clears the caller's arrays. Read the selection before disposing the form.
+            ' The arrays passed in are kept as copies and the selection is read out as a copy, so
+            ' clearing them here leaves the caller's arrays as they are. Read the selection before disposing the form.
             If Cls_DenpyouData_ItemInfo IsNot Nothing Then
                 For Cnt = 0 To Cls_DenpyouData_ItemInfo.Length - 1
                     Cls_DenpyouData_ItemInfo(Cnt) = Nothing

@@ -1292,7 +1292,7 @@ Public Class Dialog_SettingReadDataStyle
                 With Diag_JIC
                     .DummyName = Me.StrCls_DummyName
                     .DenpyouDataItemInfo = DirectCast(Me.DenpyouDataItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
-                    ' The dialog receives the current array itself, and the result is taken from
+                    ' The dialog keeps a copy of the current array, and the result is taken from
                     ' its returned array.
                     .SelectDenpyouDataItemInfo = Cls_DenpyouData_SelectedItemInfo
                     Dim IntT_StartIndex As Integer = 0
