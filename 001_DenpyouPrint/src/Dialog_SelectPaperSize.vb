@@ -83,8 +83,10 @@ Public Class Dialog_SelectPaperSize
                 .Maximum = SngCls_SelectEndValue    '終了値設定
                 If SngCls_SelectValue < .Minimum Then
                     .Value = .Minimum               'Min未満の場合
+                ElseIf SngCls_SelectValue > .Maximum Then
+                    .Value = .Maximum
                 Else
-                    ' A stored width above the end value throws here and skips the rest of Load.
+                    ' A stored width within the range is set as it is.
                     .Value = SngCls_SelectValue     '通常設定
                 End If
             End With
