@@ -226,10 +226,15 @@ Public Class Dialog_SettingFileList
             Cls_SettingFileList.Cls_ItemList(IntVal_Index) = CType(NewItem.Clone(), NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
             Cls_SettingFileList.Cls_ItemList(IntVal_Index2) = CType(OldItem.Clone(), NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo)
 
-            ' Only the text of the two rows is rewritten; check marks stay at their row positions
-            ' and do not follow the moved entries.
+            ' The text of the two rows is rewritten and the check marks are swapped so that they
+            ' follow the moved entries.
             Call LV_ChangeOneData(IntVal_Index)
             Call LV_ChangeOneData(IntVal_Index2)
+
+            Dim BlnChecked As Boolean = LV_FM_01.Items(IntVal_Index).Checked
+            Dim BlnChecked2 As Boolean = LV_FM_01.Items(IntVal_Index2).Checked
+            LV_FM_01.Items(IntVal_Index).Checked = BlnChecked2
+            LV_FM_01.Items(IntVal_Index2).Checked = BlnChecked
 
         Catch ex As Exception
 
