@@ -34,8 +34,8 @@ Partial Public Class Form1
             BlnOnePageOK = False
             BlnIchiSech = False
             ' PrintPage_Start must fill ClsPCtrlInfo, which enters as Nothing. If it comes back
-            ' Nothing, reading Cls_PPI below throws and the Catch swallows it. The countdown is
-            ' then skipped and no further page is requested.
+            ' Nothing, reading Cls_PPI below throws and the Catch reports it and cancels the job.
+            ' The countdown is then skipped and no further page is requested.
             Me.PrintPage_Start(sender, e, ClsPCtrlInfo, BlnOnePageOK, BlnIchiSech)
 
 
@@ -61,6 +61,8 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
+            e.Cancel = True
+            NSDMsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -92,6 +94,8 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
+            e.Cancel = True
+            NSDMsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -125,6 +129,8 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
+            e.Cancel = True
+            NSDMsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -156,6 +162,8 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
+            e.Cancel = True
+            NSDMsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -187,6 +195,8 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
+            e.Cancel = True
+            NSDMsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -218,6 +228,8 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
+            e.Cancel = True
+            NSDMsgBox(ex.Message)
         End Try
     End Sub
 
@@ -236,7 +248,7 @@ Partial Public Class Form1
     '***********************************************************************************
     Private Sub SetControlToBuff_ManifestWastes(ByRef ClsRef_Wastes As NSDSystemTable.NSDTbl_Manifest_Wastes_Info)
         ' The caller's culture is saved before the switch so the Finally can restore it on every
-        ' exit, including a swallowed exception.
+        ' exit, including an exception.
         Dim cultureInfo As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
 
         Dim ClsPNSDCalcInfo As NSDClass.NSD_CalcInfo
@@ -312,6 +324,7 @@ Partial Public Class Form1
             End With
 
         Catch ex As Exception
+            Throw
         Finally
             System.Threading.Thread.CurrentThread.CurrentCulture = cultureInfo
         End Try
@@ -493,6 +506,7 @@ Partial Public Class Form1
             End With
 
         Catch ex As Exception
+            Throw
         Finally
             System.Threading.Thread.CurrentThread.CurrentCulture = cultureInfo
         End Try
