@@ -229,6 +229,7 @@ Partial Public Class Form1
                 .Str_CollationCheck_Date_E_Name = ClsDenpyou1.Cls_TextBox(134).SetTextBox.Text
                 .Date_CollationCheck_Date_E = GetDateTime(ClsDenpyou1.Cls_TextBox(135))
             End With
+            System.Threading.Thread.CurrentThread.CurrentCulture = CultureBackup
         Catch ex As System.Exception
             ' If any step throws, the culture is put back and the sub returns, so fields assigned
             ' before the failing line already hold new values while later fields keep what the
