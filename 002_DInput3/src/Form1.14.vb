@@ -60,10 +60,10 @@ Partial Public Class Form1
                     ClsRef_DKind.Cls_RunInfo.Bln_SettingCheckResultErr = False
                     ClsRef_DKind.Cls_RunInfo.Str_SettingErrItem = Nothing
                     ' The paper limits are set before any item is checked, since every fit test
-                    ' compares against them. Each is the Graphics DPI times the paper's size in
-                    ' inches.
-                    ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Width = CSng(e.Graphics.DpiX * ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Inch_Width)
-                    ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Height = CSng(e.Graphics.DpiY * ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Inch_Height)
+                    ' compares against them. Each is the paper's size in inches converted to
+                    ' millimetres.
+                    ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Width = CSng(25.4 * ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Inch_Width)
+                    ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Height = CSng(25.4 * ClsRef_DKind.Cls_RunInfo.Sng_PaperSize_Inch_Height)
 
             End Select
 
@@ -243,6 +243,8 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
+            e.HasMorePages = False
+            Throw
         End Try
     End Sub
 
@@ -287,6 +289,7 @@ Partial Public Class Form1
             End Using
 
         Catch ex As Exception
+            NSDMsgBox(ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
     End Sub
 
