@@ -292,8 +292,8 @@ Partial Public Class Form1
                                                 ClsVal_Item = CType(ClsVal_Item, Decimal) * CType(GetValueChk, Decimal)
                                             Case Is = Formula_Division
                                                 ' An empty divisor field is skipped, but a zero
-                                                ' divisor throws. The catch below then leaves the
-                                                ' target text as it was.
+                                                ' divisor throws. The catch below then clears the
+                                                ' target text.
                                                 ClsVal_Item = CType(ClsVal_Item, Decimal) / CType(GetValueChk, Decimal)
                                         End Select
                                     End If
@@ -307,6 +307,8 @@ Partial Public Class Form1
                                 End If
                             End If
 
+                        Catch ex As DivideByZeroException
+                            CtrlobjSelect.SetTextBox.Text = Nothing
                         Catch ex As Exception
                         Finally
                             ' Cleared in Finally so a failed calculation does not leave the
