@@ -497,7 +497,10 @@ Partial Public Class Form1
             End Select
 
         Catch ex As Exception
-
+            Btn_New_Click_Sub()
+            If Mdl_NSDSystemCommonInformation.BlnPub_Command_Run = False Then
+                NSDMsgBox("データファイルを読み込めませんでした。" & vbCrLf & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
+            End If
         End Try
     End Sub
 
