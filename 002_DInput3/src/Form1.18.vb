@@ -347,8 +347,8 @@ Partial Public Class Form1
                         Btn_ReadDataPrint.Text = StrW_2
                         TSMI_ReadDataAndPrint.Text = StrW_2
                         ' Int_PrinterPatternNo must be -1, which clears the selection, or a valid
-                        ' index of Cmb_PrintPattern. Any other value throws into the Catch before
-                        ' the guard flag is reset.
+                        ' index of Cmb_PrintPattern. Any other value throws into the Catch, which
+                        ' resets the guard flag.
                         Cmb_PrintPattern.SelectedIndex = .Int_PrinterPatternNo
                     End With
                 End With
@@ -358,6 +358,7 @@ Partial Public Class Form1
                 BlnCls_Cmb_SettingFile_SelectedIndexChanged = False
             End If
         Catch ex As Exception
+            BlnCls_Cmb_SettingFile_SelectedIndexChanged = False
 
         End Try
     End Sub
@@ -795,7 +796,7 @@ Partial Public Class Form1
                             ' With the last tab at X 200 and width 80, the strip starts at 283. A
                             ' control 400 wide then leaves a strip width of 117.
                             .Int_TabWakuWidth = objTabControl.ItemSize.Height - IntW_Height
-                            .Int_AfterSpaceX = .Bounds(LastIndex).X + .Bounds(LastIndex).Width + IntW_TabWakuWidth
+                            .Int_AfterSpaceX = .Bounds(LastIndex).X + .Bounds(LastIndex).Width + .Int_TabWakuWidth
                             .Int_AfterSpaceWidth = objTabControl.Width - .Int_AfterSpaceX
                             .Bln_SetOk = True
                         End If
