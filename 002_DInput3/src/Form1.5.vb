@@ -171,7 +171,7 @@ Partial Public Class Form1
                         StrDataSingle(0) = StrValue(1)
 
                         ' A non-numeric value, or one beyond Integer range, throws here into the
-                        ' outer Catch, and the rest of the load is skipped.
+                        ' outer Catch, which skips the rest of the load and closes the form.
                         Dim IntTmpRegNo As Integer = CLng(StrValue(2))
                         ' An out-of-range number such as 12 or -1 becomes 0.
                         Select Case IntTmpRegNo     '連続印字の選択番号が適切な範囲から外れていたら0にする。
@@ -196,6 +196,9 @@ Partial Public Class Form1
 
             ChangeDispFontSize()
         Catch ex As Exception
+            If BlnPub_Command_Run = True Then
+                Me.Close()
+            End If
         End Try
     End Sub
 
@@ -214,7 +217,9 @@ Partial Public Class Form1
                     For i As Integer = 0 To SngCls_FontRate.Length - 1
                         ' "Aあ" mixes a half-width and a full-width character, so the width
                         ' reflects both kinds of input.
-                        SiZeF = G.MeasureString("Aあ", New Font(Me.Font.FontFamily, GetTextFontSize(ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize, i)))
+                        Using FntTmp As New Font(Me.Font.FontFamily, GetTextFontSize(ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize, i))
+                            SiZeF = G.MeasureString("Aあ", FntTmp)
+                        End Using
                         SngCls_FontRate(i) = SiZeF.Width
                     Next
                 Catch ex As Exception
@@ -388,9 +393,9 @@ Partial Public Class Form1
         Try
 
 
-            ' The border follows the clip rectangle, which is the full client area after the
-            ' Refresh in Form1_Move.
-            Dim PgRectInfo As Rectangle = e.ClipRectangle
+            ' The border follows the full client area, whatever part of the form is being
+            ' repainted.
+            Dim PgRectInfo As Rectangle = Me.ClientRectangle
 
             '線の太さを指定
             Dim _Width As Integer = 1
