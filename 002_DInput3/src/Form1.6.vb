@@ -219,7 +219,7 @@ Partial Public Class Form1
                 ClsL_NSD_DenpyouKindCtrlInfo = Nothing
                 ' Obj_Info must hold an NSD_DenpyouKindCtrlInfo; otherwise the variable stays
                 ' Nothing, the next assignment throws, and the Catch ends the method without
-                ' printing or previewing.
+                ' printing or previewing and reports the check as failed.
                 If ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Obj_Info Is Nothing = False Then
                     ClsL_NSD_DenpyouKindCtrlInfo = CType(ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Obj_Info, NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)
                 End If
@@ -274,6 +274,7 @@ Partial Public Class Form1
             End With
 
         Catch ex As Exception
+            e.SettingCheckErr = True
         End Try
 
     End Sub
