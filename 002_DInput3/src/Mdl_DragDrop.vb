@@ -404,7 +404,7 @@ ErrorHandller:
     End Function
     ''' <summary>ファイル内容を取得する</summary>
     ''' <param name="StrVal_FileName">データ取得元ファイル名</param>
-    ''' <returns>正常取得時は文字列データ / エラー発生時は読込済みのデータ(未読込なら空文字)</returns>
+    ''' <returns>正常取得時は文字列データ / エラー発生時は呼出元へ例外を送出</returns>
     Private Function ReadFileContents(ByVal StrVal_FileName As String) As String
 
         On Error GoTo ErrorHandller
@@ -414,6 +414,7 @@ ErrorHandller:
         '読込ストリームのインスタンスを生成する
         Dim objReader As StreamReader
         Dim StrRet_Func As String = ""
+        Dim ObjWork_Err As Exception = Nothing
         '読込の場合
         objReader =
         New System.IO.StreamReader(StrVal_FileName,
@@ -434,11 +435,16 @@ LbErrorResume:
 
 ExitHandller:
         ReadFileContents = StrRet_Func
+        If Not ObjWork_Err Is Nothing Then
+            On Error GoTo 0
+            Throw ObjWork_Err
+        End If
         Exit Function
 
 ' Any error after the reader opens resumes at LbErrorResume so the reader is still closed. If the
-' constructor fails, objReader is Nothing and only the current StrRet_Func is returned.
+' constructor fails, objReader is Nothing. The first error is raised to the caller afterwards.
 ErrorHandller:
+        If ObjWork_Err Is Nothing Then ObjWork_Err = Err.GetException()
         Resume LbErrorResume
 
     End Function
