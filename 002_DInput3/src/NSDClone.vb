@@ -4,8 +4,7 @@ Imports System.IO
 
 Public Class NSDClone
     ''' <summary>
-    ''' On any failure, such as a non-Serializable type, returns the default of T: Nothing or a zero
-    ''' value.
+    ''' Any failure, such as a non-Serializable type, is passed on to the caller.
     ''' </summary>
     Public Shared Function Copy(Of T)(ByVal tartget As T) As T
 
@@ -26,6 +25,7 @@ Public Class NSDClone
             End Using
 
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
@@ -37,7 +37,7 @@ Public Class NSDClone
     ''' <returns>コピーされたオブジェクト</returns>
     ''' <remarks></remarks>
     Public Function ObjCopy(ByVal ObjVal_Data As Object) As Object
-        ' Stays Nothing when either step throws, since the exceptions are swallowed.
+        ' Initial value; exceptions from either step are passed on to the caller.
         ObjCopy = Nothing
 
         Try
@@ -53,11 +53,13 @@ Public Class NSDClone
                     'ストリームからデシリアライズし、コピーされたオブジェクトを返す
                     Return objFormatter.Deserialize(objStream)
                 Catch ex As Exception
+                    Throw
                 Finally
                     objStream.Close()
                 End Try
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
