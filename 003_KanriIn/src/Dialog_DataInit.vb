@@ -280,9 +280,10 @@ Public Class Dialog_DataInit
                                             '
                                             '  続行
                                             '
+                                            Mdl_Msg.NSDMsgBox("「" & ClsPrv_FileInfo.Name & "」の初期設定の作成に失敗しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
                                         Finally
                                             ' Hides the progress panel whether loading succeeded
-                                            ' or threw. A load failure is swallowed above and does
+                                            ' or threw. A load failure is reported above and does
                                             ' not change the success message.
                                             P_Init.Enabled = False
                                             P_Init.Visible = False
@@ -310,9 +311,9 @@ Public Class Dialog_DataInit
                 End If
             Catch ex As Exception
                 '
-                '  非処理
+                '  エラー表示
                 '
-
+                Mdl_Msg.NSDMsgBox("初期化に失敗しました。" & vbCrLf & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
             End Try
         Finally
             ' Always runs, so the dialog can be closed again and its controls come back after
@@ -331,13 +332,13 @@ Public Class Dialog_DataInit
             RB_Client.Enabled = BlnVal_Enabled
             RB_Data.Enabled = BlnVal_Enabled
             GB_Client.Enabled = BlnVal_Enabled
-            OK_Button.Enabled = BlnVal_Enabled
+            OK_Button.Enabled = BlnVal_Enabled AndAlso If(RB_Client.Checked, Chk_ClientInit.Checked, Chk_Init.Checked)
             Cancel_Button.Enabled = BlnVal_Enabled
             If (RB_Data.Checked = True) Then
                 Lbl_Name.Enabled = BlnVal_Enabled
                 Cmb_TableName.Enabled = BlnVal_Enabled
                 Chk_Init.Enabled = BlnVal_Enabled
-                Chk_DenpyouNo.Enabled = BlnVal_Enabled
+                Chk_DenpyouNo.Enabled = BlnVal_Enabled AndAlso Chk_Init.Checked AndAlso (ClsPrv_FileInfo IsNot Nothing) AndAlso (ClsPrv_FileInfo.DataTableStyle = NSDDataFile.NSD_DATA_TABLE_STYLE.STYLE_DENPYOU)
             Else
                 GB_Data.Enabled = BlnVal_Enabled
             End If
@@ -686,6 +687,7 @@ Public Class Dialog_DataInit
             ' Any change of contents unticks the confirm box and disables OK, so the new list
             ' needs a fresh confirmation.
             Chk_ClientInit.Checked = False
+            Chk_ClientInit.Enabled = False
             OK_Button.Enabled = False
         Catch ex As Exception
             '
