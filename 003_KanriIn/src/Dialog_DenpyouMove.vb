@@ -83,12 +83,12 @@ Public Class Dialog_DenpyouMove
 
 
                     If Itm.Cls_ItemInfo.BlnCls_Move = True Then
-                        ' The count is stored in the slot whose position equals the new row
-                        ' number, not through Itm.Cls_ItemInfo.
-                        Cls_SystemTableWrite.DenpyouMoveInfo(IntCls_DataStyleNo + 1).List(Itm.Cls_ItemInfo.IntCls_MoveStateNo).IntCls_AfterMoveCount = Int_Count
+                        ' The count is stored through Itm.Cls_ItemInfo, the entry shown in this
+                        ' row.
+                        Itm.Cls_ItemInfo.IntCls_AfterMoveCount = Int_Count
                         Int_Count = 1
                     Else
-                        Cls_SystemTableWrite.DenpyouMoveInfo(IntCls_DataStyleNo + 1).List(Itm.Cls_ItemInfo.IntCls_MoveStateNo).IntCls_AfterMoveCount = 1
+                        Itm.Cls_ItemInfo.IntCls_AfterMoveCount = 1
                         Int_Count = Int_Count + 1
                     End If
 
@@ -293,11 +293,13 @@ Public Class Dialog_DenpyouMove
 
                 TP_CM_MoveInfo_List = New NSDControlMove.NSD_CM_MoveInfo_List
                 TP_CM_MoveInfo_List.List = New NSDControlMove.NSD_CM_MoveInfo(.List.Length - 1) {}
+                Dim TP_CM_MoveInfo_Org() As NSDControlMove.NSD_CM_MoveInfo = New NSDControlMove.NSD_CM_MoveInfo(.List.Length - 1) {}
                 For Int_Loop1 As Integer = 0 To .List.Length - 1
                     ' Each clone is placed at its MoveStateNo, so rows appear in the saved move
                     ' order. This needs the MoveStateNo values to be 0 to Length - 1 with no
                     ' duplicates; otherwise a slot stays Nothing and the fill stops at that row.
                     TP_CM_MoveInfo_List.List(.List(Int_Loop1).IntCls_MoveStateNo) = .List(Int_Loop1).Clone
+                    TP_CM_MoveInfo_Org(.List(Int_Loop1).IntCls_MoveStateNo) = .List(Int_Loop1)
                 Next Int_Loop1
 
                 With LV_List1
@@ -375,7 +377,7 @@ Public Class Dialog_DenpyouMove
                     Dim Itm As NSD_PG_Item = New NSD_PG_Item
                     With Itm
 
-                        .Cls_ItemInfo = Cls_SystemTableWrite.DenpyouMoveInfo(IntCls_DataStyleNo + 1).List(Int_Loop1)
+                        .Cls_ItemInfo = TP_CM_MoveInfo_Org(Int_Loop1)
                         .Int_IndexNo = Int_Index
                         If Int_GroupNo = -1 Then
                             ' An item with no group gets "G" plus its row, so it moves alone, and
