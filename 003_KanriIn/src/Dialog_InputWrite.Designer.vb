@@ -261,7 +261,7 @@ Partial Class Dialog_InputWrite
         Me.NUD_ListCount02.Minimum = New Decimal(New Integer() {50, 0, 0, 0})
         Me.NUD_ListCount02.Name = "NUD_ListCount02"
         Me.NUD_ListCount02.Size = New System.Drawing.Size(72, 19)
-        Me.NUD_ListCount02.TabIndex = 4
+        Me.NUD_ListCount02.TabIndex = 3
         Me.NUD_ListCount02.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NUD_ListCount02.Value = New Decimal(New Integer() {50, 0, 0, 0})
         '
@@ -271,7 +271,7 @@ Partial Class Dialog_InputWrite
         Me.Label2.Location = New System.Drawing.Point(13, 60)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(182, 12)
-        Me.Label2.TabIndex = 3
+        Me.Label2.TabIndex = 4
         Me.Label2.Text = "台帳保守で1度に検索できる件数(&C)"
         '
         'Label1
