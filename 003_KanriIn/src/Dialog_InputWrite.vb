@@ -7,8 +7,8 @@ Public Class Dialog_InputWrite
     End Enum
 
     ''' <summary>
-    ''' Exceptions from the save path are discarded here, so a failed save leaves the dialog open
-    ''' without any message.
+    ''' Exceptions from the save path are reported inside OK_Button_Click_Sub, and a failed save
+    ''' leaves the dialog open.
     ''' </summary>
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Try
@@ -43,6 +43,12 @@ Public Class Dialog_InputWrite
             Me.Close()
 
         Catch ex As Exception
+            Call NSDMsgBox("設定内容の保存に失敗しました。" & vbCrLf & ex.Message,
+                           MessageBoxButtons.OK,
+                           Nothing,
+                           MessageBoxIcon.Error,
+                           MessageBoxDefaultButton.Button1,
+                           Nothing)
         End Try
 
     End Sub
@@ -205,6 +211,7 @@ Public Class Dialog_InputWrite
             End If
 
         Catch ex As Exception
+            If BlnVal_Set = False Then Throw
         End Try
 
     End Sub
