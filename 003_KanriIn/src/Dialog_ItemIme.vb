@@ -841,7 +841,7 @@ Public Class Dialog_ItemIme
     Private Function GetImeName(ByVal IntVal_ImeMode As System.Windows.Forms.ImeMode) As String
         Dim StrRet As String = Nothing
         Try
-            ' Modes outside this list, Inherit among them, give Nothing.
+            ' Modes outside this list give Nothing.
             Select Case IntVal_ImeMode
                 Case Windows.Forms.ImeMode.NoControl
                     StrRet = "なし"
@@ -859,6 +859,8 @@ Public Class Dialog_ItemIme
                     StrRet = "半角英数字"
                 Case Windows.Forms.ImeMode.AlphaFull
                     StrRet = "全角英数字"
+                Case Windows.Forms.ImeMode.Inherit
+                    StrRet = "自動"
             End Select
         Catch ex As Exception
 
@@ -871,7 +873,7 @@ Public Class Dialog_ItemIme
     ''' </summary>
     ''' <param name="StrVal_Name">インプット文字列情報からの逆引き</param>
     Private Function GetImeValue(ByVal StrVal_Name As String) As System.Windows.Forms.ImeMode
-        ' Any text not listed, including "自動" or Nothing, gives ImeMode.On.
+        ' Any text not listed, including Nothing, gives ImeMode.On.
         Dim IntRet As System.Windows.Forms.ImeMode = Windows.Forms.ImeMode.On
         Try
             Select Case StrVal_Name
@@ -891,6 +893,8 @@ Public Class Dialog_ItemIme
                     IntRet = Windows.Forms.ImeMode.AlphaFull
                 Case "半角英数字"
                     IntRet = Windows.Forms.ImeMode.Alpha
+                Case "自動"
+                    IntRet = Windows.Forms.ImeMode.Inherit
             End Select
         Catch ex As Exception
 
@@ -904,7 +908,7 @@ Public Class Dialog_ItemIme
     Private Function GetInputStringName(ByVal IntVal_Kind As NSDTextBox.INPUT_STRING) As String
         Dim StrRet As String = Nothing
         Try
-            ' Auto and any unlisted kind give Nothing.
+            ' Any unlisted kind gives Nothing.
             Select Case IntVal_Kind
                 Case NSDTextBox.INPUT_STRING.ALL
                     StrRet = "全て"
@@ -924,6 +928,8 @@ Public Class Dialog_ItemIme
                     StrRet = "E-Mailアドレス"
                 Case NSDTextBox.INPUT_STRING.Alphabet
                     StrRet = "アルファベット"
+                Case NSDTextBox.INPUT_STRING.Auto
+                    StrRet = "自動"
             End Select
         Catch ex As Exception
 
@@ -935,7 +941,7 @@ Public Class Dialog_ItemIme
     ''' 文字種類の選択制御
     ''' </summary>
     Private Function GetInputStringValue(ByVal StrVal_Name As String) As NSDTextBox.INPUT_STRING
-        ' Unlisted text, "自動" among them, gives ALL.
+        ' Unlisted text gives ALL.
         Dim IntRet As NSDTextBox.INPUT_STRING = NSDTextBox.INPUT_STRING.ALL
         Try
             Select Case StrVal_Name
@@ -957,6 +963,8 @@ Public Class Dialog_ItemIme
                     IntRet = NSDTextBox.INPUT_STRING.EMailAddress
                 Case "アルファベット"
                     IntRet = NSDTextBox.INPUT_STRING.Alphabet
+                Case "自動"
+                    IntRet = NSDTextBox.INPUT_STRING.Auto
             End Select
         Catch ex As Exception
 
@@ -1100,7 +1108,7 @@ Public Class Dialog_ItemIme
                             Select Case e.ColumnIndex
                                 Case NSDColumnsNo.Columns_Necessary
                                     Select Case Cls_SystemTableWrite.Item(IntCls_TableNo, _
-                                                                     IntCls_DataStyleNo).Items(e.RowIndex).Int_NecessaryInput
+                                                                     IntCls_DataStyleNo).Items(CType(.Rows(e.RowIndex).Tag, NSD_RowTagInfo).Index).Int_NecessaryInput
                                         Case NSDSystemTableWrite.NSD_NecessaryInput_Style.Style_FixON, _
                                             NSDSystemTableWrite.NSD_NecessaryInput_Style.Style_FixOFF
                                             BlnVal_DropDown = False
@@ -1160,6 +1168,7 @@ Public Class Dialog_ItemIme
                 Dim IntLoopRow As Integer
                 For IntLoopRow = 0 To .Rows.Count - 1
                     If .Rows(IntLoopRow).Tag Is Nothing = True Then Continue For
+                    If Chk_Change.Checked = True Then Cls_DisplayStyle = DataGridViewComboBoxDisplayStyle.ComboBox Else Cls_DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
                     With CType(.Rows(IntLoopRow).Tag, NSD_RowTagInfo).EntryInfo
                         Select Case .Str_InsideName
                             Case StrPub_Field_Name_DataInputLastDay
