@@ -441,6 +441,7 @@ Public Class Dialog_ReadOtherSystemData
             Call NSDMsgBox(StrMsg, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, Nothing)
 
         Catch ex As Exception
+            Call NSDMsgBox("データの取り込みに失敗しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1, Nothing)
         Finally
             Call SetWaiteAnime(False)
 
@@ -660,7 +661,7 @@ Public Class Dialog_ReadOtherSystemData
                 ' them.
                 Case ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemKeyInfo.Int_Key_Write
                     If Me.OK_Button.Enabled = True Then
-                        Call OK_Button_Click_Sub()
+                        Call OK_Button_Click(Me.OK_Button, EventArgs.Empty)
                     End If
                 Case ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemKeyInfo.Int_Key_END
                     Dim BlnTmp As Boolean = False
@@ -1034,6 +1035,11 @@ Public Class Dialog_ReadOtherSystemData
             ' Each field may be mapped to one column only. Picking a field already used elsewhere
             ' clears that other column's combo before recording this column.
             If cmb.SelectedIndex <> -1 Then
+                For IntLoop As Integer = 1 To IntCls_SelectedIndex.Length - 1
+                    If IntCls_SelectedIndex(IntLoop) = CInt(cmb.Tag) Then
+                        IntCls_SelectedIndex(IntLoop) = -1
+                    End If
+                Next
                 Dim IntTmp As Integer = IntCls_SelectedIndex(cmb.SelectedIndex)
                 If IntCls_SelectedIndex(cmb.SelectedIndex) <> -1 Then
                     Me.DGV_Data.Rows(0).Cells(IntCls_SelectedIndex(cmb.SelectedIndex)).Value = Nothing
