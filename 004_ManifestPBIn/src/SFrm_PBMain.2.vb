@@ -331,7 +331,9 @@ Partial Public Class SFrm_PBMain
                     For Int_I = 0 To SngCls_FontRate.Length - 1
                         ' Measures the mixed string "Aあ" at each text size for the configured
                         ' display size. Only the width is kept.
-                        Mb = Gh.MeasureString("Aあ", New Font(Me.Font.FontFamily, GetTextFontSize(ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize, CType(Int_I, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE))))
+                        Using Fnt As New Font(Me.Font.FontFamily, GetTextFontSize(ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_DispSize, CType(Int_I, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)))
+                            Mb = Gh.MeasureString("Aあ", Fnt)
+                        End Using
                         SngCls_FontRate(Int_I) = Mb.Width
                     Next
 
