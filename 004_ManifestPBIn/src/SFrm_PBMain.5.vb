@@ -128,7 +128,7 @@ Partial Public Class SFrm_PBMain
             End If
 
         Catch ex As Exception
-
+            Call NSDMsgBox("データの表示中にエラーが発生しました。" & Environment.NewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
     End Sub
 
@@ -611,7 +611,7 @@ Partial Public Class SFrm_PBMain
             Cls_CtrlInfo.Cls_CtrlMoveInfo.SetSkipList()
 
         Catch ex As Exception
-
+            Call NSDMsgBox("入力項目の初期化中にエラーが発生しました。" & Environment.NewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
     End Sub
 
