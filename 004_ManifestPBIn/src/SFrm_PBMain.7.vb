@@ -212,6 +212,9 @@ Partial Public Class SFrm_PBMain
                         Dim ClsT_Data As NSD_PG_Text_MaintenanceInfo
                         ClsT_Data = DirectCast(ClsT_TextBox.SetObject, NSD_PG_Text_MaintenanceInfo)
                         For i As Integer = 0 To ClsT_Data.Cls_CtrlList.Count - 1
+                            If (TypeOf (ClsT_Data.Cls_CtrlList.Item(i)) Is NSDTextBox) = False Then
+                                Continue For
+                            End If
                             Dim ClsT_CMInfo2 As NSDTextBox
                             ClsT_CMInfo2 = CType(ClsT_Data.Cls_CtrlList.Item(i), NSDTextBox)
                             ' Only the first control linked to this box is handled, and the loop
