@@ -481,7 +481,7 @@ Partial Public Class SFrm_PBMain
 
                             End If
                             ' The result is the largest number found across the three use kinds.
-                            ' It stays 0 when no kind has any record or when anything throws.
+                            ' It stays 0 when no kind has any record; an error is passed to the caller.
                             If I_Rtn < Convert.ToSingle(MaxNo) Then
                                 I_Rtn = Convert.ToSingle(MaxNo)
                             End If
@@ -490,10 +490,10 @@ Partial Public Class SFrm_PBMain
                 Next
 
             Catch ex As Exception
-
+                Throw
             End Try
         Catch ex As Exception
-
+            Throw
         End Try
 
         Return I_Rtn
