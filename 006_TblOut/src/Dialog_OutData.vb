@@ -144,9 +144,13 @@ Public Class Dialog_OutData
 
             ' Pages are rounded up by hand. For example, 250 records at 100 per page gives
             ' Fix(2.5) = 2. Because 2 × 100 ≠ 250, one more page is added, making 3.
-            IntCls_MaxPageCount = Fix(IntCls_MaxDataCount / ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_DispOut_OutCount)
-            If IntCls_MaxDataCount <> (IntCls_MaxPageCount * ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_DispOut_OutCount) Then
-                IntCls_MaxPageCount += 1
+            If ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_DispOut_OutCount = 0 Then
+                IntCls_MaxPageCount = 1
+            Else
+                IntCls_MaxPageCount = Fix(IntCls_MaxDataCount / ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_DispOut_OutCount)
+                If IntCls_MaxDataCount <> (IntCls_MaxPageCount * ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_DispOut_OutCount) Then
+                    IntCls_MaxPageCount += 1
+                End If
             End If
             ' No records means zero pages, but the spin box still needs page 1, so an empty page
             ' is shown instead.
@@ -458,6 +462,7 @@ Public Class Dialog_OutData
                         OutSearchData = True
 
                     Catch oExcept As Exception
+                        Mdl_Msg.NSDMsgBox("データが読み込めません。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
                     Finally
                     End Try
 
