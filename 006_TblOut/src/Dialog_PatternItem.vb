@@ -159,10 +159,10 @@ Public Class Dialog_PatternItem
                 Case NSD_OutItemRunStyle.Run_DummyItem
                     Txt_FixValue.Text = Cls_OneItem.ValueInfo.ValueEntry(0).DispValue
                 Case NSD_OutItemRunStyle.Run_CountNo
-                    ' A stored value outside the up-down range makes the Value setter throw. Load
-                    ' then stops here, before the scaling and positioning below.
-                    NUD_StartNo.Value = Cls_OneItem.ValueInfo.ValueEntry(0).StartCountNo
-                    NUD_AddCount.Value = Cls_OneItem.ValueInfo.ValueEntry(0).NoAddCounter
+                    ' A stored value outside the up-down range is clamped to it, because the Value
+                    ' setter would throw and stop Load before the scaling and positioning below.
+                    NUD_StartNo.Value = Math.Max(NUD_StartNo.Minimum, Math.Min(NUD_StartNo.Maximum, CDec(Cls_OneItem.ValueInfo.ValueEntry(0).StartCountNo)))
+                    NUD_AddCount.Value = Math.Max(NUD_AddCount.Minimum, Math.Min(NUD_AddCount.Maximum, CDec(Cls_OneItem.ValueInfo.ValueEntry(0).NoAddCounter)))
             End Select
 
             Using Cls_ControlStateInfo As New NSD_ControlStateInfo
