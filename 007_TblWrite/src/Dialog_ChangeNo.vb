@@ -87,7 +87,8 @@ Public Class Dialog_ChangeNo
             End Select
 
         Catch ex As Exception
-
+            ClsPub_DataFile.NOTSET_ERR_SUCCESS = False
+            Mdl_Msg.NSDMsgBox("登録に失敗しました。")
         End Try
 
     End Sub
@@ -213,7 +214,8 @@ Public Class Dialog_ChangeNo
             End Using
 
         Catch ex As Exception
-
+            Mdl_Msg.NSDMsgBox("データが読み込めません。")
+            Me.Close()
         End Try
     End Sub
 
