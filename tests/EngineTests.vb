@@ -58,4 +58,27 @@ Public Class EngineTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub GreaterThanTheLastOfficeNumberEndsWithNoHit()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo)
+        ' 201件: №のキーはブロック 1～100, 101～200 と、201 だけのブロックに入る
+        For IntNo As Integer = 1 To 201
+            Dim ObjOffice As Object = NewOffice(IntNo.ToString("0000000000"), "事業所" & IntNo)
+            Dim IntChange As Integer = 0
+            Dim LngNo As Long = 0
+            Assert.True(ClsFile.Write_DataFile(ObjOffice, IntChange, IntFileNo, LngNo))
+        Next
+
+        ' 事業所№ > 0000000201 (SFrm_HelpList の「大きい (>)」)
+        Dim ClsInfo As NSDDataFile.NSD_DataFileInfo = ClsFile(IntFileNo)
+        Dim ClsFields As New NSDDataFile.NSD_SEARCH_KEY_FIELDS_INFO
+        ClsFields.Item = {New NSDDataFile.NSD_SEARCH_KEY_FIELD_INFO With {.FieldName = ClsInfo.SearchInfo(0).FieldNames(0), .SearchData = {"10" & "0000000201"}}}
+        Dim ClsArg As NSDDataFile.NSD_SEARCH_ARGUMENT_INFO = ClsFile.GetArgumentInfo(ClsInfo, 0, 0, ClsFile.SetDataClassSearchKeyData(ClsInfo, ClsFields), ClsInfo.SearchInfo(0), Nothing, -1)
+        Dim ClsKeys() As NSDDataFile.NSD_DATA_SearchKeyInfo = Nothing
+        Dim TskSearch As Task = Task.Run(Sub() ClsFile.GetInputSearchKeyData(ClsArg, {NSDDataFile.NSD_SEARCH_GET_STYLE.GET_GT}, ClsInfo.SearchInfo(0), 0, ClsKeys))
+        Assert.True(TskSearch.Wait(30000), "検索が終わらない")
+        Assert.Null(ClsKeys)
+    End Sub
+
 End Class
