@@ -586,7 +586,7 @@ Partial Public Class NSDManifest
                 Dim Print_Data As String = Nothing
                 ' This runs intYC from 0 to 58 and writes into EntryItems(intYC), so EntryItems
                 ' must already hold at least 59 slots, as Init_ManifestClericalWastes_Item creates
-                ' them. A smaller array stops the loop partway through.
+                ' them. A smaller array throws partway through, and the exception is passed on to the caller.
                 Do Until intYC > 58
                     Dim Prn_Str As String = Nothing
                     Select Case intYC
@@ -824,7 +824,7 @@ Partial Public Class NSDManifest
                     intYC += 1
                 Loop
             Catch ex As Exception
-
+                Throw
             End Try
         End Sub
     End Class
