@@ -248,7 +248,7 @@ Partial Public Class NSDClass
                 If IntIndex <> -1 Then
                     StrFolder = StrFolder.Substring(0, IntIndex)
                 End If
-                If Directory.Exists(StrFolder) = False Then
+                If IntIndex <> -1 AndAlso Directory.Exists(StrFolder) = False Then
                     Directory.CreateDirectory(StrFolder)
                 End If
 
