@@ -269,4 +269,16 @@ Public Class PrintTests
         End Using
     End Sub
 
+    ''' <summary>P2: 積替え票の運搬の受託(区間3)の運搬終了年月日は、月の欄に月が、日の欄に日が印字される</summary>
+    <Fact>
+    Public Sub TransshipmentThirdConveyanceDatePrintsItsMonth()
+        Dim ClsPPI As New NSDPrinterPrintInfo.NSD_P_LayoutInfo
+        Dim ClsSlip As New NSDManifest.NSDManifest_IndustrialWaste_A_Transshipment
+        ClsSlip.Init_ManifestIndustrialWaste_A_Transshipment_Data_Item(ClsPPI)
+        ClsSlip.SetReadDataToPrintData(New NSDSystemTable.NSDTbl_Manifest_IndustrialWaste_A_Transshipment_Info With {.Date_TrustOfConveyance_3_Date = New Date(2024, 7, 15)}, ClsPPI)
+        Assert.Equal("運搬終了月", ClsPPI.EntryItems(114).Str_ItemName)
+        Assert.Equal(" 7", ClsPPI.EntryItems(114).Str_PrintData)
+        Assert.Equal("15", ClsPPI.EntryItems(115).Str_PrintData)
+    End Sub
+
 End Class
