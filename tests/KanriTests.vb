@@ -162,6 +162,21 @@ Public Class KanriTests
         Assert.NotEmpty(IO.Directory.GetFiles(StrFolder, "*_MoveInfo_1.NSD"))
     End Sub
 
+    ''' <summary>K4: 空の移動情報ファイル(何も設定していない伝票)があっても、その伝票と後の伝票の移動順は既定で作られる</summary>
+    <Fact>
+    Public Sub EmptyMoveFileLeavesLaterSlipsTheirDefaultOrder()
+        Dim StrFolder As String = RegisterNewFolder()
+        Using ClsWrite As New NSDSystemTableWrite
+            ClsWrite.Init_InputInfo(Nothing, -1, -1)
+            ClsWrite.Init_DenpyouMoveInfo(Nothing, -1, False)
+            Dim StrStyle2 As String = IO.Directory.GetFiles(StrFolder, "*_MoveInfo_2.NSD").Single
+            IO.File.WriteAllText(StrStyle2.Replace("_MoveInfo_2.NSD", "_MoveInfo_1.NSD"), "")
+            ClsWrite.Init_DenpyouMoveInfo(Nothing, -1, False)
+            Assert.NotNull(ClsWrite.DenpyouMoveInfo(1).List(0))
+            Assert.NotNull(ClsWrite.DenpyouMoveInfo(3).List(0))
+        End Using
+    End Sub
+
     ''' <summary>K5: 入力コントロール設定の選択欄で選んだ項目は、その名前(可/不可 など)でセルに入る</summary>
     <Fact>
     Public Sub ItemImeChoiceEntersTheCellByName()
