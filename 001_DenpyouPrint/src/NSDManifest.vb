@@ -614,7 +614,7 @@ Partial Public Class NSDManifest
             Dim intLoopCnt As Integer
             Dim ClsLoc_NSDDate As NSDDate
             Dim strKeepData As String
-            ' Any exception here is swallowed. Items filled before the failure keep their new
+            ' Any exception here is passed on to the caller. Items filled before the failure keep their new
             ' text, and all later items keep whatever Str_PrintData they already had.
             Try
                 intLoopCnt = 0
@@ -892,6 +892,7 @@ Partial Public Class NSDManifest
 
 
             Catch ex As Exception
+                Throw
             End Try
         End Sub
 
