@@ -25,8 +25,8 @@ Partial Public Class NSDManifest
 
             ' Fills every print field of ClsRef_PPI from ClsVal_Data, or with each field's sample
             ' text when BlnVal_SampleDataSet is True. ClsRef_PPI is only changed through its
-            ' members, never replaced. Any exception is swallowed by the empty Catch, so filling
-            ' stops at that field without an error. Fields not reached yet keep whatever they held
+            ' members, never replaced. Any exception is passed on to the caller, so filling
+            ' stops at that field. Fields not reached yet keep whatever they held
             ' before the call.
             Try
                 Dim IntRow1 As Integer = 0
@@ -580,7 +580,7 @@ Partial Public Class NSDManifest
                     ' IntRow1 is both the Select Case key and the index into EntryItems, so the
                     ' case numbers must follow the layout's field order. EntryItems needs at least
                     ' 148 items (0 to 147). If it has fewer, the out-of-range index ends the fill
-                    ' through the swallowed exception.
+                    ' through the exception passed on to the caller.
                     With ClsRef_PPI.EntryItems(IntRow1)
                         ' In sample mode the value read from ClsVal_Data is discarded and replaced
                         ' by the field's own sample text. The data is still read above, so
@@ -601,7 +601,7 @@ Partial Public Class NSDManifest
                 Loop
 
             Catch ex As Exception
-
+                Throw
             End Try
 
         End Sub
