@@ -660,13 +660,11 @@ Partial Public Class NSDManifest
 #Region " コンストラクタ/デストラクタ"
         Sub New()
             ' This line is outside the Try. An exception from the NSDManifest constructor
-            ' reaches the caller, while failures in the steps below are swallowed.
+            ' reaches the caller, as do failures in the steps below.
             Cls_Manifest = New NSDManifest()
 
-            ' Any exception in these steps is caught and dropped, and the remaining steps are
-            ' skipped. For example, if printer setup throws, style 1 is not checked and
-            ' Cls_DenpyoReadStructureInfo stays Nothing. The folder properties then throw
-            ' NullReferenceException.
+            ' Any exception in these steps is passed on to the caller, and the remaining steps
+            ' are skipped, so New does not return a half-built object.
             Try
                 ' プリンタ情報
                 If Cls_PrinterInfo Is Nothing Then
@@ -692,6 +690,7 @@ Partial Public Class NSDManifest
                 Cls_DenpyoReadStructureInfo.SetInfomation(StrCstCls_MyName, True)
 
             Catch ex As Exception
+                Throw
             Finally
             End Try
         End Sub
@@ -732,8 +731,8 @@ Partial Public Class NSDManifest
         ''' <remarks></remarks>
         Public Property PrinterInformationFolder As String
             Get
-                ' No Nothing check is made here. Reading this property after Dispose, or after a
-                ' constructor that failed at printer setup, throws NullReferenceException.
+                ' No Nothing check is made here. Reading this property after Dispose throws
+                ' NullReferenceException.
                 Return Cls_PrinterInfo.InformationFolder
             End Get
             Set(ByVal value As String)
