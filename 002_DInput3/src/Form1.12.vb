@@ -395,6 +395,7 @@ Partial Public Class Form1
                 .Date_CollationCheck_Day3 = GetDateTime(Cls_NSD_Denkind.Cls_TextBox(69))
 
             End With
+            System.Threading.Thread.CurrentThread.CurrentCulture = CultureBufferOriginal
 
         Catch ex As Exception
 
@@ -722,6 +723,7 @@ Partial Public Class Form1
                 .Date_CollationCheck_Date_E = GetDateTime(Cls_NSD_Denkind.Cls_TextBox(82))
 
             End With
+            System.Threading.Thread.CurrentThread.CurrentCulture = CultureBufferOriginal
 
         Catch ex As Exception
 
