@@ -180,4 +180,35 @@ Public Class DInputTests
         StrDirs.ForEach(Sub(S) IO.Directory.Delete(S, True))
     End Sub
 
+    ''' <summary>D9: 始めに使う設定の印を付けた行を下へ移すと、印も一緒に移り、OK でその設定が始めの設定になる</summary>
+    <Fact>
+    Public Sub D9_StartSettingMarkFollowsTheMovedEntry()
+        Dim ClsList As New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileListInfo
+        ClsList.Cls_ItemList = {New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo With {.Str_Name = "A"}, New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo With {.Str_Name = "B"}}
+        Using D As New DInput3.Dialog_SettingFileList With {.SettingFileList = ClsList}
+            Answering(Sub(Frm)
+                          Dim Lv = Member(Of ListView)(Frm, "LV_FM_01")
+                          Lv.Items(0).Checked = True
+                          Lv.Items(0).Selected = True
+                          Run(Frm, "Btn_Down_1_Click", Nothing, EventArgs.Empty)
+                          Run(Frm, "OK_Button_Click", Nothing, EventArgs.Empty)
+                      End Sub, Sub() D.ShowDialog())
+            Assert.Equal("A", D.SettingFileList.Cls_ItemList(1).Str_Name)
+            Assert.Equal(1, D.SettingFileList.IntCls_StartItemNo)
+        End Using
+    End Sub
+
+    ''' <summary>D10: 読込データの構造で列を足す項目選択 (Dialog_SelectItem) を取り消しても、選んである列の項目はそのまま</summary>
+    <Fact>
+    Public Sub D10_CancelledItemPickKeepsTheChosenColumns()
+        Using F = NewForm1Kind0(), D As New DInput3.Dialog_SettingReadDataStyle
+            Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
+            D.DenpyouDataItemInfo = Kind.Cls_DenpyouData_ItemInfo
+            D.GetType().GetField("Cls_DenpyouData_SelectedItemInfo", BF).SetValue(D, New NSD_DenpyoDataInfo.ItemInfo() {Kind.Cls_DenpyouData_ItemInfo(0), Kind.Cls_DenpyouData_ItemInfo(5)})
+            Answering(Sub(Frm) If TypeOf Frm Is DInput3.Dialog_SelectItem Then Frm.Close(), Sub() Run(D, "Btn_AddCol_Click_Sub", 0))
+            Dim Items = Member(Of NSD_DenpyoDataInfo.ItemInfo())(D, "Cls_DenpyouData_SelectedItemInfo")
+            Assert.Equal({"伝票作成 年月日", "排出事業者 事業者名"}, Items.Select(Function(x) x?.Name).ToArray())
+        End Using
+    End Sub
+
 End Class
