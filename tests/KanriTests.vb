@@ -67,6 +67,23 @@ Public Class KanriTests
         Assert.Null(ClsKeys)
     End Sub
 
+    ''' <summary>K8: クライアント用データを初期化した後は、確認欄にチェックし直すまで次の初期化(OK)はできない</summary>
+    <Fact>
+    Public Sub ClientDataInitNeedsAFreshTickBeforeTheNextRun()
+        RegisterNewFolder()
+        Using Dlg As New KanriIn.Dialog_DataInit
+            Run(Dlg, "Dialog_DataInit_Load", Dlg, EventArgs.Empty)
+            Member(Of RadioButton)(Dlg, "RB_Client").Checked = True
+            Member(Of ComboBox)(Dlg, "Cmb_ClientContents").SelectedIndex = 0
+            Member(Of ComboBox)(Dlg, "Cmb_ClientTableInfo").SelectedIndex = 0
+            Dim ChkInit As CheckBox = Member(Of CheckBox)(Dlg, "Chk_ClientInit")
+            ChkInit.Checked = True
+            RunAnswering(Dlg, "OK_Button_Click_Sub")
+            Assert.False(ChkInit.Checked)
+            Assert.False(Member(Of Button)(Dlg, "OK_Button").Enabled)
+        End Using
+    End Sub
+
     ''' <summary>K6: 桁数の設定は TableNo の位置に保存され、設定ファイルから読み戻せる</summary>
     <Fact>
     Public Sub DigitSettingIsSavedUnderTableNo()
@@ -114,6 +131,36 @@ Public Class KanriTests
         Dim ClsLast As NSDDataFile.NSD_DATA_SearchKeyInfo = Nothing
         Assert.True(ClsPub_DataFile.GetLastSearchKeyData(ClsFile.SearchInfo(0), NSDDataFile.NSD_DATA_USE_KIND.USE_OK, 0, ClsFile, ClsLast))
         Assert.Equal("2", CStr(ClsLast.Obj_DispData(0)).TrimStart("0"c))
+    End Sub
+
+    ''' <summary>K9: 列の項目指定を空に戻すと、その列はもう取り込まれない</summary>
+    <Fact>
+    Public Sub CsvColumnSetBackToBlankIsNotImported()
+        Dim StrFolder As String = RegisterNewFolder()
+        Dim StrCsv As String = IO.Path.Combine(StrFolder, "in.csv")
+        IO.File.WriteAllText(StrCsv, "名称" & vbCrLf & "テスト商事" & vbCrLf, New Text.UTF8Encoding(False))
+        Dim ClsName As NSDDataFile.NSD_DataFileInfoName
+        Using Dlg As New KanriIn.Dialog_ReadOtherSystemData
+            Dlg.Show()
+            Dim Cmb As ComboBox = Member(Of ComboBox)(Dlg, "Cmb_TableName")
+            Cmb.SelectedIndex = 0
+            ClsName = DirectCast(Cmb.SelectedItem, NSDDataFile.NSD_DataFileInfoName)
+            Member(Of TextBox)(Dlg, "Txt_File").Text = StrCsv
+            Run(Dlg, "Read_CSVFile")
+            Dim ClsCell As DataGridViewComboBoxCell = Member(Of DataGridViewComboBoxCell)(Dlg, "Cls_ItemCell")
+            Dim IntName As Integer = Enumerable.Range(1, ClsCell.Items.Count - 1).First(Function(K) DirectCast(ClsCell.Items(K), NSD_DenpyoDataInfo.ItemInfo).Name = "名称")
+            ' 1列目に「名称」を選び、続けて空の項目に戻す
+            Dim DGV As DataGridView = Member(Of DataGridView)(Dlg, "DGV_Data")
+            DGV.CurrentCell = DGV.Rows(0).Cells(0)
+            Dim CmbItem As ComboBox = DirectCast(DGV.EditingControl, ComboBox)
+            CmbItem.SelectedIndex = IntName
+            CmbItem.SelectedIndex = 0
+            DGV.EndEdit()
+            RunAnswering(Dlg, "OK_Button_Click_Sub")
+        End Using
+        Dim ClsFile As NSDDataFile.NSD_DataFileInfo = ClsPub_DataFile(ClsName.FileNo)
+        Dim ClsLast As NSDDataFile.NSD_DATA_SearchKeyInfo = Nothing
+        Assert.False(ClsPub_DataFile.GetLastSearchKeyData(ClsFile.SearchInfo(0), NSDDataFile.NSD_DATA_USE_KIND.USE_OK, 0, ClsFile, ClsLast))
     End Sub
 
     ''' <summary>K10/K11: バックアップは gz で作られ、復元で消したファイルが元に戻る</summary>
