@@ -224,6 +224,40 @@ Public Class KanriTests
         End Using
     End Sub
 
+    ''' <summary>K4: 行を動かして登録すると、各行の移動数(次の停止行までの行数)はその行の項目に書かれる</summary>
+    <Fact>
+    Public Sub MovedRowKeepsItsOwnMoveCount()
+        Dim StrFolder As String = RegisterNewFolder()
+        Using Dlg As New KanriIn.Dialog_DenpyouMove
+            Dlg.Show()
+            Member(Of ComboBox)(Dlg, "Cmb_DenpyouName").SelectedIndex = 0
+            Member(Of CheckBox)(Dlg, "Chk_Change").Checked = True
+            Dim LV As ListView = Member(Of ListView)(Dlg, "LV_List1")
+            ' 停止行を一行目と四行目だけにし、一行目を一つ下へ動かす
+            For IntRow As Integer = 0 To LV.Items.Count - 1
+                LV.Items(IntRow).Checked = (IntRow = 0 OrElse IntRow = 3)
+            Next
+            LV.Items(0).Selected = True
+            Member(Of Button)(Dlg, "Btn_Down").PerformClick()
+            RunAnswering(Dlg, "OK_Button_Click_Sub")
+        End Using
+        Dim ClsList As NSDControlMove.NSD_CM_MoveInfo_List = Nothing
+        Dim ClsWrite As New NSDSystemTableWrite
+        Assert.True(ClsWrite.Read_DenpyouMoveInfo(IO.Directory.GetFiles(StrFolder, "*_MoveInfo_1.NSD")(0), ClsList))
+        ' 画面の並び(移動順)で下から数えた、次の停止行までの行数
+        Dim ClsRows = ClsList.List.OrderBy(Function(M) M.IntCls_MoveStateNo).ToArray
+        Dim IntCount As Integer = 1
+        For IntRow As Integer = ClsRows.Length - 1 To 0 Step -1
+            If ClsRows(IntRow).BlnCls_Move Then
+                Assert.Equal(IntCount, ClsRows(IntRow).IntCls_AfterMoveCount)
+                IntCount = 1
+            Else
+                Assert.Equal(1, ClsRows(IntRow).IntCls_AfterMoveCount)
+                IntCount += 1
+            End If
+        Next
+    End Sub
+
     ''' <summary>K5: 入力コントロール設定の選択欄で選んだ項目は、その名前(可/不可 など)でセルに入る</summary>
     <Fact>
     Public Sub ItemImeChoiceEntersTheCellByName()
