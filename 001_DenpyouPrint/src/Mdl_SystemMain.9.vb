@@ -12,7 +12,7 @@ Partial Module Mdl_SystemMain
     ''' Sets up one manifest style: print layouts and printer settings for pattern numbers 0 to 10,
     ''' paper and image sizes, the read data layout, the total field and the fields that add into
     ''' it. In the abridged edition it also sets the input field list. Any exception ends the method
-    ''' at the empty Catch with no signal to the caller, and the steps already done stay in place.
+    ''' at the Catch, which reports it in a message, and the steps already done stay in place.
     ''' </summary>
     Public Sub Init_ManifestClericalWastes(ByRef ClsRef_DKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo,
                                             ByVal StrVal_ImageFileName() As String,
@@ -427,6 +427,7 @@ Partial Module Mdl_SystemMain
             End If
         Catch ex As Exception
             '例外が発生した時の処理
+            Call NSDMsgBox("伝票の初期設定に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
     End Sub
 
