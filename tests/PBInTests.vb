@@ -169,6 +169,25 @@ Public Class PBInTests
         Assert.Equal("二番", Box("Txt_Name").Text)
     End Sub
 
+    ''' <summary>B9: 一覧(SFrm_HelpList)の検索は、文字の項目（事業所№）に入れた値から始まる</summary>
+    <Fact>
+    Public Sub HelpListSearchStartsAtTheTypedText()
+        WriteOffice("00001", "一番")
+        WriteOffice("00002", "二番")
+        Dim LstNames As New List(Of String)
+        OnDialog = Sub(Dlg)
+                       Member(Of NSD_DenpyoDataInfo.NSD_OneTableCtrlInfo)(Dlg, "Cls_CtrlInfo").Cls_TextBox(0).SetTextBox.Text = "00002"
+                       Member(Of Button)(Dlg, "Btn_SearchData").PerformClick()
+                       For Each Itm As ListViewItem In Member(Of ListView)(Dlg, "LV_Data").Items
+                           LstNames.Add(String.Join(",", Itm.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(I) I.Text)))
+                       Next
+                       Member(Of Button)(Dlg, "Cancel_Button").PerformClick()
+                   End Sub
+        Answering(Sub() Member(Of Button)(Frm, "Btn_HelpList").PerformClick())
+        Assert.Single(LstNames)
+        Assert.Contains("二番", LstNames(0))
+    End Sub
+
     ''' <summary>B14: フリガナボタンは画面が結び付けた名称と名前の二つの欄からフリガナ欄を作る（カタカナなので代用の変換は何もしない）</summary>
     <Fact>
     Public Sub KanaButtonBuildsTheReading()
