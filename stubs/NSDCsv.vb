@@ -1,7 +1,7 @@
 ' Stand-in for the maker's CSV library NSDCsv: reads delimited text line by line into fields
 ' (quotes and quoted line breaks handled) and writes CSV files, in the encoding the caller sets.
-' Written from the callers (002 Form1.16, Dialog_SettingReadDataStyle; 003 Dialog_ReadOtherSystemData);
-' only the members they use.
+' Written from the callers (002 Form1.ButtonEventsAndDataRead, Dialog_SettingReadDataStyle;
+' 003 Dialog_ReadOtherSystemData); only the members they use.
 
 ''' <summary>
 ''' CSVファイルの読み書きクラス

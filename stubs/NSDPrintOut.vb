@@ -7,7 +7,7 @@
 ' through DrawImage(Image, RectangleF); GDI+ gives the same result. On Mono's printer page (a
 ' PostScript surface) libgdiplus also draws text 4/3 too large, which is scaled back.
 ' Written from the callers (001 CYRIBEXDenpyouPrint.vb, NSDPrinterPrintOut.vb, SFrm_PrnMain.4.vb;
-' 002 Form1.14.vb, Form1.15.vb); only the members they use.
+' 002 Form1.PrintPage.vb, Form1.PrintPreviewAndInputEvents.vb); only the members they use.
 
 ''' <summary>
 ''' 印刷描画クラス
