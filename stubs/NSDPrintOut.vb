@@ -6,7 +6,7 @@
 ' so text is drawn at (0,0) of a translated world and measured on a pixel bitmap, and images go
 ' through DrawImage(Image, RectangleF); GDI+ gives the same result. On Mono's printer page (a
 ' PostScript surface) libgdiplus also draws text 4/3 too large, which is scaled back.
-' Written from the callers (001 CYRIBEXDenpyouPrint.vb, NSDPrinterPrintOut.vb, SFrm_PrnMain.4.vb;
+' Written from the callers (001 CYRIBEXDenpyouPrint.vb, NSDPrinterPrintOut.vb, SFrm_PrnMain.SetControl.vb;
 ' 002 Form1.PrintPage.vb, Form1.PrintPreviewAndInputEvents.vb); only the members they use.
 
 ''' <summary>
