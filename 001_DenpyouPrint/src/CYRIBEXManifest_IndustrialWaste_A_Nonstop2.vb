@@ -1,4 +1,0 @@
-Option Explicit On
-Partial Public Class NSDManifest
-
-End Class
