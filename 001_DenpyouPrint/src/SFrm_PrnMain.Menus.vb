@@ -235,7 +235,7 @@ Partial Public Class SFrm_PrnMain
                 Dim CheckDenpyouKind As NSD_DenpyoDataInfo.NSD_DENPYOU_KIND = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop        ' マニュフェストB票（マルチ）の印刷画面かどうか
                 Dim BackSubKind As String = Nothing                              ' サブキーバックアップ用
                 ' 処理対象かどうか
-                If DirectCast(DenpyouPrintManagementInfo.Int_Kind, NSD_DenpyoDataInfo.NSD_DENPYOU_KIND) = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop Then
+                If DenpyouPrintManagementInfo.Int_Kind = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop Then
                     ' 該当伝票
                     ' フラグセット
                     DenpyouCheckFlg = True
@@ -332,7 +332,7 @@ Partial Public Class SFrm_PrnMain
                 Dim CheckDenpyouKind As NSD_DenpyoDataInfo.NSD_DENPYOU_KIND = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop        ' マニュフェストB票（マルチ）の印刷画面かどうか
                 Dim BackSubKind As String = Nothing                              ' サブキーバックアップ用
                 ' 処理対象かどうか
-                If DirectCast(DenpyouPrintManagementInfo.Int_Kind, NSD_DenpyoDataInfo.NSD_DENPYOU_KIND) = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop Then
+                If DenpyouPrintManagementInfo.Int_Kind = NSD_DenpyoDataInfo.NSD_DENPYOU_KIND.D_Manifest_IndustrialWaste_A_Nonstop Then
                     ' 該当伝票
                     ' フラグセット
                     DenpyouCheckFlg = True
