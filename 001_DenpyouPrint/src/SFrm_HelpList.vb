@@ -861,7 +861,7 @@ Public Class SFrm_HelpList
                     .InputTextSize = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_InputTextSize
 
                     .FontSizeRate = SngCls_FontRate
-                    .SetInputFont = New Font(.SetTextBox.Font.FontFamily, GetTextFontSize(CType(-1, NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE), CType(-1, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)))
+                    .SetInputFont = New Font(.SetTextBox.Font.FontFamily, GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.UNINIT_DATA, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.UNINIT_DATA))
                     .GotFocusColor = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_SystemColorInfo.Color_InputTextBackColor
                     .GotFocus_LabelColor = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_SystemColorInfo.Color_TitleForColor
                     .GotFocus_ComboBoxColor = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_SystemColorInfo.Color_InputTextBackColor
@@ -928,7 +928,7 @@ NextExit1:
                 .InputTextChangeWidth = False
                 .InputTextSize = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_DispSize.Int_InputTextSize
                 .FontSizeRate = SngCls_FontRate
-                .SetInputFont = New Font(.SetTextBox.Font.FontFamily, GetTextFontSize(CType(-1, NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE), CType(-1, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)))
+                .SetInputFont = New Font(.SetTextBox.Font.FontFamily, GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.UNINIT_DATA, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.UNINIT_DATA))
                 .InputCustomMsg = "使用種類(0:使用中 1:停止中 2:削除)を入力します。"
                 .GotFocusColor = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_SystemColorInfo.Color_InputTextBackColor
                 .GotFocus_LabelColor = ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Cls_SystemColorInfo.Color_TitleForColor

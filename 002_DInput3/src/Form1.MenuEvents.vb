@@ -485,7 +485,7 @@ Partial Public Class Form1
         Try
             '// 使用中伝票の入力テキストボックスの文字サイズを切り替え
             Dim FontSize_Input As Single
-            FontSize_Input = GetTextFontSize(CType(-1, NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE), CType(-1, Global.NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE))
+            FontSize_Input = GetTextFontSize(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.UNINIT_DATA, Global.NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.UNINIT_DATA)
             Dim Cls_Kind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
             With Cmb_DenpyouKind
                 ' Every slip kind in the combo is updated, not only the current one, so switching
