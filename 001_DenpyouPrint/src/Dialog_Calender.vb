@@ -91,7 +91,7 @@ Public Class Dialog_Calender
                 '横幅を記録
                 int_Width = .Width + 2
                 '配置
-                .Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left, System.Windows.Forms.AnchorStyles)
+                .Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left
             End With
             With Me.TableLayoutPanel1
                 ' With the calendar 160 high, the panel sits at 162 and the requested client

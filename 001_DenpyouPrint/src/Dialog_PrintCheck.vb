@@ -76,13 +76,13 @@ Public Class Dialog_PrintCheck
             ' The getter always recomputes from the radio buttons, so the checked button, not an
             ' earlier Set, decides the result. If none of RB_01 to RB_03 is checked, the answer is
             ' Select_PrintStop.
-            If CType(Me.RB_01, System.Windows.Forms.RadioButton).Checked Then
+            If Me.RB_01.Checked Then
                 '1枚目のみ
                 Me.IntCls_SelectNo = NSD_PrintCheck_Select_Value.Select_Print
-            ElseIf CType(Me.RB_02, System.Windows.Forms.RadioButton).Checked Then
+            ElseIf Me.RB_02.Checked Then
                 'もう一度
                 Me.IntCls_SelectNo = NSD_PrintCheck_Select_Value.Select_BeforePrint
-            ElseIf CType(Me.RB_03, System.Windows.Forms.RadioButton).Checked Then
+            ElseIf Me.RB_03.Checked Then
                 '全て印刷
                 Me.IntCls_SelectNo = NSD_PrintCheck_Select_Value.Select_AllPrint
             Else
@@ -105,47 +105,47 @@ Public Class Dialog_PrintCheck
     ''' </summary>
     Private Sub Dialog_PrintCheck_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
-            CType(Me.RB_01, System.Windows.Forms.RadioButton).Text = _
+            Me.RB_01.Text = _
                 "" & (Me.IntCls_PrintCount + 1).ToString & "枚目の伝票を印刷。"
 
             ' Nothing has been printed yet, so the reprint choice is hidden and the buttons below
             ' move up to close its gap.
             If Me.IntCls_PrintCount = 0 Then
-                With CType(Me.RB_02, System.Windows.Forms.RadioButton)
+                With Me.RB_02
                     .Enabled = False
                     .Visible = False
                 End With
-                With CType(Me.RB_03, System.Windows.Forms.RadioButton)
+                With Me.RB_03
                     ' Each button is stacked below the one above it. With designer sizes, 12 + 16
                     ' + 5 puts RB_03 at 33.
-                    .Top = CType(Me.RB_01, System.Windows.Forms.RadioButton).Top + _
-                        CType(Me.RB_01, System.Windows.Forms.RadioButton).Height + IntCls_OneTextVerticalSpace
+                    .Top = Me.RB_01.Top + _
+                        Me.RB_01.Height + IntCls_OneTextVerticalSpace
                     .Text = "" & (Me.IntCls_PrintCount + 1).ToString & "枚目の伝票を含め全て印刷。"
                 End With
-                With CType(Me.RB_04, System.Windows.Forms.RadioButton)
-                    .Top = CType(Me.RB_03, System.Windows.Forms.RadioButton).Top + _
-                        CType(Me.RB_03, System.Windows.Forms.RadioButton).Height + IntCls_OneTextVerticalSpace
+                With Me.RB_04
+                    .Top = Me.RB_03.Top + _
+                        Me.RB_03.Height + IntCls_OneTextVerticalSpace
                 End With
             Else
                 ' The buttons are restored to visible and re-stacked, so the layout does not
                 ' depend on a hidden state from an earlier load.
-                With CType(Me.RB_02, System.Windows.Forms.RadioButton)
-                    .Top = CType(Me.RB_01, System.Windows.Forms.RadioButton).Top + _
-                        CType(Me.RB_01, System.Windows.Forms.RadioButton).Height + IntCls_OneTextVerticalSpace
+                With Me.RB_02
+                    .Top = Me.RB_01.Top + _
+                        Me.RB_01.Height + IntCls_OneTextVerticalSpace
                     .Enabled = True
                     .Visible = True
                     .Text = "もう一度、" + Me.IntCls_PrintCount.ToString + "枚目の伝票を印刷。"
                 End With
-                With CType(Me.RB_03, System.Windows.Forms.RadioButton)
-                    .Top = CType(Me.RB_02, System.Windows.Forms.RadioButton).Top + _
-                        CType(Me.RB_02, System.Windows.Forms.RadioButton).Height + IntCls_OneTextVerticalSpace
+                With Me.RB_03
+                    .Top = Me.RB_02.Top + _
+                        Me.RB_02.Height + IntCls_OneTextVerticalSpace
                     .Text = "" & (Me.IntCls_PrintCount + 1).ToString & "枚目の伝票を含め全て印刷。"
                     .Enabled = True
                     .Visible = True
                 End With
-                With CType(Me.RB_04, System.Windows.Forms.RadioButton)
-                    .Top = CType(Me.RB_03, System.Windows.Forms.RadioButton).Top + _
-                        CType(Me.RB_03, System.Windows.Forms.RadioButton).Height + IntCls_OneTextVerticalSpace
+                With Me.RB_04
+                    .Top = Me.RB_03.Top + _
+                        Me.RB_03.Height + IntCls_OneTextVerticalSpace
                     .Enabled = True
                     .Visible = True
                 End With

@@ -874,7 +874,7 @@ Public Class Dialog_PrnCoord
             Dim IntI As Integer
 
             'リストが選択されてない場合の処理
-            IntI = CInt(Me.Cmb_Pattern.SelectedIndex)
+            IntI = Me.Cmb_Pattern.SelectedIndex
             If IntI = -1 Then Exit Sub
 
             With Cls_NSDPrinterPrintLayoutInfoList(IntI)

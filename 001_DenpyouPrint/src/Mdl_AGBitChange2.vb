@@ -65,14 +65,14 @@ Module Mdl_AGBitChange2
         Dim strWk2 As String
         Dim strRetData As String
         strRetData = strPara_Data
-        shortWk1 = CShort(CStr(Left(intpara_Data, 1))) + 1
+        shortWk1 = CShort(Left(intpara_Data, 1)) + 1
         shortWk2 = CShort(8 + intpara_Data Mod 10) + 1
         strWk1 = Mid(strRetData, shortWk1, 1)
         strWk2 = Mid(strRetData, shortWk2, 1)
         Mid(strRetData, shortWk1, 1) = strWk2
         Mid(strRetData, shortWk2, 1) = strWk1
         shortWk1 = CShort(intpara_Data Mod 10) + 1
-        shortWk2 = CShort(8 + CShort(CStr(Left(intpara_Data, 1))) + 1)
+        shortWk2 = CShort(8 + CShort(Left(intpara_Data, 1)) + 1)
         strWk1 = Mid(strRetData, shortWk1, 1)
         strWk2 = Mid(strRetData, shortWk2, 1)
         Mid(strRetData, shortWk1, 1) = strWk2

@@ -42,15 +42,15 @@ Partial Public Class NSDDataFile
                         ' The offset is applied blindly. CType onto an enum does not check that
                         ' the result is a defined member, so an uneven family yields a number that
                         ' names the wrong file or no file at all.
-                        SearchManagementFileNo = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_SRM + IntP_Increment), NSD_FILE_NO)
-                        SearchFileNo = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_SRD + IntP_Increment), NSD_FILE_NO)
-                        SearchLinkFileNo = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_SRL + IntP_Increment), NSD_FILE_NO)
-                        SearchSubFileNo = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_SRS + IntP_Increment), NSD_FILE_NO)
-                        SearchSubDeleteFileNo = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_SRSD + IntP_Increment), NSD_FILE_NO)
-                        SearchFileNoM = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_SRDM + IntP_Increment), NSD_FILE_NO)
-                        SearchFileNoS = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_SRDS + IntP_Increment), NSD_FILE_NO)
+                        SearchManagementFileNo = CType(NSD_FILE_NO.File_Master_StaffMaster_SRM + IntP_Increment, NSD_FILE_NO)
+                        SearchFileNo = CType(NSD_FILE_NO.File_Master_StaffMaster_SRD + IntP_Increment, NSD_FILE_NO)
+                        SearchLinkFileNo = CType(NSD_FILE_NO.File_Master_StaffMaster_SRL + IntP_Increment, NSD_FILE_NO)
+                        SearchSubFileNo = CType(NSD_FILE_NO.File_Master_StaffMaster_SRS + IntP_Increment, NSD_FILE_NO)
+                        SearchSubDeleteFileNo = CType(NSD_FILE_NO.File_Master_StaffMaster_SRSD + IntP_Increment, NSD_FILE_NO)
+                        SearchFileNoM = CType(NSD_FILE_NO.File_Master_StaffMaster_SRDM + IntP_Increment, NSD_FILE_NO)
+                        SearchFileNoS = CType(NSD_FILE_NO.File_Master_StaffMaster_SRDS + IntP_Increment, NSD_FILE_NO)
 
-                        DeleteManagementFileNo = CType(CInt(NSD_FILE_NO.File_Master_StaffMaster_MD + IntP_Increment), NSD_FILE_NO)
+                        DeleteManagementFileNo = CType(NSD_FILE_NO.File_Master_StaffMaster_MD + IntP_Increment, NSD_FILE_NO)
                         BLnRtn = True
                     Case NSD_FILE_NO.File_Master_ViewStaffName To NSD_FILE_NO.File_Master_ViewCustomerName
                         ' The view-name range has its own base, so its offsets also start at zero.
@@ -59,15 +59,15 @@ Partial Public Class NSDDataFile
                         ' range in the same way.
                         IntP_Increment = CInt(FileNo) - CInt(NSD_FILE_NO.File_Master_ViewStaffName)
 
-                        SearchManagementFileNo = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_SRM + IntP_Increment), NSD_FILE_NO)
-                        SearchFileNo = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_SRD + IntP_Increment), NSD_FILE_NO)
-                        SearchLinkFileNo = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_SRL + IntP_Increment), NSD_FILE_NO)
-                        SearchSubFileNo = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_SRS + IntP_Increment), NSD_FILE_NO)
-                        SearchSubDeleteFileNo = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_SRSD + IntP_Increment), NSD_FILE_NO)
-                        SearchFileNoM = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_SRDM + IntP_Increment), NSD_FILE_NO)
-                        SearchFileNoS = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_SRDS + IntP_Increment), NSD_FILE_NO)
+                        SearchManagementFileNo = CType(NSD_FILE_NO.File_Master_ViewStaffName_SRM + IntP_Increment, NSD_FILE_NO)
+                        SearchFileNo = CType(NSD_FILE_NO.File_Master_ViewStaffName_SRD + IntP_Increment, NSD_FILE_NO)
+                        SearchLinkFileNo = CType(NSD_FILE_NO.File_Master_ViewStaffName_SRL + IntP_Increment, NSD_FILE_NO)
+                        SearchSubFileNo = CType(NSD_FILE_NO.File_Master_ViewStaffName_SRS + IntP_Increment, NSD_FILE_NO)
+                        SearchSubDeleteFileNo = CType(NSD_FILE_NO.File_Master_ViewStaffName_SRSD + IntP_Increment, NSD_FILE_NO)
+                        SearchFileNoM = CType(NSD_FILE_NO.File_Master_ViewStaffName_SRDM + IntP_Increment, NSD_FILE_NO)
+                        SearchFileNoS = CType(NSD_FILE_NO.File_Master_ViewStaffName_SRDS + IntP_Increment, NSD_FILE_NO)
 
-                        DeleteManagementFileNo = CType(CInt(NSD_FILE_NO.File_Master_ViewStaffName_MD + IntP_Increment), NSD_FILE_NO)
+                        DeleteManagementFileNo = CType(NSD_FILE_NO.File_Master_ViewStaffName_MD + IntP_Increment, NSD_FILE_NO)
                         BLnRtn = True
                 End Select
 
@@ -680,7 +680,7 @@ Partial Public Class NSDDataFile
                     ' The value comes from the name lookup on the data file info passed in. It is
                     ' meaningful only against that object's search list, not against any other
                     ' data file info.
-                    .SearchDataNameNo = CType(ClsVal_DataFileInfo.GetSearchInfoIndex(StrVal_SearchName), Integer)
+                    .SearchDataNameNo = ClsVal_DataFileInfo.GetSearchInfoIndex(StrVal_SearchName)
                 End With
                 BLnRtn = True
 

@@ -158,11 +158,11 @@ Partial Public Class NSDDataFile
                                 ClsVal_SearchKey2.Str_Data Is Nothing Then
                                 '通常の比較を行う
 
-                                If CType(ClsVal_SearchKey1.Obj_Data(IntVal_Loop), Object) < _
-                                    CType(ClsVal_SearchKey2.Obj_Data(IntVal_Loop), Object) Then
+                                If ClsVal_SearchKey1.Obj_Data(IntVal_Loop) < _
+                                    ClsVal_SearchKey2.Obj_Data(IntVal_Loop) Then
                                     Cmp = -1
-                                ElseIf CType(ClsVal_SearchKey1.Obj_Data(IntVal_Loop), Object) = _
-                                    CType(ClsVal_SearchKey2.Obj_Data(IntVal_Loop), Object) Then
+                                ElseIf ClsVal_SearchKey1.Obj_Data(IntVal_Loop) = _
+                                    ClsVal_SearchKey2.Obj_Data(IntVal_Loop) Then
                                     Cmp = 0
                                 Else
                                     Cmp = 1
@@ -280,11 +280,11 @@ Partial Public Class NSDDataFile
 
                         Case Else
 
-                            If CType(ClsVal_SearchKey1.Obj_Data(IntVal_Loop), Object) < _
-                                CType(ClsVal_SearchKey2.Obj_Data(IntVal_Loop), Object) Then
+                            If ClsVal_SearchKey1.Obj_Data(IntVal_Loop) < _
+                                ClsVal_SearchKey2.Obj_Data(IntVal_Loop) Then
                                 Cmp = -1
-                            ElseIf CType(ClsVal_SearchKey1.Obj_Data(IntVal_Loop), Object) = _
-                                CType(ClsVal_SearchKey2.Obj_Data(IntVal_Loop), Object) Then
+                            ElseIf ClsVal_SearchKey1.Obj_Data(IntVal_Loop) = _
+                                ClsVal_SearchKey2.Obj_Data(IntVal_Loop) Then
                                 Cmp = 0
                             Else
                                 Cmp = 1
@@ -317,7 +317,7 @@ Partial Public Class NSDDataFile
                     Is_SpecialCompeaOK = False
                     ' Only the low 16 bits select the style. Any bits above them are ignored by
                     ' every Select Case here.
-                    Select Case CType(IntVal_GetStyle(IntVal_Loop), NSD_SEARCH_GET_STYLE) And &HFFFF
+                    Select Case IntVal_GetStyle(IntVal_Loop) And &HFFFF
                         Case NSD_SEARCH_GET_STYLE.GET_KEY_PART_THROW, _
                              NSD_SEARCH_GET_STYLE.GET_PART_THROW, _
                              NSD_SEARCH_GET_STYLE.GET_PART_REVERSE, _
@@ -334,7 +334,7 @@ Partial Public Class NSDDataFile
                                 Case "String", "Char"
                                     '一致率によって検索を行う
 
-                                    Select Case CType(IntVal_GetStyle(IntVal_Loop), NSD_SEARCH_GET_STYLE) And &HFFFF
+                                    Select Case IntVal_GetStyle(IntVal_Loop) And &HFFFF
                                         Case NSD_SEARCH_GET_STYLE.GET_ALL_MATCH, _
                                              NSD_SEARCH_GET_STYLE.GET_ALL_SMALL, _
                                              NSD_SEARCH_GET_STYLE.GET_ALL_LARGE, _
@@ -349,7 +349,7 @@ Partial Public Class NSDDataFile
                                                 CType(ClsVal_SearchKey2.Obj_Data(IntVal_Loop), String), ClsVal_SearchInfo.ComparisonType)
                                             End If
 
-                                            Select Case CType(IntVal_GetStyle(IntVal_Loop), NSD_SEARCH_GET_STYLE) And &HFFFF
+                                            Select Case IntVal_GetStyle(IntVal_Loop) And &HFFFF
                                                 Case NSD_SEARCH_GET_STYLE.GET_ALL_MATCH
                                                     Select Case Cmp
                                                         Case 0
@@ -408,11 +408,11 @@ Partial Public Class NSDDataFile
                                     If (IntVal_GetStyle(IntVal_Loop) And NSD_SEARCH_GET_STYLE.GET_ALL_LARGE) <> 0 Then
                                         Cmp = 1
                                     Else
-                                        If CType(ClsVal_SearchKey1.Obj_Data(IntVal_Loop), Object) < _
-                                            CType(ClsVal_SearchKey2.Obj_Data(IntVal_Loop), Object) Then
+                                        If ClsVal_SearchKey1.Obj_Data(IntVal_Loop) < _
+                                            ClsVal_SearchKey2.Obj_Data(IntVal_Loop) Then
                                             Cmp = -1
-                                        ElseIf CType(ClsVal_SearchKey1.Obj_Data(IntVal_Loop), Object) = _
-                                            CType(ClsVal_SearchKey2.Obj_Data(IntVal_Loop), Object) Then
+                                        ElseIf ClsVal_SearchKey1.Obj_Data(IntVal_Loop) = _
+                                            ClsVal_SearchKey2.Obj_Data(IntVal_Loop) Then
                                             Cmp = 0
                                         Else
                                             Cmp = 1
@@ -430,7 +430,7 @@ Partial Public Class NSDDataFile
                                     If IntVal_Loop <> ClsVal_SearchInfo.ItemType.Length - 1 Then
                                         'キーの最後の項目以外の時
 
-                                        Select Case CType(IntVal_GetStyle(IntVal_Loop), NSD_SEARCH_GET_STYLE) And &HFFFF
+                                        Select Case IntVal_GetStyle(IntVal_Loop) And &HFFFF
                                             Case NSD_SEARCH_GET_STYLE.GET_ALL_MATCH
                                                 If Cmp = 0 Then
                                                     Is_SpecialCompeaOK = True
@@ -484,7 +484,7 @@ Partial Public Class NSDDataFile
                     '全域一致以外
 
 
-                    Select Case CType(IntVal_GetStyle(0), NSD_SEARCH_GET_STYLE) And &HFFFF
+                    Select Case IntVal_GetStyle(0) And &HFFFF
                         Case NSD_SEARCH_GET_STYLE.GET_ALL_MATCH
                             Cmp = 0
 

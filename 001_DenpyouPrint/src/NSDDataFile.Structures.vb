@@ -231,7 +231,7 @@ Partial Public Class NSDDataFile : Implements IDisposable
                     ReDim IntPrv_SortType(IntVal_SortType.Length - 1)
                     ReDim Int_X_Small(IntVal_SortType.Length - 1)
                     ReDim Int_Y_Small(IntVal_SortType.Length - 1)
-                    For ItemNo As Integer = 0 To CInt(IntPrv_SortType.Length - 1)
+                    For ItemNo As Integer = 0 To IntPrv_SortType.Length - 1
                         IntPrv_SortType(ItemNo) = IntVal_SortType(ItemNo)
                         ' A value other than ASC or DESC leaves 0 in both sign slots. In the
                         ' non-string branch, a difference in that item then returns 0 without

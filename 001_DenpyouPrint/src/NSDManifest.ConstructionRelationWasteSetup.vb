@@ -51,7 +51,7 @@ Partial Public Class NSDManifest : Implements ICloneable
                 If ClsPub_DenpyouStyleInfo.IsStyleNo(4) = False Then
                     ' Style 4 is added under this class name only when no entry has it yet, so
                     ' constructing again does not add a second one.
-                    ClsPub_DenpyouStyleInfo.AddItem(StrCstCls_MyName, CInt(4), True)
+                    ClsPub_DenpyouStyleInfo.AddItem(StrCstCls_MyName, 4, True)
                 End If
 
                 '伝票読取定義の初期化

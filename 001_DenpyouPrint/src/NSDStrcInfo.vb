@@ -121,7 +121,7 @@ Public Class NSDStrcInfo
                 ' the next pass. A name with no underscore is used whole.
                 Case "ENUM"
                   'ENUM型変数
-                  ary_field = Field.Name.ToUpper.Split(CType("_", String))
+                  ary_field = Field.Name.ToUpper.Split("_")
                   FieldType = ary_field(0)
                   bln_Enum = True
                 Case "BYTE"
@@ -306,7 +306,7 @@ Public Class NSDStrcInfo
             Case "ENUM"
               'ENUM型変数
               IntRef_DataStyle = NSDData.NSD_DATA_STYLE.STYLE_ENUM
-              ary_field = Val_OneField.Name.ToUpper.Split(CType("_", String))
+              ary_field = Val_OneField.Name.ToUpper.Split("_")
               FieldType = ary_field(0)
               bln_Enum = True
             Case "BYTE"
@@ -662,7 +662,7 @@ Public Class NSDStrcInfo
             ' Short, not the enum.
             Case "ENUM"
               'ENUM型変数
-              ary_field = Val_OneField.Name.ToUpper.Split(CType("_", String))
+              ary_field = Val_OneField.Name.ToUpper.Split("_")
               FieldType = ary_field(0)
               bln_Enum = True
             Case "BYTE"
@@ -789,7 +789,7 @@ Public Class NSDStrcInfo
           Select Case FieldType
             Case "ENUM"
               'ENUM型変数
-              ary_field = Val_OneField.Name.ToUpper.Split(CType("_", String))
+              ary_field = Val_OneField.Name.ToUpper.Split("_")
               FieldType = ary_field(0)
               ' Type_Enum remains only when the name prefix matches no case. Otherwise the next
               ' pass replaces it with the prefix type.

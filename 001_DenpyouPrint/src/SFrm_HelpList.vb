@@ -1077,7 +1077,7 @@ NextExit3:
             ' With no selection, Style is Nothing and the member access throws into the Catch.
             Style = Cmb_SearchKeyName.SelectedItem
             Cls_SearchInfo = Style.Cls_SearchDataNameInfo
-            IntCls_SearchInfoNo = CType(Style, NSDSearchDataInfo.NSD_HelpSelsectDispInfo).Int_Index
+            IntCls_SearchInfoNo = Style.Int_Index
             '0035:20060612
             If IntCls_TableNo <> -1 Then
                 ' Tables not flagged in Bln_MasterTable_MasterCountNo cannot use digit adjustment,
@@ -1952,7 +1952,7 @@ NextExit3:
 
                                 '日付項目の場合は初期データの設定
 
-                                Fld_Data = CType(Cls_FileInfo.FileType(0), Type).GetField(.FieldName)
+                                Fld_Data = Cls_FileInfo.FileType(0).GetField(.FieldName)
 
                                 ' Start key: only visible rows append the typed text. Hidden rows
                                 ' keep just the prefix.
@@ -2056,7 +2056,7 @@ NextExit3:
                     ' Only the first name of a "+"-joined first field decides whether the date
                     ' handling below applies.
                     Dim StrRead() As String = Cls_SearchList(1).Item(0).FieldName.Split("+")
-                    Fld_Data = CType(Cls_FileInfo.FileType(0), Type).GetField(StrRead(0))
+                    Fld_Data = Cls_FileInfo.FileType(0).GetField(StrRead(0))
                     ' IntIndex is passed to GetArgumentInfo. It is -1 when the first key field is
                     ' not a date, 0 for a date field without the use-kind row, and otherwise the
                     ' chosen use-kind value.

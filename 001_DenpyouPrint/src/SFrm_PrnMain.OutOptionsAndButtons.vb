@@ -215,7 +215,7 @@ Partial Public Class SFrm_PrnMain
                     Handles RB_PrintStyle01.PreviewKeyDown, RB_PrintStyle02.PreviewKeyDown, RB_PrintStyle03.PreviewKeyDown,
                             RB_Check1.PreviewKeyDown, RB_Check2.PreviewKeyDown
         Try
-            Select Case CType(e, PreviewKeyDownEventArgs).KeyCode
+            Select Case e.KeyCode
                 Case Keys.Up
                     ' Up and Down are marked as input keys so KeyDown can move focus. Right is
                     ' left unmarked and keeps its default handling.
@@ -253,7 +253,7 @@ Partial Public Class SFrm_PrnMain
                         '下矢印キー
                         IntVal_Mode = 2
                     Case Keys.Return
-                        If CType(e, KeyEventArgs).Shift = True Then
+                        If e.Shift = True Then
                             IntVal_Mode = 1
                         Else
                             IntVal_Mode = 2
@@ -306,13 +306,13 @@ Partial Public Class SFrm_PrnMain
             IntVal_Mode = 0
 
             With e
-                Select Case CType(e, KeyEventArgs).KeyCode
+                Select Case e.KeyCode
                     Case Keys.Up
                         IntVal_Mode = 1
                     Case Keys.Down
                         IntVal_Mode = 2
                     Case Keys.Return
-                        If CType(e, KeyEventArgs).Shift = True Then
+                        If e.Shift = True Then
                             IntVal_Mode = 1
                         Else
                             IntVal_Mode = 2
@@ -390,7 +390,7 @@ Partial Public Class SFrm_PrnMain
     '---------------------------------------------------------------------------
     Private Sub Btn_Pattern_PreviewKeyDown(ByVal sender As Object, ByVal e As PreviewKeyDownEventArgs)
         Try
-            Select Case CType(e, PreviewKeyDownEventArgs).KeyCode
+            Select Case e.KeyCode
                 Case Keys.Up
                     e.IsInputKey = True
                 Case Keys.Down
@@ -404,7 +404,7 @@ Partial Public Class SFrm_PrnMain
     Private Sub Btn_Pattern_KeyDown(sender As Object, e As KeyEventArgs)
         Try
             With e
-                Select Case CType(e, KeyEventArgs).KeyCode
+                Select Case e.KeyCode
                     Case Keys.Up
                         Txt_DataKind.Focus()
                     Case Keys.Right
@@ -442,7 +442,7 @@ Partial Public Class SFrm_PrnMain
 
     Private Sub Btn_Out_PreviewKeyDown(ByVal sender As Object, ByVal e As PreviewKeyDownEventArgs) Handles Btn_PrintOut.PreviewKeyDown
         Try
-            Select Case CType(e, PreviewKeyDownEventArgs).KeyCode
+            Select Case e.KeyCode
                 Case Keys.Up
                     e.IsInputKey = True
             End Select
@@ -453,7 +453,7 @@ Partial Public Class SFrm_PrnMain
     Private Sub Btn_Out_KeyDown(sender As Object, e As KeyEventArgs) Handles Btn_PrintOut.KeyDown
         Try
             With e
-                Select Case CType(e, KeyEventArgs).KeyCode
+                Select Case e.KeyCode
                     Case Keys.Up
                         ' Up from the print button moves only while the print style group is
                         ' enabled. Otherwise focus stays on the button.
@@ -676,7 +676,7 @@ Partial Public Class SFrm_PrnMain
 
         Try
             With e
-                Select Case CType(e, KeyEventArgs).KeyCode
+                Select Case e.KeyCode
                     Case Keys.Return
                         If .Shift = True Then
                             '印刷（指定）
