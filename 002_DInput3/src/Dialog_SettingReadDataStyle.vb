@@ -418,7 +418,7 @@ Public Class Dialog_SettingReadDataStyle
             If Cls_Denpyo_ReadData_Info Is Nothing = False Then
                 ' The stored count must be within 0 to 10. A value outside that throws, and the
                 ' catch skips the rest of this setup.
-                NUD_TitleRowCount.Value = CInt(Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Int_TitleRowCount)
+                NUD_TitleRowCount.Value = Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Int_TitleRowCount
                 If Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo Is Nothing = False Then
                     Call DenpyouData_SelectedItemInfo_Disposed()
                     Cls_DenpyouData_SelectedItemInfo = CType(Cls_Denpyo_ReadData_Info.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo.Clone, NSD_DenpyoDataInfo.ItemInfo())
@@ -984,7 +984,7 @@ Public Class Dialog_SettingReadDataStyle
                             For Each Dc As DataGridViewColumn In .SelectedColumns
                                 ' Buttons follow DisplayIndex, not column index. A selected column
                                 ' at either edge disables moving in that direction.
-                                Select Case CInt(Dc.DisplayIndex)
+                                Select Case Dc.DisplayIndex
                                     Case 0
                                         BlnT_Left = False
                                     Case .Columns.Count - 1
@@ -1209,10 +1209,10 @@ Public Class Dialog_SettingReadDataStyle
                                 ' in Set_ReadChangeData.
                                 If .ItemConditionList Is Nothing Then
                                     '* リストが無い場合は指定なしなのでフォントを戻す
-                                    Me.DGV_2.Rows(CInt(e.RowIndex)).Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style = Cls_DefaultCellStyle
+                                    Me.DGV_2.Rows(e.RowIndex).Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style = Cls_DefaultCellStyle
                                 Else
                                     '* リストが存在する場合はフォントを変更する
-                                    Me.DGV_2.Rows(CInt(e.RowIndex)).Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style = Cls_ChangeFontStyle
+                                    Me.DGV_2.Rows(e.RowIndex).Cells(CInt(NSDColumnsNo_2.Columns_Conditions)).Style = Cls_ChangeFontStyle
                                 End If
                             End If
                         End With
@@ -1788,7 +1788,7 @@ Public Class Dialog_SettingReadDataStyle
                         End If
 
                         For IntI_Loop As Integer = 1 To IntT_LoopMax
-                            If CInt(IntI_Loop) <= NUD_TitleRowCount.Value Then
+                            If IntI_Loop <= NUD_TitleRowCount.Value Then
                                 DGV_1.Rows(IntI_Loop).Visible = Not (BlnT_flg)
                             Else
                                 DGV_1.Rows(IntI_Loop).Visible = True

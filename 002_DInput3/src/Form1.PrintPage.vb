@@ -46,11 +46,11 @@ Partial Public Class Form1
                 Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrintPreview
                     ' Preview uses the margins for the current Int_DenpyouPictureNo, and Y gets
                     ' one extra millimetre.
-                    SngOffset_X = CSng(0 + ClsPub_Denpyou_PRunInfo(CInt(IntCls_DenpyouKind)) _
-                                          .Sng_Preview_Margin_Left(ClsPub_Denpyou_PRunInfo(CInt(IntCls_DenpyouKind)).Int_DenpyouPictureNo))
+                    SngOffset_X = 0 + ClsPub_Denpyou_PRunInfo(CInt(IntCls_DenpyouKind)) _
+                                          .Sng_Preview_Margin_Left(ClsPub_Denpyou_PRunInfo(CInt(IntCls_DenpyouKind)).Int_DenpyouPictureNo)
 
-                    SngOffset_Y = CSng(1 + ClsPub_Denpyou_PRunInfo(CInt(IntCls_DenpyouKind)) _
-                                         .Sng_Preview_Margin_Top(ClsPub_Denpyou_PRunInfo(CInt(IntCls_DenpyouKind)).Int_DenpyouPictureNo))
+                    SngOffset_Y = 1 + ClsPub_Denpyou_PRunInfo(CInt(IntCls_DenpyouKind)) _
+                                         .Sng_Preview_Margin_Top(ClsPub_Denpyou_PRunInfo(CInt(IntCls_DenpyouKind)).Int_DenpyouPictureNo)
 
                 Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck
                     SngOffset_X = ClsRef_DKind.Cls_PPI.Sng_Margin_LEFT

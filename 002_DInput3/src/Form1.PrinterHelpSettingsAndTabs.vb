@@ -642,10 +642,10 @@ Partial Public Class Form1
             MyInfo.State = New myInfoData.WindowState
 
             MyInfo.State.a = CInt(Me.WindowState)
-            MyInfo.State.Top = CInt(Form_Top)
-            MyInfo.State.Left = CInt(Form_Left)
-            MyInfo.State.Height = CInt(Form_Height)
-            MyInfo.State.Width = CInt(Form_Width)
+            MyInfo.State.Top = Form_Top
+            MyInfo.State.Left = Form_Left
+            MyInfo.State.Height = Form_Height
+            MyInfo.State.Width = Form_Width
 
             'シリアル化するクラスを作成する
             Dim serializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(myInfoData.Info))

@@ -17,7 +17,7 @@ Partial Public Class Form1
         '=================================================================================
         '機能   :産業廃棄物管理票(建設系)関係廃棄物データをセット
         'MOD START 2016/11/07 不具合修正
-        Dim CultureBackup As System.Globalization.CultureInfo = CType(System.Globalization.CultureInfo.CurrentCulture, System.Globalization.CultureInfo)
+        Dim CultureBackup As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
         Try
             ' CDate and IsDate in GetDateTime parse with the current culture, so switching to the
             ' invariant culture first makes every date field below parse the same way whatever the
@@ -248,7 +248,7 @@ Partial Public Class Form1
     Private Sub SetControlToBuff_ManifestClericalWastes(ByRef ClsRef_ClericalWastes As NSDSystemTable.NSDTbl_Manifest_ClericalWastes_Info)
         '=================================================================================
         '機能   :一般廃棄物管理票データセット
-        Dim CultureBackup As System.Globalization.CultureInfo = CType(System.Globalization.CultureInfo.CurrentCulture, System.Globalization.CultureInfo)
+        Dim CultureBackup As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
         Try
             System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
             Dim ClsCalc As New NSDClass.NSD_CalcInfo
