@@ -277,8 +277,8 @@ Public Class Dialog_ItemIme
                 Dim IntVal_CalcDataStyleEndNo As Integer
                 Dim IntVal_CalcDataStyleStartNo As Integer
                 For IntLoopTable = 0 To ClsPub_DataFile.UseTableName.Count - 1
-                    Cls_FileInfo = CType(ClsPub_DataFile.FileInfo( _
-                                         CType(ClsPub_DataFile.UseTableName(IntLoopTable), NSDDataFile.NSD_DataFileInfoName).FileNo), NSDDataFile.NSD_DataFileInfo)
+                    Cls_FileInfo = ClsPub_DataFile.FileInfo( _
+                                         CType(ClsPub_DataFile.UseTableName(IntLoopTable), NSDDataFile.NSD_DataFileInfoName).FileNo)
                     IntVal_DataTableStyleKind = Cls_FileInfo.DataTableStyle
                     IntVal_CalcDataStyleStartNo = 0
                     IntVal_CalcDataStyleEndNo = 0

@@ -166,7 +166,7 @@ Public Class Dialog_ReadOtherSystemData
                     If IntReadCount > 0 Then
                         IntReadCount -= 1
                     Else
-                        Dim ItemData As Object = Cls_SystemTable.GetNewTableData(CInt(Cls_SelectTableInfo.TableNo), Cls_SelectTableInfo.DataStyleNo)
+                        Dim ItemData As Object = Cls_SystemTable.GetNewTableData(Cls_SelectTableInfo.TableNo, Cls_SelectTableInfo.DataStyleNo)
 
                         ObjCode = Nothing
 

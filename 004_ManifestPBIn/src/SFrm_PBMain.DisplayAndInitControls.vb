@@ -676,16 +676,16 @@ Partial Public Class SFrm_PBMain
 
 
             '入力テキスト文字サイズメニュータグ
-            Me.TSMI_InputTxtSize_01.Tag = CType(NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NORMAL, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)
-            Me.TSMI_InputTxtSize_02.Tag = CType(NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_01, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)
-            Me.TSMI_InputTxtSize_03.Tag = CType(NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_02, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)
-            Me.TSMI_InputTxtSize_04.Tag = CType(NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_03, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)
-            Me.TSMI_InputTxtSize_05.Tag = CType(NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_04, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)
-            Me.TSMI_InputTxtSize_06.Tag = CType(NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_05, NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE)
+            Me.TSMI_InputTxtSize_01.Tag = NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_NORMAL
+            Me.TSMI_InputTxtSize_02.Tag = NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_01
+            Me.TSMI_InputTxtSize_03.Tag = NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_02
+            Me.TSMI_InputTxtSize_04.Tag = NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_03
+            Me.TSMI_InputTxtSize_05.Tag = NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_04
+            Me.TSMI_InputTxtSize_06.Tag = NSDTextBox.NSD_TEXT_INPUT_TEXT_SIZE.SIZE_05
 
-            Me.TSMI_Size_Normal.Tag = CType(NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_NORMAL, NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE)
-            Me.TSMI_Size_Middle.Tag = CType(NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_MIDDLE, NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE)
-            Me.TSMI_Size_Large.Tag = CType(NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_LARGE, NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE)
+            Me.TSMI_Size_Normal.Tag = NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_NORMAL
+            Me.TSMI_Size_Middle.Tag = NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_MIDDLE
+            Me.TSMI_Size_Large.Tag = NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_LARGE
 
         Catch ex As Exception
 
