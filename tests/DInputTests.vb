@@ -1,6 +1,6 @@
 ''' <summary>
-''' 002 DInput3 (読込データ印刷) の仕事：カレンダーでの日付入力 (D3)、CSV を伝票へ読込 (D5)、データレイアウトファイル .NDLF の保存と読込 (D12/D13)、
-''' コマンドライン用バッチファイルの作成 (D14)、印刷の用紙 (D6/D7)、試用状態でのコマンドライン実行 (D15)、読込データファイルの移動 (D16)。
+''' 002 DInput3 (読込データ印刷) の仕事：カレンダーでの日付入力、CSV を伝票へ読込、データレイアウトファイル .NDLF の保存と読込、
+''' コマンドライン用バッチファイルの作成、印刷の用紙、試用状態でのコマンドライン実行、読込データファイルの移動。
 ''' Form1 と各ダイアログの Private メンバーはリフレクションで呼ぶ。
 ''' </summary>
 Public Class DInputTests
@@ -26,7 +26,7 @@ Public Class DInputTests
     End Function
 
     <Fact>
-    Public Sub D5_CsvLineIsReadIntoSlipFieldsPerReadSetting()
+    Public Sub CsvLineIsReadIntoSlipFieldsPerReadSetting()
         Dim StrCsv As String
         Using F = NewForm1Kind0()
             StrCsv = ReadNewCsv(F, "dinput_d5")
@@ -39,9 +39,9 @@ Public Class DInputTests
         IO.Directory.Delete(IO.Path.GetDirectoryName(StrCsv), True)
     End Sub
 
-    ''' <summary>D3 (P12): 作成日付のボタンで開く Dialog_Calender の日付をダブルクリックすると欄に入る</summary>
+    ''' <summary>作成日付のボタンで開く Dialog_Calender の日付をダブルクリックすると欄に入る</summary>
     <Fact>
-    Public Sub D3_SlipDateButtonTakesTheDoubleClickedCalendarDate()
+    Public Sub SlipDateButtonTakesTheDoubleClickedCalendarDate()
         Using F = NewForm1Kind0()
             Dim DtPicked As Date = Nothing
             Answering(Sub(Frm)
@@ -60,7 +60,7 @@ Public Class DInputTests
     End Sub
 
     <Fact>
-    Public Sub D12_D13_DataLayoutFileIsSavedAndReadBack()
+    Public Sub DataLayoutFileIsSavedAndReadBack()
         Dim StrFile = IO.Path.Combine(IO.Path.GetTempPath(), "dinput_" & Guid.NewGuid.ToString("N") & ".NDLF")
         Using F = NewForm1Kind0()
             Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
@@ -81,7 +81,7 @@ Public Class DInputTests
     End Sub
 
     <Fact>
-    Public Sub D14_BatchFileHoldsTheCommandLine()
+    Public Sub BatchFileHoldsTheCommandLine()
         Dim StrDir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "dinput_d14_" & Guid.NewGuid.ToString("N"))).FullName
         Dim StrLayout = IO.Path.Combine(StrDir, "a.NDLF")
         IO.File.WriteAllText(StrLayout, "x")
@@ -112,9 +112,9 @@ Public Class DInputTests
         End Using
     End Sub
 
-    ''' <summary>D15: 試用状態では、コマンドライン実行 (/F: /D: /P:) は起動の後で断られ、そのまま終わる</summary>
+    ''' <summary>試用状態では、コマンドライン実行 (/F: /D: /P:) は起動の後で断られ、そのまま終わる</summary>
     <Fact>
-    Public Sub D15_CommandLineRunIsRefusedWhileUnregistered()
+    Public Sub CommandLineRunIsRefusedWhileUnregistered()
         ' データ用フォルダの登録は、起動時に読むプログラムの設定ファイル（CommonApplicationData）へ書く
         Dim StrIni = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "NSD", "マニフェスト伝票印刷3", Environment.UserName, "マニフェスト伝票印刷3.In2")
         Dim StrSaved = StrIni & ".test"
@@ -140,9 +140,9 @@ Public Class DInputTests
         End Using
     End Sub
 
-    ''' <summary>D6/D7: 印刷設定で選んだ用紙（CUPS では A4・A5 も RawKind 0）を、Form1 の印刷準備は名前で選ぶ</summary>
+    ''' <summary>印刷設定で選んだ用紙（CUPS では A4・A5 も RawKind 0）を、Form1 の印刷準備は名前で選ぶ</summary>
     <Fact>
-    Public Sub D6_D7_ChosenPaperIsPrintedByNameWhereRawKindIsZero()
+    Public Sub ChosenPaperIsPrintedByNameWhereRawKindIsZero()
         Dim StrPrinter = Printing.PrinterSettings.InstalledPrinters(0)
         Dim ObjA5 = New Printing.PrinterSettings With {.PrinterName = StrPrinter}.PaperSizes.Cast(Of Printing.PaperSize).First(Function(P) P.PaperName = "A5")
         Dim ClsSetting As New NSDPrinterInfo.SettingInfo With {.Str_PrinterName = StrPrinter, .Bln_PaperKind = True, .Int_PaperKind = ObjA5.RawKind, .Str_PaperName = ObjA5.PaperName}
@@ -152,9 +152,9 @@ Public Class DInputTests
         End Using
     End Sub
 
-    ''' <summary>D16: 読み込んだファイルは読込データファイルの移動 (Dialog_ReadDataMove) で日付の保管フォルダへ移る</summary>
+    ''' <summary>読み込んだファイルは読込データファイルの移動 (Dialog_ReadDataMove) で日付の保管フォルダへ移る</summary>
     <Fact>
-    Public Sub D16_ReadDataFileIsMovedIntoDatedArchiveFolder()
+    Public Sub ReadDataFileIsMovedIntoDatedArchiveFolder()
         Dim StrArchive As String = Nothing, StrDirs As New List(Of String)
         Using F = NewForm1Kind0()
             ' 同じ日に同じ名前のファイルをもう一度読んで移すと、保管フォルダの古い方と置き換わる
@@ -180,9 +180,9 @@ Public Class DInputTests
         StrDirs.ForEach(Sub(S) IO.Directory.Delete(S, True))
     End Sub
 
-    ''' <summary>D9: 始めに使う設定の印を付けた行を下へ移すと、印も一緒に移り、OK でその設定が始めの設定になる</summary>
+    ''' <summary>始めに使う設定の印を付けた行を下へ移すと、印も一緒に移り、OK でその設定が始めの設定になる</summary>
     <Fact>
-    Public Sub D9_StartSettingMarkFollowsTheMovedEntry()
+    Public Sub StartSettingMarkFollowsTheMovedEntry()
         Dim ClsList As New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileListInfo
         ClsList.Cls_ItemList = {New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo With {.Str_Name = "A"}, New NSD_DenpyoDataInfo.NSD_DenpyouSettingFileInfo With {.Str_Name = "B"}}
         Using D As New DInput3.Dialog_SettingFileList With {.SettingFileList = ClsList}
@@ -198,9 +198,9 @@ Public Class DInputTests
         End Using
     End Sub
 
-    ''' <summary>D10: 読込データの構造で列を足す項目選択 (Dialog_SelectItem) を取り消しても、選んである列の項目はそのまま</summary>
+    ''' <summary>読込データの構造で列を足す項目選択 (Dialog_SelectItem) を取り消しても、選んである列の項目はそのまま</summary>
     <Fact>
-    Public Sub D10_CancelledItemPickKeepsTheChosenColumns()
+    Public Sub CancelledItemPickKeepsTheChosenColumns()
         Using F = NewForm1Kind0(), D As New DInput3.Dialog_SettingReadDataStyle
             Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
             D.DenpyouDataItemInfo = Kind.Cls_DenpyouData_ItemInfo

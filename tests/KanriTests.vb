@@ -36,7 +36,7 @@ Public Class KanriTests
         Return StrFolder
     End Function
 
-    ''' <summary>K2: 登録したデータ用フォルダは、保存された設定から他プログラムの確認(IsSetOkMainDataFolder)で見つかる</summary>
+    ''' <summary>登録したデータ用フォルダは、保存された設定から他プログラムの確認(IsSetOkMainDataFolder)で見つかる</summary>
     <Fact>
     Public Sub RegisteredFolderIsFoundFromTheIni()
         Dim StrFolder As String = RegisterNewFolder()
@@ -48,7 +48,7 @@ Public Class KanriTests
         Assert.NotEmpty(IO.Directory.GetFiles(StrFolder, "V3_*.NSD"))
     End Sub
 
-    ''' <summary>K8: データの初期化で、選んだ台帳の登録済みデータが消える</summary>
+    ''' <summary>データの初期化で、選んだ台帳の登録済みデータが消える</summary>
     <Fact>
     Public Sub DataInitEmptiesTheChosenLedger()
         RegisterNewFolder()
@@ -67,7 +67,7 @@ Public Class KanriTests
         Assert.Null(ClsKeys)
     End Sub
 
-    ''' <summary>K8: クライアント用データを初期化した後は、確認欄にチェックし直すまで次の初期化(OK)はできない</summary>
+    ''' <summary>クライアント用データを初期化した後は、確認欄にチェックし直すまで次の初期化(OK)はできない</summary>
     <Fact>
     Public Sub ClientDataInitNeedsAFreshTickBeforeTheNextRun()
         RegisterNewFolder()
@@ -84,7 +84,7 @@ Public Class KanriTests
         End Using
     End Sub
 
-    ''' <summary>K6: 桁数の設定は TableNo の位置に保存され、設定ファイルから読み戻せる</summary>
+    ''' <summary>桁数の設定は TableNo の位置に保存され、設定ファイルから読み戻せる</summary>
     <Fact>
     Public Sub DigitSettingIsSavedUnderTableNo()
         RegisterNewFolder()
@@ -106,7 +106,7 @@ Public Class KanriTests
         Next
     End Sub
 
-    ''' <summary>K9: CSVの取り込みは件数分を書き込み、空の台帳では№を1から振る</summary>
+    ''' <summary>CSVの取り込みは件数分を書き込み、空の台帳では№を1から振る</summary>
     <Fact>
     Public Sub CsvImportIntoEmptyMasterNumbersFromOne()
         Dim StrFolder As String = RegisterNewFolder()
@@ -133,7 +133,7 @@ Public Class KanriTests
         Assert.Equal("2", CStr(ClsLast.Obj_DispData(0)).TrimStart("0"c))
     End Sub
 
-    ''' <summary>K9: 列の項目指定を空に戻すと、その列はもう取り込まれない</summary>
+    ''' <summary>列の項目指定を空に戻すと、その列はもう取り込まれない</summary>
     <Fact>
     Public Sub CsvColumnSetBackToBlankIsNotImported()
         Dim StrFolder As String = RegisterNewFolder()
@@ -163,7 +163,7 @@ Public Class KanriTests
         Assert.False(ClsPub_DataFile.GetLastSearchKeyData(ClsFile.SearchInfo(0), NSDDataFile.NSD_DATA_USE_KIND.USE_OK, 0, ClsFile, ClsLast))
     End Sub
 
-    ''' <summary>K10/K11: バックアップは gz で作られ、復元で消したファイルが元に戻る</summary>
+    ''' <summary>バックアップは gz で作られ、復元で消したファイルが元に戻る</summary>
     <Fact>
     Public Sub BackupThenRestoreBringsBackADeletedFile()
         Dim StrFolder As String = RegisterNewFolder()
@@ -184,7 +184,7 @@ Public Class KanriTests
         Assert.Equal(BinOrg, IO.File.ReadAllBytes(StrFile))
     End Sub
 
-    ''' <summary>K3: 参照フォルダのルート(マイコンピュータ)の指定は設定ファイルに保存される</summary>
+    ''' <summary>参照フォルダのルート(マイコンピュータ)の指定は設定ファイルに保存される</summary>
     <Fact>
     Public Sub RootFolderChoiceIsSaved()
         RegisterNewFolder()
@@ -196,7 +196,7 @@ Public Class KanriTests
         Assert.True(ClsInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Bln_RootFolder_MyComputer)
     End Sub
 
-    ''' <summary>K4: 伝票移動順の登録で、その伝票の移動情報ファイルが書かれる</summary>
+    ''' <summary>伝票移動順の登録で、その伝票の移動情報ファイルが書かれる</summary>
     <Fact>
     Public Sub MoveOrderIsWrittenForTheSlip()
         Dim StrFolder As String = RegisterNewFolder()
@@ -209,7 +209,7 @@ Public Class KanriTests
         Assert.NotEmpty(IO.Directory.GetFiles(StrFolder, "*_MoveInfo_1.NSD"))
     End Sub
 
-    ''' <summary>K4: 空の移動情報ファイル(何も設定していない伝票)があっても、その伝票と後の伝票の移動順は既定で作られる</summary>
+    ''' <summary>空の移動情報ファイル(何も設定していない伝票)があっても、その伝票と後の伝票の移動順は既定で作られる</summary>
     <Fact>
     Public Sub EmptyMoveFileLeavesLaterSlipsTheirDefaultOrder()
         Dim StrFolder As String = RegisterNewFolder()
@@ -224,7 +224,7 @@ Public Class KanriTests
         End Using
     End Sub
 
-    ''' <summary>K4: 行を動かして登録すると、各行の移動数(次の停止行までの行数)はその行の項目に書かれる</summary>
+    ''' <summary>行を動かして登録すると、各行の移動数(次の停止行までの行数)はその行の項目に書かれる</summary>
     <Fact>
     Public Sub MovedRowKeepsItsOwnMoveCount()
         Dim StrFolder As String = RegisterNewFolder()
@@ -258,7 +258,7 @@ Public Class KanriTests
         Next
     End Sub
 
-    ''' <summary>K5: 入力コントロール設定の選択欄で選んだ項目は、その名前(可/不可 など)でセルに入る</summary>
+    ''' <summary>入力コントロール設定の選択欄で選んだ項目は、その名前(可/不可 など)でセルに入る</summary>
     <Fact>
     Public Sub ItemImeChoiceEntersTheCellByName()
         RegisterNewFolder()

@@ -59,7 +59,7 @@ Public Class PBInTests
         Return CType(ObjRead, NSDSystemTable.NSDTbl_PBInfo)
     End Function
 
-    ''' <summary>B1/B2/B6: 開いた画面に次の№が入り、入力した事業所が登録される</summary>
+    ''' <summary>開いた画面に次の№が入り、入力した事業所が登録される</summary>
     <Fact>
     Public Sub OfficeIsAddedUnderTheNextNumber()
         Assert.Equal("事業所台帳登録", Frm.Text)
@@ -72,7 +72,7 @@ Public Class PBInTests
         Assert.Equal("00002", Box("Txt_No").Text)
     End Sub
 
-    ''' <summary>B2: №が空なら Dialog_InputCode で№を尋ね、入力された№で登録する</summary>
+    ''' <summary>№が空なら Dialog_InputCode で№を尋ね、入力された№で登録する</summary>
     <Fact>
     Public Sub EmptyNumberIsAskedThroughInputCode()
         OnDialog = Sub(Dlg)
@@ -84,7 +84,7 @@ Public Class PBInTests
         Assert.Equal("佐藤工業", ReadOffice("00777").Str_Name)
     End Sub
 
-    ''' <summary>B3/B4: 読み込んだ事業所を書き直し(停止中にもでき)、他で変更された後の書き直しは断られる</summary>
+    ''' <summary>読み込んだ事業所を書き直し(停止中にもでき)、他で変更された後の書き直しは断られる</summary>
     <Fact>
     Public Sub LoadedOfficeIsRewrittenUnlessChangedElsewhere()
         WriteOffice("00100", "山田商事")
@@ -112,7 +112,7 @@ Public Class PBInTests
         Assert.Equal("山田商事(株)", ReadOffice("00100").Str_Name)
     End Sub
 
-    ''' <summary>B7: 先頭/最後ボタンで登録済みの事業所を表示する</summary>
+    ''' <summary>先頭/最後ボタンで登録済みの事業所を表示する</summary>
     <Fact>
     Public Sub FirstAndLastButtonsShowRecords()
         WriteOffice("00001", "一番")
@@ -123,7 +123,7 @@ Public Class PBInTests
         Assert.Equal("一番", Box("Txt_Name").Text)
     End Sub
 
-    ''' <summary>B5: 新規で、読込データを使わなければ全項目を、使えば№だけを空にして次の№を入れる</summary>
+    ''' <summary>新規で、読込データを使わなければ全項目を、使えば№だけを空にして次の№を入れる</summary>
     <Fact>
     Public Sub NewClearsTheScreenOrKeepsTheLoadedData()
         WriteOffice("00001", "一番")
@@ -139,7 +139,7 @@ Public Class PBInTests
         Assert.Equal("00002", Box("Txt_No").Text)
     End Sub
 
-    ''' <summary>B8: 検索欄で Enter を押すと、入力した№以降が表示一覧になり、無ければそう伝える</summary>
+    ''' <summary>検索欄で Enter を押すと、入力した№以降が表示一覧になり、無ければそう伝える</summary>
     <Fact>
     Public Sub SearchByKeyListsTheHits()
         WriteOffice("00001", "一番")
@@ -155,7 +155,7 @@ Public Class PBInTests
         Assert.Contains("検索データが見つかりません。", LstMsg)
     End Sub
 
-    ''' <summary>B9: 一覧(SFrm_HelpList)で選んだ事業所が表示される</summary>
+    ''' <summary>一覧(SFrm_HelpList)で選んだ事業所が表示される</summary>
     <Fact>
     Public Sub OfficePickedFromTheListIsShown()
         WriteOffice("00001", "一番")
@@ -169,7 +169,7 @@ Public Class PBInTests
         Assert.Equal("二番", Box("Txt_Name").Text)
     End Sub
 
-    ''' <summary>B9: 一覧(SFrm_HelpList)の検索は、文字の項目（事業所№）に入れた値から始まる</summary>
+    ''' <summary>一覧(SFrm_HelpList)の検索は、文字の項目（事業所№）に入れた値から始まる</summary>
     <Fact>
     Public Sub HelpListSearchStartsAtTheTypedText()
         WriteOffice("00001", "一番")
@@ -188,7 +188,7 @@ Public Class PBInTests
         Assert.Contains("二番", LstNames(0))
     End Sub
 
-    ''' <summary>B14: フリガナボタンは画面が結び付けた名称と名前の二つの欄からフリガナ欄を作る（カタカナなので代用の変換は何もしない）</summary>
+    ''' <summary>フリガナボタンは画面が結び付けた名称と名前の二つの欄からフリガナ欄を作る（カタカナなので代用の変換は何もしない）</summary>
     <Fact>
     Public Sub KanaButtonBuildsTheReading()
         Box("Txt_Name").Text = "ヤマダ商事"
@@ -197,7 +197,7 @@ Public Class PBInTests
         Assert.Equal("ヤマダ商事 タロウ", Box("Txt_KanaName").Text)
     End Sub
 
-    ''' <summary>B10/B11: SFrm_WriteMain で業種を登録し、リンク "1Or2" は1番目が空なら2番目の項目で業種欄を埋める</summary>
+    ''' <summary>SFrm_WriteMain で業種を登録し、リンク "1Or2" は1番目が空なら2番目の項目で業種欄を埋める</summary>
     <Fact>
     Public Sub GyousyuIsRegisteredAndItsSecondLinkFieldFillsTheBox()
         Dim IntGyousyu As Integer = NSDSystemTable.TableNo.Tbl_Gyousyu
@@ -221,7 +221,7 @@ Public Class PBInTests
         Assert.Equal("製造業", Box("Txt_Gyousyu").Text)
     End Sub
 
-    ''' <summary>W1: Dialog_ChangeNo は空・同じ№・使用済みの№・他での変更を断り、新しい№なら書き換える</summary>
+    ''' <summary>Dialog_ChangeNo は空・同じ№・使用済みの№・他での変更を断り、新しい№なら書き換える</summary>
     <Fact>
     Public Sub ChangeNoAnswersEachCase()
         WriteOffice("00001", "一番")
@@ -251,7 +251,7 @@ Public Class PBInTests
         Assert.Equal("一番", ReadOffice("00001").Str_Name)
     End Sub
 
-    ''' <summary>B12: メニューの№変更で表示中の事業所の№を変え、画面に読み直す</summary>
+    ''' <summary>メニューの№変更で表示中の事業所の№を変え、画面に読み直す</summary>
     <Fact>
     Public Sub MenuChangesTheShownOfficeNumber()
         WriteOffice("00001", "一番")
@@ -266,7 +266,7 @@ Public Class PBInTests
         Assert.Null(ReadOffice("00001"))
     End Sub
 
-    ''' <summary>B13: メモボタンの Dialog_Memo で編集したメモが OK でメモ欄に入る(キャンセルでは変わらない)</summary>
+    ''' <summary>メモボタンの Dialog_Memo で編集したメモが OK でメモ欄に入る(キャンセルでは変わらない)</summary>
     <Fact>
     Public Sub MemoIsEditedInDialogMemo()
         Box("Txt_Memo").Text = "前のメモ"
@@ -281,7 +281,7 @@ Public Class PBInTests
         Assert.Equal("前のメモ" & vbCrLf & "追記", Box("Txt_Memo").Text)
     End Sub
 
-    ''' <summary>B11: 業種の登録画面(SFrm_WriteMain)を開き直しても、見えている入力枠で二つ目の業種が登録され、重複は項目名で伝える</summary>
+    ''' <summary>業種の登録画面(SFrm_WriteMain)を開き直しても、見えている入力枠で二つ目の業種が登録され、重複は項目名で伝える</summary>
     <Fact>
     Public Sub SecondGyousyuIsRegisteredWhenTheWriteFormIsShownAgain()
         Dim TxtSeen() As TextBox = Nothing

@@ -48,7 +48,7 @@ Public Class PrintTests
         Return LngNo
     End Function
 
-    ''' <summary>P1/P2: 5つの伝票種類が揃い、どの種類も試用版の見本文字入りで1ページ印刷される</summary>
+    ''' <summary>5つの伝票種類が揃い、どの種類も試用版の見本文字入りで1ページ印刷される</summary>
     <Fact>
     Public Sub EachSlipKindPrintsOnePage()
         Assert.Equal(5, Kinds.Count)
@@ -78,7 +78,7 @@ Public Class PrintTests
         Next
     End Sub
 
-    ''' <summary>P2: 項目位置 (15, 12) は 10桁・6行/インチで 38.1mm, 50.8mm、96dpi で (144, 192) に描かれる</summary>
+    ''' <summary>項目位置 (15, 12) は 10桁・6行/インチで 38.1mm, 50.8mm、96dpi で (144, 192) に描かれる</summary>
     <Fact>
     Public Sub SlipTextIsDrawnAtItsGridPositionInMillimetres()
         Using Bmp As New Bitmap(400, 400), g = Graphics.FromImage(Bmp), Prn As New NSDDenpyouPrint
@@ -92,7 +92,7 @@ Public Class PrintTests
         End Using
     End Sub
 
-    ''' <summary>P2: 新規発行で範囲の伝票をPDFプリンターへ印刷すると印刷済が書き戻され、次の新規発行では見つからない</summary>
+    ''' <summary>新規発行で範囲の伝票をPDFプリンターへ印刷すると印刷済が書き戻され、次の新規発行では見つからない</summary>
     <Fact>
     Public Sub PrintingMarksTheSlipsPrinted()
         Dim IntFileNo As NSDDataFile.NSD_FILE_NO = ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
@@ -110,7 +110,7 @@ Public Class PrintTests
         Assert.Equal(0, Member(Of Integer())(Frm, "IntCls_ReadDenpyouMaxCount")(0))
     End Sub
 
-    ''' <summary>P3: 検索中に印刷ボタン（中止）を押すと中止の確認を求める</summary>
+    ''' <summary>検索中に印刷ボタン（中止）を押すと中止の確認を求める</summary>
     <Fact>
     Public Sub PrintButtonDuringSearchAsksToStop()
         GetType(SFrm_PrnMain).GetField("BlnCls_Searching", BF).SetValue(Frm, True)
@@ -119,7 +119,7 @@ Public Class PrintTests
         Assert.False(Member(Of Boolean)(Frm, "BlnCls_SearchStop"))
     End Sub
 
-    ''' <summary>P4: 印刷前に確認する設定では、Dialog_PrintCheck の答え（次・もう一度・全て・中止）のとおりに1枚ずつ印刷される</summary>
+    ''' <summary>印刷前に確認する設定では、Dialog_PrintCheck の答え（次・もう一度・全て・中止）のとおりに1枚ずつ印刷される</summary>
     <Fact>
     Public Sub PrintCheckPrintsPerAnswer()
         WriteSlipsToPrint(4)
@@ -148,7 +148,7 @@ Public Class PrintTests
         Assert.Equal({1, 2}, LstPages)
     End Sub
 
-    ''' <summary>P5/P7: 伝票種類の印刷設定とレイアウトはパターン毎のファイルに保存され、次の読込みで使われる</summary>
+    ''' <summary>伝票種類の印刷設定とレイアウトはパターン毎のファイルに保存され、次の読込みで使われる</summary>
     <Fact>
     Public Sub SettingAndLayoutArePerPatternFiles()
         Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(2)
@@ -169,7 +169,7 @@ Public Class PrintTests
         Assert.Equal(5.0F, ClsLayouts(3).EntryItems(1).Sng_Print_Hosei_X)
     End Sub
 
-    ''' <summary>P10: 設定チェックは標準の配置を通し、用紙の右端を越えた項目（250mm右へ移動、限度は位置と同じミリメートル）の名前を返す</summary>
+    ''' <summary>設定チェックは標準の配置を通し、用紙の右端を越えた項目（250mm右へ移動、限度は位置と同じミリメートル）の名前を返す</summary>
     <Fact>
     Public Sub FitCheckNamesTheItemOffThePaper()
         Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(0)
@@ -187,7 +187,7 @@ Public Class PrintTests
         Assert.Contains(ClsLayout.EntryItems(1).Str_ItemName, E.SettingCheckErrItem)
     End Sub
 
-    ''' <summary>P11: 事業者名の参照ボタンは一覧で選んだ事業所の名称を、名称が空なら名前を欄に入れる（"2Or3"）</summary>
+    ''' <summary>事業者名の参照ボタンは一覧で選んだ事業所の名称を、名称が空なら名前を欄に入れる（"2Or3"）</summary>
     <Fact>
     Public Sub HelpListFillsTheFieldWithTheChosenOffice()
         Dim ObjOffice As Object = New NSDSystemTable.NSDTbl_PBInfo With {.Str_No = "0000000001", .Str_PersonalName = "山田太郎", .Int_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK}
@@ -209,7 +209,7 @@ Public Class PrintTests
         Assert.Equal("山田太郎", ClsInfo.Cls_TextBox.Text)
     End Sub
 
-    ''' <summary>P13: 桁数自動調整は自社伝票№を伝票№の書式の桁まで0で埋め、桁が足りていればそのまま</summary>
+    ''' <summary>桁数自動調整は自社伝票№を伝票№の書式の桁まで0で埋め、桁が足りていればそのまま</summary>
     <Fact>
     Public Sub SlipNumberIsPaddedToItsStyle()
         WriteDenpyouNoInfo(New NSDSystemTable.NSDDenpyouNo_Info With {.Int_DenpyoNoStyle = NSDDataFile.NSD_DENPYOU_NO_STYLE.STYLE_NO})
@@ -223,7 +223,7 @@ Public Class PrintTests
         End Using
     End Sub
 
-    ''' <summary>P18: 終了すると選んでいた検索項目・自動桁数・印刷確認がクライアント設定に保存され、次の起動で読まれる</summary>
+    ''' <summary>終了すると選んでいた検索項目・自動桁数・印刷確認がクライアント設定に保存され、次の起動で読まれる</summary>
     <Fact>
     Public Sub ExitSavesTheSelections()
         StrPub_ProgramIniFileName = IO.Path.Combine(StrFolder, "PrintTests.In2")
@@ -248,7 +248,7 @@ Public Class PrintTests
         End With
     End Sub
 
-    ''' <summary>P5: RawKind で区別できない用紙 (CUPS の RawKind 0) は名前で保存され、印刷設定を開き直しても印刷しても選んだ用紙になる</summary>
+    ''' <summary>RawKind で区別できない用紙 (CUPS の RawKind 0) は名前で保存され、印刷設定を開き直しても印刷しても選んだ用紙になる</summary>
     <Fact>
     Public Sub ChosenPaperIsKeptByNameWhereRawKindIsZero()
         Dim ClsSetting As New NSDPrinterInfo.SettingInfo With {.Str_Name = "標準", .Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0), .Bln_PaperKind = True}
@@ -269,7 +269,7 @@ Public Class PrintTests
         End Using
     End Sub
 
-    ''' <summary>P2: 積替え票の運搬の受託(区間3)の運搬終了年月日は、月の欄に月が、日の欄に日が印字される</summary>
+    ''' <summary>積替え票の運搬の受託(区間3)の運搬終了年月日は、月の欄に月が、日の欄に日が印字される</summary>
     <Fact>
     Public Sub TransshipmentThirdConveyanceDatePrintsItsMonth()
         Dim ClsPPI As New NSDPrinterPrintInfo.NSD_P_LayoutInfo
