@@ -423,8 +423,8 @@ Partial Public Class NSDDataFile
         Dim Int32Tmp_SearchDataCount As Integer
         Dim Int32Tmp_GetCount As Integer
         Dim ArrEnumNowGetStyle() As NSD_SEARCH_GET_STYLE
-        Dim B01 As Object
-        Dim B02 As Object '一時退避バックアップ
+        Dim ObjTmp_ChangeNo As Object
+        Dim ObjTmp_FieldValue As Object '一時退避バックアップ
         Dim ClsReflection_FieldInfo As System.Reflection.FieldInfo        '作業リフレクションフィールドインフォ
         Dim ObjTmp_SearchKeyData As Object   'サーチキー
 
@@ -704,12 +704,12 @@ Partial Public Class NSDDataFile
 
                 If (Cls_ClassTypeNowRec Is Nothing) = False Then
                     'フィールドの内容を取得
-                    B01 = StrVal_ChangeNo
+                    ObjTmp_ChangeNo = StrVal_ChangeNo
                     ' The value returned by GetValue_SettingFieldValue, not the string itself, is
-                    ' stored in the field; B01 is read back into StrVal_ChangeNo afterwards.
-                    B02 = GetValue_SettingFieldValue(Cls_ClassTypeNowRec, B01)
-                    StrVal_ChangeNo = CType(B01, String)
-                    Cls_ClassTypeNowRec.SetValue(ClsRef_DenpyouDataInfo.Cls_HeaerData(0), (B02))
+                    ' stored in the field; ObjTmp_ChangeNo is read back into StrVal_ChangeNo afterwards.
+                    ObjTmp_FieldValue = GetValue_SettingFieldValue(Cls_ClassTypeNowRec, ObjTmp_ChangeNo)
+                    StrVal_ChangeNo = CType(ObjTmp_ChangeNo, String)
+                    Cls_ClassTypeNowRec.SetValue(ClsRef_DenpyouDataInfo.Cls_HeaerData(0), (ObjTmp_FieldValue))
                 End If
                 '変更を行う(NowDenpyouNoもStringに変換するべき)
             End If

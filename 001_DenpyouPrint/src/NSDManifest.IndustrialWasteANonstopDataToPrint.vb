@@ -20,7 +20,6 @@ Partial Public Class NSDManifest
             ' equal the position of its field in the layout.
             Dim Int_FLG As Integer
             Dim Int_Cnt As Integer
-            Dim NSD0001 As NSDDate
             Dim Out_Date As Date
 
             ' Any exception ends the method and is passed on to the caller. Entries already written keep their
@@ -28,7 +27,6 @@ Partial Public Class NSDManifest
             Try
 
                 Int_FLG = 0
-                NSD0001 = New NSDDate
 
                 ' Upper bound 6 gives seven slots, one per date read in the loop below. Index 0 is
                 ' the grant date, 1 the conveyance commission, 2 and 3 the disposal commissions,
