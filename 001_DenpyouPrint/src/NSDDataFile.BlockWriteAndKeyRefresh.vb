@@ -107,7 +107,6 @@ Partial Public Class NSDDataFile
                 For IntCount As Integer = 0 To IntClassCount - 1
                     Dim FileInfo As NSD_DataFileInfo = ClsPrv_FileInfo(IntVal_FileNo(IntCount))
                     If FileInfo.UniqueDataFieldInfo Is Nothing Then Continue For
-                    Dim IntInfoCount As Integer = 0
                     Dim IntSearchNo As Integer
                     Dim IntFieldCount As Integer
                     Dim ObjPreValue As Object
@@ -312,7 +311,6 @@ Check_DuplicationResult:
                 UnLock_Management(ClsPrv_FileInfo(IntVal_FileNo(0)).FileNo)
             End If
 
-            Dim BlnError As Boolean = False   'エラーあり
             For IntCount As Integer = 0 To IntVal_FileNo.Length - 1
                 CloseFile_DataFile(IntVal_FileNo(IntCount))
             Next
@@ -422,7 +420,6 @@ NO_CLOSE_END:
                 UnLock_Management(ClsPrv_FileInfo(IntVal_FileNo).FileNo)
             End If
 
-            Dim BlnError As Boolean = False   'エラーあり
             CloseFile_DataFile(IntVal_FileNo)
 
             CloseFile_Management()
@@ -516,7 +513,6 @@ SUCCESS_PROC:
                 ReadWrite_Management(NSD_FILE_READ_WRITE.FILE_READ, _
                                      CType(ClsPrv_FileInfo(IntVal_FileNo).FileNo, NSD_FILE_MANAGEMENT_RECODE_INFO), _
                                      NSD_FILE_STATE.STATE_SERVER, MngRec, CurMngRec)
-                Dim BlnErrExists As Boolean = False  'エラーがあった
 
                 Dim IntArray() As NSD_DATA_DataInfo
                 Dim BlnInvalid As Boolean   '無効データ

@@ -806,8 +806,6 @@ Partial Public Class NSDDataFile
 
         Dim lngDeleteRecodeNo() As Long = Nothing           '削除レコード番号
 
-        Dim intListNo As Integer                            '操作リスト番号
-        Dim intDeleteNo As Integer                          '削除リスト番号
         Dim intLoopCounter As Integer                       'ループカウンタ 
         Dim intSearchCounter As Integer                     '検索テーブルカウンタ
 
@@ -889,8 +887,6 @@ Partial Public Class NSDDataFile
 
             '検索キーの更新
             If ClsVal_FileInfo.SearchInfo IsNot Nothing AndAlso ClsVal_FileInfo.SearchInfo.Length <> 0 Then
-                intListNo = 0
-                intDeleteNo = 0
                 ' The header is already written when the keys are removed. A failed key removal
                 ' therefore returns False while the freed blocks and counter changes stay in
                 ' place. Keys are removed by the head block number, the same number

@@ -36,7 +36,6 @@ Partial Public Class NSDDataFile
 
                 '検索管理データ、検索キーデータ
                 Dim ClsData_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
-                Dim ClsData_SearchManagementInfo2 As New NSD_DATA_SearchManagementInfo
 
                 Dim ClsData_SearchRecodeInfo As NSD_DATA_SearchRecodeInfo
                 Dim ClsData_SearchKeyInfo_Start As NSD_DATA_SearchKeyInfo
@@ -46,7 +45,6 @@ Partial Public Class NSDDataFile
                 Dim Int64_SearchManagementStart As Int64 = 0
                 Dim Int64_SearchManagementEnd As Int64 = 0
                 Dim Int64_SearchManagementCen As Int64 = 0
-                Dim Int64_SearchManagementCenOld As Int64 = 0
                 Dim Int64_SearchManagementNo As Int64 = 0
                 Dim Int64_ReadPointerNo As Int64 = 0
                 Dim Int64_LoopPointerNo As Int64 = 0
@@ -83,7 +81,6 @@ Partial Public Class NSDDataFile
                 Int64_SearchManagementEnd = ClsData_SearchManagementInfo.Int64_SearchManagementRecodeCount - 1
                 Int64_SearchManagementCen = 0
                 Int64_SearchManagementNo = 0
-                Int64_SearchManagementCenOld = 0
                 Int64_ReadPointerNo = 0
                 BlnNextLoop = False
 
@@ -359,13 +356,11 @@ Partial Public Class NSDDataFile
             Dim ClsData_DataInfo As NSD_DATA_DataInfo = Nothing
             Dim BytWork_Data() As Byte
             Dim Int64_DeleteRecodeNo As Int64
-            Dim Int_Count As Integer
 
             ' A data item can span several blocks linked by Int64_AfterRecodeNo; the loop follows
             ' that chain from the given record and stops at a next number of 0. Passing 0 deletes
             ' nothing and returns True.
             Int64_DeleteRecodeNo = Int64Val_DeleteRecodeNo
-            Int_Count = 0
 
             'レコード№が0になるまでループする
             Do Until Int64_DeleteRecodeNo = 0

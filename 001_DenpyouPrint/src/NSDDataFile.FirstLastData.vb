@@ -82,7 +82,6 @@ Partial Public Class NSDDataFile : Implements IDisposable
 
             '検索管理レコードデータの取得(削除処理も含む)
             Dim ClsLoc_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
-            Dim ClsChk_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
             '配列位置は 0 からで 検索用を読み込むために名目番号が必要となるため +1 する
             Call ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ,
                                     ClsVal_FileInfo.SearchManagementFileNo,
@@ -305,7 +304,6 @@ Partial Public Class NSDDataFile : Implements IDisposable
 
             '検索管理レコードデータの取得(削除処理も含む)
             Dim ClsLoc_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
-            Dim ClsChk_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
             'インデックス値は0から始まり、検索用管理ファイルにアクセスするためのレコードNoは名目番号が必要なため+1する
             Call ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ,
                                 ClsVal_FileInfo.SearchManagementFileNo,

@@ -37,14 +37,12 @@ Partial Public Class NSDDataFile : Implements System.IDisposable
         Dim BoolCheckFlag As Boolean
 
         Dim ClsFuncMngData As NSD_DATA_SearchManagementInfo
-        Dim ClsFuncMngDataNext As NSD_DATA_SearchManagementInfo
         Dim ClsFuncRecodeData As NSD_DATA_SearchRecodeInfo
 
         Dim ClsFuncStdKey As NSD_DATA_SearchKeyInfo
         Dim LngSSrcRecodeNo As Long
         Dim LngLoopCount As Long
         Dim LngFirstRecodeNo As Long
-        Dim IntCount As Integer
         Dim IntLoop As Integer
         Dim IntIncrement As Integer
 
@@ -81,7 +79,6 @@ Partial Public Class NSDDataFile : Implements System.IDisposable
 
                     Try
 
-                        ClsFuncMngDataNext = New NSD_DATA_SearchManagementInfo
                         ' Management record IntVal_SearchInfoNo + 1 is read next, so search info 0
                         ' uses record 1. Its record count bounds the walk for down styles.
                         ClsFuncMngData = New NSD_DATA_SearchManagementInfo
@@ -90,7 +87,6 @@ Partial Public Class NSDDataFile : Implements System.IDisposable
                         ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, _
                             .FileInfo.SearchManagementFileNo, _
                             CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsFuncMngData)
-                        IntCount = 0
                         LngSSrcRecodeNo = 0
                         ClsFuncRecodeData = New NSD_DATA_SearchRecodeInfo
                         BoolStdSameFlag = False

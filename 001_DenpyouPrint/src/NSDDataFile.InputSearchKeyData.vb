@@ -53,7 +53,6 @@ Partial Public Class NSDDataFile
                     'レコードを検索データレコードの指定位置から順々にとってくる
                     If Me.GetInputSearchKeyOneData(ClsVal_SearchArgument, IntVal_GetStyle, ClsVal_SearchInfo, IntVal_SearchInfoNo, clsSearchGetOneData, IntVal_GetStyleLargeSmall, (BlnVal_SkipOpen = False)) Then
                         If Not clsSearchGetOneData Is Nothing Then
-                            Dim clsManageTable As New NSD_DATA_SearchManagementInfo
                             Dim clsMyManagementTable As New NSD_DATA_SearchManagementInfo
                             ' The management record for search key number n is stored at
                             ' record n + 1. Its count bounds the block walk.

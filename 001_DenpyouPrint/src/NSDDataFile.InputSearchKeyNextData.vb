@@ -38,12 +38,10 @@ Partial Public Class NSDDataFile
                 ' The management record read for this search is IntVal_SearchInfoNo + 1, so search
                 ' info 0 uses record 1.
                 Dim ClsLoc_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
-                Dim ClsLoc_SearchManagementInfo_Org As New NSD_DATA_SearchManagementInfo
                 '検索管理情報を取得します
                 ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, ClsLoc_SearchArgument.FileInfo.SearchManagementFileNo, CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)
 
                 Dim IntLoc_DirectionKind As Integer
-                Dim IntLoc_SearchCount As Integer
                 Dim IntLoc_StyleIndex As Integer
                 Dim Int64_SearchManagementRecodeNo_Now As Int64
                 Dim ClsLoc_SearchRecodeInfo As NSD_DATA_SearchRecodeInfo
@@ -60,7 +58,6 @@ Partial Public Class NSDDataFile
                 Dim FlgLoc_SearchEnd As Boolean
                 Dim FlgLoc_BeforeAfterDataSet As Boolean
 
-                IntLoc_SearchCount = 0
                 Int64_SearchManagementRecodeNo_Now = 0
                 ClsLoc_SearchRecodeInfo = New NSD_DATA_SearchRecodeInfo
                 FlgLoc_DataGetStart = False
@@ -483,7 +480,6 @@ endPoint:
 
                     Try
                         Dim ClsLoc_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
-                        Dim ClsLoc_SearchManagementInfo_Org As New NSD_DATA_SearchManagementInfo
                         '検索管理情報を取得します
                         ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.SearchManagementFileNo, _
                                                    CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)
@@ -612,7 +608,6 @@ endPoint:
 
                     Try
                         Dim ClsLoc_SearchManagementInfo As New NSD_DATA_SearchManagementInfo
-                        Dim ClsLoc_SearchManagementInfo_Org As New NSD_DATA_SearchManagementInfo
                         '検索管理情報を取得します
                         ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.SearchManagementFileNo, _
                                                    CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsLoc_SearchManagementInfo)

@@ -20,7 +20,6 @@ Partial Public Class NSDDataFile
         SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
-            Dim BlnVal_OpenFlag As Boolean = False
             ' With BlnVal_SkipOpen the caller must already have the management and search files
             ' open, and this call neither opens nor closes them. Files opened here are closed in
             ' reverse order: the search files in the inner Finally, the management file in the
@@ -37,9 +36,7 @@ Partial Public Class NSDDataFile
 
                 Try
                     Dim ClsData_ManagementInfo As NSD_DATA_SearchManagementInfo
-                    Dim ClsData_ManagementInfoY As NSD_DATA_SearchManagementInfo
                     ClsData_ManagementInfo = New NSD_DATA_SearchManagementInfo
-                    ClsData_ManagementInfoY = New NSD_DATA_SearchManagementInfo
                     ' The management record for search info n is stored at record n + 1.
                     Call ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, .FileInfo.SearchManagementFileNo, CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ClsData_ManagementInfo)
 

@@ -31,7 +31,6 @@ Partial Public Class NSDDataFile : Implements IDisposable
         Dim SearchDataObj As Object
         Dim IntLop_FieldsCount As Integer
         Dim ClsSearchKeyInfo() As NSD_DATA_SearchKeyInfo
-        Dim ClsManagement As NSD_DATA_SearchManagementInfo
         Dim ClsWK_Management As NSD_DATA_SearchManagementInfo
         Dim ClsWK_ChkSearchRecodeInfo As NSD_DATA_SearchRecodeInfo
         Dim SSearchRecodeCount As Long
@@ -112,7 +111,6 @@ Partial Public Class NSDDataFile : Implements IDisposable
                             If SSearchRecodeCount <= 0 Then Exit Try
 
                             ClsWK_Management = New NSD_DATA_SearchManagementInfo
-                            ClsManagement = New NSD_DATA_SearchManagementInfo
                             ' Search info number n is stored in management record n + 1. For
                             ' example, search info 0 reads record 1.
                             ReadWrite_SearchManagement(NSD_FILE_READ_WRITE.FILE_READ, _

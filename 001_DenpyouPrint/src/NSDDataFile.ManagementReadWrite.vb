@@ -519,15 +519,12 @@ Partial Public Class NSDDataFile
 
 		SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 		Try
-			Dim BoolLocalVal_Err As Boolean = False
 
-			Dim IntLocalVal_RecodeSize As Integer
 			'ここでは1レコードの大きさ(必要なバイト数ではない)
 
 			'マネージメント情報はサーバー,クライアントとも一緒
 			'------------------------------------------------------
 			'レコードの大きさ
-			IntLocalVal_RecodeSize = IntPrv_ManagementInfo_RecodeSize
 
 			' False turns bytes into the structure and True turns the structure into bytes. No
 			' file is opened, so no lock retry or closing happens.
@@ -662,7 +659,6 @@ Partial Public Class NSDDataFile
 			'ここでは1レコードの大きさ(必要なバイト数ではない)
 			Dim IntLocalVal_ReadPosition As Integer
 
-			Dim BoolLocalArray_RWStateType() As Boolean
 
 			If CInt(IntVal_RecodeKind) <= 0 Then
 				SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_NOT_READ_WRITE_RECODE_NO)
@@ -675,7 +671,6 @@ Partial Public Class NSDDataFile
 			'読み書き開始場所計算
 			IntLocalVal_ReadPosition = (CInt(IntVal_RecodeKind) - 1) * IntLocalVal_RecodeSize
 
-			BoolLocalArray_RWStateType = Nothing
 
 			' The caller chooses the file slot, but an empty slot is filled by calling
 			' OpenFile_Management.

@@ -127,7 +127,6 @@ Partial Public Class NSDDataFile
                 ' makes one attempt. A successful attempt sets the count to 0 to leave the loop.
                 Do
                     Try
-                        Dim IntStartOffset As Integer = 0
 
                         Dim LngData(1) As Long
 
@@ -257,7 +256,6 @@ Partial Public Class NSDDataFile
                         End If
                 End Select
 
-                Dim ClsSearchData As New NSD_DATA_SearchRecodeInfo
 
                 Dim LngReadWritePosition As Long
 
@@ -420,7 +418,6 @@ Partial Public Class NSDDataFile
                 Dim IntSearchKeyOneDataRecodeCount As Integer = 0
 
                 Dim LngDataID As Long
-                Dim IntDataCount As Integer = 0
                 Dim IntCnt As Integer
                 Dim LngRecodeNo As Long
 

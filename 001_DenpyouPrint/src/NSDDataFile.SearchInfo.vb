@@ -35,13 +35,10 @@ Partial Public Class NSDDataFile
 
                     Dim Str_GetSearchKey() As String = Nothing
                     Dim StrLoc_GetDispKey() As String = Nothing
-                    Dim StrLoc_SearchField As String = Nothing
 
-                    Dim BoolLoc_Exit As Boolean
 
                     Dim ClsLoc_StartKey() As NSD_DATA_SearchKeyInfo
                     Try
-                        BoolLoc_Exit = False
                         ClsLoc_ArgInfo.SearchInfo = New NSD_SEARCH_DATA_INFO
                         'スタートキーを設定する。
                         ClsLoc_ArgInfo.SearchInfoNo = IntVal_SearchInfoNo
@@ -536,10 +533,8 @@ Partial Public Class NSDDataFile
 
         Try
             Dim ClsLoc_SearchMgrInfo As NSD_DATA_SearchManagementInfo
-            Dim ClsLoc_SearchMgrInfo_Delete As NSD_DATA_SearchManagementInfo
 
             ClsLoc_SearchMgrInfo = New NSD_DATA_SearchManagementInfo
-            ClsLoc_SearchMgrInfo_Delete = New NSD_DATA_SearchManagementInfo
 
 
             '検索情報のファイルオープン
@@ -701,7 +696,6 @@ Partial Public Class NSDDataFile
         Call SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             Dim IntLoc_Col1 As Integer
-            Dim IntLoc_Col2 As Integer
             Dim CharLoc_LinkerDelimiter() As Char
             Dim StrLoc_SubSplit() As String
             Dim IntLoc_Col3 As Integer

@@ -36,7 +36,6 @@ Partial Public Class NSDDataFile
         Dim i As Integer                                                        'カウンタ
         Dim IntLocal_SearchInfo_No As Integer                                   '検索情報Ｎｏ
         Dim IntLocal_UseData As Integer
-        Dim StrLocal_Temp As String                                             '取得データ
         Dim ClsLocal_SearchKeyInfo As NSDDataFile.NSD_DATA_SearchKeyInfo        '検索キー情報
         Dim StrLocal_SearchKey_Data As String                                   '検索キーデータ
         Dim StrLocal_SearchKey_DispData As String                               '検索キー表示データ
@@ -68,7 +67,6 @@ Partial Public Class NSDDataFile
                 ' always gets a prefix of at least two digits unless the field itself holds -1.
                 IntLocal_UseData = GetUseDataFieldValue(ClsVal_FileInfo, ClsVal_Obj)
 
-                StrLocal_Temp = Nothing
                 StrLocal_SearchKey_Data = Nothing       '検索キーデータ
                 StrLocal_SearchKey_DispData = Nothing   '検索キー表示データ
                 BlnLocal_BeforeSearchKeyFlag = False    '前検索キーあり

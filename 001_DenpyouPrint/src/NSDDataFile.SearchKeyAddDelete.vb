@@ -17,7 +17,6 @@ Partial Public Class NSDDataFile
         Dim FuncBln_Return As Boolean   'この関数の戻り値
         Dim ReadSearchKey As Byte()     'データを格納していくバイト配列
         Dim ReadSearchManagementInfo As NSD_DATA_SearchManagementInfo
-        Dim WriteSearchManagementInfo As NSD_DATA_SearchManagementInfo
         Dim ReadSearchKeyInfo As NSD_DATA_SearchKeyInfo
         Dim SSearchKeyRecodeInfo As NSD_DATA_SearchRecodeInfo
         Dim Int64_DeleteRecodeNo() As Long
@@ -30,7 +29,6 @@ Partial Public Class NSDDataFile
         Dim IntCnt_PointerCount As Integer
         Dim Int64_SearchKeyMirror As Long
         Dim IntCnt_DeleteRecode As Integer
-        Dim IntCnt_Insert As Integer
         Dim IntCnt_ArrayCount As Integer
         Dim IntCnt_wt As Integer
         Dim ExcepExc_Trap As Exception      '補足した例外
@@ -44,7 +42,6 @@ Partial Public Class NSDDataFile
             Int64_SearchRecodeIndex = 0
             IntCnt_DeleteCount = 0
             ReadSearchManagementInfo = New NSD_DATA_SearchManagementInfo
-            WriteSearchManagementInfo = New NSD_DATA_SearchManagementInfo
             ' Management records are indexed by search condition number plus one, so condition 0
             ' uses record 1.
             ReadWrite_SearchManagement(NSDDataFile.NSD_FILE_READ_WRITE.FILE_READ, ClsVal_FileInfo.SearchManagementFileNo, CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ReadSearchManagementInfo)
@@ -95,7 +92,6 @@ Partial Public Class NSDDataFile
                 ReadWrite_SearchManagement(NSDDataFile.NSD_FILE_READ_WRITE.FILE_WRITE, ClsVal_FileInfo.SearchManagementFileNo, CType(IntVal_SearchInfoNo + 1, NSD_FILE_MANAGEMENT_RECODE_INFO), ReadSearchManagementInfo)
             Else
                 '処理するレコードが開始と終端が違うレコードなら
-                IntCnt_Insert = 0
                 Int64_InsertPointer = Nothing
                 ' There is one entry per key after the deleted one, which is End minus the deleted
                 ' position. For example, deleting position 12 in a block ending at 15 moves 13, 14
@@ -316,7 +312,6 @@ Partial Public Class NSDDataFile
         Dim FuncInt64_Return As Long               '関数の戻り値
         Dim LoopBln_First As Boolean
         Dim ClsPrv_Info As NSD_DATA_SearchRecodeInfo
-        Dim InsertPointer As Long
         Dim InsertRecodeNo As Long
         Dim ExcepExc_Trap As Exception '捕捉した例外
 
@@ -324,7 +319,6 @@ Partial Public Class NSDDataFile
 
         Try
 
-            InsertPointer = 0
             InsertRecodeNo = 0 'レコード数
 
             ClsPrv_Info = New NSD_DATA_SearchRecodeInfo

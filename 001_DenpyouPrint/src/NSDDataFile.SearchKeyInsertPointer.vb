@@ -18,12 +18,10 @@ Partial Public Class NSDDataFile : Implements IDisposable
         SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
         Try
             Dim Int64Val_Recode As Long                                                                   'ポイントするレコード
-            Dim BlnVal_LastCheck As Boolean                                                               '開始ポインタ＝終了ポインタの時連続して位置を確定したかを保持するフラグ
             Dim Int64Val_SetPointer As Long                                                               '前回取得したポインタ
 
             Int64Val_Recode = 0                                                                           'ポイントするレコードを初期化
             Int64Val_SetPointer = 0                                                                       '設定ポインタ
-            BlnVal_LastCheck = False                                                                      '連続して位置を確定したかを保持するフラグを初期化
 
             ' A block holds at most 200 keys, counted as End - Start + 1 (for example 101..300). A
             ' full block is split instead of grown. Every route inside this If leaves by Exit Try,
@@ -696,8 +694,6 @@ Partial Public Class NSDDataFile : Implements IDisposable
             Dim i_Loop1 As Integer                                                       'ループカウンタ１
             Dim i_Loop2 As Integer                                                       'ループカウンタ２
             Dim i_Loop3 As Integer                                                       'ループカウンタ3
-            Dim IntLoc_ReadCnt As Integer                                                '読み込み検索キー数 
-            Dim IntLoc_ReadPtr As Integer                                                '処理件数ポインタ
             Dim IntLoc_KeySize As Integer                                                '検索キーデータブロックデータサイズ
             Dim IntLoc_MoveCount As Integer                                              '移動件数
             Dim IntLoc_WorkCount As Integer                                              '一回のワーク読み込み件数
@@ -726,14 +722,12 @@ Partial Public Class NSDDataFile : Implements IDisposable
 
                 IntLoc_KeySize = ClsRef_SearchArg.FileInfo.SearchInfo(ClsRef_SearchArg.SearchInfoNo).SearchKeyOneDataBlockSize
                 'データ件数、ポインタの初期化、保持数の計算
-                IntLoc_ReadCnt = 0
                 i_Loop1 = 0
                 i_Loop2 = 0
                 i_Loop3 = 0
                 LngLoc_SearchMirror = Nothing
                 ' The array has one entry per moved key.
                 ReDim LngLoc_SearchMirror(0 To Int64Loc_MoveCount - 1)
-                IntLoc_ReadPtr = 0
                 IntLoc_MoveCount = Int64Loc_MoveCount
                 Byte_Data = Nothing
                 IntLoc_WorkCount = 0

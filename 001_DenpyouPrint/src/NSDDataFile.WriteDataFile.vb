@@ -48,8 +48,6 @@ Partial Public Class NSDDataFile
                                     ByVal StrVal_Name As String, _
                                      ByRef Int64Ref_WriteRecodeNo As Long) As Boolean
 
-        Dim IntLoop_Ptr As Integer  '汎用ポインタ
-        Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
         Dim IntTmp_FileNo As NSD_FILE_NO
 
         Const ConstPrv_MyMethodName As String = "Private Function IsWrite_DataFile(ByRef,String,ByRef) As Boolean"
@@ -119,10 +117,8 @@ Partial Public Class NSDDataFile
         Dim BoolTmp_ChangeFlag As Boolean   '書き込みが入っていればtrue
 
         Dim ClsTmp_ClsClass() As Object     'データ構造体作業用
-        Dim ClsTmp_NowReadClass As Object   'データクラス作業用
         Dim ClsTmp_NowSearchClass As NSD_SEARCH_DATA_INFO 'サーチデータ作業用
 
-        Dim Int64Tmp_NowReadRecodeNo() As Long  '読み込んだID
         Dim Int32Tmp_SearchDataNameNo As Integer  'サーチデータ名称No
         Dim Int32Tmp_ChangeCount As Integer  '読み込んだ更新回数
 
@@ -133,9 +129,7 @@ Partial Public Class NSDDataFile
         Dim ClsTmp_SearchDataArgument As NSD_SEARCH_DATA_ARGUMENT 'リードデータ数(一個分)
         Dim Int64Tmp_ReadDataID() As Long   '読み込まれたサーチデータにID
 
-        Dim ClsTmp_NowSearchInfo As NSD_DataFileInfo    '現在のデータファイルサーチ情報
 
-        Dim Int32Tmp_FileNoCount As Integer    '書き込みが入っているかを調べるファイルナンバー数
 
         Const ConstPrv_MyMethodName As String = "Private Function IsWrite_DataFile(ByRef(),CYRIBEX_FILE_NO(),ByRef) As Boolean"
 
@@ -259,10 +253,7 @@ Partial Public Class NSDDataFile
                                     ByVal StrVal_Name As String, _
                                      ByRef Int64Ref_WriteRecodeNo As Long) As Boolean
 
-        Dim IntLoop_Ptr As Integer  '汎用ポインタ
-        Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
         Dim IntTmp_FileNo As NSD_FILE_NO
-        Dim ArrClsTmp_DataStruct() As Object  'データ構造体個別情報
 
         Const ConstPrv_MyMethodName As String = "Private Function Write_DataFile(ByRef,ByRef,String,ByRef) As Boolean"
 
@@ -293,9 +284,6 @@ Partial Public Class NSDDataFile
                                    ByVal IntVal_FileNo As NSD_FILE_NO, _
                                    ByRef Int64Ref_WriteRecodeNo As Long) As Boolean
 
-        Dim IntLoop_Ptr As Integer  '汎用ポインタ
-        Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
-        Dim IntTmp_FileNo As NSD_FILE_NO
         Dim ArrClsTmp_DataStruct() As Object  'データ構造体個別情報
         Dim ArrEnumTmp_File() As NSD_FILE_NO '書き込みを行うファイル
 
@@ -331,10 +319,7 @@ Partial Public Class NSDDataFile
                                     ByRef Int32Ref_ChangeCount As Integer, _
                                     ByVal IntVal_FileNo() As NSD_FILE_NO, _
                                     ByRef Int64Ref_WriteRecodeNo As Long) As Boolean
-        Dim IntLoop_Ptr01 As Integer  '汎用ポインタ
         '   個別編集では、複数データファイル間のチェックが行えないため、フラグを見て判断する
-        Dim ClsTmp_FinallyCls() As Object 'データファイルのデータを置き換えるため
-        Dim Int32Tmp_FinallyChangeCount() As Integer 'データファイルのデータを置き換えるため
         '   フラグを見たときに異なるデータが入っていたら
         '-----------------------------------------------------------
 
@@ -399,7 +384,6 @@ Partial Public Class NSDDataFile
         Dim ArrCyribexDataType() As NSD_DATA_USE_KIND        '登録データタイプ
         Dim CountLoop As Integer
         Dim ArrClsTmp_Write() As NSD_DATA_DataInfo  '実書き込みデータ
-        Dim IntTmp_ErrorFileNo As Integer       'エラーのあったファイル
         Dim ManagementClass As NSD_DATA_ManagementInfo
         Dim ManagementClass01 As NSD_DATA_ManagementInfo
 
@@ -410,12 +394,8 @@ Partial Public Class NSDDataFile
         Dim StrVal_YM As String
         Dim IntTmp_YMSize As Integer
         Dim IntTmp_YearSize As Integer
-        Dim tmpDate As String
         Dim StrVal_ChangeNo As String
-        Dim RefNowDenpyouNoField As System.Reflection.FieldInfo        '作業リフレクションフィールドインフォ
-        Dim ExceptError As Exception
         Dim IntLoop_Search As Integer
-        Dim BoolTmp_NewDataExist As Boolean
         Dim ClsTmp_SearchKey As NSD_SEARCH_KEY_FIELDS_INFO
         Dim ClsTmp_SearchArgument As NSD_SEARCH_ARGUMENT_INFO
         Dim ClsTmp_SearchDataArgument As NSD_SEARCH_DATA_NAME_INFO

@@ -130,7 +130,6 @@ Partial Public Class NSDDataFile
         Dim DmyVar02 As Integer = 0
         Dim DmyVar03 As Long = 0
 
-        Dim IntStackNum As Integer
         ' The constructor never throws; any failure only leaves ERR_NEW in ErrNo, so callers must
         ' check ErrNo after New.
         Try
@@ -206,10 +205,8 @@ Partial Public Class NSDDataFile
         ' Every exception during cleanup is swallowed, so Dispose never throws even if a stream
         ' fails to close.
         Try
-            Dim IntVal_Loop01 As Integer
             Dim ClsFunc_FileStream As System.IO.FileStream
 
-            IntVal_Loop01 = 0
 
             'Open中のファイルをClose
             If ClsPrv_FileStream IsNot Nothing Then
