@@ -561,7 +561,6 @@ Partial Public Class NSDManifest
         Public Sub SetReadDataToPrintData(ClsVal_ClericalWastes_Data As NSDSystemTable.NSDTbl_Manifest_ClericalWastes_Info, ByRef ClsRef_PPI As NSDPrinterPrintInfo.NSD_P_LayoutInfo, Optional BlnVal_SampleDataSet As Boolean = False)
             Try
                 Dim intYC As Integer = 0
-                Dim ObjYMD As New NSDDate
 
                 ' Str_PrintYMD(2) declares three elements, indexes 0 to 2, one for each date on
                 ' the slip.
@@ -583,7 +582,6 @@ Partial Public Class NSDManifest
                     ' processing date. The year slots 1, 49 and 53 depend on these indexes.
                     Str_PrintYMD(intCnt) = Cls_Manifest.GetPrnYMDStr(YMDData, Date_Data, ClsRef_PPI)
                 Next
-                Dim Print_Data As String = Nothing
                 ' This runs intYC from 0 to 58 and writes into EntryItems(intYC), so EntryItems
                 ' must already hold at least 59 slots, as Init_ManifestClericalWastes_Item creates
                 ' them. A smaller array throws partway through, and the exception is passed on to the caller.

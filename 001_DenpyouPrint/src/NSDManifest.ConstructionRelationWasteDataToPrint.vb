@@ -21,7 +21,6 @@ Partial Public Class NSDManifest
             Try
 
                 Dim IntCnt As Integer = 0
-                Dim ClsDate As NSDDate = New NSDDate
                 Dim StrDateStr(9) As String
                 ' A DateTime set to Nothing takes its default value, DateTime.MinValue (0001-01-01
                 ' 00:00:00). The same value is passed as the second argument for every one of the

@@ -19,7 +19,6 @@ Partial Public Class NSDManifest
             ' failing index hold their new values, and the rest keep what they held before.
             Try
                 Dim IntOBJCnt As Integer = 0
-                Dim NSDDateOBJ As NSDDate = New NSDDate()
                 ' Seven slots, indexes 0 to 6, one per date field, in the order the next loop
                 ' assigns them.
                 Dim StrDatedOBJ() As String = New String(6) {}

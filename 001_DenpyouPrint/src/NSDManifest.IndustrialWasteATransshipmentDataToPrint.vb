@@ -30,7 +30,6 @@ Partial Public Class NSDManifest
             ' before the call.
             Try
                 Dim IntRow1 As Integer = 0
-                Dim ClsNSDDate As New NSDDate
                 ' Declared with upper bound 10, which gives 11 slots, one per date in the Select
                 ' Case below. Adding a date means raising this bound, adding a case there and
                 ' using the new slot in the year, month and day cases.

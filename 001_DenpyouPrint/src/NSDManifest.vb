@@ -612,13 +612,11 @@ Partial Public Class NSDManifest
                              Optional ByVal BlnVal_SampleDataSet As Boolean = False)
 
             Dim intLoopCnt As Integer
-            Dim ClsLoc_NSDDate As NSDDate
             Dim strKeepData As String
             ' Any exception here is passed on to the caller. Items filled before the failure keep their new
             ' text, and all later items keep whatever Str_PrintData they already had.
             Try
                 intLoopCnt = 0
-                ClsLoc_NSDDate = New NSDDate
                 strKeepData = Nothing
                 Dim Date_Zero As Date
                 Date_Zero = Nothing

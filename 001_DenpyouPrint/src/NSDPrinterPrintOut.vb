@@ -57,9 +57,6 @@ Public Class NSDPrinterPrintOut
                 SngVal_PercentValue = SngVal_HeightPercent
             End If
 
-            Dim g As Graphics
-            g = e.Graphics
-
             Dim rtImgDisplaySize As New Rectangle
             If SngVal_ActuallyHeight <> 0 Then
                 ' The size is turned into printer pixels and then back into hundredths of an inch,

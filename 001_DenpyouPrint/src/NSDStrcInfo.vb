@@ -654,8 +654,6 @@ Public Class NSDStrcInfo
         Dim ary_field() As String 'Enumの時区切り用
         Dim bln_Enum As Boolean = False '配列チェック用
         Do
-          Dim size_Max As String = Nothing
-          Dim size_Min As String = Nothing
           bln_Enum = False
           Select Case FieldType
             ' The value is converted to the name-prefix type: a field named Short_Kind yields a
@@ -783,8 +781,6 @@ Public Class NSDStrcInfo
         Dim ary_field() As String 'Enumの時区切り用
         Dim bln_Enum As Boolean = False '配列チェック用
         Do
-          Dim size_Max As String = Nothing
-          Dim size_Min As String = Nothing
           bln_Enum = False
           Select Case FieldType
             Case "ENUM"

@@ -11,11 +11,8 @@ Partial Public Class NSDSystemTable
             ' Nothing if the first row failed, and the caller never sees an error.
             Try
                 Dim iPrintNo As Integer
-                Dim iCol As Integer
 
                 iPrintNo = 0
-                iCol = 0
-                Dim ItemNameInfo As New NSDOut_ItemNameInfo
                 Do
                     Dim NewSetParameter() As Object = Nothing
                     Select Case iPrintNo
@@ -100,7 +97,6 @@ Partial Public Class NSDSystemTable
                     iPrintNo += 1
                 Loop
 
-                ItemNameInfo = Nothing
             Catch ex As Exception
             End Try
         End Sub
@@ -387,11 +383,8 @@ Partial Public Class NSDSystemTable
             ' Nothing.
             Try
                 Dim iPrintNo As Integer
-                Dim iCol As Integer
 
                 iPrintNo = 0
-                iCol = 0
-                Dim ItemNameInfo As New NSDOut_ItemNameInfo
                 Do
                     Dim NewSetParameter() As Object = Nothing
                     Select Case iPrintNo
@@ -472,7 +465,6 @@ Partial Public Class NSDSystemTable
                     iPrintNo += 1
                 Loop
 
-                ItemNameInfo = Nothing
             Catch ex As Exception
             End Try
         End Sub
@@ -736,11 +728,8 @@ Partial Public Class NSDSystemTable
             ' Any exception is swallowed. Items keeps the rows added so far, or stays Nothing.
             Try
                 Dim iPrintNo As Integer
-                Dim iCol As Integer
 
                 iPrintNo = 0
-                iCol = 0
-                Dim ItemNameInfo As New NSDOut_ItemNameInfo
                 Do
                     Dim NewSetParameter() As Object = Nothing
                     Select Case iPrintNo
@@ -820,7 +809,6 @@ Partial Public Class NSDSystemTable
                     iPrintNo += 1
                 Loop
 
-                ItemNameInfo = Nothing
             Catch ex As Exception
             End Try
         End Sub

@@ -101,12 +101,9 @@ Partial Public Class NSDSystemTable
         Public Sub New()
             ' A failure is swallowed, so Items may end up shorter than the case list or Nothing.
             Try
-                Dim IntCol As Integer
 
                 Dim indexCount As Integer = 0
-                IntCol = 0
 
-                Dim Items_ItemNameInfo As New NSDOut_ItemNameInfo
 
                 Do
                     Dim WriteItem() As Object = Nothing
@@ -148,7 +145,6 @@ Partial Public Class NSDSystemTable
                     Items(indexCount) = New NSDWrite_ItemName(WriteItem)
                     indexCount += 1
                 Loop
-                Items_ItemNameInfo = Nothing
             Catch ex As Exception
 
             End Try

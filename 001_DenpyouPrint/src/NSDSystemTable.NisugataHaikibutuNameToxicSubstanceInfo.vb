@@ -105,8 +105,6 @@ Partial Public Class NSDSystemTable
             ' swallowed exception leaves Items partly filled or Nothing.
             Try
                 Dim i As Integer = 0
-                Dim j As Integer = 0
-                Dim mInfo As New NSDOut_ItemNameInfo
 
                 Do
                     Dim params() As Object = Nothing
@@ -133,7 +131,6 @@ Partial Public Class NSDSystemTable
                     i = i + 1
                 Loop
 
-                mInfo = Nothing
 
             Catch ex As Exception
             End Try
@@ -270,8 +267,6 @@ Partial Public Class NSDSystemTable
         Public Sub New()
             Try
                 Dim i As Integer = 0
-                Dim j As Integer = 0
-                Dim mInfo As New NSDOut_ItemNameInfo
 
                 Do
                     Dim params() As Object = Nothing
@@ -299,7 +294,6 @@ Partial Public Class NSDSystemTable
                     i = i + 1
                 Loop
 
-                mInfo = Nothing
 
             Catch ex As Exception
             End Try

@@ -178,17 +178,14 @@ Partial Public Class NSDSystemTable
 
         Public Sub New()
             Dim i As Integer = 0
-            Dim intCol_No As Integer = 0
             Dim aryItemInfo As Object() = Nothing
             Dim cItemNameInfo As NSDSystemTable.NSDOut_ItemNameInfo = Nothing
-            Dim _Info As NSDSystemTable.NSDWrite_ItemName = Nothing
 
             Try
 
                 '===================================================
                 'Col0
                 i = 0
-                intCol_No = 0
                 cItemNameInfo = New NSDSystemTable.NSDOut_ItemNameInfo
 
                 Do
@@ -429,17 +426,14 @@ Partial Public Class NSDSystemTable
 
         Public Sub New()
             Dim i As Integer = 0
-            Dim intCol_No As Integer = 0
             Dim aryItemInfo As Object() = Nothing
             Dim cItemNameInfo As NSDSystemTable.NSDOut_ItemNameInfo = Nothing
-            Dim _Info As NSDSystemTable.NSDWrite_ItemName = Nothing
 
             Try
 
                 '===================================================
                 'Col0
                 i = 0
-                intCol_No = 0
                 cItemNameInfo = New NSDSystemTable.NSDOut_ItemNameInfo
 
                 Do

@@ -88,9 +88,7 @@ Partial Public Class NSDSystemTable
         Public Sub New()
             Try
                 Dim ItemNo As Integer = 0
-                Dim ColNo As Integer = 0
 
-                Dim ItemNameInfo As New NSDOut_ItemNameInfo
                 Do
                     Dim InfoWk As Object() = Nothing
 
@@ -123,7 +121,6 @@ Partial Public Class NSDSystemTable
 
                     ItemNo += 1
                 Loop
-                ItemNameInfo = Nothing
             Catch ex As Exception
 
             End Try
@@ -261,9 +258,7 @@ Partial Public Class NSDSystemTable
         Public Sub New()
             Try
                 Dim ItemNo As Integer = 0
-                Dim ColNo As Integer = 0
 
-                Dim ItemNameInfo As New NSDOut_ItemNameInfo
                 Do
                     Dim InfoWk As Object() = Nothing
 
@@ -311,7 +306,6 @@ Partial Public Class NSDSystemTable
 
                     ItemNo += 1
                 Loop
-                ItemNameInfo = Nothing
             Catch ex As Exception
 
             End Try

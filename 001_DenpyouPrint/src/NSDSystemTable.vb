@@ -393,12 +393,10 @@ Partial Public Class NSDSystemTable
         Public Sub New()
             Try
                 Dim IntItemNo As Integer
-                Dim IntItemCount As Integer
                 Dim TmpItem() As Object
                 Dim NSDOutItemNameInfo As NSDSystemTable.NSDOut_ItemNameInfo
 
                 IntItemNo = 0
-                IntItemCount = 0
                 NSDOutItemNameInfo = New NSDSystemTable.NSDOut_ItemNameInfo
 
                 ' The bound equals the last Case, so Case Else is never reached and Items holds 19

@@ -91,7 +91,6 @@ Partial Public Class NSDSystemTableWrite
 
             Dim FileInfo As NSDDataFile.NSD_DataFileInfo
             Dim Str_FolderName As String
-            Dim Str_FileName As String
             Dim Str_Extension As String
             Dim Str_DotChars As String
             Dim Int_CheckMax As Integer
