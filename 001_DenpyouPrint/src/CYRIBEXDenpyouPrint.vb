@@ -551,7 +551,6 @@ Public Class NSDDenpyouPrint
             '項目印刷
             '--------------------------
             intLoc_VCnt = 0
-            Dim BlnLoc_Quit As Boolean = False
             Select Case Mdl_SystemMain.ClsPub_Denpyou_PRunInfo(IntCls_DenpyouKind).Int_Mode
                 Case NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_SettingCheck  '設定チェック（サンプルを使用して印刷パターンの設定で印刷ができるかどうかをチェックする）
                     Dim tmpItemName As String = Nothing
@@ -1296,8 +1295,6 @@ Public Class NSDDenpyouPrint
             Dim ClsLoc_Line(0 To 1) As System.Drawing.PointF
             Dim ClsLoc_Line2(0 To 1) As System.Drawing.PointF
             Dim sngLocY As Single = (SngVal_Y / 6) * 25.4 + SngVal_HoseiY            'm->ﾐﾘ:SngVal_X, SngVal_HoseiX 'ﾐﾘ単位を単位に合わせる:SngVal_Y, SngVal_HoseiY  
-
-            Dim sngLocHight As Single = (4.233333333333333 * SngVal_Height) / 2            'ﾐﾘ単位を単位に合わせる:35(ﾐﾘ)→ｲﾝﾁ 4.233333
 
             Dim sngLoc_CutWidth As Single
             Dim sngLoc_CutHight As Single

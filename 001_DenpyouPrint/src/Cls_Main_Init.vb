@@ -85,8 +85,6 @@ Public Class Cls_Main_Init
             ' Syocode and Syori form the extension. For example, Tbl_PBInfo gives
             ' "V3_PBInfo01.NSD" and "V3_PBInfo01_SManagement.NSD".
             Syocode = "."
-            Dim IntCnt_TempField As Integer = 0
-            Dim StrAry_TempField() As String = Nothing
             Dim DFileInfo As NSDDataFile.NSD_DataFileInfo
             Dim FileClassAry() As System.Type
             Dim StrTblName As String

@@ -263,13 +263,9 @@ Public Class Dialog_SetPrinter
             End If
 
             Dim StrPrinterName As String = Nothing
-            Dim IntSelectedIndex As Integer = 0
-            Dim IntIndex As Integer = -1
             ' プリンタをコンボボックスに追加する
             With Me.Cmb_PrinterName
                 .Items.Clear()
-                IntSelectedIndex = 0
-                IntIndex = -1
 
                 ' The blank first entry means "no printer". SetPrinter treats index 0 or -1 as
                 ' none, and a pattern without a printer name selects it.
@@ -692,7 +688,6 @@ Public Class Dialog_SetPrinter
     End Sub
     Private Sub ResetPaperSize()
         Dim IntIndex As Integer
-        Dim IntIndexSelect As Integer
         Dim IntIndexSelectKind As Integer
         Dim ObjPaperSize As System.Drawing.Printing.PaperSize
 
@@ -701,7 +696,6 @@ Public Class Dialog_SetPrinter
                 .Enabled = True
             End With
             With Me.Cmb_PaperKind
-                IntIndexSelect = -1
                 IntIndexSelectKind = -1
                 Dim StrSelectName As String = Me.Cls_SelectPrinterSettingInfoList.Str_PaperName
                 If .Items.Count <> 0 AndAlso .SelectedIndex <> -1 Then
@@ -985,7 +979,6 @@ Public Class Dialog_SetPrinter
         Dim DblSelectPaperWidth As Single
 
         Dim Sng_DlgPaperWidth As Single
-        Dim Sng_DlgPaperHight As Single
         Dim Lng_GetSelectPaperSizeIndex As Integer
         Dim Bln_DlgPaperAdd As Boolean
         Dim Lng_DlgPaperAddIndex As Integer
@@ -1086,7 +1079,6 @@ Public Class Dialog_SetPrinter
                                         Bln_DlgPaperAdd = False
                                         Lng_DlgPaperAddIndex = -1
 
-                                        Sng_DlgPaperHight = 0
                                         'これは、アプリケーションで定義された定型用紙を検索しています。
                                         If ObjNSDPrinterSetting.GetFormsList(StrPrinterName, _FORM_INFO_1, PrinterSetting.FORM.FORM_USER) Then
                                             If _FORM_INFO_1 IsNot Nothing Then

@@ -201,7 +201,6 @@ Partial Module Mdl_SystemMain
 
                                 Using OldClass3 As New Dialog_SetDataFolder
                                     Dim BlnRunContinue As Boolean
-                                    Dim BlnCopyEnd As Boolean = False
                                     Dim StrVerFolder As String = ""
 
                                     Dim StrProgramIniPath As String = ""
@@ -313,7 +312,6 @@ Partial Module Mdl_SystemMain
                                                     ' The system data folder is switched only after
                                                     ' every file was copied.
                                                     ClsPub_PgInfo.Str_SystemDataFolder = StrCopyPath
-                                                    BlnCopyEnd = True
                                                 End If
 
                                             End If
@@ -478,8 +476,6 @@ SkipSystemFunctionNo311:
         Dim BlnReturn As Boolean = False
 
         Try
-            Dim StrFileName As String() = Nothing
-
             Using OldClass As New NSDFile
                 IntCls_EventVal_GetFileListOneAdd = Nothing
                 ' The handlers are stored in module fields while the listing runs.
@@ -489,9 +485,6 @@ SkipSystemFunctionNo311:
                 IntCls_EventVal_GetFileListEnd = Nothing
                 IntCls_EventVal_GetFileListEnd = AddressOf GetFileListEnd_Callback
 
-                Dim ClsRens As ArrayList = Nothing
-
-                ClsRens = New ArrayList
                 ' If the listing cannot start, the wait loop below ends on its first pass.
                 If OldClass.GetFileList(StrVal_Folder, "*.NSD", True, IntCls_EventVal_GetFileListOneAdd, IntCls_EventVal_GetFileListOneFolderEnd, IntCls_EventVal_GetFileListEnd, False) = False Then
                     OldClass.StopGetFileList = True

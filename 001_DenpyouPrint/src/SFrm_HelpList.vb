@@ -749,7 +749,6 @@ Public Class SFrm_HelpList
         Dim IntFor As Integer
 
         Dim Cls_One As NSDSearchDataInfo.NSD_HelpSelsectDispInfo
-        Dim IntIndex As Integer
 
         Dim CtrlPos_MaxTop As Integer
 
@@ -764,7 +763,6 @@ Public Class SFrm_HelpList
                 ' Without search info, no rows are built and Cls_CtrlInfo.Cls_TextBox stays
                 ' Nothing, which the key handler checks.
                 If .SearchInfo Is Nothing Then Exit Sub
-                IntIndex = 0
                 For IntFor = 0 To .SearchInfo.Length - 1
                     ' Only keys whose first DispHelpList flag is set are listed. Int_Index keeps
                     ' the search info index so the selection maps back to FileInfo.SearchInfo.
@@ -1830,7 +1828,6 @@ NextExit3:
         Dim Int_SearchStyleSmall() As NSDDataFile.NSD_SEARCH_GET_STYLE
         Dim Int_SearchCount As Integer
         Dim BlnVal As Boolean
-        Dim BlnUse As Boolean
         Dim Dny_DataDummy() As String
         Dim ObjDny_Data() As Object
         Dim IntIndex As Integer
@@ -1866,7 +1863,6 @@ NextExit3:
                 SetEnabled_SearchCtrl(False)
 
                 '項目を作成し、セット
-                BlnUse = True
                 IntCnt_Control = 0
 
                 'リストのクリア

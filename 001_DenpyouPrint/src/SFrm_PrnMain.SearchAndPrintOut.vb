@@ -528,8 +528,6 @@ Partial Public Class SFrm_PrnMain
 
                 Dim I_Cls_Labo_Denpyou As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Nothing
 
-                Dim O_Dod_Info As ListViewItem = Nothing
-
                 Dim dataTypeNumIndex As Integer = 0 '伝票種類番号
                 Dim intDataType As Integer = 0 '伝票種類
 

@@ -196,7 +196,6 @@ Partial Class SFrm_PrnMain
             '検索情報分の入力ボックス、テキストボックス、ヘルプボタンを保持する変数クラスを準備
             '２回めで昔のやつがあったら書き直す
             Cls_CtrlInfo.Cls_TextBox = New NSDTextBox(9) {}
-            Dim TxtTopLine As Integer = 0
             Dim MaxShowCount As Integer = 0
             Dim IsShowed As Boolean = False
             ' Ten boxes split into five pairs: index cnt is the start field and cnt + 5 is its end
