@@ -345,16 +345,16 @@ Public Class NSDDate
                 If StrL_FormatString.StartsWith("A ") OrElse StrL_FormatString.StartsWith("B ") Then StrL_FormatString = StrL_FormatString.Substring(2)
 
                 'カルチャー設定作成
-                Dim KungFu As New Globalization.CultureInfo("ja-JP", True)
+                Dim L_JapaneseCultureInfo As New Globalization.CultureInfo("ja-JP", True)
                 '和暦を設定するためのカレンダーをセット
-                KungFu.DateTimeFormat.Calendar = New Globalization.JapaneseCalendar
+                L_JapaneseCultureInfo.DateTimeFormat.Calendar = New Globalization.JapaneseCalendar
 
                 ' The calendar is applied through the culture overload, which puts this ja-JP
                 ' culture on the thread, so "gg" yields the era name and "yy" the year within
                 ' the era rather than the Gregorian year. Assigning JapaneseCalendar works
                 ' only because it is one of the optional calendars of ja-JP; a calendar not in
                 ' that list makes the setter throw.
-                StrL_RetDay = DateFormat(DateVal_Day, StrL_FormatString, KungFu)
+                StrL_RetDay = DateFormat(DateVal_Day, StrL_FormatString, L_JapaneseCultureInfo)
 
                 '和暦(略)が指定してあった場合。
                 If StrVal_FormatString.StartsWith("和暦B") Then
