@@ -77,7 +77,6 @@ Public Class Dialog_SettingFileDetailSub1
                 .DisplayMember = "Display"
                 .Items.Clear()
 
-                Dim strBuffer As String = Nothing
                 Dim i As Integer
                 'アイテムの名称＋書式の文字数を求める
                 For i = 0 To Cls_DS_RFNI.ItemList.Count - 1

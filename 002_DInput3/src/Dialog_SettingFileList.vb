@@ -121,7 +121,6 @@ Public Class Dialog_SettingFileList
                 If Cls_SettingFileList.Cls_ItemList IsNot Nothing Then
                     Dim IntLoopCounter As Integer
 
-                    Dim StrWk As String = Nothing
                     For IntLoopCounter = 0 To Cls_SettingFileList.Cls_ItemList.Length - 1 Step 1
                         ' Row i of LV_FM_01 always mirrors Cls_ItemList(i); the move, edit and
                         ' delete handlers rely on this index match.

@@ -159,7 +159,6 @@ Public Class Dialog_SettingReadDataStyle
                         Call DenpyouData_SelectedItemInfo_Disposed()
                     Else
                         Dim ClsT_ItemInfo() As NSD_DenpyoDataInfo.ItemInfo = Nothing
-                        Dim IntT_DisplayIndex As Integer = 0
 
                         With DGV_1
                             ' The result is indexed by DisplayIndex, so the saved order follows
@@ -463,7 +462,6 @@ Public Class Dialog_SettingReadDataStyle
                         .Columns(IntI_Loop1).SortMode = DataGridViewColumnSortMode.NotSortable
 
                         '* サンプルデータの代入
-                        Dim StrT_SampleData As String = Nothing
                         For IntI_Loop2 As Integer = 0 To .RowCount - 1
                             ' Sample rows are numbered from 1.
                             .Rows(IntI_Loop2).Cells(IntI_Loop1).Value = Me.GetSampleDataValue(Me.Cls_DenpyouData_SelectedItemInfo(IntI_Loop1), IntI_Loop2 + 1, Nothing, Nothing)
@@ -744,9 +742,7 @@ Public Class Dialog_SettingReadDataStyle
                     '* 読み込みに成功したらチェンジ
                     Call Change_StdChange(True)
 
-                    Dim IntT_ColumnsCount As Integer = 0
                     Dim StrT_Title As String = Nothing
-                    Dim StrT_Data2 As String = Nothing
 
                     With DGV_1
                         .ColumnCount = StrT_Data.Length
@@ -795,7 +791,6 @@ Public Class Dialog_SettingReadDataStyle
                         ' Freezing row 0 keeps the selector row in view while the data scrolls.
                         .Rows(0).Frozen = True
                         .ReadOnly = False
-                        IntT_ColumnsCount = .ColumnCount
                     End With
 
 
@@ -1335,7 +1330,6 @@ Public Class Dialog_SettingReadDataStyle
                                 If .RowCount = 0 Then .RowCount = 10
 
                                 '* サンプルデータの代入
-                                Dim StrT_SampleData As String = Nothing
                                 For IntI_Loop2 As Integer = 0 To .RowCount - 1
                                     .Rows(IntI_Loop2).Cells(WKIntI1 - 1).Value = Me.GetSampleDataValue(Me.Cls_DenpyouData_SelectedItemInfo(WKIntI1 - 1), IntI_Loop2 + 1, Nothing, Nothing)
                                 Next

@@ -164,8 +164,6 @@ Partial Public Class Form1
     Private Sub DataRead(BlnVal_Print As Boolean, IntVal_PrintPattern As Int32,
                          Optional StrVal_PrintDataFile() As String = Nothing)
 
-        Dim BlnVal_Print_System As Boolean = True
-
         Try
             Dim Cls_Denpyou = Cls_NowDenpyouKind
             Cls_Denpyou.Cls_RunInfo.Int_PatternNo = IntVal_PrintPattern

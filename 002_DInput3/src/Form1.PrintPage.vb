@@ -68,7 +68,6 @@ Partial Public Class Form1
             End Select
 
             Dim IntCon_Item As Integer = 0
-            Dim BlnCon_SettingErr As Boolean = False
 
             '-------------------------------------
             '設定時動作モード判定

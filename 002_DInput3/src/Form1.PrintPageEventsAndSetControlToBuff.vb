@@ -251,14 +251,11 @@ Partial Public Class Form1
         ' exit, including an exception.
         Dim cultureInfo As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
 
-        Dim ClsPNSDCalcInfo As NSDClass.NSD_CalcInfo
-
         ' The thread runs under InvariantCulture inside this block, so any culture-sensitive
         ' conversion done by GetDateTime here does not follow the user's regional settings.
         Try
             'システムの日付を切り替える
             System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
-            ClsPNSDCalcInfo = New NSDClass.NSD_CalcInfo
             Dim ClsPCtrlInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo
             '伝票対ごとの割り振り
             '年月日

@@ -813,9 +813,6 @@ Partial Public Class Form1
                 End With
             End If
 
-            'タブサイズ取得
-            Dim tabTextSize As Size = objTabControl.ItemSize
-
             '文字列の表示色設定
             Using tabTextBrush As Brush = New SolidBrush(Color.Black _
                     ), tabBgBrush As Brush = New SolidBrush(objTabControl.TabPages(e.Index).BackColor) _

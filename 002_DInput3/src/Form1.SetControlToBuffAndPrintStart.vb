@@ -251,7 +251,6 @@ Partial Public Class Form1
         Dim CultureBackup As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
         Try
             System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
-            Dim ClsCalc As New NSDClass.NSD_CalcInfo
             ' Item 5 of Cmb_DenpyouKind must hold the general waste slip's control info; the same
             ' position rule applies as for the construction slip.
             Dim loc_DenpyouKind As Integer = 5
