@@ -170,9 +170,6 @@ Public Class Dialog_Backup
                             End Select
                         End If
 
-                        'ファイルリストをクリア
-                        Dim StrLocal_FileList() As String = Nothing
-
                         'バックアップ/復元フォルダ取得
                         Dim StrLocl_Folder As String = Txt_Folder.Text
                         ' The trailing separator is stripped so the name test below compares like
@@ -821,8 +818,6 @@ Public Class Dialog_Backup
         Try
             'キャンセルしたか
             BlnCls_StopFlag = False
-
-            Dim StrLocal_GetFileName() As String = Nothing
 
             Using Cls_NSD_File As New NSDFile
 

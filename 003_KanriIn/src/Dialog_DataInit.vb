@@ -59,7 +59,6 @@ Public Class Dialog_DataInit
                 ControlEnabled(False)
 
                 Dim StrLocal_Msg As String = Nothing
-                Dim InitFileInfo_TableName As NSDDataFile.NSD_DataFileInfoName = Nothing
                 If (RB_Client.Checked = BlnChk_ReturnStatus) Then
                     '--------------------------------------------
                     '

@@ -43,24 +43,13 @@ Public Class Dialog_DenpyouMove
 
             With LV_List1
 
-                Dim Int_New As Integer = -1
                 Dim Int_Count As Integer = 0
-
-                Dim Int_IndexNo_Save As Integer = -1
 
                 Dim Int_IndexNo As Integer = -1
 
-                Dim Int_GroupNo_New As Integer = -1
-                Dim Int_GroupNo_Save As Integer = -1
-
                 Dim TP_TableFieldName As NSDSystemTableWrite.NSD_PG_TableFieldInfo = Nothing
 
-                Int_New = -1
                 Int_Count = 1
-                Int_IndexNo_Save = -1
-
-                Int_GroupNo_New = -1
-                Int_GroupNo_Save = -1
 
                 ' Walks from the bottom so Int_Count holds the number of rows between a checked
                 ' row and the next checked row below it. A checked row gets that distance and an
@@ -130,7 +119,6 @@ Public Class Dialog_DenpyouMove
             Dim Int_Loop3 As Integer
 
             Dim Str_DisplayData As String
-            Dim Str_DogDataYear As String
             Dim TP_NSD_DataFileInfoName As NSDDataFile.NSD_DataFileInfoName
 
             ' Created once per dialog; FormClosed disposes it.
@@ -174,7 +162,6 @@ Public Class Dialog_DenpyouMove
                             For Int_Loop3 = Int_Loop2 To Int_Max
                                 Str_DisplayData = ClsPub_DataFile.UseTableName(Int_Loop1).Name.Clone
 
-                                Str_DogDataYear = "登録"
                                 ' A table with several data styles skips style 0 and adds one
                                 ' entry per style from 1 to Int_Max. A single-style table gives
                                 ' one entry with DataStyleNo 0.
@@ -322,12 +309,8 @@ Public Class Dialog_DenpyouMove
                 Dim Int_GroupNo As Integer = -1
                 Dim Int_SubMenu As Integer = -1
                 Dim Int_FirstName As Integer = 1
-                Dim Int_New As Integer = -1
                 For Int_Loop1 As Integer = 0 To .List.Length - 1
 
-                    If Int_Loop1 = 6 Then
-                        Int_New = 0
-                    End If
                     Int_Index = TP_CM_MoveInfo_List.List(Int_Loop1).IntCls_IndexNo
                     Str_ControlName = Cls_SystemTableWrite(IntCls_TableNo, IntCls_DataStyleNo + 1).Items(Int_Index).Str_Name
                     Int_GroupNo = Cls_SystemTableWrite(IntCls_TableNo, IntCls_DataStyleNo + 1).Items(Int_Index).Int_GroupNo
@@ -740,10 +723,6 @@ Public Class Dialog_DenpyouMove
 
         With LV_List1
             For Int_Loop1 As Integer = .Items.Count - 1 To 0 Step -1
-                Dim Int_Aa As Integer = -1
-                If Int_Loop1 = 1 Then
-                    Int_Aa = -1
-                End If
 
                 Dim Lvi As ListViewItem = .Items(Int_Loop1)
                 Dim Itm As NSD_PG_Item = CType(Lvi.Tag, NSD_PG_Item)

@@ -228,7 +228,6 @@ Public Class Dialog_ItemIme
                   MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Question, _
                              MessageBoxDefaultButton.Button1, Nothing) = Windows.Forms.DialogResult.No Then Exit Sub
             End If
-            Dim StrLine As String = Nothing
             ' SetControl returns False on any exception. A failure leaves edit mode on, and the
             ' edits stay in the grid.
             If SetControl(False) = False Then

@@ -766,7 +766,6 @@ Public Class Dialog_ReadOtherSystemData
                 Else
                     Dim IntLoop As Integer = 0
                     Dim StrTitle As String = Nothing
-                    Dim StrDelim As String = Nothing
 
                     With DGV_Data
 
@@ -1040,7 +1039,6 @@ Public Class Dialog_ReadOtherSystemData
                         IntCls_SelectedIndex(IntLoop) = -1
                     End If
                 Next
-                Dim IntTmp As Integer = IntCls_SelectedIndex(cmb.SelectedIndex)
                 If IntCls_SelectedIndex(cmb.SelectedIndex) <> -1 Then
                     Me.DGV_Data.Rows(0).Cells(IntCls_SelectedIndex(cmb.SelectedIndex)).Value = Nothing
                 End If
