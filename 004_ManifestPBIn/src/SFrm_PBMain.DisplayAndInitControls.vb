@@ -15,11 +15,9 @@ Partial Public Class SFrm_PBMain
     '**************************************************************************
     Private Sub Disp_SearchData(ByVal IntVal_SearchStyle As NSD_PG_SearchDataNoStyle, ByVal IntVal_DataNo As Integer)
         Dim Cls_SearchInfo As NSDDataFile.NSD_SEARCH_DATA_NAME_INFO
-        Dim E_SD_RD As NSDDataFile.NSD_SEARCH_GET_DATA_RESULT
         Dim lngCls_RecodeNo As Long
         Dim BlnSet_Search As Boolean
         Dim BlnRead_Data As Boolean
-        Dim BlnData_Ok As Boolean
         Dim DTbl_PBInputInfo As Object
         Dim Str_DispInputData() As Object
 
@@ -32,12 +30,10 @@ Partial Public Class SFrm_PBMain
             '選択中のサーチキー情報取得
             Cls_SearchInfo = Cls_FileInfo.SearchInfo(IntCls_SearchInfoNo)
 
-            E_SD_RD = NSDDataFile.NSD_SEARCH_GET_DATA_RESULT.RESULT_UNKNOWN
             lngCls_RecodeNo = 0
 
             BlnSet_Search = False
             BlnRead_Data = False
-            BlnData_Ok = False
 
             ' With no cached key list, the key is fetched from the data file. Otherwise the cached
             ' list is indexed directly.

@@ -367,7 +367,6 @@ Partial Public Class SFrm_PBMain
     Private Sub SetSearchKeyName()
         Dim Int_I As Integer
         Dim Int_J As Integer
-        Dim Int_FieldNameCount As Integer
         Dim Int_FieldNameMax As Integer
 
         Try
@@ -381,7 +380,6 @@ Partial Public Class SFrm_PBMain
                     Exit Sub
                 End If
 
-                Int_FieldNameCount = 0
                 For Int_I = 0 To .SearchInfo.Length - 1
 
                     ' Only keys flagged in DispHelpList(0) go into the combo box. Int_Index keeps

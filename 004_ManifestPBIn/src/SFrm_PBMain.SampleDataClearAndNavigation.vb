@@ -366,7 +366,6 @@ Partial Public Class SFrm_PBMain
 
                     'DataFileに書き込み
                     If k = 697 Then
-                        Dim IntTmp As Integer = 0
                         BlnPub_DebugOn = True
                         BlnPub_DebugOn2 = False
                     Else

@@ -108,7 +108,6 @@ Partial Public Class SFrm_PBMain
     Private Function GetSearchDataList() As Long
         Dim RtnRecNo As Long = 0
         Try
-            Dim SearchCheck As Boolean = True
             Dim KeyCnt As Integer = 0
 
             Try
@@ -221,7 +220,7 @@ Partial Public Class SFrm_PBMain
                     Dim Objects() As Object = New Object(1) {}
                     Objects(0) = ClsPub_DataFile.SetDataClassSearchKeyData(Cls_FileInfo, SearchFieldsInfo(0))
                     Objects(1) = ClsPub_DataFile.SetDataClassSearchKeyData(Cls_FileInfo, SearchFieldsInfo(1))
-                    Dim Argument_Info As New NSDDataFile.NSD_SEARCH_ARGUMENT_INFO
+                    Dim Argument_Info As NSDDataFile.NSD_SEARCH_ARGUMENT_INFO
 
                     Argument_Info = ClsPub_DataFile.GetArgumentInfo(Cls_FileInfo, IntCls_SearchInfoNo, 0, Objects(0), Cls_SearchInfo, Objects(1), -1)
 
