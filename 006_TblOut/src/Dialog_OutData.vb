@@ -304,7 +304,6 @@ Public Class Dialog_OutData
         ' The result stays False unless the whole page was built without an exception.
         OutSearchData = False
         Try
-            Dim lngKeyCount As Integer
             Dim lngKeysCount As Integer
             Dim lngItemCount As Integer
             Dim DataRow As DataGridViewRow
@@ -316,10 +315,8 @@ Public Class Dialog_OutData
             Dim OutCount As Integer
             Dim IntTitleCount As Integer
             Dim lngDataCount As Integer
-            Dim lngMeisaiCount As Integer
             Dim StartNo As Integer
 
-            lngKeyCount = 0
             lngKeysCount = 0
             lngItemCount = 0
 
@@ -362,7 +359,6 @@ Public Class Dialog_OutData
                         OutCount = (IntVal_PageNo - 1) * ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_DispOut_OutCount
                         ReadCount = 0
                         DataCount = 0
-                        lngMeisaiCount = 1
                         BlnLoop = False
                         StartNo = 0
                         ' The key lists are treated as one continuous run of records. DataCount

@@ -26,10 +26,8 @@ Public Class Dialog_SelectOutItem
 		'********************************************
 		'機能：OKボタンクリック処理
 		'********************************************
-		Dim IntLocalVal_SelectItemCnt As Integer			'選択されたアイテム数
 		Dim IntLocalVal_AddCnt As Integer					'追加カウント
 		Try
-			IntLocalVal_SelectItemCnt = 0
 			With LB_Item
 				'選択されているインデックス数分移し変わる
 				If .SelectedItems.Count <> 0 Then

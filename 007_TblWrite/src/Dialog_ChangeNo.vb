@@ -46,7 +46,6 @@ Public Class Dialog_ChangeNo
                 Exit Sub
             End If
             'データロック
-            Dim Flag_NextNG As Boolean = False
             ' The change count read now is compared with the one captured when the dialog loaded.
             ' A mismatch means the record was changed elsewhere in the meantime, so nothing is
             ' written.
