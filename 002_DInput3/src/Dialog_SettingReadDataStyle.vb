@@ -1314,28 +1314,28 @@ Public Class Dialog_SettingReadDataStyle
                                 ' i keeps matching item i of Cls_DenpyouData_SelectedItemInfo.
                                 ' Only DisplayIndex moves it.
                                 .ColumnCount += 1
-                                Dim WKIntI1 As Integer = .ColumnCount
+                                Dim IntT_ColumnCount As Integer = .ColumnCount
 
-                                .Columns(WKIntI1 - 1).HeaderText = Cls_DenpyouData_SelectedItemInfo(WKIntI1 - 1).Name
-                                If Cls_DenpyouData_SelectedItemInfo(WKIntI1 - 1).Name = Me.StrCls_DummyName Then
-                                    .Columns(WKIntI1 - 1).Name = .Columns(WKIntI1 - 1).HeaderText + Int64Cls_DummyCount.ToString()
+                                .Columns(IntT_ColumnCount - 1).HeaderText = Cls_DenpyouData_SelectedItemInfo(IntT_ColumnCount - 1).Name
+                                If Cls_DenpyouData_SelectedItemInfo(IntT_ColumnCount - 1).Name = Me.StrCls_DummyName Then
+                                    .Columns(IntT_ColumnCount - 1).Name = .Columns(IntT_ColumnCount - 1).HeaderText + Int64Cls_DummyCount.ToString()
                                     Int64Cls_DummyCount += 1
                                 Else
-                                    .Columns(WKIntI1 - 1).Name = .Columns(WKIntI1 - 1).HeaderText
+                                    .Columns(IntT_ColumnCount - 1).Name = .Columns(IntT_ColumnCount - 1).HeaderText
                                 End If
-                                .Columns(WKIntI1 - 1).Tag = Cls_DenpyouData_SelectedItemInfo(WKIntI1 - 1)
-                                .Columns(WKIntI1 - 1).SortMode = DataGridViewColumnSortMode.NotSortable
+                                .Columns(IntT_ColumnCount - 1).Tag = Cls_DenpyouData_SelectedItemInfo(IntT_ColumnCount - 1)
+                                .Columns(IntT_ColumnCount - 1).SortMode = DataGridViewColumnSortMode.NotSortable
                                 ' Rows can be created only after the first column exists. Ten rows
                                 ' of sample data are shown.
                                 If .RowCount = 0 Then .RowCount = 10
 
                                 '* サンプルデータの代入
                                 For IntI_Loop2 As Integer = 0 To .RowCount - 1
-                                    .Rows(IntI_Loop2).Cells(WKIntI1 - 1).Value = Me.GetSampleDataValue(Me.Cls_DenpyouData_SelectedItemInfo(WKIntI1 - 1), IntI_Loop2 + 1, Nothing, Nothing)
+                                    .Rows(IntI_Loop2).Cells(IntT_ColumnCount - 1).Value = Me.GetSampleDataValue(Me.Cls_DenpyouData_SelectedItemInfo(IntT_ColumnCount - 1), IntI_Loop2 + 1, Nothing, Nothing)
                                 Next
                                 '表示位置の設定
                                 If IntT_ColumnIndex <> -1 Then
-                                    .Columns.Item(WKIntI1 - 1).DisplayIndex = IntT_ColumnIndex
+                                    .Columns.Item(IntT_ColumnCount - 1).DisplayIndex = IntT_ColumnIndex
                                     IntT_ColumnIndex += 1
                                 End If
                             Next
@@ -1950,14 +1950,14 @@ Public Class Dialog_SettingReadDataStyle
     Private Sub TabControl_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl1.DrawItem
         '* タブのタイトルを纏めて中央にする
         Try
-            Dim DRD As TabControl = DirectCast(sender, TabControl)
+            Dim Cls_SenderTabControl As TabControl = DirectCast(sender, TabControl)
 
             'タブに表示するタイトルを取得
-            Dim tabName As String = DRD.TabPages(e.Index).Text
+            Dim tabName As String = Cls_SenderTabControl.TabPages(e.Index).Text
 
             '描画するブラシを決定
             Using stringBrush As New SolidBrush(Color.Black),
-                  sitabNameBrush As New SolidBrush(DRD.TabPages(e.Index).BackColor)
+                  sitabNameBrush As New SolidBrush(Cls_SenderTabControl.TabPages(e.Index).BackColor)
                 'タブのタイトルの書式を指定
                 Using sf As New StringFormat()
                     sf.Alignment = StringAlignment.Center
