@@ -262,11 +262,8 @@ Partial Public Class NSDDataFile
                     ClsPrv_DataFileInfoSearch = New SortedList(SearchInfo)
                 End If
 
-                SearchWorkInfo = New NSD_SEARCH_DATA_INFO
-                ReDim SearchWorkInfo.Item(0)
-                SearchWorkInfo.Item(0) = ClsVal_DataFileInfo.Name
-                ' A name that is already registered was turned away above, before the entries
-                ' were stored.
+                ' The key built for the check above is the one stored; a name that is already
+                ' registered was turned away there, before the entries were stored.
                 ClsPrv_DataFileInfoSearch.Add(SearchWorkInfo, ClsVal_DataFileInfo.FileNo)
 
                 SetFileInfo = True
