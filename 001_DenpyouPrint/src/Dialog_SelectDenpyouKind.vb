@@ -137,7 +137,7 @@ Public Class Dialog_SelectDenpyouKind
             End Select
 
         Catch ex As Exception
-            System.Windows.Forms.MessageBox.Show(ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            NSDMsgBox(ex.Message, MessageBoxButtons.OK, Me.Text, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Me)
         End Try
         ' Runs after the Try even when it failed, undoing the True call at the start.
         If Not ClsPub_DenpyouPrint Is Nothing Then

@@ -495,7 +495,7 @@ Partial Public Class SFrm_PrnMain
                 BlnCls_SearchStopCheck = True
             End If
         Catch ex As Exception
-            MessageBox.Show(Me, "印刷処理中にエラーが発生しました。" & vbCrLf & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            NSDMsgBox("印刷処理中にエラーが発生しました。" & vbCrLf & ex.Message, MessageBoxButtons.OK, Me.Text, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Me)
         Finally
         End Try
     End Sub
