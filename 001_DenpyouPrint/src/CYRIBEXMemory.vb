@@ -54,7 +54,7 @@ Public Class NSDMemory
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             Select Case IntVal_DataStyle
                                 Case NSDData.NSD_DATA_STYLE.STYLE_USHORT
-                                    ReturnObj = CUShort(tmpval(0))
+                                    ReturnObj = CUShort(tmpval(0) And &HFFFF)
 
                                 Case NSDData.NSD_DATA_STYLE.STYLE_SHORT
                                     ReturnObj = tmpval(0)
