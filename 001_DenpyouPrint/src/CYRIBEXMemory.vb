@@ -100,9 +100,9 @@ Public Class NSDMemory
                         Case NSDData.NSD_DATA_STYLE.STYLE_STRING
 
                         Case NSDData.NSD_DATA_STYLE.STYLE_BOOLEAN
-                            Dim tmpval As Double() = {0}
+                            Dim tmpval As Integer() = {0I}
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
-                            ReturnObj = tmpval(0)
+                            ReturnObj = (tmpval(0) <> 0)
 
                         Case NSDData.NSD_DATA_STYLE.STYLE_DATE
 
