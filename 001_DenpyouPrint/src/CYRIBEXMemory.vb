@@ -65,7 +65,7 @@ Public Class NSDMemory
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             Select Case IntVal_DataStyle
                                 Case NSDData.NSD_DATA_STYLE.STYLE_UINTEGER
-                                    ReturnObj = CUInt(tmpval(0))
+                                    ReturnObj = CUInt(tmpval(0) And &HFFFFFFFFL)
 
                                 Case NSDData.NSD_DATA_STYLE.STYLE_INTEGER
                                     ReturnObj = tmpval(0)
@@ -76,7 +76,7 @@ Public Class NSDMemory
                             Marshal.Copy(UsingPointer, tmpval, 0, 1)
                             Select Case IntVal_DataStyle
                                 Case NSDData.NSD_DATA_STYLE.STYLE_ULONG
-                                    ReturnObj = tmpval(0)
+                                    ReturnObj = BitConverter.ToUInt64(BitConverter.GetBytes(tmpval(0)), 0)
 
                                 Case NSDData.NSD_DATA_STYLE.STYLE_LONG
                                     ReturnObj = tmpval(0)
@@ -118,7 +118,7 @@ Public Class NSDMemory
                                     ReturnObj = tmp(0)
 
                                 Case NSDData.NSD_DATA_STYLE.STYLE_UINT16
-                                    ReturnObj = CUShort(tmp(0))
+                                    ReturnObj = CUShort(tmp(0) And &HFFFF)
                             End Select
                         Case NSDData.NSD_DATA_STYLE.STYLE_INT32, NSDData.NSD_DATA_STYLE.STYLE_UINT32
                             Dim tmp As Int32() = {0I}
@@ -128,7 +128,7 @@ Public Class NSDMemory
                                     ReturnObj = tmp(0)
 
                                 Case NSDData.NSD_DATA_STYLE.STYLE_UINT32
-                                    ReturnObj = CUInt(tmp(0))
+                                    ReturnObj = CUInt(tmp(0) And &HFFFFFFFFL)
                             End Select
                         Case NSDData.NSD_DATA_STYLE.STYLE_INT64, NSDData.NSD_DATA_STYLE.STYLE_UINT64
                             Dim tmp As Int64() = {0L}
@@ -138,7 +138,7 @@ Public Class NSDMemory
                                     ReturnObj = tmp(0)
 
                                 Case NSDData.NSD_DATA_STYLE.STYLE_UINT64
-                                    ReturnObj = CULng(tmp(0))
+                                    ReturnObj = BitConverter.ToUInt64(BitConverter.GetBytes(tmp(0)), 0)
                             End Select
 
                         Case NSDData.NSD_DATA_STYLE.STYLE_INTPTR, NSDData.NSD_DATA_STYLE.STYLE_UINTPTR
