@@ -111,8 +111,9 @@ Partial Public Class NSDClass
             Public Int_ParentIndex As Integer = -1
 
             ''' <summary>
-            ''' This is set once the entry has been rescaled. Entries already set are skipped by
-            ''' SetStateStyle and by the parent-first step in SetOneStateStyle.
+            ''' This is set once the entry has been rescaled and cleared by SetStateStyle before each
+            ''' pass. Entries already set are skipped by SetStateStyle and by the parent-first step in
+            ''' SetOneStateStyle.
             ''' </summary>
             Public Bln_Change As Boolean = False
 
@@ -334,6 +335,7 @@ Partial Public Class NSDClass
                     ' SetOneStateStyle puts each recorded anchor back after SetBounds.
                     StdState = CType(Cls_StateList(ListCount), ControlState)
                     StdState.Ctrl.Anchor = AnchorStyles.Top Or AnchorStyles.Left
+                    StdState.Bln_Change = False
                 Next
 
                 '   フォームのサイズ
