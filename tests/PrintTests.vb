@@ -281,7 +281,7 @@ Public Class PrintTests
         Assert.Equal("15", ClsPPI.EntryItems(115).Str_PrintData)
     End Sub
 
-    ''' <summary>表示サイズ(NSD_ControlStateInfo): 2 度目の変更でもコントロールが新しい倍率になる</summary>
+    ''' <summary>表示サイズ(NSD_ControlStateInfo): 2 度目の変更でもコントロールが新しい倍率になり、倍率は指定の種別のものが返る</summary>
     <Fact>
     Public Sub ScreenSizeChangesAgain()
         Using FrmSize As New Form With {.Size = New Size(400, 300)}, BtnSize As New Button With {.Bounds = New Rectangle(10, 10, 100, 30)}
@@ -292,6 +292,7 @@ Public Class PrintTests
             Assert.Equal(129, BtnSize.Width)
             ClsState.SetStateStyle(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_NORMAL)
             Assert.Equal(100, BtnSize.Width)
+            Assert.Equal(1.29F, ClsState.GetStateRate(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_LARGE))
         End Using
     End Sub
 

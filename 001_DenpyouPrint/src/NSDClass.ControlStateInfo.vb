@@ -271,7 +271,7 @@ Partial Public Class NSDClass
             Dim RtnSng As Single = 1.0F
 
             Try
-                Select Case IntCls_StateStyle
+                Select Case IntVal_StateStyle
                     Case NSD_CONTROL_STATE_STYLE.STATE_NORMAL
                         RtnSng = 1.0F
                     Case NSD_CONTROL_STATE_STYLE.STATE_MIDDLE
