@@ -737,9 +737,11 @@ Partial Public Class NSDDataFile
 								EnumLocalVal_FileNoCloseStartFrom = NSD_FILE_NO.File_ClientManagement
 						End Select
 
-						ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom).Close()
-						ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom).Dispose()
-						ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom) = Nothing
+						If ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom) IsNot Nothing Then
+							ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom).Close()
+							ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom).Dispose()
+							ClsPrv_FileStream(EnumLocalVal_FileNoCloseStartFrom) = Nothing
+						End If
 					Next
 
 				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
