@@ -262,9 +262,11 @@ Partial Public Class NSDDataFile
 				' stays open for the next call.
 				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
 
-					ClsPrv_FileStream(0).Close()
-					ClsPrv_FileStream(0).Dispose()
-					ClsPrv_FileStream(0) = Nothing
+					If ClsPrv_FileStream(0) IsNot Nothing Then
+						ClsPrv_FileStream(0).Close()
+						ClsPrv_FileStream(0).Dispose()
+						ClsPrv_FileStream(0) = Nothing
+					End If
 
 			End Select
 		End Try
@@ -489,14 +491,18 @@ Partial Public Class NSDDataFile
 				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.OPEN_CLOSE
 					EnumLocalVal_FileNo = NSD_FILE_NO.File_Management
 
-					ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)).Close()
-					ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)).Dispose()
-					ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)) = Nothing
+					If ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)) IsNot Nothing Then
+						ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)).Close()
+						ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)).Dispose()
+						ClsPrv_FileStream(CInt(EnumLocalVal_FileNo)) = Nothing
+					End If
 
 				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
-					ClsPrv_FileStream(0).Close()
-					ClsPrv_FileStream(0).Dispose()
-					ClsPrv_FileStream(0) = Nothing
+					If ClsPrv_FileStream(0) IsNot Nothing Then
+						ClsPrv_FileStream(0).Close()
+						ClsPrv_FileStream(0).Dispose()
+						ClsPrv_FileStream(0) = Nothing
+					End If
 
 			End Select
 		End Try
@@ -747,9 +753,11 @@ Partial Public Class NSDDataFile
 				Case NSD_EACH_TIME_FILE_OPEN_CLOSE.NOT_CLIENT_CLOSE
 
 
-					ClsPrv_FileStream(0).Close()
-					ClsPrv_FileStream(0).Dispose()
-					ClsPrv_FileStream(0) = Nothing
+					If ClsPrv_FileStream(0) IsNot Nothing Then
+						ClsPrv_FileStream(0).Close()
+						ClsPrv_FileStream(0).Dispose()
+						ClsPrv_FileStream(0) = Nothing
+					End If
 
 			End Select
 		End Try
