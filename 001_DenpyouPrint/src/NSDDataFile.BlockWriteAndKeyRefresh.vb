@@ -408,6 +408,8 @@ Check_DuplicationResult:
                     If AddOneSearchInfoData(ClsPrv_FileInfo(IntVal_FileNo), WriteClass, Int64Val_ReadWriteRecodeNo) = False Then
                         GoTo NO_CLOSE_END
                     End If
+                Else
+                    GoTo NO_CLOSE_END
                 End If
 
                 BlnRtn = True
