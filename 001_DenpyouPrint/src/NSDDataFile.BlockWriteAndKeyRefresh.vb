@@ -295,6 +295,8 @@ Check_DuplicationResult:
                     If AddOneSearchInfoData(ClsPrv_FileInfo(IntVal_FileNo(IntCount2)), ClsRef_Class(IntCount2), Int64Ref_WriteRecodeNo) = False Then
                         Exit Try
                     End If
+                Else
+                    Exit Try
                 End If
             Next
 
