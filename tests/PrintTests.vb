@@ -296,4 +296,19 @@ Public Class PrintTests
         End Using
     End Sub
 
+    ''' <summary>レイアウト設定で横位置を変えてパターンを切り替えても、キャンセルすれば伝票種類のレイアウトは元のまま</summary>
+    <Fact>
+    Public Sub LayoutCancelKeepsTheKindsLayout()
+        Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(0)
+        Dim SngX As Single = ClsKind.Cls_PPI_List(0).EntryItems(1).Sng_Print_Hosei_X
+        Using Dlg As New Dialog_PrnCoord With {.PrintLayOutInfoList = ClsKind.Cls_PPI_List.Clone, .InitPrintLayOutInfo = ClsKind.Cls_PPI_InitData.Clone, .RunInfo = ClsKind.Cls_RunInfo}
+            Run(Dlg, "Dialog_PrnCoord_Load", Dlg, EventArgs.Empty)
+            Dlg.DGV_Item.Rows(1).Cells(2).Value = "12.5"
+            Dlg.Cmb_Pattern.SelectedIndex = 1
+            Assert.Equal(12.5F, Dlg.PrintLayOutInfoList(0).EntryItems(1).Sng_Print_Hosei_X)
+            Dlg.Cancel_Button.PerformClick()
+        End Using
+        Assert.Equal(SngX, ClsKind.Cls_PPI_List(0).EntryItems(1).Sng_Print_Hosei_X)
+    End Sub
+
 End Class

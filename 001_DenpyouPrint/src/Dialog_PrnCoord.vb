@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Edits the print layout of one slip kind. The caller sets the pattern list, standard layout,
-''' printer settings and RunInfo through the properties before ShowDialog, and the dialog changes
-''' those objects in place.
+''' printer settings and RunInfo through the properties before ShowDialog. Each pattern shown is
+''' edited as a copy in the given array, which the caller takes back on OK; the other objects are
+''' changed in place.
 ''' </summary>
 Public Class Dialog_PrnCoord
 
@@ -128,8 +129,8 @@ Public Class Dialog_PrnCoord
     ''' <param name="e">引数情報</param>
     ''' <remarks></remarks>
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
-        ' Cancel rolls nothing back: switching patterns and the preview buttons have already
-        ' written the grid into the layout objects shared with the caller.
+        ' Switching patterns and the preview buttons have written the grid only into this dialog's
+        ' copies of the patterns, so the caller's layouts stay as they were.
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
 
@@ -584,8 +585,11 @@ Public Class Dialog_PrnCoord
 
             Cls_SelectPrinterPrintLayoutInfoList = Nothing
 
-            ' Only a reference is kept, so SetInputData writes straight into the array entry and,
-            ' through it, into the objects the caller supplied.
+            ' The array entry is replaced by a copy of the pattern and its items, so SetInputData
+            ' and the font and detail dialogs write into this dialog's array only, and the
+            ' objects the caller supplied keep their values until the caller takes the list on OK.
+            Cls_NSDPrinterPrintLayoutInfoList(IntPatternNo) = Cls_NSDPrinterPrintLayoutInfoList(IntPatternNo).Clone
+            Cls_NSDPrinterPrintLayoutInfoList(IntPatternNo).EntryItems = Array.ConvertAll(Cls_NSDPrinterPrintLayoutInfoList(IntPatternNo).EntryItems, Function(ClsItem) CType(ClsItem.Clone, NSDPrinterPrintInfo.NSDPPI_ItemInfo))
             Cls_SelectPrinterPrintLayoutInfoList = Cls_NSDPrinterPrintLayoutInfoList(IntPatternNo)
 
             With Cls_NSDPrinterPrintLayoutInfoList(IntPatternNo)
