@@ -1151,6 +1151,8 @@ Public Class Dialog_SetPrinter
                                                         '追加する用紙名はプリンターの用紙一覧にないです
                                                         If ObjNSDPrinterSetting.AddForm(StrPrinterName, StrBackupPaperName, SizeL, RecTL) Then
                                                             Bln_DlgLoopPaperAdd = True
+                                                            ' 追加した用紙を次の周で探せるよう、用紙の一覧をプリンターから作り直す
+                                                            ResetPaperSize()
                                                         End If
                                                     End If
                                                 End If
