@@ -299,4 +299,14 @@ Public Class PBInTests
         Assert.Equal({"登録しました。", "登録しました。", "同一の業種№が存在します。"}, LstMsg)
     End Sub
 
+    ''' <summary>8桁の№(単精度では丸まる値)の次の№は、その№に1を足した番号になる</summary>
+    <Fact>
+    Public Sub NextNumberAfterAnEightDigitNumberIsOneMore()
+        ClsPub_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo(NSDSystemTable.TableNo.Tbl_PBInfo) = 8
+        WriteOffice("16777217", "八桁")
+        Box("Txt_No").Text = Nothing
+        Run(Frm, "SetNewNoInputText")
+        Assert.Equal("16777218", Box("Txt_No").Text)
+    End Sub
+
 End Class

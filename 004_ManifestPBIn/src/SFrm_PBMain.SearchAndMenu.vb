@@ -386,8 +386,8 @@ Partial Public Class SFrm_PBMain
         Return RtnFlg
     End Function
 
-    Private Function GetLastNo() As Single
-        Dim I_Rtn As Single = 0
+    Private Function GetLastNo() As Double
+        Dim I_Rtn As Double = 0
         Try
             Dim KeyCnt As Integer = 0
             Dim Int_DataEnd As Integer = 0
@@ -481,8 +481,8 @@ Partial Public Class SFrm_PBMain
                             End If
                             ' The result is the largest number found across the three use kinds.
                             ' It stays 0 when no kind has any record; an error is passed to the caller.
-                            If I_Rtn < Convert.ToSingle(MaxNo) Then
-                                I_Rtn = Convert.ToSingle(MaxNo)
+                            If I_Rtn < Convert.ToDouble(MaxNo) Then
+                                I_Rtn = Convert.ToDouble(MaxNo)
                             End If
                         End If
                     End If
