@@ -274,4 +274,26 @@ Public Class KanriTests
         End Using
     End Sub
 
+    ''' <summary>データ用フォルダにある小さな .gz ファイルも、バックアップから復元すると同じ名前と中身で戻る</summary>
+    <Fact>
+    Public Sub RestoreBringsBackASmallGzFileUnderItsName()
+        Dim StrFolder As String = RegisterNewFolder()
+        Dim StrFile As String = IO.Path.Combine(StrFolder, "Memo.txt.gz")
+        Using StmFile As New IO.FileStream(StrFile, IO.FileMode.Create), StmGz As New IO.Compression.GZipStream(StmFile, IO.Compression.CompressionMode.Compress)
+            StmGz.Write({65, 66, 67}, 0, 3)
+        End Using
+        Dim BinOrg() As Byte = IO.File.ReadAllBytes(StrFile)
+        For Each IntKind As Integer In {0, 1}
+            If IntKind = 1 Then IO.File.Delete(StrFile)
+            Using Dlg As New KanriIn.Dialog_Backup
+                Run(Dlg, "Dialog_Backup_Load", Dlg, EventArgs.Empty)
+                Member(Of ComboBox)(Dlg, "Cmb_Kind").SelectedIndex = IntKind
+                Member(Of ComboBox)(Dlg, "Cmb_Contents").SelectedIndex = 0
+                Member(Of TextBox)(Dlg, "Txt_Folder").Text = StrFolder & "_bk"
+                RunAnswering(Dlg, "OK_Button_Click_Sub")
+            End Using
+        Next
+        Assert.Equal(BinOrg, IO.File.ReadAllBytes(StrFile))
+    End Sub
+
 End Class

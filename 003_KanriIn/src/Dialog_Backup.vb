@@ -355,13 +355,14 @@ Public Class Dialog_Backup
                                             Dim FilInfoLocal As IO.FileInfo = CType(Cls_FileList(Ira_File), IO.FileInfo)
 
                                             Dim BlnLocal_FileCopy As Boolean = False
-                                            ' Only files with 1024 < length < 4294967296 (2^32) go
-                                            ' through GZip and get ".gz" appended. A file of
-                                            ' exactly 1024 bytes or less, or of 4 GiB or more, is
-                                            ' copied unchanged. Restore picks decompression by the
-                                            ' ".gz" extension alone, so this rule and the check
-                                            ' there must stay in step.
-                                            If FilInfoLocal.Length < 4294967296 AndAlso 1024 < FilInfoLocal.Length Then
+                                            ' Only files with 1024 < length < 4294967296 (2^32), or
+                                            ' under 4 GiB and already named ".gz", go through GZip
+                                            ' and get ".gz" appended. Any other file of 1024 bytes
+                                            ' or less, or of 4 GiB or more, is copied unchanged.
+                                            ' Restore picks decompression by the ".gz" extension
+                                            ' alone, so this rule and the check there must stay in
+                                            ' step.
+                                            If FilInfoLocal.Length < 4294967296 AndAlso (1024 < FilInfoLocal.Length OrElse FilInfoLocal.Extension.ToUpper = "." & "gz".ToUpper) Then
                                                 '4GB未満のファイルは分割
                                                 '4GB以上は、API制限で圧縮結果の縮小のカウントが戻るため
                                                 BlnLocal_FileCopy = True
