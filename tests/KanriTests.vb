@@ -296,4 +296,20 @@ Public Class KanriTests
         Assert.Equal(BinOrg, IO.File.ReadAllBytes(StrFile))
     End Sub
 
+    ''' <summary>フォルダを開いた後に別の登録済みフォルダを登録すると、そのフォルダのデータのバージョンで確認される(新しければ断る)</summary>
+    <Fact>
+    Public Sub SwitchingFolderChecksTheNewFolderVersion()
+        Dim StrNewer As String = RegisterNewFolder()
+        Dim ClsRecode As New NSDDataFile.NSD_DATA_ManagementRecodeInfo
+        ClsPub_DataFile.ReadWrite_ManagementRecode(NSDDataFile.NSD_FILE_READ_WRITE.FILE_READ, ClsRecode)
+        ClsRecode.Int64_Version_Major += 1
+        ClsPub_DataFile.ReadWrite_ManagementRecode(NSDDataFile.NSD_FILE_READ_WRITE.FILE_WRITE, ClsRecode)
+        Dim StrOpen As String = RegisterNewFolder()
+        Using Frm As New KanriIn.SFrm_Main
+            Member(Of TextBox)(Frm, "Txt_DataFolder").Text = StrNewer
+            Assert.False(CBool(RunAnswering(Frm, "CreateDataFolder")))
+        End Using
+        Assert.Equal(StrOpen, ClsPub_DataFile.ServerFolder.FullName.TrimEnd(IO.Path.DirectorySeparatorChar))
+    End Sub
+
 End Class

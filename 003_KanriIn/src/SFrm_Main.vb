@@ -71,9 +71,9 @@ Public Class SFrm_Main
                 ' it, registration goes ahead with no prompt.
                 If Mdl_SystemMain.IsSystemIniFile(StrPara_DataFolder) = True Then
 
-                    ' The data file is opened here only if nothing opened it earlier. The
-                    ' management record can't be read without it.
-                    If ClsPub_DataFile Is Nothing Then
+                    ' The data file is opened here on the chosen folder unless it is open on that
+                    ' folder already, so the management record read below is that folder's own.
+                    If ClsPub_DataFile Is Nothing OrElse ClsPub_DataFile.ServerFolder.FullName <> New IO.DirectoryInfo(StrPara_DataFolder).FullName Then
                         If ClsPub_Table Is Nothing Then ClsPub_Table = New NSDSystemTable
 
                         StrLoc_DataFolder = StrPara_DataFolder
@@ -96,6 +96,9 @@ Public Class SFrm_Main
                                                 Nothing, MessageBoxIcon.Error, _
                                                 MessageBoxDefaultButton.Button1, Nothing)
 
+                        ' On a refusal the registered folder's data file is opened again, as the
+                        ' Tools menu uses it. AutoCheck is on only once a folder is registered.
+                        If Chk_DataFolder.AutoCheck = True Then Call SetInitDataFolder()
                         Exit Try
 
                     ElseIf ClsLoc_MngRecode.Int64_Version_Major < Mdl_SystemMain.IntPub64_DataVersion_Major Then
@@ -114,6 +117,7 @@ Public Class SFrm_Main
                         If Mdl_Msg.NSDMsgBox(StrLoc_WriteMsg, MessageBoxButtons.YesNo, Nothing, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, Nothing) = Windows.Forms.DialogResult.No Then
                             Call Mdl_Msg.NSDMsgBox("登録を中止しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, Nothing)
 
+                            If Chk_DataFolder.AutoCheck = True Then Call SetInitDataFolder()
                             Exit Try
                         End If
                     End If
