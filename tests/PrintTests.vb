@@ -253,10 +253,20 @@ Public Class PrintTests
     Public Sub ChosenPaperIsKeptByNameWhereRawKindIsZero()
         Dim ClsSetting As New NSDPrinterInfo.SettingInfo With {.Str_Name = "標準", .Str_PrinterName = Printing.PrinterSettings.InstalledPrinters(0), .Bln_PaperKind = True}
         Dim ObjPaper As Printing.PaperSize
+        ' キャンセルでは、パターンを切り替えた後でも呼出元の設定は変わらない
+        Using Dlg As New Dialog_SetPrinter With {.PrintSettingInfoList = {ClsSetting, CType(ClsSetting.Clone, NSDPrinterInfo.SettingInfo)}}
+            Run(Dlg, "Dialog_SetPrinter_Load", Dlg, EventArgs.Empty)
+            Dlg.Cmb_PaperKind.SelectedItem = Dlg.Cmb_PaperKind.Items.Cast(Of Printing.PaperSize).Where(Function(P) P.RawKind = 0).ElementAt(1)
+            Dlg.Cmb_Pattern.SelectedIndex = 1
+            Dlg.Cancel_Button.PerformClick()
+        End Using
+        Assert.Null(ClsSetting.Str_PaperName)
         Using Dlg As New Dialog_SetPrinter With {.PrintSettingInfoList = {ClsSetting}}
             Run(Dlg, "Dialog_SetPrinter_Load", Dlg, EventArgs.Empty)
             ObjPaper = Dlg.Cmb_PaperKind.Items.Cast(Of Printing.PaperSize).Where(Function(P) P.RawKind = 0).ElementAt(1)
             Dlg.Cmb_PaperKind.SelectedItem = ObjPaper
+            ' OK は選択中のパターン (ダイアログの写し) に書き込み、閉じると一覧は消されるので先に受け取る
+            ClsSetting = Dlg.PrintSettingInfoList(0)
             Run(Dlg, "OK_Button_Click", Dlg, EventArgs.Empty)
         End Using
         Using Dlg As New Dialog_SetPrinter With {.PrintSettingInfoList = {ClsSetting}}

@@ -401,8 +401,9 @@ Public Class Dialog_SetPrinter
                 Me.Cmb_Resolutions.Items.Clear()
             End If
             Me.Cls_SelectPrinterSettingInfoList = Nothing
-            ' This is a reference to the list entry, not a copy, so SetInputData writes straight
-            ' into the stored pattern.
+            ' The list entry is replaced by a copy, so SetInputData writes into this dialog's list
+            ' only and the caller's settings keep their values until the caller takes the list on OK.
+            Me.Cls_NSDPrinterSettingInfoList(IntSelectedIndex) = Me.Cls_NSDPrinterSettingInfoList(IntSelectedIndex).Clone
             Me.Cls_SelectPrinterSettingInfoList = Me.Cls_NSDPrinterSettingInfoList(IntSelectedIndex)
 
             With Me.Cls_NSDPrinterSettingInfoList(IntSelectedIndex)
