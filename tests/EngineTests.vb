@@ -37,6 +37,34 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Public Sub BothBlocksOfADeletedLongOfficeAreReused()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo)
+        Dim StrPath As String = IO.Path.Combine(StrFolder, "V3_PBInfo01.NSD")
+        Dim IntChange As Integer = 0
+        ' メモが長いと 512 バイトのブロック 2 個に分けて書かれ、削除で 2 個とも空く
+        Dim ObjLong As Object = NewOffice("0000000001", "長い事業所")
+        ObjLong.Str_Memo = New String("x"c, 500)
+        Dim LngNo As Long = 0
+        Assert.True(ClsFile.Write_DataFile(ObjLong, IntChange, IntFileNo, LngNo))
+        Dim LngSize As Long = New IO.FileInfo(StrPath).Length
+        Assert.True(ClsFile.Delete_DataFile(IntFileNo, LngNo))
+
+        ' 次の 2 件は空いた 2 個のブロックに入り (ファイルは伸びない)、それぞれ読み戻せる
+        Dim LngNos(1) As Long
+        For IntNo As Integer = 0 To 1
+            Dim ObjOffice As Object = NewOffice((IntNo + 2).ToString("0000000000"), "事業所" & IntNo)
+            Assert.True(ClsFile.Write_DataFile(ObjOffice, IntChange, IntFileNo, LngNos(IntNo)))
+        Next
+        Assert.Equal(LngSize, New IO.FileInfo(StrPath).Length)
+        For IntNo As Integer = 0 To 1
+            Dim ObjRead As Object = Nothing
+            Assert.True(ClsFile.Read_DataFile(ObjRead, IntChange, IntFileNo, LngNos(IntNo)))
+            Assert.Equal("事業所" & IntNo, CType(ObjRead, NSDSystemTable.NSDTbl_PBInfo).Str_Name)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub EachSlipKindIsWrittenAndRead()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
         Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)

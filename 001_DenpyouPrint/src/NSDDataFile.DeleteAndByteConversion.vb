@@ -357,9 +357,9 @@ Partial Public Class NSDDataFile
             Dim BytWork_Data() As Byte
             Dim Int64_DeleteRecodeNo As Int64
 
-            ' A data item can span several blocks linked by Int64_AfterRecodeNo; the loop follows
-            ' that chain from the given record and stops at a next number of 0. Passing 0 deletes
-            ' nothing and returns True.
+            ' A data item can span several blocks linked by Int64_AfterRecodeNo. Both callers pass
+            ' each block of that chain in turn, so only the given block is freed and listed, and
+            ' the loop ends after it. Passing 0 deletes nothing and returns True.
             Int64_DeleteRecodeNo = Int64Val_DeleteRecodeNo
 
             'レコード№が0になるまでループする
@@ -396,8 +396,8 @@ Partial Public Class NSDDataFile
                 'データ管理ファイルへの書き込み
                 DeleteManagement_AddData(ClsVal_FileInfo, Int64Val_DeleteRecodeNo)
 
-                '次のレコードへ
-                Int64_DeleteRecodeNo = ClsData_DataInfo.Cls_DataRecodeInfo.Int64_AfterRecodeNo
+                '次のレコードは呼び出し元が渡す
+                Int64_DeleteRecodeNo = 0
 
             Loop
 
