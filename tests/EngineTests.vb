@@ -65,6 +65,31 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Public Sub MemorySearchFindsTheEarlierUpdateDay()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo)
+        Dim ClsInfo As NSDDataFile.NSD_DataFileInfo = ClsFile(IntFileNo)
+        ClsInfo.MemoryOrFileSearch = True
+        ' 更新日 (書き込んだ時刻、日付のキー) が 1 秒以上違う 2 件をメモリの検索表に入れる
+        Dim ObjOffices(1) As Object
+        Dim LngNos(1) As Long
+        For IntNo As Integer = 0 To 1
+            If IntNo > 0 Then Threading.Thread.Sleep(1100)
+            Dim IntChange As Integer = 0
+            ObjOffices(IntNo) = NewOffice((IntNo + 1).ToString("0000000000"), "事業所" & IntNo)
+            Assert.True(ClsFile.Write_DataFile(ObjOffices(IntNo), IntChange, IntFileNo, LngNos(IntNo)))
+        Next
+
+        ' 先の更新日で一致検索すると 1 件目が見つかる
+        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo("更新日", ClsInfo)
+        ClsKey.Item(0) = ClsFile.GetOneFieldValue(ObjOffices(0), "Date_DataInputLastDay")
+        Dim LngHits() As Long = Nothing
+        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
+        Assert.True(ClsFile.GetMemorySearch("更新日", ClsKey, ClsInfo, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL, LngHits, ClsArg))
+        Assert.Equal({LngNos(0)}, LngHits)
+    End Sub
+
+    <Fact>
     Public Sub EachSlipKindIsWrittenAndRead()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
         Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)

@@ -504,10 +504,10 @@ Partial Public Class NSDDataFile
 									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.ASC
 										' Non-string fields use late-bound comparison, so both
 										' values must be of comparable types.
-										BoolLoc_SearchItemFlg = (ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo) > ObjLoc_SearchData)
+										BoolLoc_SearchItemFlg = (ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo) < ObjLoc_SearchData)
 
 									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC
-										BoolLoc_SearchItemFlg = (ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo) < ObjLoc_SearchData)
+										BoolLoc_SearchItemFlg = (ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo) > ObjLoc_SearchData)
 								End Select
 
 								If BoolLoc_SearchItemFlg = True Then
