@@ -309,8 +309,9 @@ specialCompeaMake:
                     If FlgLoc_DataGetStart = False Then
                         Select Case IntVal_GetStyleLargeSmall
                             ' On the first record the given key bounds the range: STYLE_SMALL
-                            ' starts at it and STYLE_LARGE ends at it, one number further in with
-                            ' CALL_DATA_NOT_INCLUDES.
+                            ' starts at it, and STYLE_LARGE ends at it and then swaps, so the
+                            ' walk runs from it down to the record's start; one number further in
+                            ' with CALL_DATA_NOT_INCLUDES.
                             Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_SMALL
                                 '指定一致データをセットするなら
                                 ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo = ObjVal_StdSearchKeyInfo.Int64_SearchKeyRecodeNo
@@ -331,13 +332,17 @@ specialCompeaMake:
                                         '指定一致データ以前のデータをセットするなら
                                         ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo = ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo - 1
                                 End Select
+                                '大きい方の検索キーテーブルNOは終了インデックスにセットされるので入れ替えます
+                                Int64_ChangeTemp = ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo
+                                ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo = ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo
+                                ClsLoc_SearchRecodeInfo.Int64_EndRecodeNo = Int64_ChangeTemp
                         End Select
 
                         FlgLoc_DataGetStart = True
                     Else
                         Select Case IntVal_GetStyleLargeSmall
-                            ' From the second record on, STYLE_LARGE exchanges start and end so
-                            ' step -1 runs from the larger number to the smaller one.
+                            ' From the second record on, STYLE_LARGE exchanges start and end too,
+                            ' so step -1 runs from the larger number to the smaller one.
                             Case NSD_SEARCH_GET_STYLE_LARGE_SAMLL.STYLE_LARGE
                                 '大きい方の検索キーテーブルNOは終了インデックスにセットされるので入れ替えます
                                 Int64_ChangeTemp = ClsLoc_SearchRecodeInfo.Int64_StartRecodeNo
