@@ -10,9 +10,10 @@ Public Class PBInTests
 
     ''' <summary>新しいデータフォルダを登録し、事業所台帳登録を他の登録画面からの呼出し(CallDenpyouIn)で開く</summary>
     Public Sub New()
-        ' 起動時(SetDefaultPgInfo)の既定: 台帳の№は5桁
+        ' 起動時(SetDefaultPgInfo)の既定: 台帳の№は5桁、ヘルプの検索キーは先頭
         ClsPub_PgInfo.Cls_SystemInfo.Int_MasterTable_MasterCountNo = Enumerable.Repeat(5, 14).ToArray
         ClsPub_PgInfo.Cls_SystemInfo.Bln_MasterTable_MasterCountNo = Enumerable.Repeat(True, 14).ToArray
+        ClsPub_PgInfo.Cls_SystemInfo.Cls_SystemCliantInfo.Int_Help_SearchKeyNo = New Integer(13) {}
         ClsPub_SystemTableWrite = Nothing
         Frm = New Manifest_PBIn.SFrm_PBMain
         Frm.GetType.GetProperty("CallDenpyouIn").SetValue(Frm, True)

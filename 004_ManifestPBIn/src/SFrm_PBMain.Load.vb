@@ -280,7 +280,7 @@ Partial Public Class SFrm_PBMain
             ChangeDispFontSize()
 
         Catch ex As Exception
-
+            Call NSDMsgBox("画面の初期化中にエラーが発生しました。" & Environment.NewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
