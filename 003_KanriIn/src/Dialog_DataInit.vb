@@ -272,7 +272,9 @@ Public Class Dialog_DataInit
                                                     ' it.
                                                     P_Init.Visible = True
 
-                                                    .Create_InitData(StrLocal_DeleteFile, IntLocal_FileNo)
+                                                    If .Create_InitData(StrLocal_DeleteFile, IntLocal_FileNo) = False Then
+                                                        Mdl_Msg.NSDMsgBox("「" & ClsPrv_FileInfo.Name & "」の初期設定の作成に失敗しました。", MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
+                                                    End If
                                                 End With
                                             End Using
                                         Catch ex As Exception

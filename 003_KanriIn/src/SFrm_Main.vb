@@ -214,7 +214,12 @@ Public Class SFrm_Main
 
                         Me.P_Init.Enabled = True
                         Me.P_Init.Visible = True
-                        Call .Create_InitData(Nothing, Nothing)
+                        If .Create_InitData(Nothing, Nothing) = False Then
+                            Call NSDMsgBox("初期データの作成に失敗しました。", _
+                                           MessageBoxButtons.OK, _
+                                           Nothing, MessageBoxIcon.Error, _
+                                           MessageBoxDefaultButton.Button1, Nothing)
+                        End If
                     End With
                 End Using
             Catch ex As Exception
