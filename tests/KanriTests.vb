@@ -296,6 +296,28 @@ Public Class KanriTests
         Assert.Equal(BinOrg, IO.File.ReadAllBytes(StrFile))
     End Sub
 
+    ''' <summary>バックアップ(0)または復元(1)のデータを、StrFolder を指定して実行し、ダイアログの結果を返す</summary>
+    Private Shared Function RunBackup(ByVal IntKind As Integer, ByVal StrFolder As String) As DialogResult
+        Using Dlg As New KanriIn.Dialog_Backup
+            Run(Dlg, "Dialog_Backup_Load", Dlg, EventArgs.Empty)
+            Member(Of ComboBox)(Dlg, "Cmb_Kind").SelectedIndex = IntKind
+            Member(Of ComboBox)(Dlg, "Cmb_Contents").SelectedIndex = 0
+            Member(Of TextBox)(Dlg, "Txt_Folder").Text = StrFolder
+            RunAnswering(Dlg, "OK_Button_Click_Sub")
+            Return Dlg.DialogResult
+        End Using
+    End Function
+
+    ''' <summary>他のプログラムが開いたままのファイルを読めなかったバックアップは、成功で終わらない</summary>
+    <Fact>
+    Public Sub BackupOfAFileHeldOpenIsNotReportedDone()
+        Dim StrFolder As String = RegisterNewFolder()
+        Dim StrFile As String = IO.Directory.GetFiles(StrFolder).First(Function(S) New IO.FileInfo(S).Length > 1024)
+        Using StmOpen As New IO.FileStream(StrFile, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+            Assert.NotEqual(DialogResult.OK, RunBackup(0, StrFolder & "_bk"))
+        End Using
+    End Sub
+
     ''' <summary>フォルダを開いた後に別の登録済みフォルダを登録すると、そのフォルダのデータのバージョンで確認される(新しければ断る)</summary>
     <Fact>
     Public Sub SwitchingFolderChecksTheNewFolderVersion()

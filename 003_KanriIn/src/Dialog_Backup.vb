@@ -336,10 +336,9 @@ Public Class Dialog_Backup
                                     PB_Copy.Visible = True
                                     Lbl_Parsent.Visible = True
                                     For Ira_File As Integer = 0 To Cls_FileList.Count - 1
-                                        ' An exception on one file is caught and ignored, and the
-                                        ' loop goes on to the next file. No failure count is kept,
-                                        ' so the success message does not prove every file was
-                                        ' written.
+                                        ' An exception on one file is reported and ends the run
+                                        ' there, so no success message follows. The files already
+                                        ' written stay in the target folder.
                                         Try
                                             PB_AllFile.Value = Ira_File
                                             ' The percentage counts the current file as done.
@@ -456,6 +455,8 @@ Public Class Dialog_Backup
                                                                              New NSDFile.NSDCopyFile.FileCopyEventHandler(AddressOf Event_CopyFileEnd_CallBack), Cls_CopyFileDispControl, CopyFileObjectLocal)
                                             End If
                                         Catch ex As Exception
+                                            NSDMsgBox("バックアップに失敗しました。" & vbCrLf & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
+                                            Exit Do
                                         End Try
                                     Next
 
