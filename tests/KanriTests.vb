@@ -318,6 +318,17 @@ Public Class KanriTests
         End Using
     End Sub
 
+    ''' <summary>他のプログラムが開いたままのファイルに書き戻せなかった復元は、成功で終わらない</summary>
+    <Fact>
+    Public Sub RestoreOntoAFileHeldOpenIsNotReportedDone()
+        Dim StrFolder As String = RegisterNewFolder()
+        Dim StrFile As String = IO.Directory.GetFiles(StrFolder).First(Function(S) New IO.FileInfo(S).Length > 1024)
+        Assert.Equal(DialogResult.OK, RunBackup(0, StrFolder & "_bk"))
+        Using StmOpen As New IO.FileStream(StrFile, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+            Assert.NotEqual(DialogResult.OK, RunBackup(1, StrFolder & "_bk"))
+        End Using
+    End Sub
+
     ''' <summary>フォルダを開いた後に別の登録済みフォルダを登録すると、そのフォルダのデータのバージョンで確認される(新しければ断る)</summary>
     <Fact>
     Public Sub SwitchingFolderChecksTheNewFolderVersion()

@@ -654,6 +654,8 @@ Public Class Dialog_Backup
                                                                              New NSDFile.NSDCopyFile.FileCopyEventHandler(AddressOf Event_CopyFileEnd_CallBack), Cls_CopyFileDispControl, CopyFileObjectLocal)
                                             End If
                                         Catch ex As Exception
+                                            NSDMsgBox("復元に失敗しました。" & vbCrLf & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
+                                            Exit Do
                                         End Try
                                     Next
 
