@@ -404,7 +404,9 @@ Public Class NSDFile
                                  ByVal ClsVal_DispControl As NSD_Asynchronization_DispControl, ByVal ObjVal_Callback As Object,
                                  ByVal Cls_Context As Threading.SynchronizationContext)
             Using StmFrom As New IO.FileStream(StrVal_From, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-                Using StmTo As New IO.FileStream(StrVal_To, IO.FileMode.Create, IO.FileAccess.Write)
+                ' Create ではなく開いてから空にする (Mono は他が開いているファイルを開けなくても Create で空にしてしまう)
+                Using StmTo As New IO.FileStream(StrVal_To, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+                    StmTo.SetLength(0)
                     Dim ByteBuff(65535) As Byte
                     Dim LngCopy As Long = 0
                     Do

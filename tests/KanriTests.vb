@@ -283,6 +283,9 @@ Public Class KanriTests
             StmGz.Write({65, 66, 67}, 0, 3)
         End Using
         Dim BinOrg() As Byte = IO.File.ReadAllBytes(StrFile)
+        ' 管理ファイルはプログラムと同じく開いたままなので書き戻せないが、空にもならない
+        Dim StrMng As String = IO.Path.Combine(StrFolder, "V3_KANRI.NSD")
+        Dim BinMng() As Byte = IO.File.ReadAllBytes(StrMng)
         For Each IntKind As Integer In {0, 1}
             If IntKind = 1 Then IO.File.Delete(StrFile)
             Using Dlg As New KanriIn.Dialog_Backup
@@ -294,6 +297,7 @@ Public Class KanriTests
             End Using
         Next
         Assert.Equal(BinOrg, IO.File.ReadAllBytes(StrFile))
+        Assert.Equal(BinMng, IO.File.ReadAllBytes(StrMng))
     End Sub
 
     ''' <summary>バックアップ(0)または復元(1)のデータを、StrFolder を指定して実行し、ダイアログの結果を返す</summary>
