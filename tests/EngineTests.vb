@@ -134,13 +134,14 @@ Public Class EngineTests
         Assert.Null(ClsKeys)
     End Sub
 
-    ''' <summary>NSDMemory: バイト列から型どおりの値を読む (上位ビットの立った符号なし値、真偽値)</summary>
+    ''' <summary>NSDMemory: バイト列から型どおりの値を読む (上位ビットの立った符号なし値、負の符号付きバイト、真偽値)</summary>
     <Fact>
     Public Sub MemoryReadsTypedValuesFromBytes()
         Dim ClsMem As New NSDMemory
         Assert.Equal(Of Object)(CUShort(65535), ClsMem.ChangeByteToSelectDataType({&HFF, &HFF}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_USHORT))
         Assert.Equal(Of Object)(UInteger.MaxValue, ClsMem.ChangeByteToSelectDataType({&HFF, &HFF, &HFF, &HFF}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_UINT32))
         Assert.Equal(Of Object)(ULong.MaxValue, ClsMem.ChangeByteToSelectDataType({&HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_ULONG))
+        Assert.Equal(Of Object)(CSByte(-1), ClsMem.ChangeByteToSelectDataType({&HFF}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_SBYTE))
         Assert.Equal(Of Object)(True, ClsMem.ChangeByteToSelectDataType({1, 0, 0, 0}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_BOOLEAN))
     End Sub
 

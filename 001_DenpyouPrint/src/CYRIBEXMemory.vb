@@ -45,7 +45,8 @@ Public Class NSDMemory
                             ReturnObj = ByteVal_Data(IntVal_StartOffset)
 
                         Case NSDData.NSD_DATA_STYLE.STYLE_SBYTE
-                            ReturnObj = CSByte(ByteVal_Data(IntVal_StartOffset))
+                            ' The byte's top bit is the sign, so &HFF reads as -1.
+                            ReturnObj = CSByte((CInt(ByteVal_Data(IntVal_StartOffset)) << 24) >> 24)
 
                         Case NSDData.NSD_DATA_STYLE.STYLE_SHORT, NSDData.NSD_DATA_STYLE.STYLE_USHORT
                             Dim tmpval As Short() = {0S}
