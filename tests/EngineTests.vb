@@ -111,6 +111,21 @@ Public Class EngineTests
         Next
     End Sub
 
+    ''' <summary>別の種類の伝票を種類 0 の型で読むと、読めなかったことを返す</summary>
+    <Fact>
+    Public Sub ReadingASlipAsTheFirstKindFailsForAnotherKind()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
+        Dim ObjSlip As Object = Activator.CreateInstance(ClsFile(IntFileNo).FileType(1))
+        ObjSlip.Str_JisyaDenpyouNo = "0000000001"
+        Dim LngNo As Long = 0
+        Assert.True(ClsFile.Write_DataFile(ObjSlip, 0, IntFileNo, LngNo))
+
+        ' 読み先には種類 0 の伝票を渡す (修正の書き込みで元の記録を読み直すときと同じ)
+        Dim ObjRead As Object = Activator.CreateInstance(ClsFile(IntFileNo).FileType(0))
+        Assert.False(ClsFile.Read_DataFile(ObjRead, 0, IntFileNo, LngNo))
+    End Sub
+
     <Fact>
     Public Sub GreaterThanTheLastOfficeNumberEndsWithNoHit()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile

@@ -678,6 +678,9 @@ Partial Public Class NSDDataFile
                                             IntCount = IntCount + 1
                                             If IntCount < IntPrv_StructureToPtrRetryCount Then
                                                 BlnRetry = True
+                                            Else
+                                                ' The last attempt failed too: the read fails.
+                                                Throw
                                             End If
                                         Finally
 
