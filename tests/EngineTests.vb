@@ -126,6 +126,20 @@ Public Class EngineTests
         Assert.False(ClsFile.Read_DataFile(ObjRead, 0, IntFileNo, LngNo))
     End Sub
 
+    ''' <summary>型を調べて読むとき、どの型にも合わない記録 (事業所台帳で読む伝票) は読めなかったことを返す</summary>
+    <Fact>
+    Public Sub DetectingTheTypeFailsWhenNoTypeOfTheTableFits()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim ClsSlips As NSDDataFile.NSD_DataFileInfo = ClsFile(Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou))
+        Dim ClsOffices As NSDDataFile.NSD_DataFileInfo = ClsFile(Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo))
+        Dim ArgWrite() As Object = {Activator.CreateInstance(ClsSlips.FileType(1)), ClsSlips.FileType, Nothing, 1}
+        Assert.True(CBool(Run(ClsFile, "GetWriteData", ArgWrite)))
+
+        ' 読み先には事業所を渡す (書き込み後に記録を読み直すときと同じ)
+        Dim ArgRead() As Object = {ArgWrite(2), ClsOffices, NewOffice("0000000001", "山田商事"), -1}
+        Assert.False(CBool(Run(ClsFile, "GetRead_ClassData", ArgRead)))
+    End Sub
+
     <Fact>
     Public Sub GreaterThanTheLastOfficeNumberEndsWithNoHit()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile

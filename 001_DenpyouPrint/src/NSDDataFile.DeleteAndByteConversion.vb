@@ -659,6 +659,8 @@ Partial Public Class NSDDataFile
 
                                         Loop While (BlnRetry)
                                     Next i
+                                    ' No listed type accepted the XML: the read fails.
+                                    Exit Try
                                 Else
                                     Dim BlnRetry As Boolean
                                     Dim IntCount As Integer
@@ -688,8 +690,7 @@ Partial Public Class NSDDataFile
                                         Xs2 = Nothing
                                     Loop While (BlnRetry)
                                 End If
-' Reached after a match and also after every type was tried; with no match, ObjRef_Class keeps the
-' value it was given.
+' Reached after a match of a listed type, or after the given type was read.
 GetReadExit:
                                 '改行処理
                                 If ClsVal_FileInfo.CrLf_FieldNames IsNot Nothing Then
