@@ -36,6 +36,23 @@ Public Class EngineTests
         Assert.Null(ClsKeys)
     End Sub
 
+    ''' <summary>読んだブロックをバイト列のまま別の記録の位置に書くと、その記録はブロックの内容で読める</summary>
+    <Fact>
+    Public Sub ABlockWrittenAsBytesIsReadAtItsNewRecord()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo)
+        Dim LngNos(1) As Long
+        Assert.True(ClsFile.Write_DataFile(NewOffice("0000000001", "山田商事"), 0, IntFileNo, LngNos(0)))
+        Assert.True(ClsFile.Write_DataFile(NewOffice("0000000002", "鈴木工業"), 0, IntFileNo, LngNos(1)))
+
+        Dim BytBlock() As Byte = Nothing
+        Assert.True(ClsFile.ReadWrite_Data(NSDDataFile.NSD_FILE_READ_WRITE.FILE_READ, IntFileNo, LngNos(1), BytBlock))
+        Assert.True(ClsFile.Write_DataFile(IntFileNo, LngNos(0), BytBlock))
+        Dim ObjRead As Object = Nothing
+        Assert.True(ClsFile.Read_DataFile(ObjRead, 0, IntFileNo, LngNos(0)))
+        Assert.Equal("鈴木工業", CType(ObjRead, NSDSystemTable.NSDTbl_PBInfo).Str_Name)
+    End Sub
+
     <Fact>
     Public Sub BothBlocksOfADeletedLongOfficeAreReused()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile

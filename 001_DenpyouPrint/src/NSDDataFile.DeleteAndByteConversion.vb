@@ -892,18 +892,20 @@ GetReadExit:
     ''' </summary>
     ''' <param name="IntVal_FileNo">ファイル№</param>
     ''' <param name="Int64Val_RecodeNo">レコード№</param>
+    ''' <param name="ByteVal_Data">データ Byte配列</param>
     ''' <param name="BlnVal_ServerFile">True=Serverファイル、False=Mirrorファイル</param>
     ''' <returns>True=書き込み成功、False=書き込み失敗</returns>
     ''' <remarks></remarks>
     Public Function Write_DataFile( _
                      ByVal IntVal_FileNo As NSD_FILE_NO, _
                      ByVal Int64Val_RecodeNo As Int64, _
+                     ByVal ByteVal_Data() As Byte, _
                      Optional ByVal BlnVal_ServerFile As Boolean = True) As Boolean
         Dim BlnRtn As Boolean = False
         SetErrorNo(NSD_DATAFILE_ERROR_NO.ERR_SUCCESS)
 
         Try
-            Dim BytWork_Data() As Byte = Nothing
+            Dim BytWork_Data() As Byte = ByteVal_Data
             'データファイルの書き込み
             If ReadWrite_Data(NSD_FILE_READ_WRITE.FILE_WRITE, IntVal_FileNo, Int64Val_RecodeNo, BytWork_Data, _
                              BlnVal_ServerFile) = False Then
