@@ -455,7 +455,7 @@ Partial Public Class NSDDataFile
 							End If
 
 						Case Else
-							BoolLoc_SearchItemFlg = SearchData_StringCompare(CStr(ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo)), CStr(ObjLoc_SearchData), ClsRef_SearchArgument)
+							BoolLoc_SearchItemFlg = SearchData_Compare(ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo), ObjLoc_SearchData, ClsRef_SearchArgument)
 
 
 							If BoolLoc_SearchItemFlg = True Then
@@ -486,7 +486,7 @@ Partial Public Class NSDDataFile
 								For IntLoc_Remove = IntLoc_LoopMin To IntLoc_LoopMax Step IntLoc_LoopCount
 									ObjLoc_SearchData = ClsVal_FileInfo.SearchDataList(ClsRef_SearchArgument.Int32_SearchDataListIndex).GetKey(IntLoc_Remove).Item(Int32Loc_SearchKeyItemNo)
 
-									BoolLoc_SearchItemFlg = SearchData_StringCompare(CStr(ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo)), CStr(ObjLoc_SearchData), ClsRef_SearchArgument)
+									BoolLoc_SearchItemFlg = SearchData_Compare(ClsVal_SearchKey.Item(Int32Loc_SearchKeyItemNo), ObjLoc_SearchData, ClsRef_SearchArgument)
 
 									If BoolLoc_SearchItemFlg = False Then : Exit For : End If
 
