@@ -106,6 +106,30 @@ Public Class EngineTests
         Assert.Equal({LngNos(0)}, LngHits)
     End Sub
 
+    ''' <summary>メモリの検索表で日付のキー (交付年月日) を「大きい」で探すと、年をまたいだ後の日付の伝票も見つかる</summary>
+    <Fact>
+    Public Sub MemorySearchForLaterGrantDaysComparesDates()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
+        Dim ClsInfo As NSDDataFile.NSD_DataFileInfo = ClsFile(IntFileNo)
+        ClsInfo.MemoryOrFileSearch = True
+        Dim DatDays() As Date = {#11/1/2026#, #12/1/2026#, #1/5/2027#}
+        Dim LngNos(2) As Long
+        For IntNo As Integer = 0 To 2
+            Dim ObjSlip As Object = Activator.CreateInstance(ClsInfo.FileType(1))
+            ObjSlip.Str_JisyaDenpyouNo = (IntNo + 1).ToString("0000000000")
+            ObjSlip.Date_GrantDay = DatDays(IntNo)
+            Assert.True(ClsFile.Write_DataFile(ObjSlip, 0, IntFileNo, LngNos(IntNo)))
+        Next
+
+        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo("交付年月日", ClsInfo)
+        ClsKey.Item(0) = DatDays(0)
+        Dim LngHits() As Long = Nothing
+        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
+        Assert.True(ClsFile.GetMemorySearch("交付年月日", ClsKey, ClsInfo, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_GT, LngHits, ClsArg))
+        Assert.Equal({LngNos(1), LngNos(2)}, LngHits)
+    End Sub
+
     <Fact>
     Public Sub EachSlipKindIsWrittenAndRead()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile

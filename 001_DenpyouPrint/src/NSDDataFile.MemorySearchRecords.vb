@@ -139,13 +139,13 @@ Partial Public Class NSDDataFile
          ItemCheck_Data = ClsVal_FileInfo.SearchDataList(ClsRef_SearchArgument.Int32_SearchDataListIndex).GetKey(IntLoop_KeyData).Item(IntLoop_Item)
          'フラグ初期化
          ItemCheck_Boolean = False
-         ' Non-string items also go through SearchData_StringCompare, so both branches compare
-         ' the same way.
+         ' Non-string items go through SearchData_Compare, so dates compare as dates, as
+         ' SearchData does.
          Select Case StrItemType
            Case "STRING"
              ItemCheck_Boolean = SearchData_StringCompare(ClsVal_SearchKey.Item(IntLoop_Item), ItemCheck_Data, ClsRef_SearchArgument)
            Case Else
-             ItemCheck_Boolean = SearchData_StringCompare(ClsVal_SearchKey.Item(IntLoop_Item), ItemCheck_Data, ClsRef_SearchArgument)
+             ItemCheck_Boolean = SearchData_Compare(ClsVal_SearchKey.Item(IntLoop_Item), ItemCheck_Data, ClsRef_SearchArgument)
          End Select
 
          '一致しない場合はループを抜ける
