@@ -130,6 +130,29 @@ Public Class EngineTests
         Assert.Equal({LngNos(1), LngNos(2)}, LngHits)
     End Sub
 
+    ''' <summary>降順のキー (名称) のメモリ検索で、一致が最後のキーまで続いても全件見つかる</summary>
+    <Fact>
+    Public Sub MemorySearchOnADescendingKeyFindsMatchesUpToTheLastKey()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_PBInfo)
+        Dim ClsInfo As NSDDataFile.NSD_DataFileInfo = ClsFile(IntFileNo)
+        ClsInfo.MemoryOrFileSearch = True
+        ClsInfo.SearchDataInfo(Array.IndexOf(ClsInfo.SearchName, "名称")).SetSortType({NSDDataFile.NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC})
+        ' 降順の表は Z商事, A商事, A商事, A商事 の順になる
+        Dim StrNames() As String = {"Z商事", "A商事", "A商事", "A商事"}
+        Dim LngNos(3) As Long
+        For IntNo As Integer = 0 To 3
+            Assert.True(ClsFile.Write_DataFile(NewOffice((IntNo + 1).ToString("0000000000"), StrNames(IntNo)), 0, IntFileNo, LngNos(IntNo)))
+        Next
+
+        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo("名称", ClsInfo)
+        ClsKey.Item(0) = "A商事"
+        Dim LngHits() As Long = Nothing
+        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
+        Assert.True(ClsFile.GetMemorySearch("名称", ClsKey, ClsInfo, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL, LngHits, ClsArg))
+        Assert.Equal({LngNos(3), LngNos(2), LngNos(1)}, LngHits)
+    End Sub
+
     <Fact>
     Public Sub EachSlipKindIsWrittenAndRead()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile

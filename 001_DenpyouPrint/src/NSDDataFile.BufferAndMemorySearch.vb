@@ -401,15 +401,17 @@ Partial Public Class NSDDataFile
 								' After a hit in ascending order, the scan walks toward index 0
 								' while keys still match. Int32Loc_SearchNo then ends at the first
 								' match. For example, with A,B,B,B,C and a search for B, a hit at
-								' 2 scans 1 and 0 and stops at 1.
+								' 2 scans 1 and 0 and stops at 1. In descending order the scan walks
+								' toward the last index instead, because GetSearchData_RecodeList
+								' then collects from there back toward index 0.
 								Select Case ClsRef_SearchArgument.Int32_SortType(Int32Loc_SearchKeyItemNo)
 									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.ASC
 										IntLoc_LoopMin = IntLoc_SearchKeyNo - 1
 										IntLoc_LoopMax = 0
 										IntLoc_LoopCount = -1
 									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC
-										IntLoc_LoopMin = IntLoc_SearchKeyNo - 1
-										IntLoc_LoopMax = Int32Loc_SearhcRemoveMax
+										IntLoc_LoopMin = IntLoc_SearchKeyNo + 1
+										IntLoc_LoopMax = Int32Loc_SearhcRemoveMax - 1
 										IntLoc_LoopCount = 1
 								End Select
 
