@@ -153,6 +153,32 @@ Public Class EngineTests
         Assert.Equal({LngNos(3), LngNos(2), LngNos(1)}, LngHits)
     End Sub
 
+    ''' <summary>降順の日付のキー (交付年月日) のメモリ検索でも、一致が最後のキーまで続いても全件見つかる</summary>
+    <Fact>
+    Public Sub MemorySearchOnADescendingDateKeyFindsMatchesUpToTheLastKey()
+        Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
+        Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
+        Dim ClsInfo As NSDDataFile.NSD_DataFileInfo = ClsFile(IntFileNo)
+        ClsInfo.MemoryOrFileSearch = True
+        ClsInfo.SearchDataInfo(Array.IndexOf(ClsInfo.SearchName, "交付年月日")).SetSortType({NSDDataFile.NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC})
+        ' 降順の表は 12/1, 11/1, 11/1, 11/1 の順になる
+        Dim DatDays() As Date = {#12/1/2026#, #11/1/2026#, #11/1/2026#, #11/1/2026#}
+        Dim LngNos(3) As Long
+        For IntNo As Integer = 0 To 3
+            Dim ObjSlip As Object = Activator.CreateInstance(ClsInfo.FileType(1))
+            ObjSlip.Str_JisyaDenpyouNo = (IntNo + 1).ToString("0000000000")
+            ObjSlip.Date_GrantDay = DatDays(IntNo)
+            Assert.True(ClsFile.Write_DataFile(ObjSlip, 0, IntFileNo, LngNos(IntNo)))
+        Next
+
+        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo("交付年月日", ClsInfo)
+        ClsKey.Item(0) = #11/1/2026#
+        Dim LngHits() As Long = Nothing
+        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
+        Assert.True(ClsFile.GetMemorySearch("交付年月日", ClsKey, ClsInfo, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL, LngHits, ClsArg))
+        Assert.Equal({LngNos(3), LngNos(2), LngNos(1)}, LngHits)
+    End Sub
+
     <Fact>
     Public Sub EachSlipKindIsWrittenAndRead()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile

@@ -478,8 +478,8 @@ Partial Public Class NSDDataFile
 										IntLoc_LoopMax = 0
 										IntLoc_LoopCount = -1
 									Case NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC
-										IntLoc_LoopMin = IntLoc_SearchKeyNo - 1
-										IntLoc_LoopMax = Int32Loc_SearhcRemoveMax
+										IntLoc_LoopMin = IntLoc_SearchKeyNo + 1
+										IntLoc_LoopMax = Int32Loc_SearhcRemoveMax - 1
 										IntLoc_LoopCount = 1
 								End Select
 
