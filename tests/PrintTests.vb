@@ -78,6 +78,33 @@ Public Class PrintTests
         Next
     End Sub
 
+    ''' <summary>伝票データを印刷用に読み込めないページは、印刷の失敗をメッセージで知らせる</summary>
+    <Fact>
+    Public Sub FailedPageIsReported()
+        Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(0)
+        ClsPub_DenpyouPrint.DenpyouKind = 1
+        ClsKind.Cls_PPI = ClsKind.Cls_PPI_List(0).Clone
+        ClsKind.Cls_RunInfo.Int_Mode = NSDPrinterInfo.RunInfo.NSD_PrintRun_Mode.Run_PrinterPrint
+        ' 読み込んだ伝票が無い（記録が伝票の型に合わなかったとき Event_PrintReadData が残す状態）
+        Dim ObjSlip As NSDSystemTable.NSDTbl_Manifest_Wastes_Info = ClsPub_ManifestWastes_DataInfo
+        ClsPub_ManifestWastes_DataInfo = Nothing
+        Dim LstMsg As New List(Of String)
+        Dim Ctl As New Printing.PreviewPrintController
+        Try
+            Using Doc As New Printing.PrintDocument
+                AddHandler Doc.PrintPage, ClsKind.Int_Instance_Event_PrintPage
+                Doc.PrintController = Ctl
+                Answering(Sub(Dlg)
+                              If Dlg.GetType.Name = "MessageBoxForm" Then LstMsg.Add(Member(Of String)(Dlg, "msgbox_text"))
+                              Dlg.DialogResult = DialogResult.OK
+                          End Sub, Sub() Doc.Print(), 100)
+            End Using
+        Finally
+            ClsPub_ManifestWastes_DataInfo = ObjSlip
+        End Try
+        Assert.Contains(LstMsg, Function(S) S.StartsWith("伝票の印刷に失敗しました。"))
+    End Sub
+
     ''' <summary>項目位置 (15, 12) は 10桁・6行/インチで 38.1mm, 50.8mm、96dpi で (144, 192) に描かれる</summary>
     <Fact>
     Public Sub SlipTextIsDrawnAtItsGridPositionInMillimetres()

@@ -327,12 +327,12 @@ Partial Public Class SFrm_PrnMain
     Private Sub ManifestWastes_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
         ' PrintPage_Start, SetReadDataToPrintData and PrintPage_End must run in this order. An
-        ' exception skips PrintPage_End for this page and is not reported.
+        ' exception skips PrintPage_End for this page; it is reported and the job is cancelled.
         Try
             Dim BlnLoc_Preview As Boolean
             Dim BlnLoc_PrintData As Boolean
             ' This stays Nothing unless PrintPage_Start assigns it. If it does not, reading
-            ' Cls_PPI throws and the page is dropped silently.
+            ' Cls_PPI throws and the failure is reported.
             Dim ClsLoc_DenpyouKindInfo As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Nothing
 
             '他の伝票と違い先頭から順に印刷しない伝票の
@@ -352,7 +352,8 @@ Partial Public Class SFrm_PrnMain
             Call ClsPub_DenpyouPrint.PrintPage_End(sender, e, ClsLoc_DenpyouKindInfo, BlnLoc_Preview)
 
         Catch ex As System.Exception
-
+            e.Cancel = True
+            Call NSDMsgBox("伝票の印刷に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
