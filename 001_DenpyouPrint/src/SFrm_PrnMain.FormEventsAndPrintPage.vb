@@ -388,7 +388,8 @@ Partial Public Class SFrm_PrnMain
             Call ClsPub_DenpyouPrint.PrintPage_End(sender, e, ClsLoc_DenpyouKindInfo, BlnLoc_Preview)
 
         Catch ex As System.Exception
-
+            e.Cancel = True
+            Call NSDMsgBox("伝票の印刷に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
@@ -423,7 +424,8 @@ Partial Public Class SFrm_PrnMain
             Call ClsPub_DenpyouPrint.PrintPage_End(sender, e, ClsLoc_DenpyouKindInfo, BlnLoc_Preview)
 
         Catch ex As System.Exception
-
+            e.Cancel = True
+            Call NSDMsgBox("伝票の印刷に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
@@ -458,7 +460,8 @@ Partial Public Class SFrm_PrnMain
             Call ClsPub_DenpyouPrint.PrintPage_End(sender, e, ClsLoc_DenpyouKindInfo, BlnLoc_Preview)
 
         Catch ex As System.Exception
-
+            e.Cancel = True
+            Call NSDMsgBox("伝票の印刷に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
@@ -493,7 +496,8 @@ Partial Public Class SFrm_PrnMain
             Call ClsPub_DenpyouPrint.PrintPage_End(sender, e, ClsLoc_DenpyouKindInfo, BlnLoc_Preview)
 
         Catch ex As System.Exception
-
+            e.Cancel = True
+            Call NSDMsgBox("伝票の印刷に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
 
     End Sub
