@@ -306,6 +306,20 @@ Public Class PrintTests
         End Using
     End Sub
 
+    ''' <summary>他のプリンターで保存した解像度の番号は、プリンターを選び直すと先頭に戻り、残りの設定も画面に出る</summary>
+    <Fact>
+    Public Sub ResolutionOfAnotherPrinterIsResetWhenThePrinterIsChosen()
+        Dim StrPrinter As String = Printing.PrinterSettings.InstalledPrinters(0)
+        Dim IntCount As Integer = New Printing.PrinterSettings With {.PrinterName = StrPrinter}.PrinterResolutions.Count
+        Dim ClsSetting As New NSDPrinterInfo.SettingInfo With {.Str_Name = "標準", .Str_PrinterName = "外したプリンター", .Bln_PrinterResolutions = True, .Int_PrinterResolutions = IntCount, .Bln_PrintUnitOneData = True}
+        Using Dlg As New Dialog_SetPrinter With {.PrintSettingInfoList = {ClsSetting}}
+            Run(Dlg, "Dialog_SetPrinter_Load", Dlg, EventArgs.Empty)
+            Dlg.Cmb_PrinterName.SelectedItem = StrPrinter
+            Assert.Equal(0, Dlg.Cmb_Resolutions.SelectedIndex)
+            Assert.True(Dlg.Chk_PrintUnit.Checked)
+        End Using
+    End Sub
+
     ''' <summary>積替え票の運搬の受託(区間3)の運搬終了年月日は、月の欄に月が、日の欄に日が印字される</summary>
     <Fact>
     Public Sub TransshipmentThirdConveyanceDatePrintsItsMonth()

@@ -575,6 +575,13 @@ Public Class Dialog_SetPrinter
                     .Enabled = False
                 End With
             Else
+                '　小文字大文字比較クリア "クローンで消してしまっているから"
+                ' The pattern's printer name is taken before it is overwritten below, so the
+                ' resolution check further down compares it with the printer now chosen.
+                Dim StrClonePrinterName As String = Nothing
+                If (Me.Cls_SelectPrinterSettingInfoList IsNot Nothing) Then
+                    StrClonePrinterName = Me.Cls_SelectPrinterSettingInfoList.Str_PrinterName
+                End If
                 With Me.Cmb_PrinterName
                     ' Cls_PD is reused across printer changes; its tray, paper and resolution
                     ' lists follow this name.
@@ -648,11 +655,6 @@ Public Class Dialog_SetPrinter
 
                 Me.Chk_Resolutions.Enabled = True
                 SetPrinterResolutionsComboBox()
-                '　小文字大文字比較クリア "クローンで消してしまっているから"
-                Dim StrClonePrinterName As String = Nothing
-                If (Me.Cls_SelectPrinterSettingInfoList IsNot Nothing) Then
-                    StrClonePrinterName = Me.Cls_SelectPrinterSettingInfoList.Str_PrinterName.Clone
-                End If
                 ' The resolution is stored as a combo index, not a kind, so it is kept only while
                 ' it is not -1 and the printer name matches. Otherwise it resets to the first
                 ' entry.
