@@ -320,6 +320,20 @@ Public Class PrintTests
         End Using
     End Sub
 
+    ''' <summary>印刷設定からレイアウト設定を開いて閉じた後に変えた設定は、パターンを切り替えても失われない</summary>
+    <Fact>
+    Public Sub SettingChangedAfterTheLayoutEditorIsKeptOnPatternSwitch()
+        Dim ClsKind As NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo = Kinds(0)
+        Using Dlg As New Dialog_SetPrinter With {.PrintSettingInfoList = ClsKind.Cls_Printer_SettingInfoList.Clone, .PrintLayoutInfoList = ClsKind.Cls_PPI_List.Clone, .InitPrintLayOutInfo = ClsKind.Cls_PPI_InitData.Clone, .RunInfo = ClsKind.Cls_RunInfo}
+            Run(Dlg, "Dialog_SetPrinter_Load", Dlg, EventArgs.Empty)
+            Answering(Sub(F) If TypeOf F Is Dialog_PrnCoord Then CType(F, Dialog_PrnCoord).Cancel_Button.PerformClick(),
+                      Sub() Run(Dlg, "Btn_LayOut_Click", Dlg, EventArgs.Empty), 100)
+            Dlg.Chk_PrintUnit.Checked = True
+            Dlg.Cmb_Pattern.SelectedIndex = 1
+            Assert.True(Dlg.PrintSettingInfoList(0).Bln_PrintUnitOneData)
+        End Using
+    End Sub
+
     ''' <summary>積替え票の運搬の受託(区間3)の運搬終了年月日は、月の欄に月が、日の欄に日が印字される</summary>
     <Fact>
     Public Sub TransshipmentThirdConveyanceDatePrintsItsMonth()

@@ -1302,6 +1302,9 @@ Public Class Dialog_SetPrinter
                     End If
 
                     Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex) = CType(DialogSave_PrinterSettingInfo.Clone, NSDPrinterInfo.SettingInfo)
+                    ' The selected pattern follows the restored entry, so the changes still shown in
+                    ' the controls are written into the list on a pattern switch or OK.
+                    Me.Cls_SelectPrinterSettingInfoList = Me.Cls_NSDPrinterSettingInfoList(Me.Cmb_Pattern.SelectedIndex)
 
                 End With
             End Using
