@@ -346,14 +346,14 @@ Public Class PrintTests
         Assert.Equal("15", ClsPPI.EntryItems(115).Str_PrintData)
     End Sub
 
-    ''' <summary>表示サイズ(NSD_ControlStateInfo): 2 度目の変更でもコントロールが新しい倍率になり、倍率は指定の種別のものが返る</summary>
+    ''' <summary>表示サイズ(NSD_ControlStateInfo): 変更は成功(True)を返し、2 度目の変更でもコントロールが新しい倍率になり、倍率は指定の種別のものが返る</summary>
     <Fact>
     Public Sub ScreenSizeChangesAgain()
         Using FrmSize As New Form With {.Size = New Size(400, 300)}, BtnSize As New Button With {.Bounds = New Rectangle(10, 10, 100, 30)}
             FrmSize.Controls.Add(BtnSize)
             Dim ClsState As New NSDClass.NSD_ControlStateInfo
             ClsState.GetInitState(FrmSize)
-            ClsState.SetStateStyle(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_LARGE)
+            Assert.True(ClsState.SetStateStyle(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_LARGE))
             Assert.Equal(129, BtnSize.Width)
             ClsState.SetStateStyle(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_NORMAL)
             Assert.Equal(100, BtnSize.Width)

@@ -393,6 +393,7 @@ Partial Public Class NSDClass
                         SetOneStateStyle(StdState2, SngRate, SngFontSize)
                     End If
                 Next
+                RtnBln = True
             Catch ex As Exception
 
             End Try
