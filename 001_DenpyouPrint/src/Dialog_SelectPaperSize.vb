@@ -104,7 +104,7 @@ Public Class Dialog_SelectPaperSize
             RB_Select02_CheckedChanged_Sub()
 
         Catch ex As Exception
-
+            Call NSDMsgBox("用紙の自動検索の初期設定に失敗しました。" & vbNewLine & ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, Nothing)
         End Try
     End Sub
 
