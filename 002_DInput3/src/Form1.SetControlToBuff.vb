@@ -730,6 +730,7 @@ Partial Public Class Form1
 
             'フォーマット変更（同じ方法にするため）
             System.Threading.Thread.CurrentThread.CurrentCulture = CultureBufferOriginal
+            Throw
 
         End Try
     End Sub
