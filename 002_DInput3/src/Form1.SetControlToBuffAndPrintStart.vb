@@ -231,11 +231,11 @@ Partial Public Class Form1
             End With
             System.Threading.Thread.CurrentThread.CurrentCulture = CultureBackup
         Catch ex As System.Exception
-            ' If any step throws, the culture is put back and the sub returns, so fields assigned
-            ' before the failing line already hold new values while later fields keep what the
-            ' record had before.
+            ' If any step throws, the culture is put back and the error goes on to the caller, so
+            ' fields assigned before the failing line already hold new values while later fields
+            ' keep what the record had before.
             System.Threading.Thread.CurrentThread.CurrentCulture = CultureBackup
-            Exit Sub
+            Throw
         End Try
         'MOD END 2016/11/07 不具合修正
     End Sub
@@ -304,9 +304,10 @@ Partial Public Class Form1
                 .Str_Cumulative_Quantity = ClsDenpyou1.Cls_TextBox(38).SetTextBox.Text
             End With
         Catch ex As System.Exception
+            Throw
         Finally
             ' The culture is restored here whether the copy finished or threw, and the exception
-            ' is swallowed, so a failure leaves the record partly updated.
+            ' goes on to the caller; a failure leaves the record partly updated.
             System.Threading.Thread.CurrentThread.CurrentCulture = CultureBackup
         End Try
     End Sub
