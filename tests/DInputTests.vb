@@ -211,4 +211,38 @@ Public Class DInputTests
         End Using
     End Sub
 
+    ''' <summary>既存の CSV で設定：列の項目選択を DGV_1 の編集で行う（ユーザーが選択欄の一覧から選ぶのと同じ）</summary>
+    Private Shared Sub PickColumnItem(ByVal D As DInput3.Dialog_SettingReadDataStyle, ByVal IntCol As Integer, ByVal IntItem As Integer)
+        Dim Grid = Member(Of DataGridView)(D, "DGV_1")
+        Grid.CurrentCell = Grid.Rows(0).Cells(IntCol)
+        Grid.BeginEdit(False)
+        CType(Grid.EditingControl, ComboBox).SelectedIndex = IntItem
+        Grid.EndEdit()
+    End Sub
+
+    ''' <summary>既存の CSV で設定：列0 の項目を A から B に替えた後で列1 に A を選んでも、列0 の B は消えずに OK で保存される</summary>
+    <Fact>
+    Public Sub ReplacedColumnItemIsKeptWhenTheOldItemIsPickedInAnotherColumn()
+        Dim StrCsv = IO.Path.Combine(IO.Path.GetTempPath(), "dinput_" & Guid.NewGuid.ToString("N") & ".csv")
+        IO.File.WriteAllText(StrCsv, "a,b,c" & vbCrLf & "1,2,3" & vbCrLf)
+        Using F = NewForm1Kind0(), D As New DInput3.Dialog_SettingReadDataStyle
+            Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
+            D.ReadDataInfo = CType(Kind.Cls_Read_FileInfo.Clone, NSD_Denpyo_ReadData_Info)
+            D.ReadDataInitInfo = CType(Kind.Cls_Read_InitFileInfo.Clone, NSD_Denpyo_ReadData_Info)
+            D.DenpyouDataItemInfo = Kind.Cls_DenpyouData_ItemInfo
+            Answering(Sub(Frm)
+                          If Frm IsNot D OrElse Not Frm.Visible Then Exit Sub
+                          Member(Of ComboBox)(D, "Cmb_StdFile").SelectedIndex = NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile
+                          Member(Of TextBox)(D, "Txt_CsvFile").Text = StrCsv
+                          Run(D, "Read_CSVFile")
+                          PickColumnItem(D, 0, 1)
+                          PickColumnItem(D, 0, 2)
+                          PickColumnItem(D, 1, 1)
+                          Run(D, "OK_Button_Click", Nothing, EventArgs.Empty)
+                      End Sub, Sub() D.ShowDialog())
+            Assert.Equal({Kind.Cls_DenpyouData_ItemInfo(1).Name, Kind.Cls_DenpyouData_ItemInfo(0).Name}, D.ReadDataInfo.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo.Select(Function(x) x.Name).ToArray())
+        End Using
+        IO.File.Delete(StrCsv)
+    End Sub
+
 End Class

@@ -940,6 +940,12 @@ Public Class Dialog_SettingReadDataStyle
             If WKDGVCBEC1.SelectedIndex <> -1 Then
                 Dim IntT_Index As Integer = IntCls_SelectedIndex(WKDGVCBEC1.SelectedIndex)
 
+                '* この列が選んでいた項目を解放
+                Dim IntT_OldItem As Integer = Array.IndexOf(IntCls_SelectedIndex, CInt(WKDGVCBEC1.Tag))
+                If IntT_OldItem <> -1 Then
+                    IntCls_SelectedIndex(IntT_OldItem) = -1
+                End If
+
                 If IntCls_SelectedIndex(WKDGVCBEC1.SelectedIndex) <> -1 Then
                     '* 選択を解除
                     Me.DGV_1.Rows(0).Cells(IntCls_SelectedIndex(WKDGVCBEC1.SelectedIndex)).Value = Nothing
