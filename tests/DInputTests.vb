@@ -220,9 +220,8 @@ Public Class DInputTests
         Grid.EndEdit()
     End Sub
 
-    ''' <summary>既存の CSV で設定：列0 の項目を A から B に替えた後で列1 に A を選んでも、列0 の B は消えずに OK で保存される</summary>
-    <Fact>
-    Public Sub ReplacedColumnItemIsKeptWhenTheOldItemIsPickedInAnotherColumn()
+    ''' <summary>読込データの構造を既存の CSV (列 a,b,c) で設定する画面で Act (画面, 項目一覧) を行って OK を押し、保存された列の項目名を返す</summary>
+    Private Shared Function ExistingCsvColumnsAfterOK(ByVal Act As Action(Of DInput3.Dialog_SettingReadDataStyle, NSD_DenpyoDataInfo.ItemInfo())) As String()
         Dim StrCsv = IO.Path.Combine(IO.Path.GetTempPath(), "dinput_" & Guid.NewGuid.ToString("N") & ".csv")
         IO.File.WriteAllText(StrCsv, "a,b,c" & vbCrLf & "1,2,3" & vbCrLf)
         Using F = NewForm1Kind0(), D As New DInput3.Dialog_SettingReadDataStyle
@@ -235,14 +234,28 @@ Public Class DInputTests
                           Member(Of ComboBox)(D, "Cmb_StdFile").SelectedIndex = NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_STD_STYLE.Style_Existing_CsvFile
                           Member(Of TextBox)(D, "Txt_CsvFile").Text = StrCsv
                           Run(D, "Read_CSVFile")
-                          PickColumnItem(D, 0, 1)
-                          PickColumnItem(D, 0, 2)
-                          PickColumnItem(D, 1, 1)
+                          Act(D, Kind.Cls_DenpyouData_ItemInfo)
                           Run(D, "OK_Button_Click", Nothing, EventArgs.Empty)
                       End Sub, Sub() D.ShowDialog())
-            Assert.Equal({Kind.Cls_DenpyouData_ItemInfo(1).Name, Kind.Cls_DenpyouData_ItemInfo(0).Name}, D.ReadDataInfo.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo.Select(Function(x) x.Name).ToArray())
+            IO.File.Delete(StrCsv)
+            Return D.ReadDataInfo.Cls_Csv_Info.Cls_DenpyouData_SelectedItemInfo?.Select(Function(x) x.Name).ToArray()
         End Using
-        IO.File.Delete(StrCsv)
+    End Function
+
+    ''' <summary>既存の CSV で設定：列0 の項目を A から B に替えた後で列1 に A を選んでも、列0 の B は消えずに OK で保存される</summary>
+    <Fact>
+    Public Sub ReplacedColumnItemIsKeptWhenTheOldItemIsPickedInAnotherColumn()
+        Assert.Equal({"伝票作成 時", "伝票作成 年月日"}, ExistingCsvColumnsAfterOK(Sub(D, Items)
+                                                                              PickColumnItem(D, 0, 1)
+                                                                              PickColumnItem(D, 0, 2)
+                                                                              PickColumnItem(D, 1, 1)
+                                                                          End Sub))
+    End Sub
+
+    ''' <summary>既存の CSV で設定：選択欄の値が一覧の項目そのもの（.NET Framework のグリッドが選択で入れる値）でも、OK でその列の項目が保存される</summary>
+    <Fact>
+    Public Sub SelectorHoldingTheItemItselfIsSavedOnOK()
+        Assert.Equal({"ダミー", "排出事業者 事業者名"}, ExistingCsvColumnsAfterOK(Sub(D, Items) Member(Of DataGridView)(D, "DGV_1").Rows(0).Cells(1).Value = Items(5)))
     End Sub
 
 End Class

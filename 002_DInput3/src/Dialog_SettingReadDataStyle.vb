@@ -132,8 +132,9 @@ Public Class Dialog_SettingReadDataStyle
                                 BlnT_Flg = False
                                 For IntI_Loop2 As Integer = 0 To Cls_DenpyouData_ItemInfo.Length - 1
                                     ' The match is by Name and the first hit wins. A cell with no
-                                    ' matching item becomes a dummy item.
-                                    If Cls_DenpyouData_ItemInfo(IntI_Loop2).Name = .Rows(0).Cells(IntI_Loop1).Value Then
+                                    ' matching item becomes a dummy item. The cell holds the picked
+                                    ' ItemInfo (or its name text), so it is compared as text.
+                                    If Cls_DenpyouData_ItemInfo(IntI_Loop2).Name = Convert.ToString(.Rows(0).Cells(IntI_Loop1).Value) Then
                                         '見つかった
                                         Cls_DenpyouData_SelectedItemInfo(IntI_Loop1) = Cls_DenpyouData_ItemInfo(IntI_Loop2)
                                         BlnT_Flg = True
