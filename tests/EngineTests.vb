@@ -7,6 +7,28 @@ Public Class EngineTests
         Return New NSDSystemTable.NSDTbl_PBInfo With {.Str_No = StrNo, .Str_Name = StrName, .Int_UseKind = NSDDataFile.NSD_DATA_USE_KIND.USE_OK}
     End Function
 
+    ''' <summary>交付年月日だけを入れた伝票 (種類 1) を日付の数だけ書き、その記録№を返す</summary>
+    Private Shared Function WriteSlipsOnGrantDays(ByVal ClsFile As NSDDataFile, ByVal IntFileNo As NSDDataFile.NSD_FILE_NO, ByVal DatDays() As Date) As Long()
+        Dim LngNos(DatDays.Length - 1) As Long
+        For IntNo As Integer = 0 To DatDays.Length - 1
+            Dim ObjSlip As Object = Activator.CreateInstance(ClsFile(IntFileNo).FileType(1))
+            ObjSlip.Str_JisyaDenpyouNo = (IntNo + 1).ToString("0000000000")
+            ObjSlip.Date_GrantDay = DatDays(IntNo)
+            Assert.True(ClsFile.Write_DataFile(ObjSlip, 0, IntFileNo, LngNos(IntNo)))
+        Next
+        Return LngNos
+    End Function
+
+    ''' <summary>メモリの検索表で StrName のキーを ObjValue と IntStyle で探し、見つかった記録№を返す</summary>
+    Private Shared Function MemorySearch(ByVal ClsFile As NSDDataFile, ByVal ClsInfo As NSDDataFile.NSD_DataFileInfo, ByVal StrName As String, ByVal ObjValue As Object, ByVal IntStyle As NSDDataFile.NSD_SEARCH_GET_STYLE) As Long()
+        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo(StrName, ClsInfo)
+        ClsKey.Item(0) = ObjValue
+        Dim LngHits() As Long = Nothing
+        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
+        Assert.True(ClsFile.GetMemorySearch(StrName, ClsKey, ClsInfo, IntStyle, LngHits, ClsArg))
+        Return LngHits
+    End Function
+
     <Fact>
     Public Sub OfficeRecordIsWrittenFoundAndDeleted()
         Dim ClsFile As NSDDataFile = Mdl_Common.ClsPub_DataFile
@@ -98,12 +120,7 @@ Public Class EngineTests
         Next
 
         ' 先の更新日で一致検索すると 1 件目が見つかる
-        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo("更新日", ClsInfo)
-        ClsKey.Item(0) = ClsFile.GetOneFieldValue(ObjOffices(0), "Date_DataInputLastDay")
-        Dim LngHits() As Long = Nothing
-        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
-        Assert.True(ClsFile.GetMemorySearch("更新日", ClsKey, ClsInfo, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL, LngHits, ClsArg))
-        Assert.Equal({LngNos(0)}, LngHits)
+        Assert.Equal({LngNos(0)}, MemorySearch(ClsFile, ClsInfo, "更新日", ClsFile.GetOneFieldValue(ObjOffices(0), "Date_DataInputLastDay"), NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL))
     End Sub
 
     ''' <summary>メモリの検索表で日付のキー (交付年月日) を「大きい」で探すと、年をまたいだ後の日付の伝票も見つかる</summary>
@@ -113,21 +130,9 @@ Public Class EngineTests
         Dim IntFileNo As NSDDataFile.NSD_FILE_NO = Mdl_Common.ClsPub_Table.IntPub_TableFileNo(NSDSystemTable.TableNo.Tbl_Denpyou)
         Dim ClsInfo As NSDDataFile.NSD_DataFileInfo = ClsFile(IntFileNo)
         ClsInfo.MemoryOrFileSearch = True
-        Dim DatDays() As Date = {#11/1/2026#, #12/1/2026#, #1/5/2027#}
-        Dim LngNos(2) As Long
-        For IntNo As Integer = 0 To 2
-            Dim ObjSlip As Object = Activator.CreateInstance(ClsInfo.FileType(1))
-            ObjSlip.Str_JisyaDenpyouNo = (IntNo + 1).ToString("0000000000")
-            ObjSlip.Date_GrantDay = DatDays(IntNo)
-            Assert.True(ClsFile.Write_DataFile(ObjSlip, 0, IntFileNo, LngNos(IntNo)))
-        Next
+        Dim LngNos() As Long = WriteSlipsOnGrantDays(ClsFile, IntFileNo, {#11/1/2026#, #12/1/2026#, #1/5/2027#})
 
-        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo("交付年月日", ClsInfo)
-        ClsKey.Item(0) = DatDays(0)
-        Dim LngHits() As Long = Nothing
-        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
-        Assert.True(ClsFile.GetMemorySearch("交付年月日", ClsKey, ClsInfo, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_GT, LngHits, ClsArg))
-        Assert.Equal({LngNos(1), LngNos(2)}, LngHits)
+        Assert.Equal({LngNos(1), LngNos(2)}, MemorySearch(ClsFile, ClsInfo, "交付年月日", #11/1/2026#, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_GT))
     End Sub
 
     ''' <summary>降順のキー (名称) のメモリ検索で、一致が最後のキーまで続いても全件見つかる</summary>
@@ -145,12 +150,7 @@ Public Class EngineTests
             Assert.True(ClsFile.Write_DataFile(NewOffice((IntNo + 1).ToString("0000000000"), StrNames(IntNo)), 0, IntFileNo, LngNos(IntNo)))
         Next
 
-        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo("名称", ClsInfo)
-        ClsKey.Item(0) = "A商事"
-        Dim LngHits() As Long = Nothing
-        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
-        Assert.True(ClsFile.GetMemorySearch("名称", ClsKey, ClsInfo, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL, LngHits, ClsArg))
-        Assert.Equal({LngNos(3), LngNos(2), LngNos(1)}, LngHits)
+        Assert.Equal({LngNos(3), LngNos(2), LngNos(1)}, MemorySearch(ClsFile, ClsInfo, "名称", "A商事", NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL))
     End Sub
 
     ''' <summary>降順の日付のキー (交付年月日) のメモリ検索でも、一致が最後のキーまで続いても全件見つかる</summary>
@@ -162,21 +162,9 @@ Public Class EngineTests
         ClsInfo.MemoryOrFileSearch = True
         ClsInfo.SearchDataInfo(Array.IndexOf(ClsInfo.SearchName, "交付年月日")).SetSortType({NSDDataFile.NSD_SEARCH_DATA_INFO.NSD_SEARCH_SORT_TYPE.DESC})
         ' 降順の表は 12/1, 11/1, 11/1, 11/1 の順になる
-        Dim DatDays() As Date = {#12/1/2026#, #11/1/2026#, #11/1/2026#, #11/1/2026#}
-        Dim LngNos(3) As Long
-        For IntNo As Integer = 0 To 3
-            Dim ObjSlip As Object = Activator.CreateInstance(ClsInfo.FileType(1))
-            ObjSlip.Str_JisyaDenpyouNo = (IntNo + 1).ToString("0000000000")
-            ObjSlip.Date_GrantDay = DatDays(IntNo)
-            Assert.True(ClsFile.Write_DataFile(ObjSlip, 0, IntFileNo, LngNos(IntNo)))
-        Next
+        Dim LngNos() As Long = WriteSlipsOnGrantDays(ClsFile, IntFileNo, {#12/1/2026#, #11/1/2026#, #11/1/2026#, #11/1/2026#})
 
-        Dim ClsKey As NSDDataFile.NSD_SEARCH_DATA_INFO = ClsFile.GetMemorySearchDataInfo("交付年月日", ClsInfo)
-        ClsKey.Item(0) = #11/1/2026#
-        Dim LngHits() As Long = Nothing
-        Dim ClsArg As NSDDataFile.NSD_SEARCH_DATA_ARGUMENT = Nothing
-        Assert.True(ClsFile.GetMemorySearch("交付年月日", ClsKey, ClsInfo, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL, LngHits, ClsArg))
-        Assert.Equal({LngNos(3), LngNos(2), LngNos(1)}, LngHits)
+        Assert.Equal({LngNos(3), LngNos(2), LngNos(1)}, MemorySearch(ClsFile, ClsInfo, "交付年月日", #11/1/2026#, NSDDataFile.NSD_SEARCH_GET_STYLE.GET_EQUAL))
     End Sub
 
     <Fact>

@@ -288,13 +288,7 @@ Public Class KanriTests
         Dim BinMng() As Byte = IO.File.ReadAllBytes(StrMng)
         For Each IntKind As Integer In {0, 1}
             If IntKind = 1 Then IO.File.Delete(StrFile)
-            Using Dlg As New KanriIn.Dialog_Backup
-                Run(Dlg, "Dialog_Backup_Load", Dlg, EventArgs.Empty)
-                Member(Of ComboBox)(Dlg, "Cmb_Kind").SelectedIndex = IntKind
-                Member(Of ComboBox)(Dlg, "Cmb_Contents").SelectedIndex = 0
-                Member(Of TextBox)(Dlg, "Txt_Folder").Text = StrFolder & "_bk"
-                RunAnswering(Dlg, "OK_Button_Click_Sub")
-            End Using
+            RunBackup(IntKind, StrFolder & "_bk")
         Next
         Assert.Equal(BinOrg, IO.File.ReadAllBytes(StrFile))
         Assert.Equal(BinMng, IO.File.ReadAllBytes(StrMng))
