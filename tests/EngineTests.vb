@@ -250,6 +250,7 @@ Public Class EngineTests
         Assert.Equal(Of Object)(ULong.MaxValue, ClsMem.ChangeByteToSelectDataType({&HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF, &HFF}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_ULONG))
         Assert.Equal(Of Object)(CSByte(-1), ClsMem.ChangeByteToSelectDataType({&HFF}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_SBYTE))
         Assert.Equal(Of Object)(True, ClsMem.ChangeByteToSelectDataType({1, 0, 0, 0}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_BOOLEAN))
+        Assert.Equal(Of Object)(New UIntPtr(UInteger.MaxValue), ClsMem.ChangeByteToSelectDataType({&HFF, &HFF, &HFF, &HFF, 0, 0, 0, 0}, 0, Manifest_Tantousya.NSDData.NSD_DATA_STYLE.STYLE_UINTPTR))
     End Sub
 
 End Class

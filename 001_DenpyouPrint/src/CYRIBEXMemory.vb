@@ -153,7 +153,12 @@ Public Class NSDMemory
                                     ReturnObj = tmp(0)
 
                                 Case NSDData.NSD_DATA_STYLE.STYLE_UINTPTR
-                                    ReturnObj = CType(tmp(0), UInt16)
+                                    ' Unsigned at the process's pointer size, as UINT32 and UINT64 above.
+                                    If IntPtr.Size = 4 Then
+                                        ReturnObj = New UIntPtr(CUInt(tmp(0).ToInt32() And &HFFFFFFFFL))
+                                    Else
+                                        ReturnObj = New UIntPtr(BitConverter.ToUInt64(BitConverter.GetBytes(tmp(0).ToInt64()), 0))
+                                    End If
                             End Select
                     End Select
 
