@@ -258,4 +258,24 @@ Public Class DInputTests
         Assert.Equal({"ダミー", "排出事業者 事業者名"}, ExistingCsvColumnsAfterOK(Sub(D, Items) Member(Of DataGridView)(D, "DGV_1").Rows(0).Cells(1).Value = Items(5)))
     End Sub
 
+    ''' <summary>1行1データ以外の構造で読込設定の保存が途中で失敗した OK は、失敗を伝えて画面に残り、OK を返さない</summary>
+    <Fact>
+    Public Sub FailedSaveOfTheReadSettingIsNotReturnedAsOK()
+        Using F = NewForm1Kind0(), D As New DInput3.Dialog_SettingReadDataStyle
+            Dim Kind = Member(Of NSD_DenpyoDataInfo.NSD_DenpyouKindCtrlInfo)(F, "Cls_NowDenpyouKind")
+            D.ReadDataInfo = CType(Kind.Cls_Read_FileInfo.Clone, NSD_Denpyo_ReadData_Info)
+            D.ReadDataInfo.Cls_Csv_Info.Int_DataStructure = NSD_Denpyou_CSV_Info.NSD_D_CSV_FILE_DATA_STRUCTURE_STYLE.STYLE_HeaderMeisaiEqualData
+            D.ReadDataInitInfo = CType(Kind.Cls_Read_InitFileInfo.Clone, NSD_Denpyo_ReadData_Info)
+            D.DenpyouDataItemInfo = Kind.Cls_DenpyouData_ItemInfo
+            Run(D, "Dialog_SettingReadDataStyle_Load", D, EventArgs.Empty)
+            Dim LstMsg As New List(Of String)
+            Answering(Sub(Frm)
+                          LstMsg.Add(Member(Of String)(Frm, "msgbox_text"))
+                          Frm.DialogResult = DialogResult.OK
+                      End Sub, Sub() Run(D, "OK_Button_Click", Nothing, EventArgs.Empty))
+            Assert.NotEqual(DialogResult.OK, D.DialogResult)
+            Assert.Contains(LstMsg, Function(S) S.StartsWith("読込データ構造設定の保存に失敗しました。"))
+        End Using
+    End Sub
+
 End Class

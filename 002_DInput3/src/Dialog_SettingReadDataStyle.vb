@@ -205,6 +205,8 @@ Public Class Dialog_SettingReadDataStyle
             End If
 
         Catch ex As Exception
+            Mdl_Msg.NSDMsgBox("読込データ構造設定の保存に失敗しました。" + vbCrLf + ex.Message, MessageBoxButtons.OK, Nothing, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, Nothing)
+            Exit Sub
         End Try
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
