@@ -350,11 +350,14 @@ Public Class PrintTests
     <Fact>
     Public Sub ScreenSizeChangesAgain()
         Using FrmSize As New Form With {.Size = New Size(400, 300)}, BtnSize As New Button With {.Bounds = New Rectangle(10, 10, 100, 30)}
-            FrmSize.Controls.Add(BtnSize)
+            Dim PnlKeep As Control = New Panel With {.Bounds = New Rectangle(10, 200, 100, 30), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
+            FrmSize.Controls.AddRange({BtnSize, PnlKeep})
             Dim ClsState As New NSDClass.NSD_ControlStateInfo
             ClsState.GetInitState(FrmSize)
+            ClsState.AddNotSizeChangeCtrl(PnlKeep)
             Assert.True(ClsState.SetStateStyle(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_LARGE))
             Assert.Equal(129, BtnSize.Width)
+            Assert.Equal(AnchorStyles.Bottom Or AnchorStyles.Right, PnlKeep.Anchor)
             ClsState.SetStateStyle(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_NORMAL)
             Assert.Equal(100, BtnSize.Width)
             Assert.Equal(1.29F, ClsState.GetStateRate(NSDClass.NSD_ControlStateInfo.NSD_CONTROL_STATE_STYLE.STATE_LARGE))

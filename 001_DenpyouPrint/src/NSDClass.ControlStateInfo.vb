@@ -332,7 +332,7 @@ Partial Public Class NSDClass
                 For ListCount = 0 To Cls_StateList.Count - 1
                     ' Anchors are pinned to Top and Left before the form is resized, so anchored
                     ' controls are not stretched or moved by the form's size change.
-                    ' SetOneStateStyle puts each recorded anchor back after SetBounds.
+                    ' SetOneStateStyle puts each recorded anchor back, after SetBounds where it resizes.
                     StdState = CType(Cls_StateList(ListCount), ControlState)
                     StdState.Ctrl.Anchor = AnchorStyles.Top Or AnchorStyles.Left
                     StdState.Bln_Change = False
@@ -464,9 +464,9 @@ Partial Public Class NSDClass
                             SngWidth = .Sng_Width * SngVal_Rate
                             SngHeight = .Sng_Height * SngVal_Rate
                             StdCtrl.SetBounds(CInt(SngLeft), CInt(SngTop), CInt(SngWidth), CInt(SngHeight), BoundsSpecified.All)
-                            StdCtrl.Anchor = .Anchor
                             StdCtrl.Refresh()
                         End If
+                        StdCtrl.Anchor = .Anchor
                     Catch ex As Exception
 
                     End Try
